@@ -1,0 +1,30 @@
+Option Strict Off
+Option Explicit On
+
+Module DHCP_DHCP_Delete
+
+    ''' <summary>
+    ''' Fills the single Server keyword under Delete and then its parameter list.
+    ''' </summary>
+    Function InitializeNetshDHCPDHCPDeleteData() As Form1.MyListviewItemsStruct
+
+        ' Upper bound 0 means one slot, matching Count = 1.
+        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item = New Form1.MyListviewItemStruct(0) {}
+        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Count = 1
+        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.ExtractDataOfSelectedItemOnly = True
+        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.CurrentlySelectedItem = -1
+
+        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0).NameText = "Server"
+        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0).Switch = "Server"
+        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0).SyntaxID = 5
+
+        ' The Delete_Server initializer below writes through this slot, so the one-slot array
+        ' above must exist before it runs.
+        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0).Index = 0
+
+        'Add Baby Listviewitems:
+        DHCP_DHCP_Delete_Server.InitializeNetshDHCPDHCPDeleteServerData()
+
+    End Function
+
+End Module

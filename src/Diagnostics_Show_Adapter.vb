@@ -1,0 +1,64 @@
+Option Compare Text
+
+Imports CommandXpress.Form1
+Imports CommandXpress.structures
+Imports CommandXpress.Netcommands_Declaration
+
+Module Diagnostics_Show_Adapter
+    ''' <summary>
+    ''' Builds the three fields of the adapter view at path 7, 2, 4, 0. The list is marked
+    ''' IsEndOfBranch, and all fields are taken rather than only the selected one.
+    ''' </summary>
+    Function InitializeNetshDiagnosticsShowAdapterData() As MyListviewItemsStruct
+        'indices need to be based on zero;
+        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Count = 3
+        ' Upper bound 2 gives 3 slots, which matches Count above. Without Preserve, this ReDim
+        ' also drops any entries already here.
+        ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(2)
+        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.IsEndOfBranch = True
+        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.CurrentlySelectedItem = -1
+        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.ParentName = "Netsh Diagnostics Show Adapter"
+
+        ' SyntaxID runs 5, 6, 7 in item order here, and Help keeps the highest number. Index
+        ' repeats the slot number.
+        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(0)
+            .Index = 0
+            .NameText = "Adapter"
+            .InputControlType = 1
+            .QuoteIfSpace = True
+            .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+            .SyntaxID = 5
+        End With
+
+
+        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(1)
+            .Index = 1
+            .NameText = "Display"
+            .InputControlType = 4
+            .QuoteIfSpace = True
+            .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+            ' Upper bound 1 gives the two display choices, which matches Count = 2.
+            ReDim .ComboBoxItems.Item(1)
+            .ComboBoxItems.Count = 2
+            .ComboBoxItems.Item(0).NameText = "Show All (Verbose Mode)"
+            .ComboBoxItems.Item(0).Switch = "/v"
+            .ComboBoxItems.Item(1).NameText = "Only Fields with Values (Property Mode)"
+            .ComboBoxItems.Item(1).Switch = "/p"
+            .SyntaxID = 6
+        End With
+
+
+        ' Help stays in the last slot and uses the help background colour, not the group colour
+        ' the fields share.
+        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(2)
+            .Index = 2
+            .NameText = "Help"
+            .Switch = "/?"
+            .ExecuteOnDBLClick = True
+            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .IsHelpItem = True
+            .SyntaxID = 7
+        End With
+    End Function
+End Module

@@ -1,0 +1,50 @@
+Option Compare Text
+Option Explicit On 
+Option Strict On
+
+Imports System.Diagnostics
+Imports CommandXpress.Form1
+
+Module IIS_Extensions_EnableFile
+    ''' <summary>
+    ''' Builds the leaf list for the enable-file switch: the shared items, a required FileName
+    ''' quoted when it holds a space, then Help.
+    ''' </summary>
+    Public Function InitializeIISExtensionsEnableFileData() As MyListviewItemsStruct
+
+        With InitializeIISExtensionsEnableFileData
+            ' Count sizes the array below (slots 0 to 4) and must match the items filled in.
+            .Count = 5
+            ReDim .Item(.Count - 1)
+            .ExtractDataOfSelectedItemOnly = False
+            .IsEndOfBranch = True
+            .CurrentlySelectedItem = -1
+
+            .Item(0) = _IIS_Server_Switch.InitializeIISServerSharedSwitchData
+            .Item(1) = _IIS_User_Shared_Switch.InitializeIISUserSharedSwitchData
+            .Item(2) = _IIS_Password_Shared_Switch.InitializeIISPasswordSharedSwitchData
+
+            With .Item(3)
+                ' Index repeats the array position. Keep the two equal when items are moved.
+                .Index = 3
+                .NameText = "FileName"
+                .InputControlType = InputControlTypes.transparentTextBox
+                .QuoteIfSpace = True
+                .IsRequired = True
+                .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
+                .SyntaxID = 6
+            End With
+
+            With .Item(4)
+                .Index = 4
+                .NameText = "Help"
+                .Switch = "/?"
+                .ExecuteOnDBLClick = True
+                .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+                .IsHelpItem = True
+                .SyntaxID = 7
+            End With
+        End With
+
+    End Function
+End Module

@@ -1,0 +1,67 @@
+Option Compare Text
+
+Module IPSecurity_Static_Delete_FilterAction
+    ''' <summary>
+    ''' Builds the option list for deleting a filter action: a name, the "all" switch, and help.
+    ''' </summary>
+    Public Function InitializeNetshIPSecurityStaticDeleteFilterActionData() As Form1.MyListviewItemsStruct
+        Dim _Def As New Form1.MyListviewItemsStruct
+        _Def.Count = 3
+        ReDim _Def.Item(_Def.Count - 1)
+
+        _Def.ExtractDataOfSelectedItemOnly = False
+        _Def.IsEndOfBranch = True
+        _Def.CurrentlySelectedItem = -1 'When data is extracted from this listview, the selected item will be reset to this value
+        _Def.ParentName = "Netsh IPSecurity Static Delete FilterAction"
+
+        With _Def.Item(0)
+            .Index = 0
+            .NameText = "Name"
+            .Switch = "name="
+
+            .InputControlType = 1
+            .QuoteIfSpace = True
+            .IsRequired = True
+            ' Name and All both set ExclusiveToAll, and only Name is marked IsRequired in this
+            ' list.
+            .ExclusiveToAll = True
+            .ConcatenateTextValueToPrevText = True
+
+            .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
+
+            .SyntaxID = 7
+        End With
+
+        With _Def.Item(1)
+            .Index = 1
+            .NameText = "All"
+            .Switch = "all"
+
+            ' InputControlType 2 appears only on the "all" items in these lists. Its switch has no
+            ' trailing "=", unlike the text items.
+            .InputControlType = 2
+            .QuoteIfSpace = True
+            .ExclusiveToAll = True
+            .ConcatenateTextValueToPrevText = True
+
+            .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
+
+            .SyntaxID = 8
+        End With
+
+        With _Def.Item(2)
+            .Index = 2
+            .NameText = "Help"
+            .Switch = "/?"
+
+            .ExecuteOnDBLClick = True
+            .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            .IsHelpItem = True
+
+            .SyntaxID = 9
+        End With
+
+        Return _Def
+    End Function
+
+End Module

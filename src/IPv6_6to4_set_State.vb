@@ -1,0 +1,82 @@
+Option Compare Text
+Option Explicit On
+Option Strict On
+
+Module IPv6_6to4_set_State
+
+    Public Function InitializeNetshInterfaceIPv66to4SetStateData() As Form1.MyListviewItemsStruct
+
+        ' These are the options for Set State, at slot 3 under the Set list, matching the Index
+        ' State gets there. IsEndOfBranch marks that nothing deeper is built.
+        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems
+            .Count = 3           'How many child OPTIONS for interface does the Netsh command accept?
+            ' Count drives the ReDim: 3 gives slots 0 to 2, the last being Help.
+            ReDim .Item(.Count - 1)
+            .ExtractDataOfSelectedItemOnly = False
+            .IsEndOfBranch = True
+            .CurrentlySelectedItem = -1
+            .ParentName = "Netsh Interface IPv6 6to4 Set State"
+            '----------------------------------------------------------------
+            With .Item(0)
+                .Index = 0
+                .NameText = "State"
+                .Switch = "state="
+                .InputControlType = Form1.MyListviewItemStruct.ControlType.ComboBox
+                .QuoteIfSpace = True
+                .ConcatenateTextValueToPrevText = True
+                .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+                ' Each entry shows NameText but emits Switch, so Disable becomes state=disabled.
+                With .ComboBoxItems
+                    ' Bound 3 and Count 4 must change together when a choice is added or removed.
+                    ReDim .Item(3)
+                    .Count = 4
+                    .Item(0).NameText = "Enable"
+                    .Item(0).Switch = "enabled"
+                    .Item(1).NameText = "Disable"
+                    .Item(1).Switch = "disabled"
+                    .Item(2).NameText = "Automatic"
+                    .Item(2).Switch = "automatic"
+                    .Item(3).NameText = "Default"
+                    .Item(3).Switch = "default"
+                End With
+                .SyntaxID = 7
+            End With
+
+            '----------------------------------------------------------------
+            With .Item(1)
+                .Index = 1
+                .NameText = "UndoOnStop"
+                .Switch = "undoonstop="
+                .InputControlType = Form1.MyListviewItemStruct.ControlType.ComboBox
+                .QuoteIfSpace = True
+                .ConcatenateTextValueToPrevText = True
+                .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+                With .ComboBoxItems
+                    ' Three choices with bound 2, because undoonstop offers no Automatic entry.
+                    ReDim .Item(2)
+                    .Count = 3
+                    .Item(0).NameText = "Enable"
+                    .Item(0).Switch = "enabled"
+                    .Item(1).NameText = "Disable"
+                    .Item(1).Switch = "disabled"
+                    .Item(2).NameText = "Default"
+                    .Item(2).Switch = "default"
+                End With
+                .SyntaxID = 8
+            End With
+
+            '----------------------------------------------------------------
+            With .Item(2)
+                .Index = 2
+                .NameText = "Help"
+                .Switch = "/?"
+                .ExecuteOnDBLClick = True
+                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .IsHelpItem = True
+                .SyntaxID = 10
+            End With
+        End With
+
+    End Function
+
+End Module

@@ -1,0 +1,43 @@
+Option Compare Text
+Option Explicit On
+Module IPv6_IPv6_Dump
+    Public Function InitializeNetshInterfaceIPv6IPv6DumpData() As Form1.MyListviewItemsStruct
+        ' Count = 2 matches the ReDim upper bound of 1: OutputToFile and Help.
+        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.Count = 2
+        ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.Item(1)
+        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.IsEndOfBranch = True
+        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.CurrentlySelectedItem = -1
+        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.ParentName = "Netsh Interface IPv6 Dump"
+        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems
+            Dim SubItem As New Form1.MyListviewItemStruct
+            With SubItem
+                .Index = 0
+                .NameText = "OutputToFile"
+                ' The switch is the output redirection operator with its trailing space. The value
+                ' entered is the file the dump goes to.
+                .Switch = "> "
+                .InputControlType = 1
+                .BrowseDialogType = 2
+                .QuoteIfSpace = True
+                .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+                ' No IsRequired is set, so the redirection is optional. Help follows with SyntaxID
+                ' 8.
+                .SyntaxID = 7
+            End With
+            .Item(0) = SubItem
+
+            SubItem = New Form1.MyListviewItemStruct
+            With SubItem
+                .Index = 1
+                .NameText = "Help"
+                .Switch = "/?"
+                .ExecuteOnDBLClick = True
+                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .IsHelpItem = True
+                .SyntaxID = 8
+            End With
+            .Item(1) = SubItem
+        End With
+    End Function
+End Module

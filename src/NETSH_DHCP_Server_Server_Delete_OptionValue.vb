@@ -1,0 +1,67 @@
+Option Compare Text
+Option Strict On
+Option Explicit On
+        
+Imports Microsoft.Win32
+
+Module NETSH_DHCP_Server_Server_Delete_OptionValue
+''' <summary>
+''' Fills the option value parameters under Delete, at child slot 4.
+''' </summary>
+Function InitializeNetshDHCPServerServerDeleteOptionValueData() As Form1.MyListviewItemsStruct
+    
+NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Count = 4
+NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.IsEndOfBranch = True
+NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.CurrentlySelectedItem = -1
+NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.ParentName = "Netsh DHCP Server Delete OptionValue"
+' Upper bound 3 gives four slots, which matches Count = 4 above.
+NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item = New Form1.MyListviewItemStruct(3) {}
+        
+With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0)
+    .Index = 0
+    .NameText = "OptionCode"
+    .InputControlType = 1
+    .IsRequired = True
+    .QuoteIfSpace = True
+    .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+    .SyntaxID = 6
+End With
+        
+' Vendor and user class are both optional group 2 fields. Each is joined to the previous text and
+' quoted when it holds a space.
+With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1)
+    .Index = 1
+    .NameText = "VendorClassName"
+    .Switch = "vendor="
+    .InputControlType = 1
+    .QuoteIfSpace = True
+    .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
+    .ConcatenateTextValueToPrevText = True
+    .SyntaxID = 7
+End With
+        
+With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2)
+    .Index = 2
+    .NameText = "UserClassName"
+    .Switch = "user="
+    .QuoteIfSpace = True
+    .InputControlType = 1
+    .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
+    .ConcatenateTextValueToPrevText = True
+    .SyntaxID = 8
+End With
+        
+' Help stays last. SyntaxID rises by one per item from 6, so it ends at 9 here.
+With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3) 'Help
+    .Index = 3
+    .NameText = "Help"
+    .Switch = "/?"
+    .ExecuteOnDBLClick = True
+    .IsHelpItem = True
+    .PermanentBgColor = globalHelpItemBackgroundColoR_
+    .SyntaxID = 9
+End With
+
+End Function
+End Module

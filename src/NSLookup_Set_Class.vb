@@ -1,0 +1,28 @@
+Option Compare Text
+
+Imports VB = Microsoft.VisualBasic
+
+Module NSLookup_Set_Class
+    Public Function InitializeNSLookupSetClassData() As Form1.MyListviewItemsStruct
+        Dim tmp As Form1.MyListviewItemsStruct
+        ' Count 1 matches ReDim Item(0). The single entry must keep Index 0.
+        tmp.Count = 1
+        ReDim tmp.Item(0)
+        tmp.ExtractDataOfSelectedItemOnly = False
+        tmp.IsEndOfBranch = True
+        tmp.CurrentlySelectedItem = -1
+
+        Dim ttmp As Form1.MyListviewItemStruct
+        ttmp.Index = 0
+        ttmp.NameText = "Setting"
+        ttmp.InputControlType = 1
+        ttmp.IsRequired = True
+        ' Only this nslookup table sets ConcatenateTextValueToPrevText. The other entries here
+        ' match the plain one-entry tables.
+        ttmp.ConcatenateTextValueToPrevText = True
+        ttmp.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+        ttmp.SyntaxID = 4
+        tmp.Item(0) = ttmp
+        Return tmp
+    End Function
+End Module

@@ -1,0 +1,177 @@
+Option Explicit On
+Option Strict On
+
+
+
+Module RepAdmin_Show_Trust
+    Function InitializeRepAdminShowTrustData() As Form1.MyListviewItemsStruct
+
+
+        Dim A_ListViewItem As Form1.MyListviewItemStruct
+        Dim Result As New Form1.MyListviewItemsStruct
+
+
+        Result.Item = New Form1.MyListviewItemStruct(20) {}
+
+
+        Result.ExtractDataOfSelectedItemOnly = False
+
+        Result.CurrentlySelectedItem = -1 'DONT Highlight Any
+
+
+        Result.IsEndOfBranch = True
+
+
+
+
+        A_ListViewItem = New Form1.MyListviewItemStruct
+
+        Dim C As Integer = -1
+
+
+        ' GroupID is increased before each of the command's own items, so they get SyntaxID 3 to
+        ' 7.
+        Dim GroupID As Integer = 2
+
+        'Shared Switches
+        C += 1
+        ' The five shared switches always take indices 0 to 4, ahead of the command's own items.
+        Result.Item.SetValue(_RepAdmin_User_Shared_Switch.InitializeRepAdminUserSharedSwitchData, C)
+        C += 1
+        Result.Item.SetValue(_RepAdmin_Password_Shared_Switch.InitializeRepAdminPasswordSharedSwitchData, C)
+        C += 1
+        Result.Item.SetValue(_RepAdmin_RPC_Shared_Switch.InitializeRepAdminRPCSharedSwitchData, C)
+        C += 1
+        Result.Item.SetValue(_RepAdmin_LDAP_Shared_Switch.InitializeRepAdminLDAPSharedSwitchData, C)
+        C += 1
+        Result.Item.SetValue(_RepAdmin_CSV_Shared_Switch.InitializeRepAdminCSVSharedSwitchData, C)
+
+        ' Start from fresh defaults so settings of the previous item, such as Switch or
+        ' ExclusiveList, do not carry into this one.
+        A_ListViewItem = Form1.InitializeMylisviewItemStruct
+
+
+        C += 1
+        GroupID += 1
+        With A_ListViewItem
+            .Index = C
+            .NameText = "DCName"
+            ' ExclusiveList holds the other items this one cannot be combined with, each wrapped
+            ' in "-". The site and gc items are named by their switch text and the rest by
+            ' NameText.
+            .ExclusiveList = "-site:-gc:-FSMOType-FSMO_DN/RDN-"
+            .InputControlType = structures.InputControlTypes.Textbox
+            .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
+            .SyntaxID = GroupID
+        End With
+        Result.Item.SetValue(A_ListViewItem, C)
+
+        A_ListViewItem = Form1.InitializeMylisviewItemStruct
+
+
+        C += 1
+        GroupID += 1
+        With A_ListViewItem
+            .Index = C
+            .NameText = "SiteName"
+            .Switch = "site:"
+            .ExclusiveList = "-DCName-gc:-FSMOType-FSMO_DN/RDN-"
+            .ConcatenateTextValueToPrevText = True
+
+            .InputControlType = structures.InputControlTypes.Textbox
+            .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
+            .SyntaxID = GroupID
+
+        End With
+        Result.Item.SetValue(A_ListViewItem, C)
+
+
+        A_ListViewItem = Form1.InitializeMylisviewItemStruct
+
+
+        C += 1
+        GroupID += 1
+        With A_ListViewItem
+            .Index = C
+            .NameText = "AllGCsInEnterprise"
+            .Switch = "gc:"
+            .ExclusiveList = "-DCName-site:-FSMOType-FSMO_DN/RDN-"
+            .InputControlType = structures.InputControlTypes.Checkbox
+            .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
+            .SyntaxID = GroupID
+        End With
+        Result.Item.SetValue(A_ListViewItem, C)
+
+
+        A_ListViewItem = Form1.InitializeMylisviewItemStruct
+
+
+        C += 1
+        GroupID += 1
+        With A_ListViewItem
+            .Index = C
+            .NameText = "FSMOType"
+            ' FSMOType and FSMO_DN/RDN do not list each other, so they can be filled in together.
+            .ExclusiveList = "-DCName-site:-gc:-"
+
+            ' Upper bound 5 gives six slots, which must match Count. Adding a role means raising
+            ' both.
+            .ComboBoxItems.Item = New Form1.MyComboBoxItemStruct(5) {}
+            .ComboBoxItems.Count = 6
+            .ComboBoxItems.Item(0).NameText = "Domain Naming Master"
+            .ComboBoxItems.Item(0).Switch = "fsmo_dnm:"
+            .ComboBoxItems.Item(1).NameText = "Infrastructure Master"
+            .ComboBoxItems.Item(1).Switch = "fsmo_im:"
+            .ComboBoxItems.Item(2).NameText = "ISTG"
+            .ComboBoxItems.Item(2).Switch = "fsmo_istg:"
+            .ComboBoxItems.Item(3).NameText = "RID Master"
+            .ComboBoxItems.Item(3).Switch = "fsmo_rid:"
+            .ComboBoxItems.Item(4).NameText = "PDC Emulator"
+            .ComboBoxItems.Item(4).Switch = "fsmo_pdc:"
+            .ComboBoxItems.Item(5).NameText = "Schema Master"
+            .ComboBoxItems.Item(5).Switch = "fsmo_schema:"
+            .ForceTextValueAsSwitch = True
+
+            .InputControlType = structures.InputControlTypes.Radio
+            .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
+            .SyntaxID = GroupID
+
+        End With
+        Result.Item.SetValue(A_ListViewItem, C)
+
+        A_ListViewItem = Form1.InitializeMylisviewItemStruct
+
+
+        C += 1
+        GroupID += 1
+        With A_ListViewItem
+            .Index = C
+            .NameText = "FSMO_DN/RDN"
+            .ExclusiveList = "-DCName-site:-gc:-"
+            ' This text is joined onto the text before it, so the item has to stay directly after
+            ' FSMOType.
+            .ConcatenateTextValueToPrevText = True
+
+            .InputControlType = structures.InputControlTypes.Textbox
+            .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
+            .SyntaxID = GroupID
+        End With
+        Result.Item.SetValue(A_ListViewItem, C)
+
+
+
+
+
+
+        ' With ten items C ends at 9, so the array is trimmed to 10 entries and Count is 10.
+        ReDim Preserve Result.Item(C)
+
+        Result.Count = C + 1
+
+
+
+        Return Result
+
+
+    End Function
+End Module

@@ -1,0 +1,29 @@
+Option Compare Text
+
+Imports CommandXpress.Form1
+
+Module Routing_IPX_NetBIOS_Set
+    ''' <summary>
+    ''' One-entry menu under NetBIOS set; its interface field list is built at once by the call
+    ''' below.
+    ''' </summary>
+    Public Function InitializeNetshRoutingIPXNetBIOSSetData() As MyListviewItemsStruct
+
+        Dim my_listviewitems As MyListviewItemsStruct
+        ' Upper bound 0 gives one slot, matching Count = 1.
+        ReDim my_listviewitems.Item(0)
+        my_listviewitems.Count = 1
+        my_listviewitems.ExtractDataOfSelectedItemOnly = True
+        my_listviewitems.CurrentlySelectedItem = -1
+
+        'this item is [Interface]
+        my_listviewitems.Item(0).NameText = "Interface"
+        my_listviewitems.Item(0).Switch = "interface"
+        my_listviewitems.Item(0).SyntaxID = 6
+        my_listviewitems.Item(0).Index = 0
+        my_listviewitems.Item(0).SubListviewItems = InitializeNetshRoutingIPXNetBIOSSetInterfaceData()
+
+
+        Return my_listviewitems
+    End Function
+End Module

@@ -1,0 +1,31 @@
+Option Compare Text
+Option Explicit On
+Option Strict On
+
+Module Routing_IPX_RIP_Add
+    ''' <summary>
+    ''' Builds the one-entry menu under RIP add. The call on the Filter entry builds its whole leaf
+    ''' list at once.
+    ''' </summary>
+    Public Function InitializeNetshRoutingIPXRIPAddData() As Form1.MyListviewItemsStruct
+        Dim globalNetshRoutingIPXRIPAdd_Data As Form1.MyListviewItemsStruct = Nothing
+
+        With globalNetshRoutingIPXRIPAdd_Data
+            ' ReDim .Item(0) sets the upper bound, which leaves one slot and matches Count 1.
+            ReDim .Item(0)
+            .Count = 1
+            .ExtractDataOfSelectedItemOnly = True
+            .CurrentlySelectedItem = -1
+
+            With .Item(0)
+                .NameText = "Filter"
+                .Switch = "filter"
+                .SyntaxID = 6
+                .Index = 0
+                .SubListviewItems = Routing_IPX_RIP_Add_Filter.InitializeNetshRoutingIPXRIPAddFilterData
+            End With
+        End With
+
+        Return globalNetshRoutingIPXRIPAdd_Data
+    End Function
+End Module

@@ -1,0 +1,45 @@
+Option Compare Text
+
+Imports Microsoft.Win32
+Imports System
+Imports System.Reflection
+
+Module Routing_IP_OSPF_Add_Area
+    ''' <summary>
+    ''' Field list for adding an OSPF area. The area ID is the only value and is required.
+    ''' </summary>
+    Public Function InitializeNetshRoutingIPOSPFAddAreaData() As Form1.MyListviewItemsStruct
+        With InitializeNetshRoutingIPOSPFAddAreaData
+            ' Count 2 matches the two slots, whose upper bound is 1.
+            .Count = 2
+            .Item = New Form1.MyListviewItemStruct(1) {}
+            .ExtractDataOfSelectedItemOnly = False
+            .IsEndOfBranch = True
+            .CurrentlySelectedItem = -1
+            .ParentName = "Netsh routing IP OSPF Add Area"
+
+            With .Item(0)
+                .Index = 0
+                .NameText = "AreaID"
+                .Switch = "areaid="
+                .InputControlType = Form1.InputControlTypeEnum.TextBox
+                .QuoteIfSpace = True
+                .IsRequired = True
+                .ConcatenateTextValueToPrevText = True
+                .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+                .SyntaxID = 7
+            End With
+
+            With .Item(1)
+                .Index = 1
+                .NameText = "Help"
+                .Switch = "/?"
+                ' Help has no input control and runs its /? switch on double-click.
+                .ExecuteOnDBLClick = True
+                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .IsHelpItem = True
+                .SyntaxID = 9
+            End With
+        End With
+    End Function
+End Module

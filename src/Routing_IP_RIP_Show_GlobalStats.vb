@@ -1,0 +1,51 @@
+Option Compare Text
+
+Module Routing_IP_RIP_Show_GlobalStats
+    ''' <summary>
+    ''' Builds Show GlobalStats, which holds a refresh rate and Help. Count 2 matches the array
+    ''' bound 1.
+    ''' </summary>
+    Public Function InitializeNetshRoutingIPRIPShowGlobalStatsData() As Form1.MyListviewItemsStruct
+        Dim temp As New Form1.MyListviewItemsStruct
+
+        With temp
+            .Count = 2
+            .Item = New Form1.MyListviewItemStruct(1) {}
+            .ExtractDataOfSelectedItemOnly = False
+            .IsEndOfBranch = True
+            .CurrentlySelectedItem = -1
+            .ParentName = "Netsh routing IP RIP Show GlobalStats"
+
+            Dim temp1 As Form1.MyListviewItemStruct
+            temp1 = New Form1.MyListviewItemStruct
+            temp1.Index = 0
+            temp1.NameText = "RefreshRate"
+            ' The rate is free text joined after "rr=", and nothing in this list checks that it is
+            ' numeric.
+            temp1.Switch = "rr="
+            temp1.InputControlType = 1
+            temp1.QuoteIfSpace = True
+            temp1.ConcatenateTextValueToPrevText = True
+            temp1.PermanentBgColor = globalItemGroup_1_BackgroundColor
+            temp1.SyntaxID = 7
+            .Item(0) = temp1
+
+            Dim help As Form1.MyListviewItemStruct
+            help = New Form1.MyListviewItemStruct
+            help.Index = 1
+            help.NameText = "Help"
+            help.Switch = "/?"
+            help.ExecuteOnDBLClick = True
+            help.PermanentBgColor = globalHelpItemBackgroundColor
+            help.IsHelpItem = True
+            ' SyntaxID 9 matches Help in the other Show lists, and no entry here has 8.
+            help.SyntaxID = 9
+            .Item(1) = help
+
+
+        End With
+
+        Return temp
+    End Function
+
+End Module

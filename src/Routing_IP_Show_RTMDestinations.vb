@@ -1,0 +1,130 @@
+Option Compare Text
+Option Explicit On
+Option Strict On
+
+Module Routing_IP_Show_RTMDestinations
+    ''' <summary>
+    ''' Items, switches and combo entries match the RTMRoutes list one for one. Edit both to keep
+    ''' them alike.
+    ''' </summary>
+    Public Function InitializeNetshRoutingIPShowRTMDestinationsData() As Form1.MyListviewItemsStruct
+        Dim NetshRoutingIPShowRTMDestinationsData As New Form1.MyListviewItemsStruct
+        With NetshRoutingIPShowRTMDestinationsData
+            ' Six slots, indexes 0 to 5. Count and ReDim .Item(5) must agree.
+            .Count = 6
+            ReDim .Item(5)
+            .ExtractDataOfSelectedItemOnly = False 'Structure dependent setting
+            .IsEndOfBranch = True
+            .CurrentlySelectedItem = -1
+            With .Item(0)
+                .Index = 0
+                .NameText = "Operator"
+                .Switch = "operator="
+                ' Operator is a three-way combo. No item in this list sets IsRequired, so every
+                ' switch is optional.
+                .InputControlType = 4
+                .QuoteIfSpace = True
+                With .ComboBoxItems
+                    ' ReDim comes before Count here, the reverse of the other files. Neither reads
+                    ' the other, so the order does not matter, but they must agree: upper bound 2,
+                    ' Count 3.
+                    ReDim .Item(2)
+                    .Count = 3
+                    .Item(0).NameText = "Matching specified destination"
+                    .Item(0).Switch = "matching"
+                    .Item(1).NameText = "Shorter than specified destination"
+                    .Item(1).Switch = "shorterthan"
+                    .Item(2).NameText = "Longer than specified destination"
+                    .Item(2).Switch = "longerthan"
+                End With
+                .ConcatenateTextValueToPrevText = True
+                .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
+                .SyntaxID = 6
+            End With
+            With .Item(1)
+                .Index = 1
+                .NameText = "DestinationAddress"
+                .Switch = "dest="
+                .InputControlType = 1
+                .QuoteIfSpace = True
+                .ConcatenateTextValueToPrevText = True
+                .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
+                .SyntaxID = 7
+            End With
+            With .Item(2)
+                .Index = 2
+                .NameText = "DestinationMask"
+                .Switch = "mask="
+                .InputControlType = 1
+                .QuoteIfSpace = True
+                .ConcatenateTextValueToPrevText = True
+                .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
+                .SyntaxID = 8
+            End With
+            With .Item(3)
+                .Index = 3
+                .NameText = "View"
+                .Switch = "view="
+                .InputControlType = 4
+                With .ComboBoxItems
+                    ReDim .Item(2)
+                    .Count = 3
+                    .Item(0).NameText = "Unicast"
+                    .Item(0).Switch = "unicast"
+                    .Item(1).NameText = "Multicast"
+                    .Item(1).Switch = "multicast"
+                    .Item(2).NameText = "Both"
+                    .Item(2).Switch = "both"
+                End With
+                .QuoteIfSpace = True
+                .ConcatenateTextValueToPrevText = True
+                ' View is the only item in this list that uses the group 2 background colour. All
+                ' the others use group 1.
+                .PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
+                .SyntaxID = 9
+            End With
+            With .Item(4)
+                .Index = 4
+                .NameText = "Protocol"
+                .Switch = "proto="
+                .InputControlType = 4
+                ' Protocol is the only combo item without QuoteIfSpace. None of its seven switches
+                ' contains a space.
+                With .ComboBoxItems
+                    ' Seven protocol entries need upper bound 6. Adding one means changing both
+                    ' this line and Count.
+                    ReDim .Item(6)
+                    .Count = 7
+                    .Item(0).NameText = "Auto-Static"
+                    .Item(0).Switch = "autostatic"
+                    .Item(1).NameText = "Local"
+                    .Item(1).Switch = "local"
+                    .Item(2).NameText = "Network Management"
+                    .Item(2).Switch = "netmgmt"
+                    .Item(3).NameText = "Non dial on demand"
+                    .Item(3).Switch = "nondod"
+                    .Item(4).NameText = "OSPF"
+                    .Item(4).Switch = "ospf"
+                    .Item(5).NameText = "RIP"
+                    .Item(5).Switch = "rip"
+                    .Item(6).NameText = "Static"
+                    .Item(6).Switch = "static"
+                End With
+                .ConcatenateTextValueToPrevText = True
+                .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
+                .SyntaxID = 10
+            End With
+            With .Item(5)
+                .Index = 5
+                .NameText = "Help"
+                .Switch = "/?"
+                .ExecuteOnDBLClick = True
+                .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+                ' Help is the last slot, with SyntaxID 11, one past Protocol.
+                .IsHelpItem = True
+                .SyntaxID = 11
+            End With
+        End With
+        Return NetshRoutingIPShowRTMDestinationsData
+    End Function
+End Module

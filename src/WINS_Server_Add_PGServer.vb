@@ -1,0 +1,54 @@
+Option Compare Text
+Option Explicit On
+Option Strict On
+
+Module WINS_Server_Add_PGServer
+    ''' <summary>
+    ''' Builds the field list for add pgserver: one required field followed by the help entry.
+    ''' </summary>
+    Public Function InitializeNetshWINSServerAddPGServerData() As Form1.MyListviewItemsStruct
+
+        ' One field plus help makes 2, and the ReDim below gives slots 0 and 1.
+        Const Count As Integer = 2
+
+        Dim Data As New Form1.MyListviewItemsStruct
+
+        With Data
+
+            .Count = Count
+            ReDim .Item(Count - 1)
+
+            .ExtractDataOfSelectedItemOnly = False
+            .IsEndOfBranch = True
+            .CurrentlySelectedItem = -1
+
+            .ParentName = "Netsh WINS Server Add PGServer"
+
+            With .Item(0)
+                .Index = 0
+                .NameText = "Servers"
+                .Switch = "servers="
+                .InputControlType = InputControlTypes.TextBox
+                .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+                .ConcatenateTextValueToPrevText = True
+                .IsRequired = True
+                .SyntaxID = 6
+            End With
+
+            ' The help entry is last, with SyntaxID 7 following the field's 6.
+            With .Item(1)
+                .Index = 1
+                .NameText = "Help"
+                .Switch = "/?"
+                .ExecuteOnDBLClick = True
+                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .IsHelpItem = True
+                .SyntaxID = 7
+            End With
+
+        End With
+
+        Return Data
+
+    End Function
+End Module

@@ -1,0 +1,7 @@
+''' <summary>
+''' The option declarations read their background colours through this module's name.
+''' </summary>
+Module structures
+
+
+End Module
