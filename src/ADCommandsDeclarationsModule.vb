@@ -9,7 +9,6 @@ Imports CommandXpress.Form1
 Module ADCommandsDeclarationsModule
 
 '---------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------
-    Public ADCommandsVirtualListviewTrEE_ As MyListviewItemsStruct
 '---------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------
     Function InitializeADCommandsListvieTreE_Items() As MyListviewItemsStruct
 

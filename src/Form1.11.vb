@@ -143,6 +143,21 @@ Partial Public Class Form1
         Dim Branch() As MyCommandHistoryBranchStruct
     End Structure
 
+    Enum InputControlTypeEnum
+        None = 0
+        TextBox = 1
+        CheckBox = 2
+        ComboBox = 4
+        EditableComboBox = 5
+        CheckBoxWithTextBox = 6
+    End Enum
+
+    Enum BrowseDialogTypeEnum
+        OpenFileDialog = 1
+        SaveFileDialog = 2
+        FolderBrowserDialog = 3
+    End Enum
+
     Private Sub CommandBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CommandBox.TextChanged
 
         ' Option Compare Text makes this <> check case-insensitive, so text that differs from the
