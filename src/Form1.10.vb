@@ -254,12 +254,12 @@ Partial Public Class Form1
             '* Begin selecting the item in the current listview items subbranch
             globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem = LastCommandsListView.SelectedItems(0).Index
             'If the last command item is a switch and can include a value, then let the user set the quote checkbox option
-            Select Case globalCurrentMyListviewItemsBrancH_.Item(globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).InputControlType()
+            Select Case globalCurrentMyListviewItemsBrancH_.Item(globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).InputControlType
                 ' Types 1, 5 and 6 are the ones with a text value, as ClearSelected_Click shows.
                 ' Only these offer the automatic quote option, loaded from the item's own
                 ' QuoteIfSpace setting.
                 Case 1, 5, 6
-                    AutomaticQuoteMarksToolStripMenuItem.Checked = globalCurrentMyListviewItemsBrancH_.Item(globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).QuoteIfSpace()
+                    AutomaticQuoteMarksToolStripMenuItem.Checked = globalCurrentMyListviewItemsBrancH_.Item(globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).QuoteIfSpace
                     AutomaticQuoteMarksToolStripMenuItem.Visible = True
                 Case Else
                     AutomaticQuoteMarksToolStripMenuItem.Visible = False
@@ -371,6 +371,10 @@ Partial Public Class Form1
     End Sub
     'Function to find a command by searching the switches of the commands and their sub items in the MylistviewItemtree,
     'continuing from the position of the previous search
+    Private LastSearchString_ As String
+    Private LastBranchNo_ As Integer
+    Private LastComIndex_ As Integer
+    Private LastTreeIndex_ As Integer
     Public Function FindCommand() As Integer
         '* Use the VB InStr function for a case-insensitive, first occurence
         Dim I_ As Integer

@@ -120,7 +120,7 @@ Partial Public Class Form1
         ' The help item runs on double-click and needs no input control.
         structures.helpIteM1_.Switch = "/?"
         structures.helpIteM1_.ExecuteOnDBLClick = True
-        structures.helpIteM1_.InputControlType = MyCommandHandlerViewTypeEn_.nonE_
+        structures.helpIteM1_.InputControlType = InputControlTypeEnum.None
         structures.helpIteM1_.NameText = "Help"
         structures.helpIteM1_.IsHelpItem = True
 

@@ -8,7 +8,7 @@ Partial Public Class Form1
             ExecutionTracingTextBox.Text = ExecutionTracingTextBox.Text & " LoadListviewItemDataFromTreeIntoControls" & vbNewLine
         End If
         Dim listviewItemsCollectioN_ As ListView.ListViewItemCollection = listVieW_.Items
-        Dim comboBoxItemsArraY_ As ComboBoxItemsStructArray
+        Dim comboBoxItemsArraY_ As MyComboBoxItemsStruct
         Dim checkBoX_ As CheckBox
         Dim selecteditemisnoW_ As Boolean
         Dim point_ As Point

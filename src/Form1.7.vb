@@ -186,54 +186,54 @@ Partial Public Class Form1
       ' Each level's data is taken fresh from the tree by walking the selected index of every
       ' level above it. Level 4, for instance, is the category, then the item at selection 1, then
       ' at 2, then at 3, then its SubListviewItems.
-      globalListviewArraY_(1).SupplementaryDataForItems = currentMyListviewItemTreE_(globalCurrentMyListviewTreeIndeX_)
+      globalListviewArraY_.Item(1).SupplementaryDataForItems = currentMyListviewItemTreE_(globalCurrentMyListviewTreeIndeX_)
 
       If CommandsListView2.Items.Count > 0 Then
-         globalListviewArraY_(2).SupplementaryDataForItems = _
+         globalListviewArraY_.Item(2).SupplementaryDataForItems = _
              currentMyListviewItemTreE_(globalCurrentMyListviewTreeIndeX_).Item( _
              globalCommandsListviewCurrentlySelecteD_(1)).SubListviewItems
       Else
          ' An empty listview gets an empty collection so that data from an earlier path is not
          ' collected.
-         globalListviewArraY_(2).SupplementaryDataForItems = _
+         globalListviewArraY_.Item(2).SupplementaryDataForItems = _
              New MyListviewItemsStruct
       End If
 
       If CommandsListView3.Items.Count > 0 Then
-         globalListviewArraY_(3).SupplementaryDataForItems = _
+         globalListviewArraY_.Item(3).SupplementaryDataForItems = _
              currentMyListviewItemTreE_(globalCurrentMyListviewTreeIndeX_).Item( _
              globalCommandsListviewCurrentlySelecteD_(1)).SubListviewItems.Item( _
              globalCommandsListviewCurrentlySelecteD_(2)).SubListviewItems
       Else
-         globalListviewArraY_(3).SupplementaryDataForItems = _
+         globalListviewArraY_.Item(3).SupplementaryDataForItems = _
              New MyListviewItemsStruct
       End If
 
       If CommandsListView4.Items.Count > 0 Then
-         globalListviewArraY_(4).SupplementaryDataForItems = _
+         globalListviewArraY_.Item(4).SupplementaryDataForItems = _
              currentMyListviewItemTreE_(globalCurrentMyListviewTreeIndeX_).Item( _
              globalCommandsListviewCurrentlySelecteD_(1)).SubListviewItems.Item( _
              globalCommandsListviewCurrentlySelecteD_(2)).SubListviewItems.Item( _
              globalCommandsListviewCurrentlySelecteD_(3)).SubListviewItems
       Else
-         globalListviewArraY_(4).SupplementaryDataForItems = _
+         globalListviewArraY_.Item(4).SupplementaryDataForItems = _
              New MyListviewItemsStruct
       End If
 
       If CommandsListView5.Items.Count > 0 Then
-         globalListviewArraY_(5).SupplementaryDataForItems = _
+         globalListviewArraY_.Item(5).SupplementaryDataForItems = _
              currentMyListviewItemTreE_(globalCurrentMyListviewTreeIndeX_).Item( _
              globalCommandsListviewCurrentlySelecteD_(1)).SubListviewItems.Item( _
              globalCommandsListviewCurrentlySelecteD_(2)).SubListviewItems.Item( _
              globalCommandsListviewCurrentlySelecteD_(3)).SubListviewItems.Item( _
              globalCommandsListviewCurrentlySelecteD_(4)).SubListviewItems
       Else
-         globalListviewArraY_(5).SupplementaryDataForItems = _
+         globalListviewArraY_.Item(5).SupplementaryDataForItems = _
              New MyListviewItemsStruct
       End If
 
       If CommandsListView6.Items.Count > 0 Then
-         globalListviewArraY_(6).SupplementaryDataForItems = _
+         globalListviewArraY_.Item(6).SupplementaryDataForItems = _
              currentMyListviewItemTreE_(globalCurrentMyListviewTreeIndeX_).Item( _
              globalCommandsListviewCurrentlySelecteD_(1)).SubListviewItems.Item( _
              globalCommandsListviewCurrentlySelecteD_(2)).SubListviewItems.Item( _
@@ -241,15 +241,15 @@ Partial Public Class Form1
              globalCommandsListviewCurrentlySelecteD_(4)).SubListviewItems.Item( _
              globalCommandsListviewCurrentlySelecteD_(5)).SubListviewItems
       Else
-         globalListviewArraY_(6).SupplementaryDataForItems = New MyListviewItemsStruct
+         globalListviewArraY_.Item(6).SupplementaryDataForItems = New MyListviewItemsStruct
       End If
 
       If LastCommandsListView.Items.Count > 0 Then
          ' The last level uses the current branch, which holds the values edited through the input
          ' controls.
-         globalListviewArraY_(7).SupplementaryDataForItems = globalCurrentMyListviewItemsBrancH_
+         globalListviewArraY_.Item(7).SupplementaryDataForItems = globalCurrentMyListviewItemsBrancH_
       Else
-         globalListviewArraY_(7).SupplementaryDataForItems = New MyListviewItemsStruct
+         globalListviewArraY_.Item(7).SupplementaryDataForItems = New MyListviewItemsStruct
       End If
 
       Dim tempStructureCommandReturned As CommandStructArray = _
@@ -307,14 +307,14 @@ Partial Public Class Form1
          ' ExpandLastListview can dock the last group against the deepest level still shown.
          For iterationS = previousDepT_ + 1 To globalListviewArraY_.Count - 1
             globalListviewArraY_.GroupBox(iterationS).Visible = False
-            globalListviewArraY_(iterationS).Listview_.Clear()
+            globalListviewArraY_.Item(iterationS).Listview_.Clear()
          Next
       Else
          ' Any other depth hides and clears every deeper level, since their contents came from the
          ' old selection.
          For iterationS = depT_ + 1 To globalListviewArraY_.Count
             globalListviewArraY_.GroupBox(iterationS).Visible = False
-            globalListviewArraY_(iterationS).Listview_.Clear()
+            globalListviewArraY_.Item(iterationS).Listview_.Clear()
          Next
       End If
 
@@ -332,10 +332,10 @@ Partial Public Class Form1
       globalCurrentMyListviewItemsBrancH_ = _
           GetCurrentMyListviewItemTreeLevel(previousDepT_ + 1)
 
-      globalListviewArraY_(depT_).Listview_.BeginUpdate()
+      globalListviewArraY_.Item(depT_).Listview_.BeginUpdate()
 
       'redraw existing subitem with all items as unchecked (i.e. clear)
-      globalListviewArraY_(depT_).Listview_.Clear()
+      globalListviewArraY_.Item(depT_).Listview_.Clear()
 
       If lastListViewBooL_ = True Then
          ' This is called after the deeper levels are hidden, because it sizes itself from which
@@ -350,22 +350,22 @@ Partial Public Class Form1
 
          'populate listview with horizontal bmp images
          If globalCurrentMyListviewItemsBrancH_.Item(iterationS).InputControlType = 2 Then
-             globalListviewArraY_(depT_).Listview_.Items.Add(childLabeL_ + _
+             globalListviewArraY_.Item(depT_).Listview_.Items.Add(childLabeL_ + _
                  globalCurrentMyListviewItemsBrancH_.Item(iterationS).NameText)
          ElseIf _
              globalCurrentMyListviewItemsBrancH_.Item(iterationS).InputControlType = 6 Then
-             globalListviewArraY_(depT_).Listview_.Items.Add(singleCheckBoxChilD_ + _
+             globalListviewArraY_.Item(depT_).Listview_.Items.Add(singleCheckBoxChilD_ + _
                  globalCurrentMyListviewItemsBrancH_.Item( _
                  iterationS).NameText)
          Else
-             globalListviewArraY_(depT_).Listview_.Items.Add( _
+             globalListviewArraY_.Item(depT_).Listview_.Items.Add( _
                 globalCurrentMyListviewItemsBrancH_.Item(iterationS).NameText)
          End If
 
          If globalCurrentMyListviewItemsBrancH_.Item(iterationS).IsRequired = True Then
 
              ' Required items are shown in bold.
-             globalListviewArraY_(depT_).Listview_.Items(iterationS).Font = New _
+             globalListviewArraY_.Item(depT_).Listview_.Items(iterationS).Font = New _
                Drawing.Font(Drawing.FontFamily.GenericSansSerif, 8, FontStyle.Bold)
 
          End If
@@ -373,26 +373,26 @@ Partial Public Class Form1
          If globalCurrentMyListviewItemsBrancH_.Item(iterationS).IsCheckedInListview = True _
              Then
 
-             globalListviewArraY_(depT_).Listview_.Items(iterationS).Checked = True
+             globalListviewArraY_.Item(depT_).Listview_.Items(iterationS).Checked = True
              ' A pre-checked item means the rebuilt list already contributes to the command, so
              ' rebuilding the command string is requested.
              globalBuildCommandStrinG_ = True
 
          ElseIf lastListViewBooL_ = True Then
 
-             globalListviewArraY_(depT_).Listview_.Items(iterationS).Checked = False
+             globalListviewArraY_.Item(depT_).Listview_.Items(iterationS).Checked = False
 
          End If
 
       Next
 
-      globalListviewArraY_(depT_).Listview_.EndUpdate()
+      globalListviewArraY_.Item(depT_).Listview_.EndUpdate()
 
       If lastListViewBooL_ = True Then
          globalListviewArraY_.GroupBox(depT_).BringToFront()
       End If
 
-      If globalListviewArraY_(depT_).Listview_.Items.Count > 0 Then
+      If globalListviewArraY_.Item(depT_).Listview_.Items.Count > 0 Then
          globalListviewArraY_.GroupBox(depT_).Visible = True
       Else
          globalListviewArraY_.GroupBox(depT_).Visible = False
@@ -401,12 +401,12 @@ Partial Public Class Form1
       ' The stored selection is restored only when the caller allows it and the list has items.
       ' Otherwise this level is recorded as having no selection.
       If globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem <> -1 And _
-         globalListviewArraY_(depT_).Listview_.Items.Count > 0 And _
+         globalListviewArraY_.Item(depT_).Listview_.Items.Count > 0 And _
          setCurrentlySelecteD_ = True Then
          'select the last item in the current listview
-         globalListviewArraY_(depT_).Listview_.EnsureVisible( _
+         globalListviewArraY_.Item(depT_).Listview_.EnsureVisible( _
                globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem)
-         globalListviewArraY_(depT_).Listview_.Items( _
+         globalListviewArraY_.Item(depT_).Listview_.Items( _
                globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).Selected = True
 
       Else
@@ -543,7 +543,7 @@ Partial Public Class Form1
             For comboitemcountS As Integer = 0 To globalCurrentMyListviewItemsBrancH_.Item( _
                 globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).ComboBoxItems.Count - 1
                globalCurrentMyListviewItemsBrancH_.Item( _
-                  globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).ComboBoxItems( _
+                  globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).ComboBoxItems.Item( _
                       comboitemcountS).IsSelected = False
             Next
 
@@ -563,7 +563,7 @@ Partial Public Class Form1
                globalCurrentMyListviewItemsBrancH_.Item( _
                   globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem). _
                   TextAndComboTextValue = globalCurrentMyListviewItemsBrancH_.Item( _
-                      globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).ComboBoxItems( _
+                      globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).ComboBoxItems.Item( _
                       DataGridComboBox1.SelectedIndex - 1).Switch
 
             Else
@@ -571,13 +571,13 @@ Partial Public Class Form1
                globalCurrentMyListviewItemsBrancH_.Item( _
                   globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).TextValue = _
                       globalCurrentMyListviewItemsBrancH_.Item( _
-                      globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).ComboBoxItems( _
+                      globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).ComboBoxItems.Item( _
                       DataGridComboBox1.SelectedIndex - 1).Switch
 
             End If
 
             globalCurrentMyListviewItemsBrancH_.Item( _
-               globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).ComboBoxItems( _
+               globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).ComboBoxItems.Item( _
                    DataGridComboBox1.SelectedIndex - 1).IsSelected = True
 
             LastCommandsListView.Items( _

@@ -1,5 +1,14 @@
 Module Help
 
+    Private Const GENERIC_SERVER As String = "Server"
+    Private Const GENERIC_DOMAIN As String = "Domain"
+    Private Const GENERIC_USERNAME As String = "UserName"
+    Private Const GENERIC_PASSWORD As String = "Password"
+    Private Const GENERIC_CONTROLPATH As String = "ControlPath"
+    Private Const GENERIC_FILTER As String = "Filter"
+    Private Const GENERIC_DOMAINFOREST_NETBIOSNAME As String = "Domain/Forest NetBIOSName"
+    Private Const GENERIC_HELP As String = "Help"
+
 #Region "ATTRIBUTES STRUCTURE"
 
     ''' <summary>
