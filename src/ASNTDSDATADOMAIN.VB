@@ -129,7 +129,7 @@ Friend Module NTDSUtility_DomainMgmt_SetNCReplNotDelay
         With data.Item(0)
             .Index = 0
             .NameText = "DirectoryPartitionDN"
-            .InputControlType = InputControlTypeEnum.TextInputNormal
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 3
@@ -138,7 +138,7 @@ Friend Module NTDSUtility_DomainMgmt_SetNCReplNotDelay
         With data.Item(1)
             .Index = 1
             .NameText = "FirstDCNotificationOfChangesDelay(seconds)"
-            .InputControlType = InputControlTypeEnum.TextInputNormal
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 4
@@ -147,7 +147,7 @@ Friend Module NTDSUtility_DomainMgmt_SetNCReplNotDelay
         With data.Item(2)
             .Index = 2
             .NameText = "SubsequentDCsNotificationOfChangesDelay(seconds)"
-            .InputControlType = InputControlTypeEnum.TextInputNormal
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 5
@@ -175,7 +175,7 @@ Friend Module NTDSUtility_DomainMgmt_SetNCRefDomain
         With data.Item(0)
             .Index = 0
             .NameText = "ApplicationDirectoryPartitionDN"
-            .InputControlType = InputControlTypeEnum.TextInputNormal
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 3
@@ -184,7 +184,7 @@ Friend Module NTDSUtility_DomainMgmt_SetNCRefDomain
         With data.Item(1)
             .Index = 1
             .NameText = "DomainDN"
-            .InputControlType = InputControlTypeEnum.TextInputNormal
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 4

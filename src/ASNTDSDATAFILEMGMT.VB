@@ -124,8 +124,8 @@ Friend Module NTDSUtility_FileMgmt_CompactTo
         With data.Item(0)
             .Index = 0
             .NameText = "TargetDirectory"
-            .BrowseDialogType = CommandXpress.BrowseDialogTypeEnum.SearchFolder
-            .InputControlType = InputControlTypeEnum.TextInputNormal
+            .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .IsRequired = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -155,8 +155,8 @@ Friend Module NTDSUtility_FileMgmt_MoveDBTo
         With data.Item(0)
             .Index = 0
             .NameText = "TargetDirectory"
-            .BrowseDialogType = CommandXpress.BrowseDialogTypeEnum.SearchFolder
-            .InputControlType = InputControlTypeEnum.TextInputNormal
+            .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .IsRequired = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -186,8 +186,8 @@ Friend Module NTDSUtility_FileMgmt_MoveLogsTo
         With data.Item(0)
             .Index = 0
             .NameText = "TargetDirectory"
-            .BrowseDialogType = CommandXpress.BrowseDialogTypeEnum.SearchFolder
-            .InputControlType = InputControlTypeEnum.TextInputNormal
+            .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .IsRequired = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -217,8 +217,8 @@ Friend Module NTDSUtility_FileMgmt_SetPathBackup
         With data.Item(0)
             .Index = 0
             .NameText = "TargetDirectory"
-            .BrowseDialogType = CommandXpress.BrowseDialogTypeEnum.SearchFolder
-            .InputControlType = InputControlTypeEnum.TextInputNormal
+            .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .IsRequired = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -248,8 +248,8 @@ Friend Module NTDSUtility_FileMgmt_SetPathDB
         With data.Item(0)
             .Index = 0
             .NameText = "TargetDirectory"
-            .BrowseDialogType = CommandXpress.BrowseDialogTypeEnum.SearchFolder
-            .InputControlType = InputControlTypeEnum.TextInputNormal
+            .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .IsRequired = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -279,8 +279,8 @@ Friend Module NTDSUtility_FileMgmt_SetPathLogs
         With data.Item(0)
             .Index = 0
             .NameText = "TargetDirectory"
-            .BrowseDialogType = CommandXpress.BrowseDialogTypeEnum.SearchFolder
-            .InputControlType = InputControlTypeEnum.TextInputNormal
+            .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .IsRequired = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -310,8 +310,8 @@ Friend Module NTDSUtility_FileMgmt_SetPathWrkDir
         With data.Item(0)
             .Index = 0
             .NameText = "TargetDirectory"
-            .BrowseDialogType = CommandXpress.BrowseDialogTypeEnum.SearchFolder
-            .InputControlType = InputControlTypeEnum.TextInputNormal
+            .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .IsRequired = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_

@@ -92,7 +92,7 @@ Friend Module NTDSUtility_LDAPPolicies_Set
         With data.Item(0)
             .Index = 0
             .NameText = "Policy"
-            .InputControlType = InputControlTypeEnum.TextInputNormal
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 3
@@ -102,7 +102,7 @@ Friend Module NTDSUtility_LDAPPolicies_Set
             .Index = 1
             .NameText = "Value"
             .Switch = "to"
-            .InputControlType = InputControlTypeEnum.TextInputNormal
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 4

@@ -26,7 +26,7 @@ Module At_Add
         itemIndex += 1 : syntaxID += 1
         tmpListviewItem.Index = itemIndex
         tmpListviewItem.NameText = "ComputerName"
-        tmpListviewItem.InputControlType = Form1.InputControlTypE_.ComboBoxFieldType
+        tmpListviewItem.InputControlType = InputControlTypeEnum.TextBox
         tmpListviewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tmpListviewItem.SyntaxID = syntaxID
         atAdd.Item(itemIndex) = tmpListviewItem
@@ -35,7 +35,7 @@ Module At_Add
         itemIndex += 1 : syntaxID += 1
         tmpListviewItem.Index = itemIndex
         tmpListviewItem.NameText = "Time(hh:mm)"
-        tmpListviewItem.InputControlType = Form1.InputControlTypE_.ComboBoxFieldType
+        tmpListviewItem.InputControlType = InputControlTypeEnum.TextBox
         tmpListviewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tmpListviewItem.SyntaxID = syntaxID
         atAdd.Item(itemIndex) = tmpListviewItem
@@ -45,7 +45,7 @@ Module At_Add
         tmpListviewItem.Index = itemIndex
         tmpListviewItem.NameText = "Interactive"
         tmpListviewItem.Switch = "/INTERACTIVE"
-        tmpListviewItem.InputControlType = Form1.InputControlTypE_.LabelFieldType
+        tmpListviewItem.InputControlType = InputControlTypeEnum.CheckBox
         tmpListviewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tmpListviewItem.SyntaxID = syntaxID
         atAdd.Item(itemIndex) = tmpListviewItem
@@ -59,7 +59,7 @@ Module At_Add
         ' around it. Keep both in step when renaming a switch.
         tmpListviewItem.ExclusiveList = "-/next:-"
         tmpListviewItem.ConcatenateTextValueToPrevText = True
-        tmpListviewItem.InputControlType = Form1.InputControlTypE_.ComboBoxFieldType
+        tmpListviewItem.InputControlType = InputControlTypeEnum.TextBox
         tmpListviewItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         tmpListviewItem.SyntaxID = syntaxID
         atAdd.Item(itemIndex) = tmpListviewItem
@@ -71,7 +71,7 @@ Module At_Add
         tmpListviewItem.Switch = "/next:"
         tmpListviewItem.ExclusiveList = "-/every:-"
         tmpListviewItem.ConcatenateTextValueToPrevText = True
-        tmpListviewItem.InputControlType = Form1.InputControlTypE_.ComboBoxFieldType
+        tmpListviewItem.InputControlType = InputControlTypeEnum.TextBox
         tmpListviewItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         tmpListviewItem.SyntaxID = syntaxID
         atAdd.Item(itemIndex) = tmpListviewItem
@@ -81,8 +81,8 @@ Module At_Add
         tmpListviewItem.Index = itemIndex
         tmpListviewItem.NameText = "Command"
         tmpListviewItem.QuoteIfSpace = True
-        tmpListviewItem.BrowseDialogType = Form1.BrowseDialogTypE_.ExecutableFileType
-        tmpListviewItem.InputControlType = Form1.InputControlTypE_.ComboBoxFieldType
+        tmpListviewItem.BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
+        tmpListviewItem.InputControlType = InputControlTypeEnum.TextBox
         tmpListviewItem.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         tmpListviewItem.SyntaxID = syntaxID
         atAdd.Item(itemIndex) = tmpListviewItem

@@ -22,7 +22,7 @@ Module At_Delete
         itemIndex += 1 : syntaxID += 1
         tmpListviewItem.Index = itemIndex
         tmpListviewItem.NameText = "ComputerName"
-        tmpListviewItem.InputControlType = Form1.InputControlTypE_.ComboBoxFieldType
+        tmpListviewItem.InputControlType = InputControlTypeEnum.TextBox
         tmpListviewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tmpListviewItem.SyntaxID = syntaxID
         atDelete.Item(itemIndex) = tmpListviewItem
@@ -34,7 +34,7 @@ Module At_Delete
         ' ID and Yes each name the other in ExclusiveList. Changing either name or switch means
         ' updating the other entry.
         tmpListviewItem.ExclusiveList = "-/YES-"
-        tmpListviewItem.InputControlType = Form1.InputControlTypE_.ComboBoxFieldType
+        tmpListviewItem.InputControlType = InputControlTypeEnum.TextBox
         tmpListviewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tmpListviewItem.SyntaxID = syntaxID
         atDelete.Item(itemIndex) = tmpListviewItem
@@ -44,7 +44,7 @@ Module At_Delete
         tmpListviewItem.Index = itemIndex
         tmpListviewItem.NameText = "Delete"
         tmpListviewItem.Switch = "/DELETE"
-        tmpListviewItem.InputControlType = Form1.InputControlTypE_.LabelFieldType
+        tmpListviewItem.InputControlType = InputControlTypeEnum.CheckBox
         tmpListviewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tmpListviewItem.SyntaxID = syntaxID
         atDelete.Item(itemIndex) = tmpListviewItem
@@ -55,7 +55,7 @@ Module At_Delete
         tmpListviewItem.NameText = "Yes"
         tmpListviewItem.Switch = "/YES"
         tmpListviewItem.ExclusiveList = "-ID-"
-        tmpListviewItem.InputControlType = Form1.InputControlTypE_.LabelFieldType
+        tmpListviewItem.InputControlType = InputControlTypeEnum.CheckBox
         tmpListviewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tmpListviewItem.SyntaxID = syntaxID
         atDelete.Item(itemIndex) = tmpListviewItem

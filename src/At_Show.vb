@@ -21,7 +21,7 @@ Module At_Show
         itemIndex += 1 : syntaxID += 1
         tmpListviewItem.Index = itemIndex
         tmpListviewItem.NameText = "ID"
-        tmpListviewItem.InputControlType = Form1.InputControlTypE_.ComboBoxFieldType
+        tmpListviewItem.InputControlType = InputControlTypeEnum.TextBox
         tmpListviewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tmpListviewItem.SyntaxID = syntaxID
         atShow.Item(itemIndex) = tmpListviewItem

@@ -50,7 +50,7 @@ Module BOOTCFG_AddSwitches
 
     InitializeItemFormat.Switch = "/MM"
 
-    InitializeItemFormat.InputControlType = Form1.EnumInputControlTypes.TextBox
+    InitializeItemFormat.InputControlType = InputControlTypeEnum.TextBox
 
     InitializeItemFormat.PermanentBgColor = structures.GlobalItemGroup_1_BackgroundColoR_
 
@@ -72,7 +72,7 @@ Module BOOTCFG_AddSwitches
 
     InitializeItemFormat.Switch = "/BV"
 
-    InitializeItemFormat.InputControlType = Form1.EnumInputControlTypes.NoInput
+    InitializeItemFormat.InputControlType = InputControlTypeEnum.CheckBox
 
     InitializeItemFormat.PermanentBgColor = structures.GlobalItemGroup_1_BackgroundColoR_
 
@@ -94,7 +94,7 @@ Module BOOTCFG_AddSwitches
 
     InitializeItemFormat.Switch = "/SO"
 
-    InitializeItemFormat.InputControlType = Form1.EnumInputControlTypes.NoInput
+    InitializeItemFormat.InputControlType = InputControlTypeEnum.CheckBox
 
     InitializeItemFormat.PermanentBgColor = structures.GlobalItemGroup_1_BackgroundColoR_
 
@@ -116,7 +116,7 @@ Module BOOTCFG_AddSwitches
 
     InitializeItemFormat.Switch = "/NG"
 
-    InitializeItemFormat.InputControlType = Form1.EnumInputControlTypes.NoInput
+    InitializeItemFormat.InputControlType = InputControlTypeEnum.CheckBox
 
     InitializeItemFormat.PermanentBgColor = structures.GlobalItemGroup_1_BackgroundColoR_
 
@@ -141,7 +141,7 @@ Module BOOTCFG_AddSwitches
     ' The only required switch in this list.
     InitializeItemFormat.IsRequired = True
 
-    InitializeItemFormat.InputControlType = Form1.EnumInputControlTypes.TextBox
+    InitializeItemFormat.InputControlType = InputControlTypeEnum.TextBox
 
     InitializeItemFormat.PermanentBgColor = structures.GlobalItemGroup_1_BackgroundColoR_
 

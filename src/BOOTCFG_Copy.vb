@@ -45,7 +45,7 @@ Module BOOTCFG_Copy
 
     InitializeItemFormat.Switch = "/D"
 
-    InitializeItemFormat.InputControlType = Form1.EnumInputControlTypes.TextBox
+    InitializeItemFormat.InputControlType = InputControlTypeEnum.TextBox
 
     InitializeItemFormat.PermanentBgColor = structures.GlobalItemGroup_1_BackgroundColoR_
 
@@ -70,7 +70,7 @@ Module BOOTCFG_Copy
     ' Required, unlike Description.
     InitializeItemFormat.IsRequired = True
 
-    InitializeItemFormat.InputControlType = Form1.EnumInputControlTypes.TextBox
+    InitializeItemFormat.InputControlType = InputControlTypeEnum.TextBox
 
     InitializeItemFormat.PermanentBgColor = structures.GlobalItemGroup_1_BackgroundColoR_
 

@@ -65,7 +65,7 @@ Module BOOTCFG_Debug
     InitializeItemFormat.IsRequired = True
 
     ' The ComboBox input reads from the ComboBoxItems filled above.
-    InitializeItemFormat.InputControlType = Form1.EnumInputControlTypes.ComboBox
+    InitializeItemFormat.InputControlType = InputControlTypeEnum.ComboBox
 
     InitializeItemFormat.PermanentBgColor = structures.GlobalItemGroup_1_BackgroundColoR_
 
@@ -104,7 +104,7 @@ Module BOOTCFG_Debug
     InitializeItemFormat.ComboBoxItems.Item(3).Switch = "COM4"
 
 
-    InitializeItemFormat.InputControlType = Form1.EnumInputControlTypes.ComboBox
+    InitializeItemFormat.InputControlType = InputControlTypeEnum.ComboBox
 
     InitializeItemFormat.PermanentBgColor = structures.GlobalItemGroup_1_BackgroundColoR_
 
@@ -145,7 +145,7 @@ Module BOOTCFG_Debug
     InitializeItemFormat.ComboBoxItems.Item(4).NameText = "115200"
     InitializeItemFormat.ComboBoxItems.Item(4).Switch = "115200"
 
-    InitializeItemFormat.InputControlType = Form1.EnumInputControlTypes.ComboBox
+    InitializeItemFormat.InputControlType = InputControlTypeEnum.ComboBox
 
     InitializeItemFormat.PermanentBgColor = structures.GlobalItemGroup_1_BackgroundColoR_
 
@@ -170,7 +170,7 @@ Module BOOTCFG_Debug
     ' BootID is required here as well as Value.
     InitializeItemFormat.IsRequired = True
 
-    InitializeItemFormat.InputControlType = Form1.EnumInputControlTypes.TextBox
+    InitializeItemFormat.InputControlType = InputControlTypeEnum.TextBox
 
     InitializeItemFormat.PermanentBgColor = structures.GlobalItemGroup_1_BackgroundColoR_
 

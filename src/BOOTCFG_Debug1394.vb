@@ -50,7 +50,7 @@ Module BOOTCFG_Debug1394
 
     InitializeItemFormat.IsRequired = True
 
-    InitializeItemFormat.InputControlType = Form1.EnumInputControlTypes.ComboBox
+    InitializeItemFormat.InputControlType = InputControlTypeEnum.ComboBox
 
     InitializeItemFormat.PermanentBgColor = structures.GlobalItemGroup_1_BackgroundColoR_
 
@@ -73,7 +73,7 @@ Module BOOTCFG_Debug1394
     InitializeItemFormat.Switch = "/CH"
 
     ' Channel is free text and optional.
-    InitializeItemFormat.InputControlType = Form1.EnumInputControlTypes.TextBox
+    InitializeItemFormat.InputControlType = InputControlTypeEnum.TextBox
 
     InitializeItemFormat.PermanentBgColor = structures.GlobalItemGroup_1_BackgroundColoR_
 
@@ -97,7 +97,7 @@ Module BOOTCFG_Debug1394
 
     InitializeItemFormat.IsRequired = True
 
-    InitializeItemFormat.InputControlType = Form1.EnumInputControlTypes.TextBox
+    InitializeItemFormat.InputControlType = InputControlTypeEnum.TextBox
 
     InitializeItemFormat.PermanentBgColor = structures.GlobalItemGroup_1_BackgroundColoR_
 

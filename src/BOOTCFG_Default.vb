@@ -47,7 +47,7 @@ Module BOOTCFG_Default
 
     InitializeItemFormat.IsRequired = True
 
-    InitializeItemFormat.InputControlType = Form1.EnumInputControlTypes.TextBox
+    InitializeItemFormat.InputControlType = InputControlTypeEnum.TextBox
 
     InitializeItemFormat.PermanentBgColor = structures.GlobalItemGroup_1_BackgroundColoR_
 

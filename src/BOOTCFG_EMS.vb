@@ -46,7 +46,7 @@ Module BOOTCFG_EMS
         Item.ComboBoxItems.Item(2).NameText = "Edit"
         Item.ComboBoxItems.Item(2).Switch = "EDIT"
         Item.IsRequired = True
-        Item.InputControlType = InputControlType.ComboBoxDropDownList
+        Item.InputControlType = InputControlTypeEnum.ComboBox
         Item.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         ' Value keeps the fixed SyntaxID 3, but the counter was still bumped to 8. That is why
         ' Port gets 9, BaudRate 10, BootID 11 and Help 12.
@@ -72,7 +72,7 @@ Module BOOTCFG_EMS
         ' value carried.
         Item.ComboBoxItems.Item(4).NameText = "Use BIOS settings"
         Item.ComboBoxItems.Item(4).Switch = "BIOSSET"
-        Item.InputControlType = InputControlType.ComboBoxDropDownList
+        Item.InputControlType = InputControlTypeEnum.ComboBox
         Item.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         Item.SyntaxID = iSyntaxID
         ListviewItems.Item(iItem) = Item
@@ -94,7 +94,7 @@ Module BOOTCFG_EMS
         Item.ComboBoxItems.Item(3).Switch = "57600"
         Item.ComboBoxItems.Item(4).NameText = "115200"
         Item.ComboBoxItems.Item(4).Switch = "115200"
-        Item.InputControlType = InputControlType.ComboBoxDropDownList
+        Item.InputControlType = InputControlTypeEnum.ComboBox
         Item.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         Item.SyntaxID = iSyntaxID
         ListviewItems.Item(iItem) = Item
@@ -104,7 +104,7 @@ Module BOOTCFG_EMS
         Item.Index = iItem
         Item.NameText = "BootID"
         Item.Switch = "/ID"
-        Item.InputControlType = InputControlType.TextBox
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         Item.SyntaxID = iSyntaxID
         ListviewItems.Item(iItem) = Item

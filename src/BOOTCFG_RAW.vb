@@ -33,7 +33,7 @@ Module BOOTCFG_RAW
         Item.NameText = "OS_Options"
         Item.IsRequired = True
         Item.QuoteIfSpace = True
-        Item.InputControlType = InputControlType.TextBox
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         Item.SyntaxID = 3
         ListviewItems.Item(iItem) = Item
@@ -42,7 +42,7 @@ Module BOOTCFG_RAW
         Item.Index = iItem
         Item.NameText = "AppendedToExistingOSOptions."
         Item.Switch = "/A"
-        Item.InputControlType = InputControlType.CheckBox
+        Item.InputControlType = InputControlTypeEnum.CheckBox
         Item.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         Item.SyntaxID = 4
         ListviewItems.Item(iItem) = Item
@@ -53,7 +53,7 @@ Module BOOTCFG_RAW
         Item.NameText = "BootID"
         Item.Switch = "/ID"
         Item.IsRequired = True
-        Item.InputControlType = InputControlType.TextBox
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         Item.SyntaxID = iSyntaxID
         ListviewItems.Item(iItem) = Item

@@ -33,7 +33,7 @@ Module BOOTCFG_RemoveSwitches
         Item.Index = iItem
         Item.NameText = "MaximumRAM"
         Item.Switch = "/MM"
-        Item.InputControlType = InputControlType.TextBox
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         Item.SyntaxID = iSyntaxID
         ListviewItems.Item(iItem) = Item
@@ -43,7 +43,7 @@ Module BOOTCFG_RemoveSwitches
         Item.Index = iItem
         Item.NameText = "UseStandardVGAMode"
         Item.Switch = "/BV"
-        Item.InputControlType = InputControlType.CheckBox
+        Item.InputControlType = InputControlTypeEnum.CheckBox
         Item.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         Item.SyntaxID = iSyntaxID
         ListviewItems.Item(iItem) = Item
@@ -53,7 +53,7 @@ Module BOOTCFG_RemoveSwitches
         Item.Index = iItem
         Item.NameText = "DisplayLoadedDeviceDriverNames"
         Item.Switch = "/SO"
-        Item.InputControlType = InputControlType.CheckBox
+        Item.InputControlType = InputControlTypeEnum.CheckBox
         Item.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         Item.SyntaxID = iSyntaxID
         ListviewItems.Item(iItem) = Item
@@ -63,7 +63,7 @@ Module BOOTCFG_RemoveSwitches
         Item.Index = iItem
         Item.NameText = "DisableWindowsProgressBar"
         Item.Switch = "/NG"
-        Item.InputControlType = InputControlType.CheckBox
+        Item.InputControlType = InputControlTypeEnum.CheckBox
         Item.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         Item.SyntaxID = iSyntaxID
         ListviewItems.Item(iItem) = Item
@@ -76,7 +76,7 @@ Module BOOTCFG_RemoveSwitches
         Item.NameText = "BootID"
         Item.Switch = "/ID"
         Item.IsRequired = True
-        Item.InputControlType = InputControlType.TextBox
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         Item.SyntaxID = iSyntaxID
         ListviewItems.Item(iItem) = Item

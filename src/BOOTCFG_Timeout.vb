@@ -31,7 +31,7 @@ Module BOOTCFG_Timeout
         Item.Index = iItem
         Item.NameText = "Seconds"
         Item.IsRequired = True
-        Item.InputControlType = InputControlType.TextBox
+        Item.InputControlType = InputControlTypeEnum.TextBox
         Item.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         ' Seconds uses the fixed SyntaxID 3, while the counter still advances to 8. Help therefore
         ' gets 9.

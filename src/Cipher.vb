@@ -32,7 +32,7 @@ Module Cipher
             ' both lists together if either switch changes.
             .ExclusiveList = "-/D-"
             .Switch = "/E"
-            .InputControlType = MyListviewItemInputTypes.Checkbox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = syntaxIDCtr
         End With
@@ -45,7 +45,7 @@ Module Cipher
             .NameText = " DecryptSpecifiedDirectories"
             .ExclusiveList = "-/E-"
             .Switch = "/D"
-            .InputControlType = MyListviewItemInputTypes.Checkbox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = syntaxIDCtr
         End With
@@ -61,8 +61,8 @@ Module Cipher
             .Switch = "/S:"
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
-            .BrowseDialogType = MyListviewItemBrowseTypes.FolderBrowsing
-            .InputControlType = MyListviewItemInputTypes.Textbox
+            .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = syntaxIDCtr
         End With
@@ -74,7 +74,7 @@ Module Cipher
             .Index = enumeratorNonmemberCtr
             .NameText = "OperateOnFilesAndDirectories"
             .Switch = "/A"
-            .InputControlType = MyListviewItemInputTypes.Checkbox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = syntaxIDCtr
         End With
@@ -86,7 +86,7 @@ Module Cipher
             .Index = enumeratorNonmemberCtr
             .NameText = "ContinueOnErrors"
             .Switch = "/I"
-            .InputControlType = MyListviewItemInputTypes.Checkbox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = syntaxIDCtr
         End With
@@ -98,7 +98,7 @@ Module Cipher
             .Index = enumeratorNonmemberCtr
             .NameText = "ForceOperationOnAllSpecifiedObjects"
             .Switch = "/F"
-            .InputControlType = MyListviewItemInputTypes.Checkbox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = syntaxIDCtr
         End With
@@ -110,7 +110,7 @@ Module Cipher
             .Index = enumeratorNonmemberCtr
             .NameText = "ReportMostEssentialInformationOnly"
             .Switch = "/Q"
-            .InputControlType = MyListviewItemInputTypes.Checkbox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = syntaxIDCtr
         End With
@@ -122,7 +122,7 @@ Module Cipher
             .Index = enumeratorNonmemberCtr
             .NameText = "DisplayFilesWithHidden/SystemAttributes"
             .Switch = "/H"
-            .InputControlType = MyListviewItemInputTypes.Checkbox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = syntaxIDCtr
         End With
@@ -134,8 +134,8 @@ Module Cipher
             ' No Switch is set, so only the entered text stands for this entry.
             .Index = enumeratorNonmemberCtr
             .NameText = "Pathname"
-            .BrowseDialogType = MyListviewItemBrowseTypes.FolderBrowsing
-            .InputControlType = MyListviewItemInputTypes.Textbox
+            .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = syntaxIDCtr
         End With
@@ -147,7 +147,7 @@ Module Cipher
             .Index = enumeratorNonmemberCtr
             .NameText = "CreateNewFileEncryptionKey"
             .Switch = "/K"
-            .InputControlType = MyListviewItemInputTypes.Checkbox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxID = syntaxIDCtr
         End With
@@ -161,8 +161,8 @@ Module Cipher
             .Switch = "/R:"
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
-            .BrowseDialogType = MyListviewItemBrowseTypes.FileBrowsing
-            .InputControlType = MyListviewItemInputTypes.Textbox
+            .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxID = syntaxIDCtr
         End With
@@ -174,7 +174,7 @@ Module Cipher
             .Index = enumeratorNonmemberCtr
             .NameText = "TouchAllEncryptedFilesOnLocalDrives(/U)"
             .Switch = "/U"
-            .InputControlType = MyListviewItemInputTypes.Checkbox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxID = syntaxIDCtr
         End With
@@ -186,7 +186,7 @@ Module Cipher
             .Index = enumeratorNonmemberCtr
             .NameText = "PreventKeysFromBeingUpdated"
             .Switch = "/N"
-            .InputControlType = MyListviewItemInputTypes.Checkbox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxID = syntaxIDCtr
         End With
@@ -200,8 +200,8 @@ Module Cipher
             .Switch = "/W:"
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
-            .BrowseDialogType = MyListviewItemBrowseTypes.FolderBrowsing
-            .InputControlType = MyListviewItemInputTypes.Textbox
+            .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_6_BackgroundColoR_
             .SyntaxID = syntaxIDCtr
         End With
@@ -218,8 +218,8 @@ Module Cipher
             .TextboxOnlySwitch = ":"
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
-            .BrowseDialogType = MyListviewItemBrowseTypes.AnyFileBrowsing
-            .InputControlType = MyListviewItemInputTypes.OpenFileDialog
+            .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
+            .InputControlType = InputControlTypeEnum.CheckBoxWithTextBox
             .PermanentBgColor = globalItemGroup_5_BackgroundColoR_
             .SyntaxID = syntaxIDCtr
         End With
@@ -231,8 +231,8 @@ Module Cipher
             .Index = enumeratorNonmemberCtr
             .NameText = "Filename"
             .QuoteIfSpace = True
-            .BrowseDialogType = MyListviewItemBrowseTypes.FileBrowsing
-            .InputControlType = MyListviewItemInputTypes.Textbox
+            .BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_5_BackgroundColoR_
             .SyntaxID = syntaxIDCtr
         End With

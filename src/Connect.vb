@@ -1,5 +1,26 @@
 Module Connect
 
+    ' The labels the user sees, and the switches the command line gets.
+    Private Const CONNECT_SERVER As String = "Server"
+    Private Const CONNECT_SERVERREGISTER As String = "ServerRegister"
+    Private Const CONNECT_SERVERREGISTER_BINARY_DATA As String = "ServerRegisterBinaryData"
+    Private Const CONNECT_SERVERREGISTER_STRING_OCTET As String = "ServerRegisterStringOctet"
+    Private Const CONNECT_TARGETSERVER As String = "TargetServer"
+    Private Const CONNECT_MESSAGE_STRING As String = "MessageString"
+    Private Const CONNECT_MESSAGE_BINARY_DATA As String = "MessageBinaryData"
+    Private Const CONNECT_MESSAGE_STRING_OCTET As String = "MessageStringOctet"
+    Private Const CONNECT_MESSAGESECONDS As String = "MessageSeconds"
+    Private Const CONNECT_PING_STIMEOUT As String = "PingSTimeout"
+    Private Const CONNECT_PING_SERVER As String = "PingServer"
+    Private Const CONNECT_PING_TARGETSERVER As String = "PingTargetServer"
+    Private Const CONNECT_SWITCH_BINARYDATA As String = "/binary"
+    Private Const CONNECT_SWITCH_STRINGOCTET As String = "/octet"
+    Private Const CONNECT_STRING_MESSAGE_SECONDS As String = "/seconds:"
+    Private Const CONNECT_SWITCH_PING_STIMEOUT As String = "/stimeout:"
+    Private Const CONNECT_SWITCH_PING_SERVER As String = "/server"
+    ' The format and ping-server items are switches alone: check boxes.
+    Private Const CONNECT_State As Integer = InputControlTypeEnum.CheckBox
+
 #Region "ATTRIBUTES STRUCTURE"
 
     ''' <summary>

@@ -17,8 +17,8 @@ Module Cscript
         the_Name_Value = New Form1.MyListviewItemStruct
         the_Name_Value.Index = 0
         the_Name_Value.NameText = "ScriptName.Extension"
-        the_Name_Value.BrowseDialogType = BrowseDialogType.FolderBrowseDialog_ChooseFileType
-        the_Name_Value.InputControlType = InputControlType.TextBox
+        the_Name_Value.BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
+        the_Name_Value.InputControlType = InputControlTypeEnum.TextBox
         ' The script name is required and is marked for quoting when the path holds a space.
         the_Name_Value.QuoteIfSpace = True
         the_Name_Value.IsRequired = True
@@ -36,7 +36,7 @@ Module Cscript
         ' BatchMode and InteractiveMode name each other in ExclusiveList. Changing either switch
         ' spelling means updating the other item's list as well.
         the_Batch_value.ExclusiveList = "//I-"
-        the_Batch_value.InputControlType = InputControlType.CheckBox
+        the_Batch_value.InputControlType = InputControlTypeEnum.CheckBox
         the_Batch_value.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         the_Batch_value.SyntaxID = 3
         ListviewItems.Item(1) = the_Batch_value
@@ -46,7 +46,7 @@ Module Cscript
         the_EnableActiveDebuggManut_value.Index = 2
         the_EnableActiveDebuggManut_value.NameText = "EnableActiveDebugging"
         the_EnableActiveDebuggManut_value.Switch = "//D"
-        the_EnableActiveDebuggManut_value.InputControlType = InputControlType.CheckBox
+        the_EnableActiveDebuggManut_value.InputControlType = InputControlTypeEnum.CheckBox
         the_EnableActiveDebuggManut_value.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         the_EnableActiveDebuggManut_value.SyntaxID = 4
         ListviewItems.Item(2) = the_EnableActiveDebuggManut_value
@@ -56,7 +56,7 @@ Module Cscript
         the_UseEngine_value.Index = 3
         the_UseEngine_value.NameText = "UseEngine"
         the_UseEngine_value.Switch = "//E:"
-        the_UseEngine_value.InputControlType = InputControlType.TextBox
+        the_UseEngine_value.InputControlType = InputControlTypeEnum.TextBox
         ' The switch ends in a colon and ConcatenateTextValueToPrevText is set, so the typed
         ' engine name is joined to the switch with no gap.
         the_UseEngine_value.ConcatenateTextValueToPrevText = True
@@ -69,7 +69,7 @@ Module Cscript
         the_DefaultScriptHost_value.Index = 4
         the_DefaultScriptHost_value.NameText = "DefaultScriptHost"
         the_DefaultScriptHost_value.Switch = "//H:"
-        the_DefaultScriptHost_value.InputControlType = InputControlType.ComboBox
+        the_DefaultScriptHost_value.InputControlType = InputControlTypeEnum.ComboBox
         ' Count 2 with ReDim bound 1 gives the two entries. The shown NameText differs from the
         ' Switch carried, for example "WScript.exe (default)" maps to WScript.
         the_DefaultScriptHost_value.ComboBoxItems.Count = 2
@@ -89,7 +89,7 @@ Module Cscript
         the_InteractiveMode_value.NameText = "InteractiveMode"
         the_InteractiveMode_value.Switch = "//I"
         the_InteractiveMode_value.ExclusiveList = "//B-"
-        the_InteractiveMode_value.InputControlType = InputControlType.CheckBox
+        the_InteractiveMode_value.InputControlType = InputControlTypeEnum.CheckBox
         the_InteractiveMode_value.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         the_InteractiveMode_value.SyntaxID = 7
         ListviewItems.Item(5) = the_InteractiveMode_value
@@ -99,7 +99,7 @@ Module Cscript
         the_ExecuteWSFJob_value.Index = 6
         the_ExecuteWSFJob_value.NameText = "ExecuteWSFJob"
         the_ExecuteWSFJob_value.Switch = "//Job:"
-        the_ExecuteWSFJob_value.InputControlType = InputControlType.TextBox
+        the_ExecuteWSFJob_value.InputControlType = InputControlTypeEnum.TextBox
         the_ExecuteWSFJob_value.ConcatenateTextValueToPrevText = True
         the_ExecuteWSFJob_value.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         the_ExecuteWSFJob_value.SyntaxID = 8
@@ -113,7 +113,7 @@ Module Cscript
         ' DisplayLogo and PreventLogo exclude each other the same way. Keep both ExclusiveList
         ' values mirrored when either switch changes.
         the_DisplayLogo_value.ExclusiveList = "//Nologo-"
-        the_DisplayLogo_value.InputControlType = InputControlType.CheckBox
+        the_DisplayLogo_value.InputControlType = InputControlTypeEnum.CheckBox
         the_DisplayLogo_value.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         the_DisplayLogo_value.SyntaxID = 9
         ListviewItems.Item(7) = the_DisplayLogo_value
@@ -124,7 +124,7 @@ Module Cscript
         the_PreventLogo_value.NameText = "PreventLogo"
         the_PreventLogo_value.Switch = "//Nologo"
         the_PreventLogo_value.ExclusiveList = "//Logo-"
-        the_PreventLogo_value.InputControlType = InputControlType.CheckBox
+        the_PreventLogo_value.InputControlType = InputControlTypeEnum.CheckBox
         the_PreventLogo_value.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         the_PreventLogo_value.SyntaxID = 10
         ListviewItems.Item(8) = the_PreventLogo_value
@@ -134,7 +134,7 @@ Module Cscript
         the_SaveUserOptions_value.Index = 9
         the_SaveUserOptions_value.NameText = "SaveCurrentUser'sOptions"
         the_SaveUserOptions_value.Switch = "//S"
-        the_SaveUserOptions_value.InputControlType = InputControlType.CheckBox
+        the_SaveUserOptions_value.InputControlType = InputControlTypeEnum.CheckBox
         the_SaveUserOptions_value.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         the_SaveUserOptions_value.SyntaxID = 11
         ListviewItems.Item(9) = the_SaveUserOptions_value
@@ -144,7 +144,7 @@ Module Cscript
         the_TimeOut_value.Index = 10
         the_TimeOut_value.NameText = "TimeOut(seconds)"
         the_TimeOut_value.Switch = "//T:"
-        the_TimeOut_value.InputControlType = InputControlType.TextBox
+        the_TimeOut_value.InputControlType = InputControlTypeEnum.TextBox
         ' As with //E: and //Job:, the typed value is joined to the colon, so 30 seconds gives
         ' //T:30.
         the_TimeOut_value.ConcatenateTextValueToPrevText = True
@@ -157,7 +157,7 @@ Module Cscript
         the_ExecuteInDebugger_value.Index = 11
         the_ExecuteInDebugger_value.NameText = "ExecuteInDebugger"
         the_ExecuteInDebugger_value.Switch = "//X"
-        the_ExecuteInDebugger_value.InputControlType = InputControlType.CheckBox
+        the_ExecuteInDebugger_value.InputControlType = InputControlTypeEnum.CheckBox
         the_ExecuteInDebugger_value.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         the_ExecuteInDebugger_value.SyntaxID = 13
         ListviewItems.Item(11) = the_ExecuteInDebugger_value
@@ -167,7 +167,7 @@ Module Cscript
         the_UseUnicodeForRedirectedI_O_value.Index = 12
         the_UseUnicodeForRedirectedI_O_value.NameText = "UseUnicodeForRedirectedI/O"
         the_UseUnicodeForRedirectedI_O_value.Switch = "//U"
-        the_UseUnicodeForRedirectedI_O_value.InputControlType = InputControlType.CheckBox
+        the_UseUnicodeForRedirectedI_O_value.InputControlType = InputControlTypeEnum.CheckBox
         the_UseUnicodeForRedirectedI_O_value.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         the_UseUnicodeForRedirectedI_O_value.SyntaxID = 14
         ListviewItems.Item(12) = the_UseUnicodeForRedirectedI_O_value
@@ -176,7 +176,7 @@ Module Cscript
         the_Arguments_value = New Form1.MyListviewItemStruct
         the_Arguments_value.Index = 13
         the_Arguments_value.NameText = "Arguments"
-        the_Arguments_value.InputControlType = InputControlType.TextBox
+        the_Arguments_value.InputControlType = InputControlTypeEnum.TextBox
         the_Arguments_value.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         ' Arguments has no Switch, only a text value. SyntaxID 15 places it after every host
         ' switch and before Help in the numbering.

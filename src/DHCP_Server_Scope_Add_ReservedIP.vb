@@ -19,7 +19,7 @@ Friend Function InitializeNetshDHCPServerScopeAddReservedIPData() As Form1.MyLis
     With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(0)
         .Index = 0
         .NameText = "ReservedIP"
-        .InputControlType = InputControlType_e_.TextBox_e
+        .InputControlType = InputControlTypeEnum.TextBox
         .IsRequired = True
         .QuoteIfSpace = True
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -29,7 +29,7 @@ Friend Function InitializeNetshDHCPServerScopeAddReservedIPData() As Form1.MyLis
     With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(1)
         .Index = 1
         .NameText = "MACAddress"
-        .InputControlType = InputControlType_e_.TextBox_e
+        .InputControlType = InputControlTypeEnum.TextBox
         .IsRequired = True
         .QuoteIfSpace = True
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -41,7 +41,7 @@ Friend Function InitializeNetshDHCPServerScopeAddReservedIPData() As Form1.MyLis
     With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(2)
         .Index = 2
         .NameText = "ClientName"
-        .InputControlType = InputControlType_e_.TextBox_e
+        .InputControlType = InputControlTypeEnum.TextBox
         .QuoteIfSpace = True
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         .SyntaxID = 10
@@ -50,7 +50,7 @@ Friend Function InitializeNetshDHCPServerScopeAddReservedIPData() As Form1.MyLis
     With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(3)
         .Index = 3
         .NameText = "ClientComment"
-        .InputControlType = InputControlType_e_.TextBox_e
+        .InputControlType = InputControlTypeEnum.TextBox
         .QuoteIfSpace = True
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         .SyntaxID = 11
@@ -59,7 +59,7 @@ Friend Function InitializeNetshDHCPServerScopeAddReservedIPData() As Form1.MyLis
     With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(4) 'TypeOfClients
         .Index = 4
         .NameText = "TypeOfClients"
-        .InputControlType = InputControlType_e_.ComboBoxWithSwData_e
+        .InputControlType = InputControlTypeEnum.ComboBox
         .QuoteIfSpace = True
         ' Three combo slots, 0 to 2, agreeing with Count = 3.
         ReDim .ComboBoxItems.Item(2)

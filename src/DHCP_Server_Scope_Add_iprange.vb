@@ -19,7 +19,7 @@ Friend Function InitializeNetshDHCPServerScopeAddIPRangeData() As Form1.MyListvi
     With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(0)
         .Index = 0
         .NameText = "StartIPAddress"
-        .InputControlType = InputControlType_e_.TextBox_e
+        .InputControlType = InputControlTypeEnum.TextBox
         .IsRequired = True
         .QuoteIfSpace = True
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -29,7 +29,7 @@ Friend Function InitializeNetshDHCPServerScopeAddIPRangeData() As Form1.MyListvi
     With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(1)
         .Index = 1
         .NameText = "EndIPAddress"
-        .InputControlType = InputControlType_e_.TextBox_e
+        .InputControlType = InputControlTypeEnum.TextBox
         .IsRequired = True
         .QuoteIfSpace = True
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -40,7 +40,7 @@ Friend Function InitializeNetshDHCPServerScopeAddIPRangeData() As Form1.MyListvi
     With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(2) 'TypeOfClients
         .Index = 2
         .NameText = "TypeOfClients"
-        .InputControlType = InputControlType_e_.ComboBoxWithSwData_e
+        .InputControlType = InputControlTypeEnum.ComboBox
         .QuoteIfSpace = True
         ' Three combo slots, indices 0 to 2, to agree with Count = 3.
         ReDim .ComboBoxItems.Item(2)
@@ -60,7 +60,7 @@ Friend Function InitializeNetshDHCPServerScopeAddIPRangeData() As Form1.MyListvi
     With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(3)
         .Index = 3
         .NameText = "MaxBootPClients"
-        .InputControlType = InputControlType_e_.TextBox_e
+        .InputControlType = InputControlTypeEnum.TextBox
         .QuoteIfSpace = True
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         .SyntaxID = 11

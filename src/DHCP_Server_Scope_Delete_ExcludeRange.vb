@@ -20,7 +20,7 @@ Friend Function InitializeNetshDHCPServerScopeDeleteExcludeRangeData() As Form1.
     With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0)
         .Index = 0
         .NameText = "StartIPAddress"
-        .InputControlType = InputControlType_e_.TextBox_e
+        .InputControlType = InputControlTypeEnum.TextBox
         .IsRequired = True
         .QuoteIfSpace = True
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -30,7 +30,7 @@ Friend Function InitializeNetshDHCPServerScopeDeleteExcludeRangeData() As Form1.
     With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(1)
         .Index = 1
         .NameText = "EndIPAddress"
-        .InputControlType = InputControlType_e_.TextBox_e
+        .InputControlType = InputControlTypeEnum.TextBox
         .IsRequired = True
         .QuoteIfSpace = True
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -18,7 +18,7 @@ Friend Function InitializeNetshDHCPServerScopeDeleteLeaseData() As Form1.MyListv
     With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0)
         .Index = 0
         .NameText = "IPAddr/HostName"
-        .InputControlType = InputControlType_e_.TextBox_e
+        .InputControlType = InputControlTypeEnum.TextBox
         .IsRequired = True
         .QuoteIfSpace = True
         .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -47,7 +47,7 @@ Module DHCP_Server_Scope_Initiate
                 .Index = 1 - 1
                 .NameText = "Fix"
                 .Switch = "fix"
-                .InputControlType = ControlType.Checkbox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 9
             End With

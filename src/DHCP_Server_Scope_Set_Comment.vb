@@ -29,7 +29,7 @@ Module DHCP_Server_Scope_Set_Comment
             ' built with it left empty.
             .Index = 1 - 1
             .NameText = "NewComment"
-            .InputControlType = ControlType.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 8

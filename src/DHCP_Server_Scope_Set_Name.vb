@@ -28,7 +28,7 @@ Module DHCP_Server_Scope_Set_Name
         With newname3
             .Index = 1 - 1
             .NameText = "NewName"
-            .InputControlType = ControlType.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .QuoteIfSpace = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -26,7 +26,7 @@ Module DHCP_Server_Scope_Set_OptionValue
         With optioncode4
             .Index = 1 - 1
             .NameText = "OptionCode"
-            .InputControlType = ControlType.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .QuoteIfSpace = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -39,7 +39,7 @@ Module DHCP_Server_Scope_Set_OptionValue
         With optiondatatype4
             .Index = 2 - 1
             .NameText = "OptionDataType"
-            .InputControlType = ControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .IsRequired = True
             ' ReDim Item(5 - 1) gives five choices, indices 0 to 4. Count = 5 must change with it
             ' when a data type is added or removed.
@@ -71,7 +71,7 @@ Module DHCP_Server_Scope_Set_OptionValue
             .Index = 3 - 1
             .NameText = "UserClassName"
             .Switch = "user="
-            .InputControlType = ControlType.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .QuoteIfSpace = True
             .SyntaxID = 10
@@ -87,7 +87,7 @@ Module DHCP_Server_Scope_Set_OptionValue
             .Index = 4 - 1
             .NameText = "VendorClassName"
             .Switch = "vendor="
-            .InputControlType = ControlType.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .ConcatenateTextValueToPrevText = True
             .QuoteIfSpace = True
@@ -102,7 +102,7 @@ Module DHCP_Server_Scope_Set_OptionValue
         With optionvalue4
             .Index = 5 - 1
             .NameText = "OptionValue"
-            .InputControlType = ControlType.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .IsRequired = True
             .SyntaxID = 12

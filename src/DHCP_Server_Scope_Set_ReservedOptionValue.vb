@@ -28,7 +28,7 @@ Module DHCP_Server_Scope_Set_ReservedOptionValue
         With reservedip
             .Index = 1 - 1
             .NameText = "ReservedIP"
-            .InputControlType = ControlType.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .QuoteIfSpace = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -41,7 +41,7 @@ Module DHCP_Server_Scope_Set_ReservedOptionValue
         With optioncode5
             .Index = 2 - 1
             .NameText = "OptionCode"
-            .InputControlType = ControlType.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .QuoteIfSpace = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -54,7 +54,7 @@ Module DHCP_Server_Scope_Set_ReservedOptionValue
         With optiondatatype5
             .Index = 3 - 1
             .NameText = "OptionDataType"
-            .InputControlType = ControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .IsRequired = True
             ' Five choices, indices 0 to 4. Count = 5 below must match.
             ReDim .ComboBoxItems.Item(5 - 1)
@@ -84,7 +84,7 @@ Module DHCP_Server_Scope_Set_ReservedOptionValue
             .Index = 4 - 1
             .NameText = "UserClassName"
             .Switch = "user="
-            .InputControlType = ControlType.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .ConcatenateTextValueToPrevText = True
             .QuoteIfSpace = True
             .SyntaxID = 11
@@ -98,7 +98,7 @@ Module DHCP_Server_Scope_Set_ReservedOptionValue
             .Index = 5 - 1
             .NameText = "VendorClassName"
             .Switch = "vendor="
-            .InputControlType = ControlType.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .ConcatenateTextValueToPrevText = True
             .QuoteIfSpace = True
@@ -113,7 +113,7 @@ Module DHCP_Server_Scope_Set_ReservedOptionValue
         With reservedoptionvalue
             .Index = 6 - 1
             .NameText = "ReservedOptionValue"
-            .InputControlType = ControlType.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .IsRequired = True
             .SyntaxID = 13

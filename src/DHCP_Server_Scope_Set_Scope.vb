@@ -27,7 +27,7 @@ Module DHCP_Server_Scope_Set_Scope
         With scopeaddress
             .Index = 1 - 1
             .NameText = "ScopeAddress"
-            .InputControlType = ControlType.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .QuoteIfSpace = True
             ' Flag2 and SyntaxID 0 are set only on this entry among these scope commands. Leave

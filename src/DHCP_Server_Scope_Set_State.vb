@@ -31,7 +31,7 @@ Module DHCP_Server_Scope_Set_State
             .Item(0) = New Form1.MyListviewItemStruct
             .Item(0).Index = 0
             .Item(0).NameText = "Setting"
-            .Item(0).InputControlType = InputControlTypes_.ComboBox
+            .Item(0).InputControlType = InputControlTypeEnum.ComboBox
             .Item(0).IsRequired = True
             .Item(0).QuoteIfSpace = True
             '===Redim so that we can do ReDim Preserve later if we add/remove an item(s)

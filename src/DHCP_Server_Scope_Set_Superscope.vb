@@ -32,7 +32,7 @@ Module DHCP_Server_Scope_Set_Superscope
             .Item(0) = New Form1.MyListviewItemStruct
             .Item(0).Index = 0
             .Item(0).NameText = "SuperscopeName"
-            .Item(0).InputControlType = InputControlTypes_.TextBox
+            .Item(0).InputControlType = InputControlTypeEnum.TextBox
             .Item(0).IsRequired = True
             .Item(0).QuoteIfSpace = True
             .Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -44,7 +44,7 @@ Module DHCP_Server_Scope_Set_Superscope
             .Item(1) = New Form1.MyListviewItemStruct
             .Item(1).Index = 1
             .Item(1).NameText = "State"
-            .Item(1).InputControlType = InputControlTypes_.ComboBox
+            .Item(1).InputControlType = InputControlTypeEnum.ComboBox
             .Item(1).IsRequired = True
             .Item(1).QuoteIfSpace = True
             '===Redim so that we can do ReDim Preserve later if we add/remove an item(s)

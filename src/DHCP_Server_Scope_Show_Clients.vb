@@ -30,7 +30,7 @@ Module DHCP_Server_Scope_Show_Clients
             .Item(0) = New Form1.MyListviewItemStruct
             .Item(0).Index = 0
             .Item(0).NameText = "OutputDetail"
-            .Item(0).InputControlType = InputControlTypes_.ComboBox
+            .Item(0).InputControlType = InputControlTypeEnum.ComboBox
             ' IsRequired is not set for OutputDetail, while the Set submenus mark their first
             ' parameter as required.
             .Item(0).QuoteIfSpace = True

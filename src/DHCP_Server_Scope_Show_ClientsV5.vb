@@ -29,7 +29,7 @@ Module DHCP_Server_Scope_Show_ClientsV5
             .Item(0) = New Form1.MyListviewItemStruct
             .Item(0).Index = 0
             .Item(0).NameText = "OutputDetail"
-            .Item(0).InputControlType = InputControlTypes_.ComboBox
+            .Item(0).InputControlType = InputControlTypeEnum.ComboBox
             .Item(0).QuoteIfSpace = True
             '===Redim so that we can do ReDim Preserve later if we add/remove an item(s)
             ReDim .Item(0).ComboBoxItems.Item(1)

@@ -37,7 +37,7 @@ Module DHCP_Server_Scope_Show_OptionValue
             ' The switch carries its own '=', and the typed user name is joined onto the previous
             ' text instead of standing as a separate item.
             .Item(0).Switch = "user="
-            .Item(0).InputControlType = InputControlTypes_.TextBox
+            .Item(0).InputControlType = InputControlTypeEnum.TextBox
             .Item(0).ConcatenateTextValueToPrevText = True          'for commands bec we are about to put the InputCtrl textbox value into the prev item textbox
             .Item(0).QuoteIfSpace = True
             .Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -48,7 +48,7 @@ Module DHCP_Server_Scope_Show_OptionValue
             .Item(1).Index = 1
             .Item(1).NameText = "VendorName"
             .Item(1).Switch = "vendor="
-            .Item(1).InputControlType = InputControlTypes_.TextBox
+            .Item(1).InputControlType = InputControlTypeEnum.TextBox
             ' VendorName uses the group 2 colour while UserName uses group 1. QuoteIfSpace is not
             ' set for this item.
             .Item(1).PermanentBgColor = globalItemGroup_2_BackgroundColoR_

@@ -25,7 +25,7 @@ Module DHCP_Server_Scope_Show_ReservedOptionValue
             ' Index must equal the array slot the entry is stored in.
             MyListviewItemStruct.Index = 0
             MyListviewItemStruct.NameText = "ReservedIP"
-            MyListviewItemStruct.InputControlType = InputControlType_.ComboBox
+            MyListviewItemStruct.InputControlType = InputControlTypeEnum.TextBox
             MyListviewItemStruct.IsRequired = True
             MyListviewItemStruct.QuoteIfSpace = True
             MyListviewItemStruct.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -36,7 +36,7 @@ Module DHCP_Server_Scope_Show_ReservedOptionValue
             MyListviewItemStruct.Index = 1
             MyListviewItemStruct.NameText = "UserName"
             MyListviewItemStruct.Switch = "user="
-            MyListviewItemStruct.InputControlType = InputControlType_.ComboBox
+            MyListviewItemStruct.InputControlType = InputControlTypeEnum.TextBox
             MyListviewItemStruct.ConcatenateTextValueToPrevText = True
             MyListviewItemStruct.QuoteIfSpace = True
             MyListviewItemStruct.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -48,7 +48,7 @@ Module DHCP_Server_Scope_Show_ReservedOptionValue
             MyListviewItemStruct.Index = 2
             MyListviewItemStruct.NameText = "VendorName"
             MyListviewItemStruct.Switch = "vendor="
-            MyListviewItemStruct.InputControlType = InputControlType_.ComboBox
+            MyListviewItemStruct.InputControlType = InputControlTypeEnum.TextBox
             MyListviewItemStruct.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             MyListviewItemStruct.ConcatenateTextValueToPrevText = True
             MyListviewItemStruct.SyntaxID = SyntaxId.Group2Parameter

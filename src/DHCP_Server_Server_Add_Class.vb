@@ -42,7 +42,7 @@ Module DHCP_Server_Server_Add_Class
             ' Index always equals the array position.
             .Index = 0
             .NameText = "ClassName"
-            .InputControlType = structures.MyControlTypes_.ListviewCheckbox__
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .QuoteIfSpace = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -54,7 +54,7 @@ Module DHCP_Server_Server_Add_Class
         With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(1)
             .Index = 1
             .NameText = "ClassComment"
-            .InputControlType = structures.MyControlTypes_.ListviewCheckbox__
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .IsRequired = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -64,7 +64,7 @@ Module DHCP_Server_Server_Add_Class
         With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(2)
             .Index = 2
             .NameText = "Data"
-            .InputControlType = structures.MyControlTypes_.ListviewCheckbox__
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .IsRequired = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -76,7 +76,7 @@ Module DHCP_Server_Server_Add_Class
             .Index = 3
             .NameText = "ClassType"
             .Switch = "IsVendor"
-            .InputControlType = structures.MyControlTypes_.ComboBox_
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' ComboBoxItems.Count must stay equal to the ReDim length, here 2.
             ReDim .ComboBoxItems.Item(0 To 1)
             .ComboBoxItems.Count = 2
@@ -93,7 +93,7 @@ Module DHCP_Server_Server_Add_Class
             .NameText = "BinaryDataFormat"
             ' A checkbox takes no text, so this entry adds only its switch, space included.
             .Switch = "IsBinary B"
-            .InputControlType = structures.MyControlTypes_.Checkbox_Only__
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 10
         End With

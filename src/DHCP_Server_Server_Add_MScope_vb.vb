@@ -48,7 +48,7 @@ Module DHCP_Server_Server_Add_MScope_vb
         With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(0)
             .Index = 0
             .NameText = "MscopeName"
-            .InputControlType = structures.MyControlTypes_.ListviewCheckbox__
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .QuoteIfSpace = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -59,7 +59,7 @@ Module DHCP_Server_Server_Add_MScope_vb
         With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(1)
             .Index = 1
             .NameText = "MscopeComment"
-            .InputControlType = structures.MyControlTypes_.ListviewCheckbox__
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 7
@@ -68,7 +68,7 @@ Module DHCP_Server_Server_Add_MScope_vb
         With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(2)
             .Index = 2
             .NameText = "TimeToLive"
-            .InputControlType = structures.MyControlTypes_.ListviewCheckbox__
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 8

@@ -40,7 +40,7 @@ Module DHCP_Server_Server_Add_OptionDef
         With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(0)
             .Index = 0
             .NameText = "OptionCode"
-            .InputControlType = structures.MyControlTypes_.ListviewCheckbox__
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .QuoteIfSpace = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -49,7 +49,7 @@ Module DHCP_Server_Server_Add_OptionDef
         With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(1)
             .Index = 1
             .NameText = "OptionName"
-            .InputControlType = structures.MyControlTypes_.ListviewCheckbox__
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .QuoteIfSpace = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -58,7 +58,7 @@ Module DHCP_Server_Server_Add_OptionDef
         With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(2)
             .Index = 2
             .NameText = "OptionDataType"
-            .InputControlType = structures.MyControlTypes_.ComboBox_
+            .InputControlType = InputControlTypeEnum.ComboBox
             .IsRequired = True
             ' Five data types. Count must equal the ReDim length of 5, and each Switch repeats its
             ' label text.
@@ -84,7 +84,7 @@ Module DHCP_Server_Server_Add_OptionDef
             .Index = 3
             .NameText = "IsArray"
             .Switch = "IsArray"
-            .InputControlType = structures.MyControlTypes_.ComboBox_
+            .InputControlType = InputControlTypeEnum.ComboBox
             ReDim .ComboBoxItems.Item(0 To 1)
             .ComboBoxItems.Count = 2
             .ComboBoxItems.Item(0).NameText = "Unary or non-arrayed"
@@ -101,7 +101,7 @@ Module DHCP_Server_Server_Add_OptionDef
             ' The header form vendor=<VendorClass> puts the value right after the "=". This entry
             ' and OptionComment both set ConcatenateTextValueToPrevText.
             .Switch = "vendor="
-            .InputControlType = structures.MyControlTypes_.ListviewCheckbox__
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .ConcatenateTextValueToPrevText = True
             .SyntaxID = 10
@@ -112,7 +112,7 @@ Module DHCP_Server_Server_Add_OptionDef
             .NameText = "OptionComment"
             ' Unlike VendorClass, this value is quoted when it holds a space.
             .Switch = "comment="
-            .InputControlType = structures.MyControlTypes_.ListviewCheckbox__
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -123,7 +123,7 @@ Module DHCP_Server_Server_Add_OptionDef
             .Index = 6
             ' This value has no switch and is optional. It is the last argument before Help.
             .NameText = "OptionTypeDefaultValue"
-            .InputControlType = structures.MyControlTypes_.ListviewCheckbox__
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .SyntaxID = 12
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_

@@ -43,7 +43,7 @@ Module DHCP_Server_Server_Add_Scope
         With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(3).SubListviewItems.Item(0)
             .Index = 0
             .NameText = "ScopeAddress"
-            .InputControlType = structures.MyControlTypes_.ListviewCheckbox__
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .QuoteIfSpace = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -53,7 +53,7 @@ Module DHCP_Server_Server_Add_Scope
         With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(3).SubListviewItems.Item(1)
             .Index = 1
             .NameText = "SubnetMask"
-            .InputControlType = structures.MyControlTypes_.ListviewCheckbox__
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .IsRequired = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -63,7 +63,7 @@ Module DHCP_Server_Server_Add_Scope
         With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(3).SubListviewItems.Item(2)
             .Index = 2
             .NameText = "ScopeName"
-            .InputControlType = structures.MyControlTypes_.ListviewCheckbox__
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .IsRequired = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -74,7 +74,7 @@ Module DHCP_Server_Server_Add_Scope
             .Index = 3
             .NameText = "ScopeComment"
             .QuoteIfSpace = True
-            .InputControlType = structures.MyControlTypes_.ListviewCheckbox__
+            .InputControlType = InputControlTypeEnum.TextBox
             .SyntaxID = 9
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         End With

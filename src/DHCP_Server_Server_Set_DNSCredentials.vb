@@ -27,7 +27,7 @@ Module DHCP_Server_Server_Set_DNSCredentials
             'Otherwise, specify .\username for local credentials
             .Item(0).Index = 0
             .Item(0).NameText = "UserName"
-            .Item(0).InputControlType = enumControlType.TextBox
+            .Item(0).InputControlType = InputControlTypeEnum.TextBox
             .Item(0).IsRequired = True
             .Item(0).QuoteIfSpace = True
             .Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -36,7 +36,7 @@ Module DHCP_Server_Server_Set_DNSCredentials
             'the DNS domain for which the DNS server credentials are being set. This can be either the fully qualified domain name or the NETBIOS name.
             .Item(1).Index = 1
             .Item(1).NameText = "Domain"
-            .Item(1).InputControlType = enumControlType.TextBox
+            .Item(1).InputControlType = InputControlTypeEnum.TextBox
             .Item(1).IsRequired = True
             .Item(1).QuoteIfSpace = True
             .Item(1).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -45,7 +45,7 @@ Module DHCP_Server_Server_Set_DNSCredentials
             'the password associated with the DNS username.
             .Item(2).Index = 2
             .Item(2).NameText = "Password"
-            .Item(2).InputControlType = enumControlType.TextBox
+            .Item(2).InputControlType = InputControlTypeEnum.TextBox
             .Item(2).IsRequired = True
             .Item(2).QuoteIfSpace = True
             .Item(2).PermanentBgColor = globalItemGroup_1_BackgroundColoR_

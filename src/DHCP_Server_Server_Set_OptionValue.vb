@@ -24,7 +24,7 @@ Module DHCP_Server_Server_Set_OptionValue
 
             .Item(0).Index = 0
             .Item(0).NameText = "OptionCode"
-            .Item(0).InputControlType = enumControlType.TextBox
+            .Item(0).InputControlType = InputControlTypeEnum.TextBox
             .Item(0).IsRequired = True
             .Item(0).QuoteIfSpace = True
             .Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -32,7 +32,7 @@ Module DHCP_Server_Server_Set_OptionValue
             '################################################################################
             .Item(1).Index = 1
             .Item(1).NameText = "OptionDataType"
-            .Item(1).InputControlType = enumControlType.ComboBox
+            .Item(1).InputControlType = InputControlTypeEnum.ComboBox
             .Item(1).IsRequired = True
             ' Upper bound 4 holds the five data types named in the syntax comment above. The Count
             ' on the next line has to match it.
@@ -62,7 +62,7 @@ Module DHCP_Server_Server_Set_OptionValue
             ' The user and vendor entries carry their class keyword in Switch and are not marked
             ' required. This follows the bracketed ClassName part of the syntax comment above.
             .Item(2).Switch = "user="
-            .Item(2).InputControlType = enumControlType.TextBox
+            .Item(2).InputControlType = InputControlTypeEnum.TextBox
             .Item(2).ConcatenateTextValueToPrevText = True
             .Item(2).QuoteIfSpace = True '##NEW
             .Item(2).SyntaxID = 8
@@ -71,7 +71,7 @@ Module DHCP_Server_Server_Set_OptionValue
             .Item(3).Index = 3
             .Item(3).NameText = "VendorClassName"
             .Item(3).Switch = "vendor="
-            .Item(3).InputControlType = enumControlType.TextBox
+            .Item(3).InputControlType = InputControlTypeEnum.TextBox
             ' The class entries and OptionValue share the second group colour, which sets them
             ' apart from the code and data type.
             .Item(3).PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -81,7 +81,7 @@ Module DHCP_Server_Server_Set_OptionValue
             '#####################################################################
             .Item(4).Index = 4
             .Item(4).NameText = "OptionValue"
-            .Item(4).InputControlType = enumControlType.TextBox
+            .Item(4).InputControlType = InputControlTypeEnum.TextBox
             .Item(4).QuoteIfSpace = True '##NEW
             .Item(4).IsRequired = True
             .Item(4).SyntaxID = 10

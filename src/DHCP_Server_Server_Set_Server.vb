@@ -28,7 +28,7 @@ Module DHCP_Server_Server_Set_Server
                 '1
                 .Index = 0
                 .NameText = "ServerName/IPAddress"
-                .InputControlType = enumControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .QuoteIfSpace = True
                 .Flag4 = True

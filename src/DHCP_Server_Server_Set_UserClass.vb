@@ -31,7 +31,7 @@ Module DHCP_Server_Server_Set_UserClass
             ' Server branches, it is not marked required. QuoteIfSpace is set for class names that
             ' contain spaces.
             .Item(0).NameText = "Name"
-            .Item(0).InputControlType = enumControlType.TextBox
+            .Item(0).InputControlType = InputControlTypeEnum.TextBox
             .Item(0).QuoteIfSpace = True
             .Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .Item(0).SyntaxID = 6

@@ -27,7 +27,7 @@ Module DHCP_Server_Server_Set_VendorClass
             .Item(0).Index = 0
             ' As in the UserClass branch, Name is not marked required.
             .Item(0).NameText = "Name"
-            .Item(0).InputControlType = enumControlType.TextBox
+            .Item(0).InputControlType = InputControlTypeEnum.TextBox
             .Item(0).QuoteIfSpace = True
             .Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .Item(0).SyntaxID = 6

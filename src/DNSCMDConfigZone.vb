@@ -38,7 +38,7 @@ Module DNSCMDConfigZone
         With InitializeDNSCMDConfigZoneData.Item(1)
             .Index = 1
             .NameText = "ZoneName"
-            .InputControlType = ControlType.TEXTBOX          'Default
+            .InputControlType = InputControlTypeEnum.TextBox          'Default
             .IsRequired = True          'Default
             ' Every other option in this list is ExclusiveToAll. The exemption keeps the required
             ' zone name out of that rule.
@@ -61,7 +61,7 @@ Module DNSCMDConfigZone
             .NameText = "Aging"
             .Switch = "/aging"
             ' Editable, so a value other than the two listed can be typed.
-            .InputControlType = ControlType.COMBOBOX_EDITABLE
+            .InputControlType = InputControlTypeEnum.EditableComboBox
             .ComboBoxItems.Count = 2
             ReDim .ComboBoxItems.Item(.ComboBoxItems.Count - 1)
             .ComboBoxItems.Item(0).NameText = "0-Disable"
@@ -82,7 +82,7 @@ Module DNSCMDConfigZone
             .Index = 3
             .NameText = "AllowNSRecordsAutoCreation"
             .Switch = "/allownsrecordsautocreation"
-            .InputControlType = ControlType.TEXTBOX
+            .InputControlType = InputControlTypeEnum.TextBox
             .ExclusiveToAll = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 7
@@ -97,7 +97,7 @@ Module DNSCMDConfigZone
             .NameText = "AllowUpdate"
             .Switch = "/allowupdate"
             ' A drop-down list keeps the value to the three fixed choices 0, 1 and 2.
-            .InputControlType = ControlType.COMBOBOX_DROPDOWNLIST
+            .InputControlType = InputControlTypeEnum.ComboBox
             .ComboBoxItems.Count = 3
             ReDim .ComboBoxItems.Item(.ComboBoxItems.Count - 1)
             .ComboBoxItems.Item(0).NameText = "0-No updates."
@@ -119,7 +119,7 @@ Module DNSCMDConfigZone
             .Index = 5
             .NameText = "ForwarderSlave"
             .Switch = "/forwarderslave"
-            .InputControlType = ControlType.TEXTBOX
+            .InputControlType = InputControlTypeEnum.TextBox
             .ExclusiveToAll = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 9
@@ -133,7 +133,7 @@ Module DNSCMDConfigZone
             .Index = 6
             .NameText = "ForwarderTimeout"
             .Switch = "/forwardertimeout"
-            .InputControlType = ControlType.TEXTBOX
+            .InputControlType = InputControlTypeEnum.TextBox
             .ExclusiveToAll = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 10
@@ -147,7 +147,7 @@ Module DNSCMDConfigZone
             .Index = 7
             .NameText = "NoRefreshInterval"
             .Switch = "/norefreshinterval"
-            .InputControlType = ControlType.TEXTBOX
+            .InputControlType = InputControlTypeEnum.TextBox
             .ExclusiveToAll = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 11
@@ -161,7 +161,7 @@ Module DNSCMDConfigZone
             .Index = 8
             .NameText = "RefreshInterval"
             .Switch = "/refreshinterval"
-            .InputControlType = ControlType.TEXTBOX
+            .InputControlType = InputControlTypeEnum.TextBox
             .ExclusiveToAll = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 12
@@ -175,7 +175,7 @@ Module DNSCMDConfigZone
             .Index = 9
             .NameText = "SecureSecondaries"
             .Switch = "/securesecondaries"
-            .InputControlType = ControlType.TEXTBOX
+            .InputControlType = InputControlTypeEnum.TextBox
             .ExclusiveToAll = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 13

@@ -36,7 +36,7 @@ Module DNSCMDCreateBuiltInDirPartitions
             .Index = 1
             .NameText = "Domain"
             .Switch = "/domain"
-            .InputControlType = ControlType.COMBOBOX
+            .InputControlType = InputControlTypeEnum.CheckBox
             ' A dash-terminated list of the switches this one excludes. /domain, /forest and
             ' /alldomains each name the other two, so a fourth alternative has to be added to all
             ' three lists.
@@ -58,7 +58,7 @@ Module DNSCMDCreateBuiltInDirPartitions
             .Index = 2
             .NameText = "Forest"
             .Switch = "/forest"
-            .InputControlType = ControlType.COMBOBOX
+            .InputControlType = InputControlTypeEnum.CheckBox
             .ExclusiveList = "/domain-/alldomains-"
             .IsRequired = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -73,7 +73,7 @@ Module DNSCMDCreateBuiltInDirPartitions
             .Index = 3
             .NameText = "AllDomains"
             .Switch = "/alldomains"
-            .InputControlType = ControlType.COMBOBOX
+            .InputControlType = InputControlTypeEnum.CheckBox
             ' Keep this in step with the lists on items 1 and 2.
             .ExclusiveList = "/domain-/forest-"
             .IsRequired = True

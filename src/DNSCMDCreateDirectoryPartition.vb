@@ -36,7 +36,7 @@ Module DNSCMDCreateDirectoryPartition
             ' No Switch is set, unlike the help entry, so this value stands on its own as the
             ' partition name.
             .NameText = "PartitionFQDN"
-            .InputControlType = ControlType.TEXTBOX          'Default
+            .InputControlType = InputControlTypeEnum.TextBox          'Default
             ' Flagged QuoteIfSpace, as are the other free-text names in these lists.
             .QuoteIfSpace = True
             .IsRequired = True          'Default

@@ -35,7 +35,7 @@ Module DNSCMDDirectoryPartitionInfo
         With InitializeDNSCMDDirectoryPartitionInfoData.Item(1)
             .Index = 1
             .NameText = "PartitionFQDN"
-            .InputControlType = ControlType.TEXTBOX          'Default
+            .InputControlType = InputControlTypeEnum.TextBox          'Default
             ' Flagged QuoteIfSpace like the partition name in the other partition lists.
             .QuoteIfSpace = True
             .IsRequired = True          'Default
@@ -53,9 +53,8 @@ Module DNSCMDDirectoryPartitionInfo
             .Index = 2
             .NameText = "Detail"
             .Switch = "/detail"
-            ' A combo box with no ComboBoxItems set, unlike the combo boxes that list fixed
-            ' choices.
-            .InputControlType = ControlType.COMBOBOX
+            ' /detail takes no value, so it is a check box with no ComboBoxItems.
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 5
         End With

@@ -37,7 +37,7 @@ Module DNSCMDEnlistDirectoryPartition
             .Index = 1
             ' No Switch is set, so only the entered partition name is supplied for this entry.
             .NameText = "PartitionFQDN"
-            .InputControlType = ControlType.TEXTBOX          'Default
+            .InputControlType = InputControlTypeEnum.TextBox          'Default
             ' Flagged QuoteIfSpace like the other free-text partition names.
             .QuoteIfSpace = True
             .IsRequired = True          'Default

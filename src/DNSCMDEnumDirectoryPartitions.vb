@@ -37,8 +37,8 @@ Module DNSCMDEnumDirectoryPartitions
             .Index = 1
             .NameText = "Custom"
             .Switch = "/custom"
-            ' A combo box with no ComboBoxItems set, like /detail in the partition info list.
-            .InputControlType = ControlType.COMBOBOX
+            ' A check box with no ComboBoxItems, like /detail in the partition info list.
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ' SyntaxID runs as Index + 3 (item 1 is 4, help item 2 is 5).
             .SyntaxID = 4

@@ -39,7 +39,7 @@ Module DNSCMDEnumRecords
             .NameText = "ZoneName"
             ' Editable, so any zone name can be typed. The two fixed choices put /roothints or
             ' /cache where the zone name would go.
-            .InputControlType = ControlType.COMBOBOX_EDITABLE
+            .InputControlType = InputControlTypeEnum.EditableComboBox
             .ComboBoxItems.Count = 2
             ' ReDim takes the upper bound: Count 2 gives slots 0 and 1.
             ReDim .ComboBoxItems.Item(.ComboBoxItems.Count - 1)
@@ -61,7 +61,7 @@ Module DNSCMDEnumRecords
         With InitializeDNSCMDEnumRecordsData.Item(2)
             .Index = 2
             .NameText = "NodeName"
-            .InputControlType = ControlType.COMBOBOX_EDITABLE
+            .InputControlType = InputControlTypeEnum.EditableComboBox
             .ComboBoxItems.Count = 1
             ReDim .ComboBoxItems.Item(.ComboBoxItems.Count - 1)
             .ComboBoxItems.Item(0).NameText = "ZoneRoot"
@@ -86,7 +86,7 @@ Module DNSCMDEnumRecords
             ' typed because the box is editable.
             .Switch = "/type"
 
-            .InputControlType = ControlType.COMBOBOX_EDITABLE
+            .InputControlType = InputControlTypeEnum.EditableComboBox
 
             .ComboBoxItems.Count = 5
             ReDim .ComboBoxItems.Item(.ComboBoxItems.Count - 1)
@@ -112,7 +112,7 @@ Module DNSCMDEnumRecords
             .Index = 4
             .NameText = "IncludeAuthoritativeData"
             .Switch = "/authority"
-            .InputControlType = ControlType.COMBOBOX
+            .InputControlType = InputControlTypeEnum.CheckBox
             ' The group 2 colour marks /authority, /glue and /additional, the first branch of the
             ' syntax shown in the comments above.
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -129,7 +129,7 @@ Module DNSCMDEnumRecords
             .Index = 5
             .NameText = "IncludeGlueData"
             .Switch = "/glue"
-            .InputControlType = ControlType.COMBOBOX
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxID = 9
         End With
@@ -144,7 +144,7 @@ Module DNSCMDEnumRecords
             .Index = 6
             .NameText = "IncludeAllAdditionalRecordData"
             .Switch = "/additional"
-            .InputControlType = ControlType.COMBOBOX
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxID = 10
         End With
@@ -159,7 +159,7 @@ Module DNSCMDEnumRecords
             .Index = 7
             .NameText = "ListOnlySpecifiedNodeRecords"
             .Switch = "/node"
-            .InputControlType = ControlType.COMBOBOX
+            .InputControlType = InputControlTypeEnum.CheckBox
             ' The group 3 colour groups /node, /child and /startchild, the options that narrow
             ' which nodes are listed.
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -176,7 +176,7 @@ Module DNSCMDEnumRecords
             .Index = 8
             .NameText = "ListOnlyRecordsOfChildrenOfSpecifiedNode"
             .Switch = "/child"
-            .InputControlType = ControlType.COMBOBOX
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxID = 12
         End With
@@ -193,7 +193,7 @@ Module DNSCMDEnumRecords
             .NameText = "StartListingAfterChild"
             .Switch = "/startchild"
             ' Takes a child name as free text. In the syntax shown above, it follows /child.
-            .InputControlType = ControlType.TEXTBOX
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxID = 13
         End With
@@ -209,7 +209,7 @@ Module DNSCMDEnumRecords
             .Index = 10
             .NameText = "ContinueEnumerationUntilEndOfRecords"
             .Switch = "/continue"
-            .InputControlType = ControlType.COMBOBOX
+            .InputControlType = InputControlTypeEnum.CheckBox
             ' The group 1 colour, the same as the zone and node names, for options outside the
             ' grouped branches.
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -225,7 +225,7 @@ Module DNSCMDEnumRecords
             .Index = 11
             .NameText = "PrintDetailedRecordNodeInformation"
             .Switch = "/detail"
-            .InputControlType = ControlType.COMBOBOX
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 15
         End With

@@ -32,7 +32,7 @@ Module DNSCMDRecordDeleteData
             .Item(1).NameText = "Zone"
             ' Both lets the user type a zone name or pick an entry. Each entry pairs a display
             ' name with its switch text, for example RootHints with /roothints.
-            .Item(1).InputControlType = Form1.InputControlTypeEnum.Both
+            .Item(1).InputControlType = InputControlTypeEnum.EditableComboBox
             .Item(1).ComboBoxItems.Count = 2
             ' Same sizing rule as the outer list: two entries need an upper bound of 1.
             ReDim .Item(1).ComboBoxItems.Item(.Item(1).ComboBoxItems.Count - 1)
@@ -48,7 +48,7 @@ Module DNSCMDRecordDeleteData
 
             .Item(2).Index = 2
             .Item(2).NameText = "NodeName"
-            .Item(2).InputControlType = Form1.InputControlTypeEnum.Both
+            .Item(2).InputControlType = InputControlTypeEnum.EditableComboBox
             .Item(2).ComboBoxItems.Count = 1
             ReDim .Item(2).ComboBoxItems.Item(.Item(2).ComboBoxItems.Count - 1)
             .Item(2).ComboBoxItems.Item(0).NameText = "ZoneRoot"
@@ -61,7 +61,7 @@ Module DNSCMDRecordDeleteData
 
             .Item(3).Index = 3
             .Item(3).NameText = "ResourceRecordType"
-            .Item(3).InputControlType = Form1.InputControlTypeEnum.Both
+            .Item(3).InputControlType = InputControlTypeEnum.EditableComboBox
             ' The 27 record types fill indices 0 to 26. Switch equals NameText for every type, so
             ' the display text and command text stay identical. Add or remove a type together with
             ' this Count.
@@ -128,7 +128,7 @@ Module DNSCMDRecordDeleteData
 
             .Item(4).Index = 4
             .Item(4).NameText = "ResourceRecordData"
-            .Item(4).InputControlType = Form1.InputControlTypeEnum.TextBoxOnly
+            .Item(4).InputControlType = InputControlTypeEnum.TextBox
             .Item(4).PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             .Item(4).SyntaxID = 8
 
@@ -136,7 +136,7 @@ Module DNSCMDRecordDeleteData
             .Item(5).NameText = "DoNotAskForConfirmation"
             .Item(5).Switch = "/f"
             ' The /f switch carries no value, so a check box is enough.
-            .Item(5).InputControlType = Form1.InputControlTypeEnum.CheckBoxOnly
+            .Item(5).InputControlType = InputControlTypeEnum.CheckBox
             .Item(5).PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             .Item(5).SyntaxID = 9
 

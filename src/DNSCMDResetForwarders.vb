@@ -23,13 +23,13 @@ Module DNSCMDResetForwarders
             .Item(1).Index = 1
             .Item(1).NameText = "IPAddress(es)"
             ' Forwarder addresses are typed free-form and carry no switch of their own.
-            .Item(1).InputControlType = Form1.InputControlTypeEnum.TextBoxOnly
+            .Item(1).InputControlType = InputControlTypeEnum.TextBox
             .Item(1).PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             .Item(1).SyntaxID = 5
 
             .Item(2).Index = 2
             .Item(2).NameText = "Slave"
-            .Item(2).InputControlType = Form1.InputControlTypeEnum.ComboBoxWithSeparateSwitchAtBeginning
+            .Item(2).InputControlType = InputControlTypeEnum.ComboBox
             .Item(2).ComboBoxItems.Count = 2
             ' This uses the literal bound 1 instead of Count - 1, so if the Yes/No entries change,
             ' update this bound and Count together.
@@ -47,7 +47,7 @@ Module DNSCMDResetForwarders
             .Item(3).Index = 3
             .Item(3).NameText = "Timeout"
             .Item(3).Switch = "/timeout"
-            .Item(3).InputControlType = Form1.InputControlTypeEnum.TextBoxOnly
+            .Item(3).InputControlType = InputControlTypeEnum.TextBox
             .Item(3).PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             .Item(3).SyntaxID = 7
 

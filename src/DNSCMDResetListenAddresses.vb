@@ -23,7 +23,7 @@ Module DNSCMDResetListenAddresses
 
             .Item(1).Index = 1
             .Item(1).NameText = "ListenAddress(es)"
-            .Item(1).InputControlType = Form1.InputControlTypeEnum.TextBoxOnly
+            .Item(1).InputControlType = InputControlTypeEnum.TextBox
             .Item(1).PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             .Item(1).SyntaxID = 5
 

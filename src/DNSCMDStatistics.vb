@@ -20,7 +20,7 @@ Module DNSCMDStatistics
 
             .Item(1).Index = 1
             .Item(1).NameText = "StatisticID(s)"
-            .Item(1).InputControlType = Form1.InputControlTypeEnum.Both
+            .Item(1).InputControlType = InputControlTypeEnum.EditableComboBox
             ' The 15 entries fill indices 0 to 14. Each Switch is an eight-digit value rather than
             ' the display name, and Both also allows an ID to be typed directly.
             .Item(1).ComboBoxItems.Count = 15
@@ -65,7 +65,7 @@ Module DNSCMDStatistics
             .Item(2).Index = 2
             .Item(2).NameText = "Clear"
             .Item(2).Switch = "/clear"
-            .Item(2).InputControlType = Form1.InputControlTypeEnum.CheckBoxOnly
+            .Item(2).InputControlType = InputControlTypeEnum.CheckBox
             .Item(2).ExclusiveList = "-StatisticID(s)-"
             .Item(2).PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             .Item(2).SyntaxID = 6
@@ -75,8 +75,8 @@ Module DNSCMDStatistics
             ' The switch is the shell's ">" redirection operator followed by a space; the file
             ' name chosen in the save dialog comes after it.
             .Item(3).Switch = "> "
-            .Item(3).InputControlType = Form1.InputControlTypeEnum.TextBoxOnly
-            .Item(3).BrowseDialogType = Form1.BrowseDialogTypeEnum.SaveFileDialogBox
+            .Item(3).InputControlType = InputControlTypeEnum.TextBox
+            .Item(3).BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
             .Item(3).QuoteIfSpace = True
             .Item(3).ConcatenateTextValueToPrevText = True
             .Item(3).PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_

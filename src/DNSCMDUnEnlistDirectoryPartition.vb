@@ -20,7 +20,7 @@ Module DNSCMDUnEnlistDirectoryPartition
 
             .Item(1).Index = 1
             .Item(1).NameText = "PartitionFQDN"
-            .Item(1).InputControlType = Form1.InputControlTypeEnum.TextBoxOnly
+            .Item(1).InputControlType = InputControlTypeEnum.TextBox
             .Item(1).QuoteIfSpace = True
             ' The partition FQDN is the only option here marked IsRequired. It also has
             ' QuoteIfSpace set.

@@ -21,7 +21,7 @@ Module DNSCMDWriteBackFiles
             ' Unlike the partition name in the UnEnlistDirectoryPartition list, the zone name is
             ' not marked IsRequired.
             .Item(1).NameText = "ZoneName"
-            .Item(1).InputControlType = Form1.InputControlTypeEnum.TextBoxOnly
+            .Item(1).InputControlType = InputControlTypeEnum.TextBox
             .Item(1).QuoteIfSpace = True
             .Item(1).PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             .Item(1).SyntaxID = 4

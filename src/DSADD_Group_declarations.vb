@@ -10,7 +10,7 @@ Module DSADD_Group_declarations
         '/////////
         '/DSADD GROUP
         '/////////
-        With ADCommandsVirtualListviewTrEE_(1).SubListviewItems(0).SubListviewItems(2).SubListviewItems
+        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems
             ' Count must be set before the ReDim below, because ReDim takes an upper bound: Count
             ' 14 gives Item(0) to Item(13). A new option needs a higher Count and the next Index.
             .Count = 14
@@ -26,7 +26,7 @@ Module DSADD_Group_declarations
                 ' This first item sets no Switch, unlike every other option in this list.
                 .NameText = "GroupDN"
                 .Index = 0
-                .InputControlType = UserControl.MyInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .QuoteIfSpace = True
                 .SyntaxID = 3
@@ -36,7 +36,7 @@ Module DSADD_Group_declarations
                 .NameText = "SecurityGroup"
                 .Switch = "-secgrp"
                 .Index = 1
-                .InputControlType = UserControl.MyInputControlType.DropDownCombo
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .QuoteIfSpace = True
                 .SyntaxID = 4
@@ -46,7 +46,7 @@ Module DSADD_Group_declarations
                 .NameText = "Scope"
                 .Switch = "-scope"
                 .Index = 2
-                .InputControlType = UserControl.MyInputControlType.DropDownCombo
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .QuoteIfSpace = True
                 .SyntaxID = 5
@@ -68,7 +68,7 @@ Module DSADD_Group_declarations
                 .NameText = "SamName"
                 .Switch = "-samid"
                 .Index = 3
-                .InputControlType = UserControl.MyInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .QuoteIfSpace = True
                 .SyntaxID = 6
@@ -77,7 +77,7 @@ Module DSADD_Group_declarations
                 .NameText = "Description"
                 .Switch = "-desc"
                 .Index = 4
-                .InputControlType = UserControl.MyInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .QuoteIfSpace = True
                 .SyntaxID = 7
@@ -86,7 +86,7 @@ Module DSADD_Group_declarations
                 .NameText = "GroupMembership"
                 .Switch = "-memberof"
                 .Index = 5
-                .InputControlType = UserControl.MyInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .QuoteIfSpace = True
                 .SyntaxID = 8
@@ -96,7 +96,7 @@ Module DSADD_Group_declarations
                 .NameText = "Members"
                 .Switch = "-members"
                 .Index = 6
-                .InputControlType = UserControl.MyInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .QuoteIfSpace = True
                 .SyntaxID = 9
@@ -106,7 +106,7 @@ Module DSADD_Group_declarations
                 .NameText = "Server"
                 .Switch = "-s"
                 .Index = 7
-                .InputControlType = UserControl.MyInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' Server and Domain each name the other's switch plus a trailing dash, so "-s"
                 ' becomes "-s-". Change both sides together.
                 .ExclusiveList = "-d-"
@@ -120,7 +120,7 @@ Module DSADD_Group_declarations
                 .NameText = "Domain"
                 .Switch = "-d"
                 .Index = 8
-                .InputControlType = UserControl.MyInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ExclusiveList = "-s-"
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .QuoteIfSpace = True
@@ -130,7 +130,7 @@ Module DSADD_Group_declarations
                 .NameText = "UserName"
                 .Switch = "-u"
                 .Index = 9
-                .InputControlType = UserControl.MyInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .QuoteIfSpace = True
                 .SyntaxID = 12
@@ -139,7 +139,7 @@ Module DSADD_Group_declarations
                 .NameText = "Password"
                 .Switch = "-p"
                 .Index = 10
-                .InputControlType = UserControl.MyInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .QuoteIfSpace = True
                 .SyntaxID = 13
@@ -148,7 +148,7 @@ Module DSADD_Group_declarations
                 .NameText = "QuietMode"
                 .Switch = "-q"
                 .Index = 11
-                .InputControlType = UserControl.MyInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .SyntaxID = 14
             End With
@@ -158,7 +158,7 @@ Module DSADD_Group_declarations
                 ' full flag such as "-uco", not a bare letter like the Scope entries.
                 .Switch = ""
                 .Index = 12
-                .InputControlType = UserControl.MyInputControlType.DropDownCombo
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .ForceTextValueAsSwitch = True
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .SyntaxID = 15

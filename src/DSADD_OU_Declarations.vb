@@ -8,7 +8,7 @@ Module DSADD_OU_Declarations
         '/////////
         '/DSADD OU
         '/////////
-        With ADCommandsVirtualListviewTrEE_(1).SubListviewItems(0).SubListviewItems(3).SubListviewItems
+        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(3).SubListviewItems
             ' Count must be set before the ReDim. Upper bound Count - 1 gives nine slots, Item(0)
             ' to Item(8), and each has a matching Index.
             .Count = 9
@@ -21,7 +21,7 @@ Module DSADD_OU_Declarations
             With .Item(0)
                 .NameText = "OUDN"
                 .Index = 0
-                .InputControlType = UserControl.MyInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .QuoteIfSpace = True
                 .SyntaxID = 3
@@ -31,7 +31,7 @@ Module DSADD_OU_Declarations
                 .NameText = "Description"
                 .Switch = "-desc"
                 .Index = 1
-                .InputControlType = UserControl.MyInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .QuoteIfSpace = True
                 .SyntaxID = 4
@@ -40,7 +40,7 @@ Module DSADD_OU_Declarations
                 .NameText = "Server"
                 .Switch = "-s"
                 .Index = 2
-                .InputControlType = UserControl.MyInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' Server lists "-d-" and Domain lists "-s-", each the other's switch plus a
                 ' trailing dash. Keep the pair in step.
                 .ExclusiveList = "-d-"
@@ -55,7 +55,7 @@ Module DSADD_OU_Declarations
                 .NameText = "Domain"
                 .Switch = "-d"
                 .Index = 3
-                .InputControlType = UserControl.MyInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ExclusiveList = "-s-"
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .QuoteIfSpace = True
@@ -65,7 +65,7 @@ Module DSADD_OU_Declarations
                 .NameText = "UserName"
                 .Switch = "-u"
                 .Index = 4
-                .InputControlType = UserControl.MyInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .QuoteIfSpace = True
                 .SyntaxID = 7
@@ -74,7 +74,7 @@ Module DSADD_OU_Declarations
                 .NameText = "Password"
                 .Switch = "-p"
                 .Index = 5
-                .InputControlType = UserControl.MyInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .QuoteIfSpace = True
                 .SyntaxID = 8
@@ -83,7 +83,7 @@ Module DSADD_OU_Declarations
                 .NameText = "QuietMode"
                 .Switch = "-q"
                 .Index = 6
-                .InputControlType = UserControl.MyInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
                 .SyntaxID = 9
             End With
@@ -91,7 +91,7 @@ Module DSADD_OU_Declarations
                 .NameText = "Input/OutputFormat"
                 .Switch = ""
                 .Index = 7
-                .InputControlType = UserControl.MyInputControlType.DropDownCombo
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .ForceTextValueAsSwitch = True
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
                 .SyntaxID = 10

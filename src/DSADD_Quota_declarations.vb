@@ -7,7 +7,7 @@ Module DSADD_Quota_declarations
         '/////////
         '/DSADD QUOTA
         '/////////
-        With ADCommandsVirtualListviewTrEE_(1).SubListviewItems(0).SubListviewItems(4).SubListviewItems
+        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(4).SubListviewItems
 
             ' Count comes first so that ReDim .Item(.Count - 1) yields twelve slots, 0 to 11.
             ' Index and SyntaxID (3 to 14) follow array order.
@@ -23,7 +23,7 @@ Module DSADD_Quota_declarations
                 .NameText = "PartitionDN"
                 .Switch = "-part"
                 .Index = 0
-                .InputControlType = UserControl.MyInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .QuoteIfSpace = True
                 .SyntaxID = 3
@@ -33,7 +33,7 @@ Module DSADD_Quota_declarations
                 .NameText = "RelativeDN"
                 .Switch = "-rdn"
                 .Index = 1
-                .InputControlType = UserControl.MyInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .QuoteIfSpace = True
                 .SyntaxID = 4
@@ -42,7 +42,7 @@ Module DSADD_Quota_declarations
                 .NameText = "AccountName"
                 .Switch = "-acct"
                 .Index = 2
-                .InputControlType = UserControl.MyInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .QuoteIfSpace = True
                 .SyntaxID = 5
@@ -54,7 +54,7 @@ Module DSADD_Quota_declarations
                 .Index = 3
                 ' The limit is a TextBox like the name fields, and nothing in this declaration
                 ' restricts it to numbers.
-                .InputControlType = UserControl.MyInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .QuoteIfSpace = True
                 .SyntaxID = 6
@@ -65,7 +65,7 @@ Module DSADD_Quota_declarations
                 .NameText = "Description"
                 .Switch = "-desc"
                 .Index = 4
-                .InputControlType = UserControl.MyInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .QuoteIfSpace = True
                 .SyntaxID = 7
@@ -75,7 +75,7 @@ Module DSADD_Quota_declarations
                 .NameText = "Server"
                 .Switch = "-s"
                 .Index = 5
-                .InputControlType = UserControl.MyInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' Server lists "-d-" and Domain lists "-s-", each the other's switch with a
                 ' trailing dash.
                 .ExclusiveList = "-d-"
@@ -91,7 +91,7 @@ Module DSADD_Quota_declarations
                 .NameText = "Domain"
                 .Switch = "-d"
                 .Index = 6
-                .InputControlType = UserControl.MyInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ExclusiveList = "-s-"
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
                 .QuoteIfSpace = True
@@ -103,7 +103,7 @@ Module DSADD_Quota_declarations
                 .NameText = "RemoteUserName"
                 .Switch = "-u"
                 .Index = 7
-                .InputControlType = UserControl.MyInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
                 .QuoteIfSpace = True
                 .SyntaxID = 10
@@ -112,7 +112,7 @@ Module DSADD_Quota_declarations
                 .NameText = "RemotePassword"
                 .Switch = "-p"
                 .Index = 8
-                .InputControlType = UserControl.MyInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
                 .QuoteIfSpace = True
                 .SyntaxID = 11
@@ -121,7 +121,7 @@ Module DSADD_Quota_declarations
                 .NameText = "QuietMode"
                 .Switch = "-q"
                 .Index = 9
-                .InputControlType = UserControl.MyInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_5_BackgroundColoR_
                 .SyntaxID = 12
             End With
@@ -129,7 +129,7 @@ Module DSADD_Quota_declarations
                 .NameText = "Input/OutputFormat"
                 .Switch = ""
                 .Index = 10
-                .InputControlType = UserControl.MyInputControlType.DropDownCombo
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ' With Switch empty and ForceTextValueAsSwitch set, each entry's Switch is a
                 ' complete flag, such as "-uci" for UCI.
                 .ForceTextValueAsSwitch = True

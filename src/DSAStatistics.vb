@@ -28,7 +28,7 @@ Module DSAStatistics
                 .Index = 0
                 .NameText = "LogLevel"
                 .Switch = "-loglevel:"
-                .InputControlType = FormControlInputType.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 'Populate ComboBox
                 'Resize 3 items
                 ReDim .ComboBoxItems.Item(2)
@@ -54,7 +54,7 @@ Module DSAStatistics
                 .Index = 1
                 .NameText = "Output"
                 .Switch = "-output:"
-                .InputControlType = FormControlInputType.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 'Populate ComboBox
                 'Resize 3 items
                 ReDim .ComboBoxItems.Item(2)
@@ -75,7 +75,7 @@ Module DSAStatistics
                 .Index = 2
                 .NameText = "Servers"
                 .Switch = "-s:"
-                .InputControlType = FormControlInputType.InputBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 4
@@ -86,7 +86,7 @@ Module DSAStatistics
                 .Index = 3
                 .NameText = "SearchObjectsBaseDN"
                 .Switch = "-b:"
-                .InputControlType = FormControlInputType.InputBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 5
@@ -98,7 +98,7 @@ Module DSAStatistics
                 .Index = 4
                 .NameText = "SearchScope"
                 .Switch = "-scope:"
-                .InputControlType = FormControlInputType.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 'Populate ComboBox
                 'Resize 3 items
                 ReDim .ComboBoxItems.Item(2)
@@ -120,7 +120,7 @@ Module DSAStatistics
                 .Index = 5
                 .NameText = "SearchFilter"
                 .Switch = "-filter:"
-                .InputControlType = FormControlInputType.InputBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 7
@@ -132,7 +132,7 @@ Module DSAStatistics
                 .Index = 6
                 .NameText = "Sort"
                 .Switch = "-sort:"
-                .InputControlType = FormControlInputType.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 'Populate ComboBox
                 'Resize 2 items
                 ReDim .ComboBoxItems.Item(1)
@@ -152,7 +152,7 @@ Module DSAStatistics
                 .Index = 7
                 .NameText = "StatsOnly"
                 .Switch = "-t:"
-                .InputControlType = FormControlInputType.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 'Populate ComboBox
                 'Resize 2 items
                 ReDim .ComboBoxItems.Item(1)
@@ -172,7 +172,7 @@ Module DSAStatistics
                 .Index = 8
                 .NameText = "EntriesPerPage"
                 .Switch = "-p:"
-                .InputControlType = FormControlInputType.InputBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 10
@@ -184,7 +184,7 @@ Module DSAStatistics
                 .Index = 9
                 .NameText = "User"
                 .Switch = "-u:"
-                .InputControlType = FormControlInputType.InputBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
 
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -197,7 +197,7 @@ Module DSAStatistics
                 .Index = 10
                 .NameText = "AuthenticatingDomain"
                 .Switch = "-d:"
-                .InputControlType = FormControlInputType.InputBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
 
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -211,7 +211,7 @@ Module DSAStatistics
                 .Index = 11
                 .NameText = "Password"
                 .Switch = "-pwd:"
-                .InputControlType = FormControlInputType.InputBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .SyntaxID = 13
@@ -223,7 +223,7 @@ Module DSAStatistics
                 .Index = 12
                 .NameText = "QueryAttributes"
                 .Switch = "-gcattrs:"
-                .InputControlType = FormControlInputType.InputBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
                 .SyntaxID = 14
@@ -235,7 +235,7 @@ Module DSAStatistics
                 .Index = 13
                 .NameText = "AddDebugInformation"
                 .Switch = "-debug:"
-                .InputControlType = FormControlInputType.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 'Populate ComboBox
 
 
@@ -259,7 +259,7 @@ Module DSAStatistics
                 .Index = 14
                 .NameText = "CheckForMangledRDNsInMemberAttribute"
                 .Switch = "-checkForMangledMemberDn:"
-                .InputControlType = FormControlInputType.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 'Populate ComboBox
 
 
@@ -281,7 +281,7 @@ Module DSAStatistics
                 .Index = 15
                 .NameText = "CheckSingleValuedAttrsWithMultipleValues"
                 .Switch = "-checkForBadSingleValuedAttr:"
-                .InputControlType = FormControlInputType.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 'Populate ComboBox
 
 

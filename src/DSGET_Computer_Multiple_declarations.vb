@@ -25,7 +25,7 @@ Module DSGET_Computer_Multiple_Declarations
                 With .SubListviewItems.Item(0)
                     .NameText = "ComputerDN(s)"
                     .Index = 0
-                    .InputControlType = FormControlInputType.InputBox
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                     .QuoteIfSpace = True
                     .SyntaxID = 4
@@ -41,7 +41,7 @@ Module DSGET_Computer_Multiple_Declarations
                     ' the statistics list. A checkbox item adds its switch alone.
                     .Switch = "-dn"
                     .Index = 1
-                    .InputControlType = FormControlInputType.CheckBox
+                    .InputControlType = InputControlTypeEnum.CheckBox
                     .PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
                     .SyntaxID = 5
                 End With
@@ -50,7 +50,7 @@ Module DSGET_Computer_Multiple_Declarations
                     .NameText = "DisplaySamIDs"
                     .Switch = "-samid"
                     .Index = 2
-                    .InputControlType = FormControlInputType.CheckBox
+                    .InputControlType = InputControlTypeEnum.CheckBox
                     .PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
                     .SyntaxID = 6
                 End With
@@ -59,7 +59,7 @@ Module DSGET_Computer_Multiple_Declarations
                     .NameText = "DisplaySecurityIDs"
                     .Switch = "-sid"
                     .Index = 3
-                    .InputControlType = FormControlInputType.CheckBox
+                    .InputControlType = InputControlTypeEnum.CheckBox
                     .PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
                     .SyntaxID = 7
                 End With
@@ -69,7 +69,7 @@ Module DSGET_Computer_Multiple_Declarations
                     .NameText = "DisplayDescriptions"
                     .Switch = "-desc"
                     .Index = 4
-                    .InputControlType = FormControlInputType.CheckBox
+                    .InputControlType = InputControlTypeEnum.CheckBox
                     .PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
                     .SyntaxID = 8
                 End With
@@ -79,7 +79,7 @@ Module DSGET_Computer_Multiple_Declarations
                     .NameText = "DisplayLocations"
                     .Switch = "-loc"
                     .Index = 5
-                    .InputControlType = FormControlInputType.CheckBox
+                    .InputControlType = InputControlTypeEnum.CheckBox
                     .PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
                     .SyntaxID = 9
                 End With
@@ -89,7 +89,7 @@ Module DSGET_Computer_Multiple_Declarations
                     .NameText = "DisplayDisabled"
                     .Switch = "-disabled"
                     .Index = 6
-                    .InputControlType = FormControlInputType.CheckBox
+                    .InputControlType = InputControlTypeEnum.CheckBox
                     .PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
                     .SyntaxID = 10
                 End With
@@ -101,7 +101,7 @@ Module DSGET_Computer_Multiple_Declarations
                     .NameText = "Server"
                     .Switch = "-s"
                     .Index = 7
-                    .InputControlType = FormControlInputType.InputBox
+                    .InputControlType = InputControlTypeEnum.TextBox
                     ' Server and Domain name each other in ExclusiveList, each as the other's
                     ' switch followed by a dash. If either switch is renamed, both lists must be
                     ' updated.
@@ -115,7 +115,7 @@ Module DSGET_Computer_Multiple_Declarations
                     .NameText = "Domain"
                     .Switch = "-d"
                     .Index = 8
-                    .InputControlType = FormControlInputType.InputBox
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .ExclusiveList = "-s-"
                     .PermanentBgColor = structures.globalItemGroup_4_BackgroundColoR_
                     .QuoteIfSpace = True
@@ -126,7 +126,7 @@ Module DSGET_Computer_Multiple_Declarations
                     .NameText = "RemoteUserName"
                     .Switch = "-u"
                     .Index = 9
-                    .InputControlType = FormControlInputType.InputBox
+                    .InputControlType = InputControlTypeEnum.TextBox
 
                     .PermanentBgColor = structures.globalItemGroup_4_BackgroundColoR_
                     .QuoteIfSpace = True
@@ -137,7 +137,7 @@ Module DSGET_Computer_Multiple_Declarations
                     .NameText = "RemotePassword"
                     .Switch = "-p"
                     .Index = 10
-                    .InputControlType = FormControlInputType.InputBox
+                    .InputControlType = InputControlTypeEnum.TextBox
 
                     .PermanentBgColor = structures.globalItemGroup_4_BackgroundColoR_
                     .QuoteIfSpace = True
@@ -150,7 +150,7 @@ Module DSGET_Computer_Multiple_Declarations
                     .NameText = "ContinuousMode"
                     .Switch = "-c"
                     .Index = 11
-                    .InputControlType = FormControlInputType.CheckBox
+                    .InputControlType = InputControlTypeEnum.CheckBox
                     .PermanentBgColor = structures.globalItemGroup_5_BackgroundColoR_
                     .SyntaxID = 15
                 End With
@@ -160,7 +160,7 @@ Module DSGET_Computer_Multiple_Declarations
                     .NameText = "QuietMode"
                     .Switch = "-q"
                     .Index = 12
-                    .InputControlType = FormControlInputType.CheckBox
+                    .InputControlType = InputControlTypeEnum.CheckBox
                     .PermanentBgColor = structures.globalItemGroup_5_BackgroundColoR_
                     .SyntaxID = 16
                 End With
@@ -170,7 +170,7 @@ Module DSGET_Computer_Multiple_Declarations
                     .NameText = "ListOutput"
                     .Switch = "-l"
                     .Index = 13
-                    .InputControlType = FormControlInputType.CheckBox
+                    .InputControlType = InputControlTypeEnum.CheckBox
                     .PermanentBgColor = structures.globalItemGroup_5_BackgroundColoR_
                     .SyntaxID = 17
                 End With
@@ -183,7 +183,7 @@ Module DSGET_Computer_Multiple_Declarations
                     ' dash, unlike the bare values in the statistics combos.
                     .Switch = ""
                     .Index = 14
-                    .InputControlType = FormControlInputType.ComboBox
+                    .InputControlType = InputControlTypeEnum.ComboBox
                     .ForceTextValueAsSwitch = True
                     .PermanentBgColor = structures.globalItemGroup_5_BackgroundColoR_
                     .SyntaxID = 18
@@ -209,7 +209,7 @@ Module DSGET_Computer_Multiple_Declarations
                     .NameText = "PartitionDN"
                     .Switch = "-part"
                     .Index = 15
-                    .InputControlType = FormControlInputType.InputBox
+                    .InputControlType = InputControlTypeEnum.TextBox
 
                     .PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_
                     .QuoteIfSpace = True
@@ -220,7 +220,7 @@ Module DSGET_Computer_Multiple_Declarations
                     .NameText = "DisplayQuotaLimit"
                     .Switch = "-qlimit"
                     .Index = 16
-                    .InputControlType = FormControlInputType.CheckBox
+                    .InputControlType = InputControlTypeEnum.CheckBox
                     .PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_
                     .SyntaxID = 20
                 End With
@@ -229,7 +229,7 @@ Module DSGET_Computer_Multiple_Declarations
                     .NameText = "DisplayUsedQuota"
                     .Switch = "-qused"
                     .Index = 17
-                    .InputControlType = FormControlInputType.CheckBox
+                    .InputControlType = InputControlTypeEnum.CheckBox
                     .PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_
                     .SyntaxID = 21
                 End With

@@ -21,7 +21,7 @@ Module DSGET_Computer_Single_Declarations
                 ' This is the only entry without a Switch and the only one marked required.
                 .NameText = "ComputerDN"
                 .Index = 0
-                .InputControlType = enumInputControlType.NormalTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .QuoteIfSpace = True
                 ' Each SyntaxID here is Index + 4, so Index 3 gives 7, through the format entry
@@ -34,7 +34,7 @@ Module DSGET_Computer_Single_Declarations
                 .NameText = "MemberOf"
                 .Switch = "-memberof"
                 .Index = 1
-                .InputControlType = enumInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .QuoteIfSpace = True
                 .SyntaxID = 5
@@ -44,7 +44,7 @@ Module DSGET_Computer_Single_Declarations
                 .NameText = "Expand"
                 .Switch = "-expand"
                 .Index = 2
-                .InputControlType = enumInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .QuoteIfSpace = True
                 .SyntaxID = 6
@@ -54,7 +54,7 @@ Module DSGET_Computer_Single_Declarations
                 .NameText = "Server"
                 .Switch = "-s"
                 .Index = 3
-                .InputControlType = enumInputControlType.NormalTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' Server and Domain list each other's switch between dashes. If one is renamed,
                 ' change both so the pairing stays two-way.
                 .ExclusiveList = "-d-"
@@ -67,7 +67,7 @@ Module DSGET_Computer_Single_Declarations
                 .NameText = "Domain"
                 .Switch = "-d"
                 .Index = 4
-                .InputControlType = enumInputControlType.NormalTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ExclusiveList = "-s-"
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
                 .QuoteIfSpace = True
@@ -78,7 +78,7 @@ Module DSGET_Computer_Single_Declarations
                 .NameText = "RemoteUserName"
                 .Switch = "-u"
                 .Index = 5
-                .InputControlType = enumInputControlType.NormalTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
                 .QuoteIfSpace = True
                 .SyntaxID = 9
@@ -88,7 +88,7 @@ Module DSGET_Computer_Single_Declarations
                 .NameText = "RemotePassword"
                 .Switch = "-p"
                 .Index = 6
-                .InputControlType = enumInputControlType.NormalTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
                 .QuoteIfSpace = True
                 .SyntaxID = 10
@@ -98,7 +98,7 @@ Module DSGET_Computer_Single_Declarations
                 .NameText = "ContinuousMode"
                 .Switch = "-c"
                 .Index = 7
-                .InputControlType = enumInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .SyntaxID = 11
             End With
@@ -107,7 +107,7 @@ Module DSGET_Computer_Single_Declarations
                 .NameText = "QuietMode"
                 .Switch = "-q"
                 .Index = 8
-                .InputControlType = enumInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .SyntaxID = 12
             End With
@@ -116,7 +116,7 @@ Module DSGET_Computer_Single_Declarations
                 .NameText = "ListOutput"
                 .Switch = "-l"
                 .Index = 9
-                .InputControlType = enumInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .SyntaxID = 13
             End With
@@ -127,7 +127,7 @@ Module DSGET_Computer_Single_Declarations
                 ' below, and ForceTextValueAsSwitch is set with it.
                 .Switch = ""
                 .Index = 10
-                .InputControlType = enumInputControlType.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .ForceTextValueAsSwitch = True
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .SyntaxID = 14

@@ -23,7 +23,7 @@ Module DSGET_Contact_Declarations
                 ' by QuoteIfSpace.
                 .NameText = "ContactDN(s)"
                 .Index = 0
-                .InputControlType = enumInputControlType.NormalTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .QuoteIfSpace = True
                 .SyntaxID = 3
@@ -37,7 +37,7 @@ Module DSGET_Contact_Declarations
                 .NameText = "DisplayDistinguishedNames"
                 .Switch = "-dn"
                 .Index = 1
-                .InputControlType = enumInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .SyntaxID = 4
             End With
@@ -46,7 +46,7 @@ Module DSGET_Contact_Declarations
                 .NameText = "DisplayFirstNames"
                 .Switch = "-fn"
                 .Index = 2
-                .InputControlType = enumInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .SyntaxID = 5
             End With
@@ -55,7 +55,7 @@ Module DSGET_Contact_Declarations
                 .NameText = "DisplayMiddleInitials"
                 .Switch = "-mi"
                 .Index = 3
-                .InputControlType = enumInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .SyntaxID = 6
             End With
@@ -64,7 +64,7 @@ Module DSGET_Contact_Declarations
                 .NameText = "DisplayLastNames"
                 .Switch = "-ln"
                 .Index = 4
-                .InputControlType = enumInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .SyntaxID = 7
             End With
@@ -73,7 +73,7 @@ Module DSGET_Contact_Declarations
                 .NameText = "DisplayDisplayNames"
                 .Switch = "-display"
                 .Index = 5
-                .InputControlType = enumInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .SyntaxID = 8
             End With
@@ -82,7 +82,7 @@ Module DSGET_Contact_Declarations
                 .NameText = "DisplayDescriptions"
                 .Switch = "-desc"
                 .Index = 6
-                .InputControlType = enumInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .SyntaxID = 9
             End With
@@ -91,7 +91,7 @@ Module DSGET_Contact_Declarations
                 .NameText = "DisplayOffices"
                 .Switch = "-office"
                 .Index = 7
-                .InputControlType = enumInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .SyntaxID = 10
             End With
@@ -100,7 +100,7 @@ Module DSGET_Contact_Declarations
                 .NameText = "DisplayPhoneNumbers"
                 .Switch = "-tel"
                 .Index = 8
-                .InputControlType = enumInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .SyntaxID = 11
             End With
@@ -109,7 +109,7 @@ Module DSGET_Contact_Declarations
                 .NameText = "DisplayEmails"
                 .Switch = "-email"
                 .Index = 9
-                .InputControlType = enumInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .SyntaxID = 12
             End With
@@ -118,7 +118,7 @@ Module DSGET_Contact_Declarations
                 .NameText = "DisplayHomePhones"
                 .Switch = "-hometel"
                 .Index = 10
-                .InputControlType = enumInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .SyntaxID = 13
             End With
@@ -127,7 +127,7 @@ Module DSGET_Contact_Declarations
                 .NameText = "DisplayPagerNumbers"
                 .Switch = "-pager"
                 .Index = 11
-                .InputControlType = enumInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .SyntaxID = 14
             End With
@@ -136,7 +136,7 @@ Module DSGET_Contact_Declarations
                 .NameText = "DisplayMobileNumbers"
                 .Switch = "-mobile"
                 .Index = 12
-                .InputControlType = enumInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .SyntaxID = 15
             End With
@@ -145,7 +145,7 @@ Module DSGET_Contact_Declarations
                 .NameText = "DisplayFaxNumbers"
                 .Switch = "-fax"
                 .Index = 13
-                .InputControlType = enumInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .SyntaxID = 16
             End With
@@ -154,7 +154,7 @@ Module DSGET_Contact_Declarations
                 .NameText = "DisplayIPPhones"
                 .Switch = "-iptel"
                 .Index = 14
-                .InputControlType = enumInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .SyntaxID = 17
             End With
@@ -163,7 +163,7 @@ Module DSGET_Contact_Declarations
                 .NameText = "DisplayTitles"
                 .Switch = "-title"
                 .Index = 15
-                .InputControlType = enumInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .SyntaxID = 18
             End With
@@ -172,7 +172,7 @@ Module DSGET_Contact_Declarations
                 .NameText = "DisplayDepartments"
                 .Switch = "-dept"
                 .Index = 16
-                .InputControlType = enumInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .SyntaxID = 19
             End With
@@ -181,7 +181,7 @@ Module DSGET_Contact_Declarations
                 .NameText = "DisplayCompany"
                 .Switch = "-company"
                 .Index = 17
-                .InputControlType = enumInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .SyntaxID = 20
             End With
@@ -190,7 +190,7 @@ Module DSGET_Contact_Declarations
                 .NameText = "Server"
                 .Switch = "-s"
                 .Index = 18
-                .InputControlType = enumInputControlType.NormalTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' Server and Domain name each other between dashes in ExclusiveList. Keep both
                 ' strings in step so the pairing holds from either side.
                 .ExclusiveList = "-d-"
@@ -203,7 +203,7 @@ Module DSGET_Contact_Declarations
                 .NameText = "Domain"
                 .Switch = "-d"
                 .Index = 19
-                .InputControlType = enumInputControlType.NormalTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ExclusiveList = "-s-"
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
                 .QuoteIfSpace = True
@@ -214,7 +214,7 @@ Module DSGET_Contact_Declarations
                 .NameText = "RemoteUserName"
                 .Switch = "-u"
                 .Index = 20
-                .InputControlType = enumInputControlType.NormalTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
                 .QuoteIfSpace = True
                 ' All four connection entries share group 4 and set QuoteIfSpace. The mode
@@ -226,7 +226,7 @@ Module DSGET_Contact_Declarations
                 .NameText = "RemotePassword"
                 .Switch = "-p"
                 .Index = 21
-                .InputControlType = enumInputControlType.NormalTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
                 .QuoteIfSpace = True
                 .SyntaxID = 24
@@ -236,7 +236,7 @@ Module DSGET_Contact_Declarations
                 .NameText = "ContinuousMode"
                 .Switch = "-c"
                 .Index = 22
-                .InputControlType = enumInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 ' In the computer list these mode and format entries share group 2. Here they use
                 ' group 5, which keeps them apart in colour from the group 2 display switches
                 ' above.
@@ -248,7 +248,7 @@ Module DSGET_Contact_Declarations
                 .NameText = "QuietMode"
                 .Switch = "-q"
                 .Index = 23
-                .InputControlType = enumInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_5_BackgroundColoR_
                 .SyntaxID = 26
             End With
@@ -257,7 +257,7 @@ Module DSGET_Contact_Declarations
                 .NameText = "ListOutput"
                 .Switch = "-l"
                 .Index = 24
-                .InputControlType = enumInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_5_BackgroundColoR_
                 .SyntaxID = 27
             End With
@@ -268,7 +268,7 @@ Module DSGET_Contact_Declarations
                 ' with ForceTextValueAsSwitch set alongside it.
                 .Switch = ""
                 .Index = 25
-                .InputControlType = enumInputControlType.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .ForceTextValueAsSwitch = True
                 .PermanentBgColor = globalItemGroup_5_BackgroundColoR_
                 .SyntaxID = 28

@@ -36,7 +36,7 @@ Module DSGET_Quota_Declarations
                 ' This is the only item here marked as required.
                 .NameText = "ObjectDN(s)"
                 .Index = 0
-                .InputControlType = structures.InputType.ReqTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 ' Free-text values may contain spaces, so QuoteIfSpace is set to keep each one a
                 ' single argument. The same flag is set on Server, Domain and the credential
@@ -58,7 +58,7 @@ Module DSGET_Quota_Declarations
                 .NameText = "DisplayDNs"
                 .Switch = "-dn"
                 .Index = 1
-                .InputControlType = structures.InputType.RequireState
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 'Store the Syntax ID for later retrieval of sytnax
                 .SyntaxID = 4
@@ -73,7 +73,7 @@ Module DSGET_Quota_Declarations
                 .NameText = "DisplayAccountNames"
                 .Switch = "-acct"
                 .Index = 2
-                .InputControlType = structures.InputType.RequireState
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
 
                 'Store the Syntax ID for later retrieval of sytnax
@@ -89,7 +89,7 @@ Module DSGET_Quota_Declarations
                 .NameText = "DisplayQuotaLimits"
                 .Switch = "-qlimit"
                 .Index = 3
-                .InputControlType = structures.InputType.RequireState
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
 
                 'Store the Syntax ID for later retrieval of sytnax
@@ -105,7 +105,7 @@ Module DSGET_Quota_Declarations
                 .NameText = "Server"
                 .Switch = "-s"
                 .Index = 4
-                .InputControlType = structures.InputType.ReqTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' ExclusiveList names the conflicting switch between hyphens. Server lists "-d-"
                 ' and Domain lists "-s-", so the two exclude each other. Change both entries
                 ' together.
@@ -126,7 +126,7 @@ Module DSGET_Quota_Declarations
                 .NameText = "Domain"
                 .Switch = "-d"
                 .Index = 5
-                .InputControlType = structures.InputType.ReqTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ExclusiveList = "-s-"
                 .PermanentBgColor = structures.globalItemGroup_4_BackgroundColoR_
                 .QuoteIfSpace = True
@@ -144,7 +144,7 @@ Module DSGET_Quota_Declarations
                 .NameText = "RemoteUserName"
                 .Switch = "-u"
                 .Index = 6
-                .InputControlType = structures.InputType.ReqTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_4_BackgroundColoR_
                 .QuoteIfSpace = True
 
@@ -161,7 +161,7 @@ Module DSGET_Quota_Declarations
                 .NameText = "RemotePassword"
                 .Switch = "-p"
                 .Index = 7
-                .InputControlType = structures.InputType.ReqTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_4_BackgroundColoR_
                 .QuoteIfSpace = True
 
@@ -178,7 +178,7 @@ Module DSGET_Quota_Declarations
                 .NameText = "ContinuousMode"
                 .Switch = "-c"
                 .Index = 8
-                .InputControlType = structures.InputType.RequireState
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
                 'Store the Syntax ID for later retrieval of sytnax
                 .SyntaxID = 11
@@ -193,7 +193,7 @@ Module DSGET_Quota_Declarations
                 .NameText = "QuietMode"
                 .Switch = "-q"
                 .Index = 9
-                .InputControlType = structures.InputType.RequireState
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
                 'Store the Syntax ID for later retrieval of sytnax
                 .SyntaxID = 12
@@ -208,7 +208,7 @@ Module DSGET_Quota_Declarations
                 .NameText = "ListOutput"
                 .Switch = "-l"
                 .Index = 10
-                .InputControlType = structures.InputType.RequireState
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
                 'Store the Syntax ID for later retrieval of sytnax
                 .SyntaxID = 13
@@ -225,7 +225,7 @@ Module DSGET_Quota_Declarations
                 ' from the combo box choice rather than from this item.
                 .Switch = ""
                 .Index = 11
-                .InputControlType = structures.InputType.ReqComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .ForceTextValueAsSwitch = True
                 .PermanentBgColor = structures.globalItemGroup_5_BackgroundColoR_
                 'Store the Syntax ID for later retrieval of sytnax

@@ -30,7 +30,7 @@ Module DSGET_Server_DirPartiton_Declarations
                 ' This is the only item marked as required.
                 .NameText = "ServerDN(s)"
                 .Index = 0
-                .InputControlType = structures.InputType.ReqTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 ' Free-text values may contain spaces, so QuoteIfSpace is set to keep each one a
                 ' single argument.
@@ -51,7 +51,7 @@ Module DSGET_Server_DirPartiton_Declarations
                 .NameText = "DisplayPartitionDNs"
                 .Switch = "-part"
                 .Index = 1
-                .InputControlType = structures.InputType.RequireState
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = structures.globalItemGroup_5_BackgroundColoR_
                 .QuoteIfSpace = True
                 'Store the Syntax ID for later retrieval of sytnax
@@ -68,7 +68,7 @@ Module DSGET_Server_DirPartiton_Declarations
                 .NameText = "Server"
                 .Switch = "-s"
                 .Index = 2
-                .InputControlType = structures.InputType.ReqTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' Server and Domain exclude each other through ExclusiveList, where each names the
                 ' other's switch between hyphens. Change both entries together.
                 .ExclusiveList = "-d-"
@@ -88,7 +88,7 @@ Module DSGET_Server_DirPartiton_Declarations
                 .NameText = "Domain"
                 .Switch = "-d"
                 .Index = 3
-                .InputControlType = structures.InputType.ReqTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ExclusiveList = "-s-"
                 .PermanentBgColor = structures.globalItemGroup_4_BackgroundColoR_
                 .QuoteIfSpace = True
@@ -106,7 +106,7 @@ Module DSGET_Server_DirPartiton_Declarations
                 .NameText = "RemoteUserName"
                 .Switch = "-u"
                 .Index = 4
-                .InputControlType = structures.InputType.ReqTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_4_BackgroundColoR_
                 .QuoteIfSpace = True
 
@@ -123,7 +123,7 @@ Module DSGET_Server_DirPartiton_Declarations
                 .NameText = "RemotePassword"
                 .Switch = "-p"
                 .Index = 5
-                .InputControlType = structures.InputType.ReqTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_4_BackgroundColoR_
                 .QuoteIfSpace = True
 
@@ -140,7 +140,7 @@ Module DSGET_Server_DirPartiton_Declarations
                 .NameText = "ContinuousMode"
                 .Switch = "-c"
                 .Index = 6
-                .InputControlType = structures.InputType.RequireState
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
                 'Store the Syntax ID for later retrieval of sytnax
                 .SyntaxID = 10
@@ -155,7 +155,7 @@ Module DSGET_Server_DirPartiton_Declarations
                 .NameText = "QuietMode"
                 .Switch = "-q"
                 .Index = 7
-                .InputControlType = structures.InputType.RequireState
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
                 'Store the Syntax ID for later retrieval of sytnax
                 .SyntaxID = 11
@@ -170,7 +170,7 @@ Module DSGET_Server_DirPartiton_Declarations
                 .NameText = "ListOutput"
                 .Switch = "-l"
                 .Index = 8
-                .InputControlType = structures.InputType.RequireState
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
                 'Store the Syntax ID for later retrieval of sytnax
                 .SyntaxID = 12
@@ -187,7 +187,7 @@ Module DSGET_Server_DirPartiton_Declarations
                 ' from the combo box choice rather than from this item.
                 .Switch = ""
                 .Index = 9
-                .InputControlType = structures.InputType.ReqComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .ForceTextValueAsSwitch = True
                 .PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
                 'Store the Syntax ID for later retrieval of sytnax

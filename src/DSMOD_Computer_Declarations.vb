@@ -26,7 +26,7 @@ Friend Module DSMOD_Computer_Declarations
             ' the one mandatory entry, and QuoteIfSpace wraps a value containing spaces in quotes.
             .Item(0).NameText = "ComputerDN(s)"
             .Item(0).Index = 0
-            .Item(0).InputControlType = CHECKBOXWITHTEXTBOX
+            .Item(0).InputControlType = InputControlTypeEnum.TextBox
             .Item(0).PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             .Item(0).QuoteIfSpace = True
             .Item(0).SyntaxID = 3
@@ -35,7 +35,7 @@ Friend Module DSMOD_Computer_Declarations
             .Item(1).NameText = "Description"
             .Item(1).Switch = "-desc"
             .Item(1).Index = 1
-            .Item(1).InputControlType = CHECKBOXWITHTEXTBOX
+            .Item(1).InputControlType = InputControlTypeEnum.TextBox
             .Item(1).QuoteIfSpace = True
             .Item(1).PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
             .Item(1).SyntaxID = 4
@@ -43,7 +43,7 @@ Friend Module DSMOD_Computer_Declarations
             .Item(2).NameText = "Location"
             .Item(2).Switch = "-loc"
             .Item(2).Index = 2
-            .Item(2).InputControlType = CHECKBOXWITHTEXTBOX
+            .Item(2).InputControlType = InputControlTypeEnum.TextBox
             .Item(2).QuoteIfSpace = True
             .Item(2).PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
             .Item(2).SyntaxID = 5
@@ -51,7 +51,7 @@ Friend Module DSMOD_Computer_Declarations
             .Item(3).NameText = "Disabled"
             .Item(3).Switch = "-disabled"
             .Item(3).Index = 3
-            .Item(3).InputControlType = COMBOBOX
+            .Item(3).InputControlType = InputControlTypeEnum.ComboBox
             ' Takes the shared yes/no choices. ForceTextValueAsSwitch is not set here, so
             ' "-disabled" stays the switch, unlike the format entry further down.
             .Item(3).ComboBoxItems = structures.yesNoCombO_
@@ -61,14 +61,14 @@ Friend Module DSMOD_Computer_Declarations
             .Item(4).NameText = "Reset"
             .Item(4).Switch = "-reset"
             .Item(4).Index = 4
-            .Item(4).InputControlType = CHECKBOX
+            .Item(4).InputControlType = InputControlTypeEnum.CheckBox
             .Item(4).PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
             .Item(4).SyntaxID = 7
 
             .Item(5).NameText = "Server"
             .Item(5).Switch = "-s"
             .Item(5).Index = 5
-            .Item(5).InputControlType = CHECKBOXWITHTEXTBOX
+            .Item(5).InputControlType = InputControlTypeEnum.TextBox
             ' Server and Domain each list the other's switch in ExclusiveList. Change both entries
             ' together, or only one side will block the other.
             .Item(5).ExclusiveList = "-d-"
@@ -79,7 +79,7 @@ Friend Module DSMOD_Computer_Declarations
             .Item(6).NameText = "Domain"
             .Item(6).Switch = "-d"
             .Item(6).Index = 6
-            .Item(6).InputControlType = CHECKBOXWITHTEXTBOX
+            .Item(6).InputControlType = InputControlTypeEnum.TextBox
             .Item(6).ExclusiveList = "-s-"
             .Item(6).PermanentBgColor = structures.globalItemGroup_4_BackgroundColoR_
             .Item(6).QuoteIfSpace = True
@@ -88,7 +88,7 @@ Friend Module DSMOD_Computer_Declarations
             .Item(7).NameText = "RemoteUserName"
             .Item(7).Switch = "-u"
             .Item(7).Index = 7
-            .Item(7).InputControlType = CHECKBOXWITHTEXTBOX
+            .Item(7).InputControlType = InputControlTypeEnum.TextBox
             .Item(7).PermanentBgColor = structures.globalItemGroup_4_BackgroundColoR_
             .Item(7).QuoteIfSpace = True
             .Item(7).SyntaxID = 10
@@ -96,7 +96,7 @@ Friend Module DSMOD_Computer_Declarations
             .Item(8).NameText = "RemotePassword"
             .Item(8).Switch = "-p"
             .Item(8).Index = 8
-            .Item(8).InputControlType = CHECKBOXWITHTEXTBOX
+            .Item(8).InputControlType = InputControlTypeEnum.TextBox
             .Item(8).PermanentBgColor = structures.globalItemGroup_4_BackgroundColoR_
             .Item(8).QuoteIfSpace = True
             .Item(8).SyntaxID = 11
@@ -104,14 +104,14 @@ Friend Module DSMOD_Computer_Declarations
             .Item(9).NameText = "ContinuousMode"
             .Item(9).Switch = "-c"
             .Item(9).Index = 9
-            .Item(9).InputControlType = CHECKBOX
+            .Item(9).InputControlType = InputControlTypeEnum.CheckBox
             .Item(9).PermanentBgColor = structures.globalItemGroup_5_BackgroundColoR_
             .Item(9).SyntaxID = 12
 
             .Item(10).NameText = "QuietMode"
             .Item(10).Switch = "-q"
             .Item(10).Index = 10
-            .Item(10).InputControlType = CHECKBOX
+            .Item(10).InputControlType = InputControlTypeEnum.CheckBox
             .Item(10).PermanentBgColor = structures.globalItemGroup_5_BackgroundColoR_
             .Item(10).SyntaxID = 13
 
@@ -120,7 +120,7 @@ Friend Module DSMOD_Computer_Declarations
             ' chosen format entry is what reaches the command line.
             .Item(11).Switch = ""
             .Item(11).Index = 11
-            .Item(11).InputControlType = COMBOBOX
+            .Item(11).InputControlType = InputControlTypeEnum.ComboBox
             .Item(11).ForceTextValueAsSwitch = True
             .Item(11).PermanentBgColor = structures.globalItemGroup_5_BackgroundColoR_
             .Item(11).SyntaxID = 14

@@ -27,7 +27,7 @@ Friend Module DSMOVE_Declarationd
                 ' Index always equals the entry's array position. SyntaxID starts at 3 and rises
                 ' by one per entry, up to 12 for Help.
                 .Index = 0
-                .InputControlType = structures.InputControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .QuoteIfSpace = True
                 .SyntaxID = 3
@@ -38,7 +38,7 @@ Friend Module DSMOVE_Declarationd
                 .NameText = "NewParentDN"
                 .Switch = "-newparent"
                 .Index = 1
-                .InputControlType = structures.InputControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .QuoteIfSpace = True
                 .SyntaxID = 4
@@ -48,7 +48,7 @@ Friend Module DSMOVE_Declarationd
                 .NameText = "NewName"
                 .Switch = "-newname"
                 .Index = 2
-                .InputControlType = structures.InputControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .QuoteIfSpace = True
                 .SyntaxID = 5
@@ -58,7 +58,7 @@ Friend Module DSMOVE_Declarationd
                 .NameText = "Server"
                 .Switch = "-s"
                 .Index = 3
-                .InputControlType = structures.InputControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' Server and Domain name each other in ExclusiveList, each switch wrapped in
                 ' hyphens. If either switch text changes, change both sides together.
                 .ExclusiveList = "-d-" 'Do not combine the following items
@@ -71,7 +71,7 @@ Friend Module DSMOVE_Declarationd
                 .NameText = "Domain"
                 .Switch = "-d"
                 .Index = 4
-                .InputControlType = structures.InputControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ExclusiveList = "-s-"
                 .PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
                 .QuoteIfSpace = True
@@ -82,7 +82,7 @@ Friend Module DSMOVE_Declarationd
                 .NameText = "RemoteUserName"
                 .Switch = "-u"
                 .Index = 5
-                .InputControlType = structures.InputControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
                 .QuoteIfSpace = True
                 .SyntaxID = 8
@@ -92,7 +92,7 @@ Friend Module DSMOVE_Declarationd
                 .NameText = "RemotePassword"
                 .Switch = "-p"
                 .Index = 6
-                .InputControlType = structures.InputControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
                 .QuoteIfSpace = True
                 .SyntaxID = 9
@@ -103,7 +103,7 @@ Friend Module DSMOVE_Declarationd
                 .Switch = "-q"
                 .Index = 7
                 ' A checkbox carries no typed text, so QuoteIfSpace is not set.
-                .InputControlType = structures.InputControlTypeEnum.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_
                 .SyntaxID = 10
             End With
@@ -113,7 +113,7 @@ Friend Module DSMOVE_Declarationd
                 ' Switch is empty. The three combo entries below supply the switch text instead.
                 .Switch = ""
                 .Index = 8
-                .InputControlType = structures.InputControlTypeEnum.ComboBoxEdit
+                .InputControlType = InputControlTypeEnum.EditableComboBox
                 .ForceTextValueAsSwitch = True
                 .PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_
                 .SyntaxID = 11

@@ -28,7 +28,7 @@ Module DSQUERY_Computer_Declarations
                 ' Index always equals the entry's array position. SyntaxID starts at 3 and rises
                 ' by one per entry, reaching 21 at Help.
                 .Index = 0
-                .InputControlType = structures.InputControlTypeEnum.ComboBoxList
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ' Bound 1 gives two slots, matching Count = 2.
                 .ComboBoxItems.Item = New Form1.MyComboBoxItemStruct(1) {}
                 .ComboBoxItems.Count = 2
@@ -47,7 +47,7 @@ Module DSQUERY_Computer_Declarations
                 .NameText = "OutputFormat"
                 .Switch = "-o"
                 .Index = 1
-                .InputControlType = structures.InputControlTypeEnum.ComboBoxEdit
+                .InputControlType = InputControlTypeEnum.EditableComboBox
                 .QuoteIfSpace = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 4
@@ -68,7 +68,7 @@ Module DSQUERY_Computer_Declarations
                 .NameText = "SearchScope"
                 .Switch = "-scope"
                 .Index = 2
-                .InputControlType = structures.InputControlTypeEnum.ComboBoxEdit
+                .InputControlType = InputControlTypeEnum.EditableComboBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .QuoteIfSpace = True
                 .SyntaxID = 5
@@ -88,7 +88,7 @@ Module DSQUERY_Computer_Declarations
                 .NameText = "Name"
                 .Switch = "-name"
                 .Index = 3
-                .InputControlType = structures.InputControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .QuoteIfSpace = True
                 .SyntaxID = 6
@@ -98,7 +98,7 @@ Module DSQUERY_Computer_Declarations
                 .NameText = "Description"
                 .Switch = "-desc"
                 .Index = 4
-                .InputControlType = structures.InputControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 7
@@ -108,7 +108,7 @@ Module DSQUERY_Computer_Declarations
                 .NameText = "SamName"
                 .Switch = "-samid"
                 .Index = 5
-                .InputControlType = structures.InputControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .QuoteIfSpace = True
                 .SyntaxID = 8
@@ -120,7 +120,7 @@ Module DSQUERY_Computer_Declarations
                 .NameText = "Inactive"
                 .Switch = "-inactive"
                 .Index = 6
-                .InputControlType = structures.InputControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .QuoteIfSpace = True
                 .SyntaxID = 9
@@ -130,7 +130,7 @@ Module DSQUERY_Computer_Declarations
                 .NameText = "StalePassword"
                 .Switch = "-stalepwd"
                 .Index = 7
-                .InputControlType = structures.InputControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .QuoteIfSpace = True
                 .SyntaxID = 10
@@ -142,7 +142,7 @@ Module DSQUERY_Computer_Declarations
                 .Index = 8
                 ' Disabled is a checkbox but stays in colour group 1 with the entries above. The
                 ' other checkboxes use group 3.
-                .InputControlType = structures.InputControlTypeEnum.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 11
             End With
@@ -151,7 +151,7 @@ Module DSQUERY_Computer_Declarations
                 .NameText = "Server"
                 .Switch = "-s"
                 .Index = 9
-                .InputControlType = structures.InputControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' Server and Domain list each other in ExclusiveList, wrapped in hyphens, the same
                 ' pairing as in DSMOVE. Keep both sides in step.
                 .ExclusiveList = "-d-" 'Do not combine the following items
@@ -164,7 +164,7 @@ Module DSQUERY_Computer_Declarations
                 .NameText = "Domain"
                 .Switch = "-d"
                 .Index = 10
-                .InputControlType = structures.InputControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ExclusiveList = "-s-"
                 .PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
                 .QuoteIfSpace = True
@@ -175,7 +175,7 @@ Module DSQUERY_Computer_Declarations
                 .NameText = "RemoteUserName"
                 .Switch = "-u"
                 .Index = 11
-                .InputControlType = structures.InputControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
                 .QuoteIfSpace = True
                 .SyntaxID = 14
@@ -185,7 +185,7 @@ Module DSQUERY_Computer_Declarations
                 .NameText = "RemotePassword"
                 .Switch = "-p"
                 .Index = 12
-                .InputControlType = structures.InputControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
                 .QuoteIfSpace = True
                 .SyntaxID = 15
@@ -195,7 +195,7 @@ Module DSQUERY_Computer_Declarations
                 .NameText = "QuietMode"
                 .Switch = "-q"
                 .Index = 13
-                .InputControlType = structures.InputControlTypeEnum.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_
                 .SyntaxID = 16
             End With
@@ -204,7 +204,7 @@ Module DSQUERY_Computer_Declarations
                 .NameText = "UseRecursion/Referrals"
                 .Switch = "-r"
                 .Index = 14
-                .InputControlType = structures.InputControlTypeEnum.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_
                 .SyntaxID = 17
             End With
@@ -213,7 +213,7 @@ Module DSQUERY_Computer_Declarations
                 .NameText = "UseGlobalCatalog"
                 .Switch = "-gc"
                 .Index = 15
-                .InputControlType = structures.InputControlTypeEnum.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_
                 .SyntaxID = 18
             End With
@@ -222,7 +222,7 @@ Module DSQUERY_Computer_Declarations
                 .NameText = "ResultLimit"
                 .Switch = "-limit"
                 .Index = 16
-                .InputControlType = structures.InputControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' ResultLimit is the only entry in colour group 4.
                 .PermanentBgColor = structures.globalItemGroup_4_BackgroundColoR_
                 .QuoteIfSpace = True
@@ -234,7 +234,7 @@ Module DSQUERY_Computer_Declarations
                 ' Switch is empty. The chosen combo entry supplies -uc, -uco or -uci instead.
                 .Switch = ""
                 .Index = 17
-                .InputControlType = structures.InputControlTypeEnum.ComboBoxEdit
+                .InputControlType = InputControlTypeEnum.EditableComboBox
                 .ForceTextValueAsSwitch = True
                 ' This item uses colour group 5 here, while the same item in DSMOVE uses group 3.
                 .PermanentBgColor = structures.globalItemGroup_5_BackgroundColoR_

@@ -29,7 +29,7 @@ Module DSQUERY_Contact_Declarations
         StartNode.NameText = "StartNode"
         StartNode.Index = 0
         ' StartNode sets no Switch; only its combo entries carry text, domainroot or forestroot.
-        StartNode.InputControlType = str.ctCombobox
+        StartNode.InputControlType = InputControlTypeEnum.ComboBox
         ' Upper bound 1 gives the two entries counted below, so array size and Count must change
         ' together.
         StartNode.ComboBoxItems.Item = New MyComboBoxItemStruct(1) {}
@@ -50,7 +50,7 @@ Module DSQUERY_Contact_Declarations
         OutputFormat.NameText = "OutputFormat"
         OutputFormat.Switch = "-o"
         OutputFormat.Index = 1
-        OutputFormat.InputControlType = str.ctComboboxWithInputAndTooltip
+        OutputFormat.InputControlType = InputControlTypeEnum.EditableComboBox
         OutputFormat.QuoteIfSpace = True
         OutputFormat.PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
         OutputFormat.SyntaxID = 4
@@ -70,7 +70,7 @@ Module DSQUERY_Contact_Declarations
         SearchScope.NameText = "SearchScope"
         SearchScope.Switch = "-scope"
         SearchScope.Index = 2
-        SearchScope.InputControlType = str.ctComboboxWithInputAndTooltip
+        SearchScope.InputControlType = InputControlTypeEnum.EditableComboBox
         SearchScope.PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
         SearchScope.QuoteIfSpace = True
         SearchScope.SyntaxID = 5
@@ -91,7 +91,7 @@ Module DSQUERY_Contact_Declarations
         Name.NameText = "Name"
         Name.Switch = "-name"
         Name.Index = 3
-        Name.InputControlType = str.ctTextbox
+        Name.InputControlType = InputControlTypeEnum.TextBox
         Name.PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
         Name.QuoteIfSpace = True
         Name.SyntaxID = 6
@@ -102,7 +102,7 @@ Module DSQUERY_Contact_Declarations
         Description.NameText = "Description"
         Description.Switch = "-desc"
         Description.Index = 4
-        Description.InputControlType = str.ctTextbox
+        Description.InputControlType = InputControlTypeEnum.TextBox
         Description.QuoteIfSpace = True
         Description.PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
         Description.SyntaxID = 7
@@ -115,7 +115,7 @@ Module DSQUERY_Contact_Declarations
         Server.NameText = "Server"
         Server.Switch = "-s"
         Server.Index = 5
-        Server.InputControlType = str.ctTextbox
+        Server.InputControlType = InputControlTypeEnum.TextBox
         ' Server and Domain each list the other's switch, -d here and -s on Domain, so change both
         ' together.
         Server.ExclusiveList = "-d-"
@@ -131,7 +131,7 @@ Module DSQUERY_Contact_Declarations
         Domain.NameText = "Domain"
         Domain.Switch = "-d"
         Domain.Index = 6
-        Domain.InputControlType = str.ctTextbox
+        Domain.InputControlType = InputControlTypeEnum.TextBox
         Domain.ExclusiveList = "-s-"
         Domain.PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
         Domain.QuoteIfSpace = True
@@ -143,7 +143,7 @@ Module DSQUERY_Contact_Declarations
         RemoteUserName.NameText = "RemoteUserName"
         RemoteUserName.Switch = "-u"
         RemoteUserName.Index = 7
-        RemoteUserName.InputControlType = str.ctTextbox
+        RemoteUserName.InputControlType = InputControlTypeEnum.TextBox
         RemoteUserName.PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
         RemoteUserName.QuoteIfSpace = True
         RemoteUserName.SyntaxID = 10
@@ -154,7 +154,7 @@ Module DSQUERY_Contact_Declarations
         RemotePassword.NameText = "RemotePassword"
         RemotePassword.Switch = "-p"
         RemotePassword.Index = 8
-        RemotePassword.InputControlType = str.ctTextbox
+        RemotePassword.InputControlType = InputControlTypeEnum.TextBox
         RemotePassword.PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
         RemotePassword.QuoteIfSpace = True
         RemotePassword.SyntaxID = 11
@@ -166,7 +166,7 @@ Module DSQUERY_Contact_Declarations
         QuietMode.Switch = "-q"
         QuietMode.Index = 9
         ' Checkbox options set no QuoteIfSpace, unlike the text and combo options.
-        QuietMode.InputControlType = str.ctCheckbox
+        QuietMode.InputControlType = InputControlTypeEnum.CheckBox
         QuietMode.PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_
         QuietMode.SyntaxID = 12
         ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(9) = QuietMode
@@ -176,7 +176,7 @@ Module DSQUERY_Contact_Declarations
         Recursion.NameText = "UseRecursion/Referrals"
         Recursion.Switch = "-r"
         Recursion.Index = 10
-        Recursion.InputControlType = str.ctCheckbox
+        Recursion.InputControlType = InputControlTypeEnum.CheckBox
         Recursion.PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_
         Recursion.SyntaxID = 13
         ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(10) = Recursion
@@ -186,7 +186,7 @@ Module DSQUERY_Contact_Declarations
         GlobalCatalog.NameText = "UseGlobalCatalog"
         GlobalCatalog.Switch = "-gc"
         GlobalCatalog.Index = 11
-        GlobalCatalog.InputControlType = str.ctCheckbox
+        GlobalCatalog.InputControlType = InputControlTypeEnum.CheckBox
         GlobalCatalog.PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_
         GlobalCatalog.SyntaxID = 14
         ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(11) = GlobalCatalog
@@ -197,7 +197,7 @@ Module DSQUERY_Contact_Declarations
         ResultLimit.Switch = "-limit"
         ResultLimit.Index = 12
         ' A plain textbox; nothing here restricts the limit to a number or a range.
-        ResultLimit.InputControlType = str.ctTextbox
+        ResultLimit.InputControlType = InputControlTypeEnum.TextBox
         ResultLimit.PermanentBgColor = structures.globalItemGroup_4_BackgroundColoR_
         ResultLimit.QuoteIfSpace = True
         ResultLimit.SyntaxID = 15
@@ -211,7 +211,7 @@ Module DSQUERY_Contact_Declarations
         ' -uc, -uco or -uci text themselves.
         listandcsv.Switch = ""
         listandcsv.Index = 13
-        listandcsv.InputControlType = str.ctComboboxWithInputAndTooltip
+        listandcsv.InputControlType = InputControlTypeEnum.EditableComboBox
         listandcsv.ForceTextValueAsSwitch = True
         listandcsv.PermanentBgColor = structures.globalItemGroup_5_BackgroundColoR_
         listandcsv.SyntaxID = 16

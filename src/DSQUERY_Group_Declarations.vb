@@ -41,7 +41,7 @@ Module DSQUERY_Group_Declarations
         StartNode.NameText = "StartNode"
         ' Unlike every other option in this list, StartNode sets no Switch.
         StartNode.Index = 0
-        StartNode.InputControlType = Form1.MyListviewItemStruct.enumInputControlType.EditableComboBox
+        StartNode.InputControlType = InputControlTypeEnum.EditableComboBox
         ' Upper bound 1 gives two entries, matching Count = 2. The bound and the count must change
         ' together.
         StartNode.ComboBoxItems.Item = New Form1.MyComboBoxItemStruct(1) {}
@@ -62,7 +62,7 @@ Module DSQUERY_Group_Declarations
         ' Evaluates to "-o".
         OutputFormat.Switch = "-" & "o"
         OutputFormat.Index = 1
-        OutputFormat.InputControlType = Form1.MyListviewItemStruct.enumInputControlType.ComboBox
+        OutputFormat.InputControlType = InputControlTypeEnum.ComboBox
         OutputFormat.QuoteIfSpace = True
         OutputFormat.PermanentBgColor = Structures.GlobalItemGroup_1_BackgroundColoR_
         OutputFormat.SyntaxID = 4
@@ -82,7 +82,7 @@ Module DSQUERY_Group_Declarations
         SearchScope.NameText = "SearchScope"
         SearchScope.Switch = "-scope"
         SearchScope.Index = 2
-        SearchScope.InputControlType = Form1.MyListviewItemStruct.enumInputControlType.ComboBox
+        SearchScope.InputControlType = InputControlTypeEnum.ComboBox
         SearchScope.PermanentBgColor = Structures.GlobalItemGroup_1_BackgroundColoR_
         SearchScope.QuoteIfSpace = True
         SearchScope.SyntaxID = 5
@@ -101,7 +101,7 @@ Module DSQUERY_Group_Declarations
         Name.NameText = "Name"
         Name.Switch = "-name"
         Name.Index = 3
-        Name.InputControlType = Form1.MyListviewItemStruct.enumInputControlType.TextBox
+        Name.InputControlType = InputControlTypeEnum.TextBox
         Name.PermanentBgColor = Structures.GlobalItemGroup_1_BackgroundColoR_
         Name.QuoteIfSpace = True
         Name.SyntaxID = 6
@@ -110,7 +110,7 @@ Module DSQUERY_Group_Declarations
         Desc_.NameText = "Description"
         Desc_.Switch = "-desc"
         Desc_.Index = 4
-        Desc_.InputControlType = Form1.MyListviewItemStruct.enumInputControlType.TextBox
+        Desc_.InputControlType = InputControlTypeEnum.TextBox
         Desc_.QuoteIfSpace = True
         Desc_.PermanentBgColor = Structures.GlobalItemGroup_1_BackgroundColoR_
         Desc_.SyntaxID = 7
@@ -120,7 +120,7 @@ Module DSQUERY_Group_Declarations
         SamName.NameText = "SamName"
         SamName.Switch = "-samid"
         SamName.Index = 5
-        SamName.InputControlType = Form1.MyListviewItemStruct.enumInputControlType.TextBox
+        SamName.InputControlType = InputControlTypeEnum.TextBox
         SamName.PermanentBgColor = Structures.GlobalItemGroup_1_BackgroundColoR_
         SamName.QuoteIfSpace = True
         SamName.SyntaxID = 8
@@ -130,7 +130,7 @@ Module DSQUERY_Group_Declarations
         Server.NameText = "Server"
         Server.Switch = "-s"
         Server.Index = 6
-        Server.InputControlType = Form1.MyListviewItemStruct.enumInputControlType.TextBox
+        Server.InputControlType = InputControlTypeEnum.TextBox
         ' Server and Domain each name the other in ExclusiveList, so the pair stays symmetric. If
         ' either switch changes, the other's list must be edited to match.
         Server.ExclusiveList = "-d-"
@@ -144,7 +144,7 @@ Module DSQUERY_Group_Declarations
         Domain.NameText = "Domain"
         Domain.Switch = "-d"
         Domain.Index = 7
-        Domain.InputControlType = Form1.MyListviewItemStruct.enumInputControlType.TextBox
+        Domain.InputControlType = InputControlTypeEnum.TextBox
         Domain.ExclusiveList = "-s-"
         Domain.PermanentBgColor = Structures.GlobalItemGroup_2_BackgroundColoR_
         Domain.QuoteIfSpace = True
@@ -155,7 +155,7 @@ Module DSQUERY_Group_Declarations
         RemoteUserName.NameText = "RemoteUserName"
         RemoteUserName.Switch = "-u"
         RemoteUserName.Index = 8
-        RemoteUserName.InputControlType = Form1.MyListviewItemStruct.enumInputControlType.TextBox
+        RemoteUserName.InputControlType = InputControlTypeEnum.TextBox
         RemoteUserName.PermanentBgColor = Structures.GlobalItemGroup_2_BackgroundColoR_
         RemoteUserName.QuoteIfSpace = True
         RemoteUserName.SyntaxID = 11
@@ -165,7 +165,7 @@ Module DSQUERY_Group_Declarations
         RemotePassword.NameText = "RemotePassword"
         RemotePassword.Switch = "-p"
         RemotePassword.Index = 9
-        RemotePassword.InputControlType = Form1.MyListviewItemStruct.enumInputControlType.TextBox
+        RemotePassword.InputControlType = InputControlTypeEnum.TextBox
         RemotePassword.PermanentBgColor = Structures.GlobalItemGroup_2_BackgroundColoR_
         RemotePassword.QuoteIfSpace = True
         RemotePassword.SyntaxID = 12
@@ -176,7 +176,7 @@ Module DSQUERY_Group_Declarations
         QuietMode.Switch = "-q"
         QuietMode.Index = 10
         ' CheckBox options carry no value, so QuoteIfSpace is not set on them.
-        QuietMode.InputControlType = Form1.MyListviewItemStruct.enumInputControlType.CheckBox
+        QuietMode.InputControlType = InputControlTypeEnum.CheckBox
         ' Colour group 3 holds the three on/off flags.
         QuietMode.PermanentBgColor = Structures.GlobalItemGroup_3_BackgroundColoR_
         QuietMode.SyntaxID = 13
@@ -186,7 +186,7 @@ Module DSQUERY_Group_Declarations
         UseRecursion.NameText = "UseRecursion/Referrals"
         UseRecursion.Switch = "-r"
         UseRecursion.Index = 11
-        UseRecursion.InputControlType = Form1.MyListviewItemStruct.enumInputControlType.CheckBox
+        UseRecursion.InputControlType = InputControlTypeEnum.CheckBox
         UseRecursion.PermanentBgColor = Structures.GlobalItemGroup_3_BackgroundColoR_
         UseRecursion.SyntaxID = 14
         ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(11) = UseRecursion
@@ -195,7 +195,7 @@ Module DSQUERY_Group_Declarations
         UseGC.NameText = "UseGlobalCatalog"
         UseGC.Switch = "-gc"
         UseGC.Index = 12
-        UseGC.InputControlType = Form1.MyListviewItemStruct.enumInputControlType.CheckBox
+        UseGC.InputControlType = InputControlTypeEnum.CheckBox
         UseGC.PermanentBgColor = Structures.GlobalItemGroup_3_BackgroundColoR_
         UseGC.SyntaxID = 15
         ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(12) = UseGC
@@ -204,7 +204,7 @@ Module DSQUERY_Group_Declarations
         ResultLimit.NameText = "ResultLimit"
         ResultLimit.Switch = "-limit"
         ResultLimit.Index = 13
-        ResultLimit.InputControlType = Form1.MyListviewItemStruct.enumInputControlType.TextBox
+        ResultLimit.InputControlType = InputControlTypeEnum.TextBox
         ' ResultLimit alone uses colour group 4.
         ResultLimit.PermanentBgColor = Structures.GlobalItemGroup_4_BackgroundColoR_
         ResultLimit.QuoteIfSpace = True
@@ -218,7 +218,7 @@ Module DSQUERY_Group_Declarations
         ' dash, unlike the start node and scope entries.
         IOFormat.Switch = ""
         IOFormat.Index = 14
-        IOFormat.InputControlType = Form1.MyListviewItemStruct.enumInputControlType.ComboBox
+        IOFormat.InputControlType = InputControlTypeEnum.ComboBox
         IOFormat.ForceTextValueAsSwitch = True
         ' Colour group 5 is used only by this option.
         IOFormat.PermanentBgColor = Structures.GlobalItemGroup_5_BackgroundColoR_

@@ -40,7 +40,7 @@ Module DSQUERY_OU_Declarations
         StartNode.NameText = "StartNode"
         ' As in the Group list, StartNode is the only option without a Switch.
         StartNode.Index = 0
-        StartNode.InputControlType = Form1.MyListviewItemStruct.enumInputControlType.EditableComboBox
+        StartNode.InputControlType = InputControlTypeEnum.EditableComboBox
         ' Upper bound 1 gives the two entries counted below. Keep the bound and the count in step.
         StartNode.ComboBoxItems.Item = New Form1.MyComboBoxItemStruct(1) {}
         StartNode.ComboBoxItems.Count = 2
@@ -59,7 +59,7 @@ Module DSQUERY_OU_Declarations
         OutputFormat.NameText = "OutputFormat"
         OutputFormat.Switch = "-" & "o"
         OutputFormat.Index = 1
-        OutputFormat.InputControlType = Form1.MyListviewItemStruct.enumInputControlType.ComboBox
+        OutputFormat.InputControlType = InputControlTypeEnum.ComboBox
         OutputFormat.QuoteIfSpace = True
         OutputFormat.PermanentBgColor = Structures.GlobalItemGroup_1_BackgroundColoR_
         OutputFormat.SyntaxID = 4
@@ -77,7 +77,7 @@ Module DSQUERY_OU_Declarations
         SearchScope.NameText = "SearchScope"
         SearchScope.Switch = "-scope"
         SearchScope.Index = 2
-        SearchScope.InputControlType = Form1.MyListviewItemStruct.enumInputControlType.ComboBox
+        SearchScope.InputControlType = InputControlTypeEnum.ComboBox
         SearchScope.PermanentBgColor = Structures.GlobalItemGroup_1_BackgroundColoR_
         SearchScope.QuoteIfSpace = True
         SearchScope.SyntaxID = 5
@@ -96,7 +96,7 @@ Module DSQUERY_OU_Declarations
         Name.NameText = "Name"
         Name.Switch = "-name"
         Name.Index = 3
-        Name.InputControlType = Form1.MyListviewItemStruct.enumInputControlType.TextBox
+        Name.InputControlType = InputControlTypeEnum.TextBox
         Name.PermanentBgColor = Structures.GlobalItemGroup_1_BackgroundColoR_
         Name.QuoteIfSpace = True
         Name.SyntaxID = 6
@@ -105,7 +105,7 @@ Module DSQUERY_OU_Declarations
         Desc_.NameText = "Description"
         Desc_.Switch = "-desc"
         Desc_.Index = 4
-        Desc_.InputControlType = Form1.MyListviewItemStruct.enumInputControlType.TextBox
+        Desc_.InputControlType = InputControlTypeEnum.TextBox
         Desc_.QuoteIfSpace = True
         Desc_.PermanentBgColor = Structures.GlobalItemGroup_1_BackgroundColoR_
         Desc_.SyntaxID = 7
@@ -117,7 +117,7 @@ Module DSQUERY_OU_Declarations
         ' Index 5 here, against 6 for Server in the Group list. Code that picks options by
         ' position cannot assume the two lists line up.
         Server.Index = 5
-        Server.InputControlType = Form1.MyListviewItemStruct.enumInputControlType.TextBox
+        Server.InputControlType = InputControlTypeEnum.TextBox
         ' Server and Domain name each other in ExclusiveList. If either switch changes, the
         ' other's list must be edited to match.
         Server.ExclusiveList = "-d-"
@@ -131,7 +131,7 @@ Module DSQUERY_OU_Declarations
         Domain.NameText = "Domain"
         Domain.Switch = "-d"
         Domain.Index = 6
-        Domain.InputControlType = Form1.MyListviewItemStruct.enumInputControlType.TextBox
+        Domain.InputControlType = InputControlTypeEnum.TextBox
         Domain.ExclusiveList = "-s-"
         Domain.PermanentBgColor = Structures.GlobalItemGroup_2_BackgroundColoR_
         Domain.QuoteIfSpace = True
@@ -142,7 +142,7 @@ Module DSQUERY_OU_Declarations
         RemoteUserName.NameText = "RemoteUserName"
         RemoteUserName.Switch = "-u"
         RemoteUserName.Index = 7
-        RemoteUserName.InputControlType = Form1.MyListviewItemStruct.enumInputControlType.TextBox
+        RemoteUserName.InputControlType = InputControlTypeEnum.TextBox
         RemoteUserName.PermanentBgColor = Structures.GlobalItemGroup_2_BackgroundColoR_
         RemoteUserName.QuoteIfSpace = True
         RemoteUserName.SyntaxID = 10
@@ -152,7 +152,7 @@ Module DSQUERY_OU_Declarations
         RemotePassword.NameText = "RemotePassword"
         RemotePassword.Switch = "-p"
         RemotePassword.Index = 8
-        RemotePassword.InputControlType = Form1.MyListviewItemStruct.enumInputControlType.TextBox
+        RemotePassword.InputControlType = InputControlTypeEnum.TextBox
         RemotePassword.PermanentBgColor = Structures.GlobalItemGroup_2_BackgroundColoR_
         RemotePassword.QuoteIfSpace = True
         RemotePassword.SyntaxID = 11
@@ -163,7 +163,7 @@ Module DSQUERY_OU_Declarations
         QuietMode.Switch = "-q"
         QuietMode.Index = 9
         ' CheckBox options carry no value, so QuoteIfSpace is not set on them.
-        QuietMode.InputControlType = Form1.MyListviewItemStruct.enumInputControlType.CheckBox
+        QuietMode.InputControlType = InputControlTypeEnum.CheckBox
         ' Colour group 3 holds the three on/off flags.
         QuietMode.PermanentBgColor = Structures.GlobalItemGroup_3_BackgroundColoR_
         QuietMode.SyntaxID = 12
@@ -173,7 +173,7 @@ Module DSQUERY_OU_Declarations
         UseRecursion.NameText = "UseRecursion/Referrals"
         UseRecursion.Switch = "-r"
         UseRecursion.Index = 10
-        UseRecursion.InputControlType = Form1.MyListviewItemStruct.enumInputControlType.CheckBox
+        UseRecursion.InputControlType = InputControlTypeEnum.CheckBox
         UseRecursion.PermanentBgColor = Structures.GlobalItemGroup_3_BackgroundColoR_
         UseRecursion.SyntaxID = 13
         ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.Item(10) = UseRecursion
@@ -182,7 +182,7 @@ Module DSQUERY_OU_Declarations
         UseGC.NameText = "UseGlobalCatalog"
         UseGC.Switch = "-gc"
         UseGC.Index = 11
-        UseGC.InputControlType = Form1.MyListviewItemStruct.enumInputControlType.CheckBox
+        UseGC.InputControlType = InputControlTypeEnum.CheckBox
         UseGC.PermanentBgColor = Structures.GlobalItemGroup_3_BackgroundColoR_
         UseGC.SyntaxID = 14
         ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.Item(11) = UseGC
@@ -191,7 +191,7 @@ Module DSQUERY_OU_Declarations
         ResultLimit.NameText = "ResultLimit"
         ResultLimit.Switch = "-limit"
         ResultLimit.Index = 12
-        ResultLimit.InputControlType = Form1.MyListviewItemStruct.enumInputControlType.TextBox
+        ResultLimit.InputControlType = InputControlTypeEnum.TextBox
         ResultLimit.PermanentBgColor = Structures.GlobalItemGroup_4_BackgroundColoR_
         ResultLimit.QuoteIfSpace = True
         ResultLimit.SyntaxID = 15
@@ -203,7 +203,7 @@ Module DSQUERY_OU_Declarations
         ' such as "-uco", serves as the switch. The entries therefore keep their leading dash.
         IOFormat.Switch = ""
         IOFormat.Index = 13
-        IOFormat.InputControlType = Form1.MyListviewItemStruct.enumInputControlType.ComboBox
+        IOFormat.InputControlType = InputControlTypeEnum.ComboBox
         IOFormat.ForceTextValueAsSwitch = True
         IOFormat.PermanentBgColor = Structures.GlobalItemGroup_5_BackgroundColoR_
         IOFormat.SyntaxID = 16

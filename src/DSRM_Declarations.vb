@@ -30,7 +30,7 @@ Module DSRM_Declarations
                 ' No Switch is set for this item, unlike every other option in this list.
                 .NameText = "ObjectDN(s)"
                 .Index = Pos_DSRM
-                .InputControlType = structures.INPUTCONTROLSENUM.TEXTBOX
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .QuoteIfSpace = True
                 .SyntaxID = 3
@@ -43,7 +43,7 @@ Module DSRM_Declarations
                 .NameText = "NoPrompt"
                 .Switch = "-noprompt"
                 .Index = Pos_DSRM
-                .InputControlType = structures.INPUTCONTROLSENUM.CHECKBOX
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
                 .SyntaxID = 4
             End With
@@ -55,7 +55,7 @@ Module DSRM_Declarations
                 .NameText = "Subtree"
                 .Switch = "-subtree"
                 .Index = Pos_DSRM
-                .InputControlType = structures.INPUTCONTROLSENUM.CHECKBOX
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
                 .SyntaxID = 5
             End With
@@ -67,7 +67,7 @@ Module DSRM_Declarations
                 .NameText = "Exclude"
                 .Switch = "-exclude"
                 .Index = Pos_DSRM
-                .InputControlType = structures.INPUTCONTROLSENUM.CHECKBOX
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
                 .SyntaxID = 6
             End With
@@ -79,7 +79,7 @@ Module DSRM_Declarations
                 .NameText = "Server"
                 .Switch = "-s"
                 .Index = Pos_DSRM
-                .InputControlType = structures.INPUTCONTROLSENUM.TEXTBOX
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' Each ExclusiveList entry is a switch followed by a trailing "-" separator.
                 ' Server lists -d and Domain lists -s, so the two exclude each other. Renaming
                 ' either Switch means updating the other item's list to match.
@@ -96,7 +96,7 @@ Module DSRM_Declarations
                 .NameText = "Domain"
                 .Switch = "-d"
                 .Index = Pos_DSRM
-                .InputControlType = structures.INPUTCONTROLSENUM.TEXTBOX
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ExclusiveList = "-s-"
                 .PermanentBgColor = structures.globalItemGroup_4_BackgroundColoR_
                 .QuoteIfSpace = True
@@ -111,7 +111,7 @@ Module DSRM_Declarations
                 .NameText = "RemoteUserName"
                 .Switch = "-u"
                 .Index = Pos_DSRM
-                .InputControlType = structures.INPUTCONTROLSENUM.TEXTBOX
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_4_BackgroundColoR_
                 .QuoteIfSpace = True
                 .SyntaxID = 10
@@ -125,7 +125,7 @@ Module DSRM_Declarations
                 .NameText = "RemotePassword"
                 .Switch = "-p"
                 .Index = Pos_DSRM
-                .InputControlType = structures.INPUTCONTROLSENUM.TEXTBOX
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_4_BackgroundColoR_
                 .QuoteIfSpace = True
                 .SyntaxID = 11
@@ -139,7 +139,7 @@ Module DSRM_Declarations
                 .NameText = "ContinuousMode"
                 .Switch = "-c"
                 .Index = Pos_DSRM
-                .InputControlType = structures.INPUTCONTROLSENUM.CHECKBOX
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = structures.globalItemGroup_5_BackgroundColoR_
                 .SyntaxID = 12
             End With
@@ -152,7 +152,7 @@ Module DSRM_Declarations
                 .NameText = "QuietMode"
                 .Switch = "-q"
                 .Index = Pos_DSRM
-                .InputControlType = structures.INPUTCONTROLSENUM.CHECKBOX
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = structures.globalItemGroup_5_BackgroundColoR_
                 .SyntaxID = 13
             End With
@@ -167,7 +167,7 @@ Module DSRM_Declarations
                 ' own switch (-uc, -uco or -uci) stands in as the switch.
                 .Switch = ""
                 .Index = Pos_DSRM
-                .InputControlType = structures.INPUTCONTROLSENUM.COMBOBOX
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .ForceTextValueAsSwitch = True
                 .PermanentBgColor = structures.globalItemGroup_5_BackgroundColoR_
                 .SyntaxID = 14

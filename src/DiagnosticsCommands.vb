@@ -28,7 +28,7 @@ Module Diagnostics_Show_News
         With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(11).SubListviewItems.Item(0)
             .Index = 0
             .NameText = "Display"
-            .InputControlType = ListviewItemsControlsTypes.ComboboxControl
+            .InputControlType = InputControlTypeEnum.ComboBox
             .QuoteIfSpace = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             ' The combo array is allocated before its items are filled. (1) gives two entries,
@@ -78,7 +78,7 @@ Module Diagnostics_Show_Modem
         With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(10).SubListviewItems.Item(0)
             .Index = 0
             .NameText = "Adapter"
-            .InputControlType = ListviewItemsControlsTypes.TextBoxControl
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 5
@@ -89,7 +89,7 @@ Module Diagnostics_Show_Modem
         With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(10).SubListviewItems.Item(1)
             .Index = 1
             .NameText = "Display"
-            .InputControlType = ListviewItemsControlsTypes.ComboboxControl
+            .InputControlType = InputControlTypeEnum.ComboBox
             .QuoteIfSpace = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             .ComboBoxItems.Item = New Form1.MyComboBoxItemStruct(1) {}
@@ -133,7 +133,7 @@ Module Diagnostics_Show_Mail
         With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(0)
             .Index = 0
             .NameText = "Display"
-            .InputControlType = ListviewItemsControlsTypes.ComboboxControl
+            .InputControlType = InputControlTypeEnum.ComboBox
             .QuoteIfSpace = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             ' Two combo entries, bound (1): slot 0 is verbose /v, slot 1 is property /p.
@@ -177,7 +177,7 @@ Module Diagnostics_Show_IEProxy
         With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.Item(0)
             .Index = 0
             .NameText = "Display"
-            .InputControlType = ListviewItemsControlsTypes.ComboboxControl
+            .InputControlType = InputControlTypeEnum.ComboBox
             .QuoteIfSpace = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             ' Same two display modes as the other lists. Bound (1) gives two entries for Count =
@@ -224,7 +224,7 @@ Module Diagnostics_Show_Gateway
         With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.Item(0)
             .Index = 0
             .NameText = "Adapter"
-            .InputControlType = ListviewItemsControlsTypes.TextBoxControl
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 5
@@ -233,7 +233,7 @@ Module Diagnostics_Show_Gateway
         With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.Item(1)
             .Index = 1
             .NameText = "Display"
-            .InputControlType = ListviewItemsControlsTypes.ComboboxControl
+            .InputControlType = InputControlTypeEnum.ComboBox
             .QuoteIfSpace = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             .ComboBoxItems.Item = New Form1.MyComboBoxItemStruct(1) {}
@@ -277,7 +277,7 @@ Module Diagnostics_Show_DNS
         With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item(0)
             .Index = 0
             .NameText = "Adapter"
-            .InputControlType = ListviewItemsControlsTypes.TextBoxControl
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 5
@@ -286,7 +286,7 @@ Module Diagnostics_Show_DNS
         With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item(1)
             .Index = 1
             .NameText = "Display"
-            .InputControlType = ListviewItemsControlsTypes.ComboboxControl
+            .InputControlType = InputControlTypeEnum.ComboBox
             .QuoteIfSpace = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             .ComboBoxItems.Item = New Form1.MyComboBoxItemStruct(1) {}
@@ -329,7 +329,7 @@ Module Diagnostics_Show_DHCP
         With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(0)
             .Index = 0
             .NameText = "Adapter"
-            .InputControlType = ListviewItemsControlsTypes.TextBoxControl
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 5
@@ -339,7 +339,7 @@ Module Diagnostics_Show_DHCP
         With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(1)
             .Index = 1
             .NameText = "Display"
-            .InputControlType = ListviewItemsControlsTypes.ComboboxControl
+            .InputControlType = InputControlTypeEnum.ComboBox
             .QuoteIfSpace = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             .ComboBoxItems.Item = New Form1.MyComboBoxItemStruct(1) {}
@@ -382,7 +382,7 @@ Module Diagnostics_Show_IP
         With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(0)
             .Index = 0
             .NameText = "Adapter"
-            .InputControlType = ListviewItemsControlsTypes.TextBoxControl
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 5
@@ -391,7 +391,7 @@ Module Diagnostics_Show_IP
         With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(1)
             .Index = 1
             .NameText = "Display"
-            .InputControlType = ListviewItemsControlsTypes.ComboboxControl
+            .InputControlType = InputControlTypeEnum.ComboBox
             .QuoteIfSpace = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             .ComboBoxItems.Item = New Form1.MyComboBoxItemStruct(1) {}

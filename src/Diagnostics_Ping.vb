@@ -58,7 +58,7 @@ Module Diagnostics_Ping_DHCP
             ' are reordered or inserted.
             .Index = 0
             .NameText = "Adapter"
-            .InputControlType = CommandLineInputControl.TextBox_Reg
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             ' Input entries use the group 1 colour while the help entry uses its own, so the
             ' two kinds stay apart in the list.
@@ -142,7 +142,7 @@ Module Diagnostics_Ping_DNS
             ' Index matches the array slot and must be kept in step with it.
             .Index = 0
             .NameText = "Adapter"
-            .InputControlType = CommandLineInputControl.TextBox_Reg
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = SyntaxKeys.NetCommand_Parameter_
@@ -216,7 +216,7 @@ Module Diagnostics_Ping_Gateway
             ' Index matches the array slot and must be kept in step with it.
             .Index = 0
             .NameText = "Adapter"
-            .InputControlType = CommandLineInputControl.TextBox_Reg
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = SyntaxKeys.NetCommand_Parameter_
@@ -292,7 +292,7 @@ Module Diagnostics_Ping_Host
             ' Host is the only ping command here whose target is marked required. The others
             ' leave IsRequired unset.
             .IsRequired = True
-            .InputControlType = CommandLineInputControl.TextBox_Reg
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = SyntaxKeys.NetCommand_Parameter_
@@ -366,7 +366,7 @@ Module Diagnostics_Ping_IP
             ' Index matches the array slot and must be kept in step with it.
             .Index = 0
             .NameText = "Adapter"
-            .InputControlType = CommandLineInputControl.TextBox_Reg
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = SyntaxKeys.NetCommand_Parameter_
@@ -439,7 +439,7 @@ Module Diagnostics_Ping_IPHost
             ' Index matches the array slot and must be kept in step with it.
             .Index = 0
             .NameText = "Node"
-            .InputControlType = CommandLineInputControl.TextBox_Reg
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = SyntaxKeys.NetCommand_Parameter_
@@ -514,7 +514,7 @@ Module Diagnostics_Ping_Wins
             .Index = 0
             ' Named Node, as in the IPHost node, and left optional.
             .NameText = "Node"
-            .InputControlType = CommandLineInputControl.TextBox_Reg
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = SyntaxKeys.NetCommand_Parameter_

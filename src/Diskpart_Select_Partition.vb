@@ -22,7 +22,7 @@ Module Diskpart_Select_Partition
                 ' The typed value is joined to this switch, so typing 2 yields "partition=2".
                 .Switch = "partition="
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_

@@ -20,8 +20,8 @@ Module Diskpart_Select_Volume
                 ' Typing E yields "volume=E". A value containing a space is quoted.
                 .Switch = "volume="
                 .ConcatenateTextValueToPrevText = True
-                .BrowseDialogType = BrowseDialogType.Volume
-                .InputControlType = InputControlType.TextBox
+                .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_

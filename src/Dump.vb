@@ -30,8 +30,8 @@ Module Dump
                 ' dialog can fill. This row does not set ConcatenateTextValueToPrevText,
                 ' unlike the rows with "=" switches.
                 .Switch = ">"
-                .InputControlType = CmdInputType.TextBox
-                .BrowseDialogType = CmdBrowseDialog.SaveFile
+                .InputControlType = InputControlTypeEnum.TextBox
+                .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
 
                 .QuoteIfSpace = True
 

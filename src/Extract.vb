@@ -69,7 +69,7 @@ Module FSUtil_File_CreateNew
                 ' left unquoted.
                 .QuoteIfSpace = True
                 .IsRequired = True
-                .PermanentBgColor = GLOBAL_ITEMGROUP_1_BACKGROUNDCOLOR_
+                .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 ' SyntaxIDs in a parameter table run 4, 5, 6 in item order with Help last.
                 ' Inserting a parameter means renumbering every item after it, Help included.
                 .SyntaxID = 4
@@ -86,7 +86,7 @@ Module FSUtil_File_CreateNew
 
 
                 .IsRequired = True
-                .PermanentBgColor = GLOBAL_ITEMGROUP_1_BACKGROUNDCOLOR_
+                .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 5
             End With
 
@@ -97,7 +97,7 @@ Module FSUtil_File_CreateNew
                 ' no other values, and it always sits last with its own background colour.
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = GLOBAL_HELP_ITEM_BACKGROUNDCOLOR_
+                .PermanentBgColor = globalHelpItemBackgroundColoR_
                 .IsHelpItem = True
                 .SyntaxID = 6
             End With
@@ -129,7 +129,7 @@ Module FSUtil_File_FindBySID
                 .QuoteIfSpace = True
 
                 .IsRequired = True
-                .PermanentBgColor = GLOBAL_ITEMGROUP_1_BACKGROUNDCOLOR_
+                .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 4
             End With
 
@@ -143,7 +143,7 @@ Module FSUtil_File_FindBySID
                 .QuoteIfSpace = True
 
                 .IsRequired = True
-                .PermanentBgColor = GLOBAL_ITEMGROUP_1_BACKGROUNDCOLOR_
+                .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 5
             End With
 
@@ -152,7 +152,7 @@ Module FSUtil_File_FindBySID
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = GLOBAL_HELP_ITEM_BACKGROUNDCOLOR_
+                .PermanentBgColor = globalHelpItemBackgroundColoR_
                 .IsHelpItem = True
                 .SyntaxID = 6
             End With
@@ -185,7 +185,7 @@ Module FSUtil_File_QueryAllocRanges
                 .ConcatenateTextValueToPrevText = True
 
                 .IsRequired = True
-                .PermanentBgColor = GLOBAL_ITEMGROUP_1_BACKGROUNDCOLOR_
+                .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 4
             End With
 
@@ -202,7 +202,7 @@ Module FSUtil_File_QueryAllocRanges
                 ' offset=, then length=, then the file name, so these three items must stay in
                 ' this order.
                 .ConcatenateTextValueToPrevText = True
-                .PermanentBgColor = GLOBAL_ITEMGROUP_1_BACKGROUNDCOLOR_
+                .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 5
             End With
 
@@ -216,7 +216,7 @@ Module FSUtil_File_QueryAllocRanges
 
                 .IsRequired = True
                 .QuoteIfSpace = True
-                .PermanentBgColor = GLOBAL_ITEMGROUP_1_BACKGROUNDCOLOR_
+                .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 6
             End With
 
@@ -226,7 +226,7 @@ Module FSUtil_File_QueryAllocRanges
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = GLOBAL_HELP_ITEM_BACKGROUNDCOLOR_
+                .PermanentBgColor = globalHelpItemBackgroundColoR_
                 .IsHelpItem = True
                 .SyntaxID = 7
             End With
@@ -255,7 +255,7 @@ Module FSUtil_File_SetShortName
                 .QuoteIfSpace = True
 
                 .IsRequired = True
-                .PermanentBgColor = GLOBAL_ITEMGROUP_1_BACKGROUNDCOLOR_
+                .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 4
             End With
 
@@ -266,7 +266,7 @@ Module FSUtil_File_SetShortName
 
                 .InputControlType = 1
                 .IsRequired = True
-                .PermanentBgColor = GLOBAL_ITEMGROUP_1_BACKGROUNDCOLOR_
+                .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 5
             End With
 
@@ -275,7 +275,7 @@ Module FSUtil_File_SetShortName
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = GLOBAL_HELP_ITEM_BACKGROUNDCOLOR_
+                .PermanentBgColor = globalHelpItemBackgroundColoR_
                 .IsHelpItem = True
                 .SyntaxID = 6
             End With
@@ -305,7 +305,7 @@ Module FSUtil_File_SetValidData
                 .QuoteIfSpace = True
 
                 .IsRequired = True
-                .PermanentBgColor = GLOBAL_ITEMGROUP_1_BACKGROUNDCOLOR_
+                .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 4
             End With
 
@@ -317,7 +317,7 @@ Module FSUtil_File_SetValidData
 
                 .InputControlType = 1
                 .IsRequired = True
-                .PermanentBgColor = GLOBAL_ITEMGROUP_1_BACKGROUNDCOLOR_
+                .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 5
             End With
 
@@ -326,7 +326,7 @@ Module FSUtil_File_SetValidData
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = GLOBAL_HELP_ITEM_BACKGROUNDCOLOR_
+                .PermanentBgColor = globalHelpItemBackgroundColoR_
                 .IsHelpItem = True
                 .SyntaxID = 6
             End With
@@ -357,7 +357,7 @@ Module FSUtil_File_SetZeroData
                 .ConcatenateTextValueToPrevText = True
 
                 .IsRequired = True
-                .PermanentBgColor = GLOBAL_ITEMGROUP_1_BACKGROUNDCOLOR_
+                .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 4
             End With
 
@@ -371,7 +371,7 @@ Module FSUtil_File_SetZeroData
 
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
-                .PermanentBgColor = GLOBAL_ITEMGROUP_1_BACKGROUNDCOLOR_
+                .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 5
             End With
 
@@ -385,7 +385,7 @@ Module FSUtil_File_SetZeroData
 
                 .IsRequired = True
                 .QuoteIfSpace = True
-                .PermanentBgColor = GLOBAL_ITEMGROUP_1_BACKGROUNDCOLOR_
+                .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 6
             End With
 
@@ -395,7 +395,7 @@ Module FSUtil_File_SetZeroData
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = GLOBAL_HELP_ITEM_BACKGROUNDCOLOR_
+                .PermanentBgColor = globalHelpItemBackgroundColoR_
                 .IsHelpItem = True
                 .SyntaxID = 7
             End With
@@ -478,7 +478,7 @@ Module FSUtil_FileSystemInfo_DriveType
                 .QuoteIfSpace = True
 
                 .IsRequired = True
-                .PermanentBgColor = GLOBAL_ITEMGROUP_1_BACKGROUNDCOLOR_
+                .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 4
             End With
 
@@ -487,7 +487,7 @@ Module FSUtil_FileSystemInfo_DriveType
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = GLOBAL_HELP_ITEM_BACKGROUNDCOLOR_
+                .PermanentBgColor = globalHelpItemBackgroundColoR_
                 .IsHelpItem = True
                 .SyntaxID = 5
             End With
@@ -516,7 +516,7 @@ Module FSUtil_FileSystemInfo_NTFSInfo
                 .QuoteIfSpace = True
 
                 .IsRequired = True
-                .PermanentBgColor = GLOBAL_ITEMGROUP_1_BACKGROUNDCOLOR_
+                .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 4
             End With
 
@@ -525,7 +525,7 @@ Module FSUtil_FileSystemInfo_NTFSInfo
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = GLOBAL_HELP_ITEM_BACKGROUNDCOLOR_
+                .PermanentBgColor = globalHelpItemBackgroundColoR_
                 .IsHelpItem = True
                 .SyntaxID = 5
             End With
@@ -554,7 +554,7 @@ Module FSUtil_FileSystemInfo_Statistics
                 .QuoteIfSpace = True
 
                 .IsRequired = True
-                .PermanentBgColor = GLOBAL_ITEMGROUP_1_BACKGROUNDCOLOR_
+                .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 4
             End With
 
@@ -563,7 +563,7 @@ Module FSUtil_FileSystemInfo_Statistics
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = GLOBAL_HELP_ITEM_BACKGROUNDCOLOR_
+                .PermanentBgColor = globalHelpItemBackgroundColoR_
                 .IsHelpItem = True
                 .SyntaxID = 5
             End With
@@ -592,7 +592,7 @@ Module FSUtil_FileSystemInfo_VolumeInfo
                 .QuoteIfSpace = True
 
                 .IsRequired = True
-                .PermanentBgColor = GLOBAL_ITEMGROUP_1_BACKGROUNDCOLOR_
+                .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 4
             End With
 
@@ -601,7 +601,7 @@ Module FSUtil_FileSystemInfo_VolumeInfo
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = GLOBAL_HELP_ITEM_BACKGROUNDCOLOR_
+                .PermanentBgColor = globalHelpItemBackgroundColoR_
                 .IsHelpItem = True
                 .SyntaxID = 5
             End With
@@ -682,7 +682,7 @@ Module FSUtil_HardLinkCreate
                 .QuoteIfSpace = True
 
                 .IsRequired = True
-                .PermanentBgColor = GLOBAL_ITEMGROUP_1_BACKGROUNDCOLOR_
+                .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 4
             End With
 
@@ -695,7 +695,7 @@ Module FSUtil_HardLinkCreate
                 .QuoteIfSpace = True
 
                 .IsRequired = True
-                .PermanentBgColor = GLOBAL_ITEMGROUP_1_BACKGROUNDCOLOR_
+                .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 5
             End With
 
@@ -704,7 +704,7 @@ Module FSUtil_HardLinkCreate
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = GLOBAL_HELP_ITEM_BACKGROUNDCOLOR_
+                .PermanentBgColor = globalHelpItemBackgroundColoR_
                 .IsHelpItem = True
                 .SyntaxID = 6
             End With
@@ -734,7 +734,7 @@ Module FSUtil_ObjectID_Create
                 .QuoteIfSpace = True
 
                 .IsRequired = True
-                .PermanentBgColor = GLOBAL_ITEMGROUP_1_BACKGROUNDCOLOR_
+                .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 4
             End With
 
@@ -743,7 +743,7 @@ Module FSUtil_ObjectID_Create
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = GLOBAL_HELP_ITEM_BACKGROUNDCOLOR_
+                .PermanentBgColor = globalHelpItemBackgroundColoR_
                 .IsHelpItem = True
                 .SyntaxID = 5
             End With

@@ -20,7 +20,7 @@ Module FSUtil_Behavior_Query
             With .Item(0)
                 .Index = 0
                 .NameText = "Option"
-                .InputControlType = InputControlType.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ' Count 6 must match ReDim .Item(5), which gives slots 0 to 5.
                 .ComboBoxItems.Count = 6
                 ReDim .ComboBoxItems.Item(5)

@@ -25,7 +25,7 @@ Module FSUtil_Behavior_Set
                 .ExclusiveToAll = True
                 ' ComboBoxPairs shows No and Yes but sends the paired Switch, so choosing Yes
                 ' yields disable8dot3 followed by 1.
-                .InputControlType = InputControlType.ComboBoxPairs
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .ComboBoxItems.Count = 2
                 ReDim .ComboBoxItems.Item(1)
                 .ComboBoxItems.Item(0).NameText = "No"
@@ -40,7 +40,7 @@ Module FSUtil_Behavior_Set
                 .Index = 1
                 .NameText = "AllowExtendedCharSet"
                 .Switch = "allowextchar"
-                .InputControlType = InputControlType.ComboBoxPairs
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .ExclusiveToAll = True
                 .ComboBoxItems.Count = 2
                 ReDim .ComboBoxItems.Item(1)
@@ -56,7 +56,7 @@ Module FSUtil_Behavior_Set
                 .Index = 2
                 .NameText = "DisableLastAccess"
                 .Switch = "disablelastaccess"
-                .InputControlType = InputControlType.ComboBoxPairs
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .ExclusiveToAll = True
                 .ComboBoxItems.Count = 2
                 ReDim .ComboBoxItems.Item(1)
@@ -72,7 +72,7 @@ Module FSUtil_Behavior_Set
                 .Index = 3
                 .NameText = "QuotaNotify"
                 .Switch = "quotanotify"
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ExclusiveToAll = True
                 ' Reads Item(2)'s list from the return value, so Item(2) must be filled before
                 ' this line.
@@ -86,7 +86,7 @@ Module FSUtil_Behavior_Set
                 .NameText = "MasterFileTableZone"
                 .Switch = "mftzone"
                 ' mftzone and memoryusage take a typed value rather than a No/Yes pair.
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ExclusiveToAll = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 8
@@ -96,7 +96,7 @@ Module FSUtil_Behavior_Set
                 .Index = 5
                 .NameText = "memoryusage"
                 .Switch = "memoryusage"
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ExclusiveToAll = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 9

@@ -19,8 +19,8 @@ Module FSUtil_Dirty_Query
             With .Item(0)
                 .Index = 0
                 .NameText = "Volume"
-                .BrowseDialogType = BrowseDialogType.Volume
-                .InputControlType = InputControlType.TextBox
+                .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .PermanentBgColor = structures.globalItemGroup_5_BackgroundColoR_

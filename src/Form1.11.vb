@@ -158,6 +158,64 @@ Partial Public Class Form1
         FolderBrowserDialog = 3
     End Enum
 
+    ''' <summary>
+    ''' Command-line slots of the Ping, PathPing, Route and Tracert options: the command is 1, its
+    ''' switches follow in the tool's own order, then the target, then help.
+    ''' </summary>
+    Enum SyntaxIdentities
+        ping_t = 2
+        ping_a = 3
+        ping_n = 4
+        ping_l = 5
+        ping_f = 6
+        ping_i = 7
+        ping_v = 8
+        ping_r = 9
+        ping_s = 10
+        ping_j = 11
+        ping_k = 12
+        ping_w = 13
+        ping_roundtrip = 14
+        ping_source = 15
+        ping_4 = 16
+        ping_6 = 17
+        ping_targetname = 18
+        ping_h = 19
+        pathping_dnr = 2
+        pathping_mh = 3
+        pathping_lsr = 4
+        pathping_wp = 5
+        pathping_q = 6
+        pathping_w = 7
+        pathping_i = 8
+        pathping_4 = 9
+        pathping_6 = 10
+        pathping_rsvp = 11
+        pathping_rsvpn = 12
+        pathping_t = 13
+        pathping_targetname = 14
+        pathping_h = 15
+        route_f = 2
+        route_p = 3
+        route_command = 4
+        route_dest = 5
+        route_dest_mask = 6
+        route_gateway = 7
+        route_metric = 8
+        route_interface = 9
+        route_h = 10
+        tracert_dnr = 2
+        tracert_mh = 3
+        tracert_lsr = 4
+        tracert_w = 5
+        tracert_R = 6
+        tracert_S = 7
+        tracert_4 = 8
+        tracert_6 = 9
+        tracert_targetname = 10
+        tracert_h = 11
+    End Enum
+
     Private Sub CommandBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CommandBox.TextChanged
 
         ' Option Compare Text makes this <> check case-insensitive, so text that differs from the

@@ -23,9 +23,9 @@ Module Format
             With .Item(0)
                 .Index = 0
                 .NameText = "Volume"
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
-                .BrowseDialogType = BrowseDialogType.Volume
+                .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
                 .IsRequired = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 2
@@ -36,7 +36,7 @@ Module Format
                 .Index = 1
                 .NameText = "FileSystem"
                 .Switch = "/FS:"
-                .InputControlType = InputControlType.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ' Array of three slots, 0 to 2, to match Count 3.
                 .ComboBoxItems.Item = New Form1.MyComboBoxItemStruct(2) {}
                 .ComboBoxItems.Count = 3
@@ -57,7 +57,7 @@ Module Format
                 .Index = 2
                 .NameText = "VolumeLabel"
                 .Switch = "/V:"
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 4
@@ -67,7 +67,7 @@ Module Format
                 .Index = 3
                 .NameText = "QuickFormat"
                 .Switch = "/Q"
-                .InputControlType = InputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 ' SyntaxID sets command order, not list order. AllocationUnitSize (6) comes before
@@ -82,7 +82,7 @@ Module Format
                 ' These two checkboxes are not joined to a previous value, so ticking one adds
                 ' just the switch.
                 .Switch = "/C"
-                .InputControlType = InputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 7
             End With
@@ -91,7 +91,7 @@ Module Format
                 .Index = 5
                 .NameText = "ForcefulVolumeDismount"
                 .Switch = "/X"
-                .InputControlType = InputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 8
             End With
@@ -100,7 +100,7 @@ Module Format
                 .Index = 6
                 .NameText = "AllocationUnitSize"
                 .Switch = "/A:"
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 6
@@ -110,7 +110,7 @@ Module Format
                 .Index = 7
                 .NameText = "FloppyDiskSize"
                 .Switch = "/F:"
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 9
@@ -120,7 +120,7 @@ Module Format
                 .Index = 8
                 .NameText = "TracksPerDiskSide"
                 .Switch = "/T:"
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 10
@@ -130,7 +130,7 @@ Module Format
                 .Index = 9
                 .NameText = "SectorsPerTrack"
                 .Switch = "/N:"
-                .InputControlType = InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 11

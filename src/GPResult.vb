@@ -24,7 +24,7 @@ Module GPResult
                 .Index = 0
                 .NameText = "RemoteSystem"
                 .Switch = "/S"
-                .InputControlType = MyListviewItemInputTypes.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 2
@@ -33,7 +33,7 @@ Module GPResult
                 .Index = 1
                 .NameText = "RemoteUser"
                 .Switch = "/U"
-                .InputControlType = MyListviewItemInputTypes.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 3
@@ -42,7 +42,7 @@ Module GPResult
                 .Index = 2
                 .NameText = "Password"
                 .Switch = "/P"
-                .InputControlType = MyListviewItemInputTypes.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 4
@@ -51,7 +51,7 @@ Module GPResult
                 .Index = 3
                 .NameText = "TargetUserName"
                 .Switch = "/user"
-                .InputControlType = MyListviewItemInputTypes.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 ' TargetUserName takes SyntaxID 6 while Scope, listed after it, takes 5. List
@@ -62,7 +62,7 @@ Module GPResult
                 .Index = 4
                 .NameText = "Scope"
                 .Switch = "/SCOPE"
-                .InputControlType = MyListviewItemInputTypes.ComboTextbox
+                .InputControlType = InputControlTypeEnum.EditableComboBox
                 ' Count 2 matches the ReDim to upper bound 1.
                 .ComboBoxItems.Count = 2
                 ReDim .ComboBoxItems.Item(1)
@@ -78,7 +78,7 @@ Module GPResult
                 .NameText = "OutputDetail"
                 ' No Switch is set. ForceTextValueAsSwitch is set, and the chosen combo entry's
                 ' Switch holds /V or /Z itself.
-                .InputControlType = MyListviewItemInputTypes.ComboTextbox
+                .InputControlType = InputControlTypeEnum.EditableComboBox
                 .ComboBoxItems.Count = 2
                 ReDim .ComboBoxItems.Item(1)
                 .ComboBoxItems.Item(0).NameText = "Verbose"
@@ -95,8 +95,8 @@ Module GPResult
                 ' The redirection operator carries a trailing space.
                 ' ConcatenateTextValueToPrevText is set, as on the colon-ended switches.
                 .Switch = "> "
-                .InputControlType = MyListviewItemInputTypes.Textbox
-                .BrowseDialogType = MyListviewItemBrowseTypes.FileBrowsing
+                .InputControlType = InputControlTypeEnum.TextBox
+                .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -33,7 +33,7 @@ Module GPUpdate
                 .ComboBoxItems.Item(0).Switch = "computer"
                 .ComboBoxItems.Item(1).NameText = "User"
                 .ComboBoxItems.Item(1).Switch = "user"
-                .InputControlType = structures.INPUTCONTROLSENUM.COMBOBOX
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_
                 .SyntaxID = 3
@@ -45,7 +45,7 @@ Module GPUpdate
                 .Index = 1
                 .NameText = "ReapplyAllPolicySettings"
                 .Switch = "/force"
-                .InputControlType = structures.INPUTCONTROLSENUM.CHECKBOX
+                .InputControlType = InputControlTypeEnum.CheckBox
                 ' /force and /wait: each list /sync, and /sync lists both of them back, so the
                 ' exclusion holds whichever is chosen first. Entries must match the other item's
                 ' Switch exactly, colon included.
@@ -63,7 +63,7 @@ Module GPUpdate
                 ' Typed seconds are appended directly to the switch, so 30 gives /wait:30.
                 .Switch = "/wait:"
                 .ExclusiveList = "/sync-"
-                .InputControlType = structures.INPUTCONTROLSENUM.TEXTBOX
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 5
@@ -75,7 +75,7 @@ Module GPUpdate
                 .Index = 3
                 .NameText = "LogoffAfterPolicyRefresh"
                 .Switch = "/logoff"
-                .InputControlType = structures.INPUTCONTROLSENUM.CHECKBOX
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 6
             End With
@@ -86,7 +86,7 @@ Module GPUpdate
                 .Index = 4
                 .NameText = "RebootAfterPolicyRefresh"
                 .Switch = "/boot"
-                .InputControlType = structures.INPUTCONTROLSENUM.CHECKBOX
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 7
             End With
@@ -97,7 +97,7 @@ Module GPUpdate
                 .Index = 5
                 .NameText = "SynchronizeNextForegroundPolicy"
                 .Switch = "/sync"
-                .InputControlType = structures.INPUTCONTROLSENUM.CHECKBOX
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .ExclusiveList = "/force-/wait:-"
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 8

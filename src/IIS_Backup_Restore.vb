@@ -37,7 +37,7 @@ Module IIS_Backup_Restore
                 .Index = 3
                 .NameText = "BackupName"
                 .Switch = "/b"
-                .InputControlType = structures.InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 ' BackupName is the only required input here; VersionNumber and BackupPassword are
                 ' optional.
@@ -54,7 +54,7 @@ Module IIS_Backup_Restore
                 .Index = 4
                 .NameText = "VersionNumber"
                 .Switch = "/v"
-                .InputControlType = structures.InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 7
             End With
@@ -67,7 +67,7 @@ Module IIS_Backup_Restore
                 .Index = 5
                 .NameText = "BackupPassword"
                 .Switch = "/e"
-                .InputControlType = structures.InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 8
             End With

@@ -36,7 +36,7 @@ Module IIS_Config_Copy
                 .Index = 3
                 .NameText = "TargetServer"
                 .Switch = "/ts"
-                .InputControlType = structures.InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 ' TargetServer, TargetUser and TargetPassword are all required, unlike the
                 ' optional fields of the restore list.
@@ -54,7 +54,7 @@ Module IIS_Config_Copy
                 .Index = 4
                 .NameText = "TargetUser"
                 .Switch = "/tu"
-                .InputControlType = structures.InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 7
@@ -68,7 +68,7 @@ Module IIS_Config_Copy
                 .Index = 5
                 .NameText = "TargetPassword"
                 .Switch = "/tp"
-                .InputControlType = structures.InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 8

@@ -35,7 +35,7 @@ Module IIS_Config_Export
                 .Index = 3
                 .NameText = "DecryptPassword"
                 .Switch = "/d"
-                .InputControlType = structures.InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' DecryptPassword is optional, unlike the file and the source path below.
                 .QuoteIfSpace = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -52,8 +52,8 @@ Module IIS_Config_Export
                 .Switch = "/f"
                 ' The save-style browser is used because export writes this file. Import uses the
                 ' open-style browser for the same /f switch.
-                .BrowseDialogType = structures.BrowseDialogTypes.Browse_File_Save
-                .InputControlType = structures.InputControlTypes.TextBox
+                .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .QuoteIfSpace = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -68,10 +68,9 @@ Module IIS_Config_Export
                 .Index = 5
                 .NameText = "SourceMetabasePath"
                 .Switch = "/sp"
-                ' Metabase paths use their own browse type, not a file dialog; the import list
-                ' uses it for both its paths.
-                .BrowseDialogType = structures.BrowseDialogTypes.Browse_Metabase_Path
-                .InputControlType = structures.InputControlTypes.TextBox
+                ' A metabase path is no file path, so no browse dialog is offered; the import
+                ' list does the same for both its paths.
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .QuoteIfSpace = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -87,7 +86,7 @@ Module IIS_Config_Export
                 .NameText = "ExportInheritedSettings"
                 .Switch = "/inherited"
                 ' A checkbox carries no typed value, so no QuoteIfSpace is set.
-                .InputControlType = structures.InputControlTypes.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 9
             End With
@@ -100,7 +99,7 @@ Module IIS_Config_Export
                 .Index = 7
                 .NameText = "ExportChildNodeConfig"
                 .Switch = "/children"
-                .InputControlType = structures.InputControlTypes.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 10
             End With

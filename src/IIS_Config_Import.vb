@@ -36,7 +36,7 @@ Module IIS_Config_Import
                 .Index = 3
                 .NameText = "DecryptPassword"
                 .Switch = "/d"
-                .InputControlType = structures.InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' DecryptPassword is optional; every other non-shared text field here is required.
                 .QuoteIfSpace = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -53,8 +53,8 @@ Module IIS_Config_Import
                 .Switch = "/f"
                 ' The open-style browser is used because import reads an existing file. Export
                 ' uses the save-style browser for the same /f switch.
-                .BrowseDialogType = structures.BrowseDialogTypes.Browse_File
-                .InputControlType = structures.InputControlTypes.TextBox
+                .BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .QuoteIfSpace = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -69,8 +69,7 @@ Module IIS_Config_Import
                 .Index = 5
                 .NameText = "SourceMetabasePath"
                 .Switch = "/sp"
-                .BrowseDialogType = structures.BrowseDialogTypes.Browse_Metabase_Path
-                .InputControlType = structures.InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .QuoteIfSpace = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -85,10 +84,8 @@ Module IIS_Config_Import
                 .Index = 6
                 .NameText = "DestinationMetabasePath"
                 .Switch = "/dp"
-                ' This uses the same browse type as SourceMetabasePath, and both paths must be
-                ' filled.
-                .BrowseDialogType = structures.BrowseDialogTypes.Browse_Metabase_Path
-                .InputControlType = structures.InputControlTypes.TextBox
+                ' This is typed like SourceMetabasePath, and both paths must be filled.
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .QuoteIfSpace = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -105,7 +102,7 @@ Module IIS_Config_Import
                 ' /inherited and /children match the export checkboxes, while
                 ' MergeImportedWithExisting below has no export counterpart.
                 .Switch = "/inherited"
-                .InputControlType = structures.InputControlTypes.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 10
             End With
@@ -118,7 +115,7 @@ Module IIS_Config_Import
                 .Index = 8
                 .NameText = "ImportChildNodeConfig"
                 .Switch = "/children"
-                .InputControlType = structures.InputControlTypes.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 11
             End With
@@ -131,7 +128,7 @@ Module IIS_Config_Import
                 .Index = 9
                 .NameText = "MergeImportedWithExisting"
                 .Switch = "/merge"
-                .InputControlType = structures.InputControlTypes.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 12
             End With

@@ -36,7 +36,7 @@ Module IIS_Extensions_AddDependency
                 .Index = 3
                 .NameText = "ApplicationName"
                 ' Neither input here sets a Switch, unlike the backup and config fields.
-                .InputControlType = structures.InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -50,7 +50,7 @@ Module IIS_Extensions_AddDependency
             With AddItem2
                 .Index = 4
                 .NameText = "ID(s)"
-                .InputControlType = structures.InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 7

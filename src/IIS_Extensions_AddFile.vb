@@ -34,8 +34,8 @@ Module IIS_Extensions_AddFile
             With AddItem
                 .Index = 3
                 .NameText = "FilePath"
-                .BrowseDialogType = structures.BrowseDialogTypes.Browse_File
-                .InputControlType = structures.InputControlTypes.TextBox
+                .BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -61,7 +61,7 @@ Module IIS_Extensions_AddFile
                 .ComboBoxItems.Item(1).NameText = "Disable"
                 .ComboBoxItems.Item(1).Switch = "0"
 
-                .InputControlType = structures.InputControlTypes.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .IsRequired = True
                 .QuoteIfSpace = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -75,7 +75,7 @@ Module IIS_Extensions_AddFile
             With AddItem3
                 .Index = 5
                 .NameText = "ID"
-                .InputControlType = structures.InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 8
@@ -90,7 +90,7 @@ Module IIS_Extensions_AddFile
                 .NameText = "DeleteFromRestrictionList"
                 ' The order of assignments inside the With block does not matter. The item only
                 ' reaches the list when assigned to .Item(6).
-                .InputControlType = structures.InputControlTypes.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .ComboBoxItems.Count = 2
                 ReDim .ComboBoxItems.Item(.ComboBoxItems.Count - 1)
                 ' Yes maps to "1" and No to "0", the same encoding as Access.
@@ -112,7 +112,7 @@ Module IIS_Extensions_AddFile
             With AddItem5
                 .Index = 7
                 .NameText = "ShortDescription"
-                .InputControlType = structures.InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .QuoteIfSpace = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

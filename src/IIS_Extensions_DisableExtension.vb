@@ -34,7 +34,7 @@ Module IIS_Extensions_DisableExtension
                 .Index = 3
                 .NameText = "ID"
                 ' ID has no Switch, like the inputs of the other extension lists.
-                .InputControlType = structures.InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 6

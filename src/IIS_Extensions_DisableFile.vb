@@ -34,7 +34,7 @@ Module IIS_Extensions_DisableFile
             With AddItem
                 .Index = 3
                 .NameText = "FileName"
-                .InputControlType = structures.InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' The file name is flagged QuoteIfSpace because a name can contain spaces; the ID
                 ' in the disable-extension list is not flagged.
                 .QuoteIfSpace = True

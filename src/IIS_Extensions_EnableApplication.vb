@@ -30,7 +30,7 @@ Module IIS_Extensions_EnableApplication
             With .Item(3)
                 .Index = 3
                 .NameText = "ApplicationName"
-                .InputControlType = InputControlTypes.transparentTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_

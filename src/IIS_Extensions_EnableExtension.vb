@@ -28,7 +28,7 @@ Module IIS_Extensions_EnableExtension
             With .Item(3)
                 .Index = 3
                 .NameText = "ID"
-                .InputControlType = InputControlTypes.transparentTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' Unlike the name fields in sibling lists, ID has no QuoteIfSpace, so a value with
                 ' spaces is not set to be quoted.
                 .IsRequired = True

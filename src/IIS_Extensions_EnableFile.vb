@@ -28,7 +28,7 @@ Module IIS_Extensions_EnableFile
                 ' Index repeats the array position. Keep the two equal when items are moved.
                 .Index = 3
                 .NameText = "FileName"
-                .InputControlType = InputControlTypes.transparentTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_

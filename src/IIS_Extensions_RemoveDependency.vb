@@ -28,7 +28,7 @@ Module IIS_Extensions_RemoveDependency
             With .Item(3)
                 .Index = 3
                 .NameText = "ApplicationName"
-                .InputControlType = InputControlTypes.transparentTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -40,7 +40,7 @@ Module IIS_Extensions_RemoveDependency
                 .NameText = "ID(s)"
                 ' There is no QuoteIfSpace here, so an ID list containing spaces is not set to be
                 ' quoted as one value.
-                .InputControlType = InputControlTypes.transparentTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 7

@@ -27,7 +27,7 @@ Module IIS_Extensions_RemoveFile
             With .Item(3)
                 .Index = 3
                 .NameText = "FileName"
-                .InputControlType = InputControlTypes.transparentTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_

@@ -28,7 +28,7 @@ Module IIS_FTPDirectory_Create
             With .Item(3)
                 .Index = 3
                 .NameText = "FTPSite"
-                .InputControlType = InputControlTypes.transparentTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -40,7 +40,7 @@ Module IIS_FTPDirectory_Create
                 ' ParentVirtualPath is the only optional field. It is flagged to join onto the
                 ' previous item's text instead of standing alone.
                 .NameText = "ParentVirtualPath"
-                .InputControlType = InputControlTypes.transparentTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 7
@@ -49,7 +49,7 @@ Module IIS_FTPDirectory_Create
             With .Item(5)
                 .Index = 5
                 .NameText = "VirtualDirectoryName"
-                .InputControlType = InputControlTypes.transparentTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 ' Here the folder name is quoted when it holds a space and does not join onto the
                 ' previous text, unlike in the delete list.
@@ -63,8 +63,8 @@ Module IIS_FTPDirectory_Create
                 .NameText = "VirutualDirPhysicalPath"
                 ' BrowseDirectory lets this field be filled from a folder picker as well as by
                 ' typing.
-                .BrowseDialogType = BrowseDialogTypes.BrowseDirectory
-                .InputControlType = InputControlTypes.transparentTextBox
+                .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .QuoteIfSpace = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_

@@ -27,7 +27,7 @@ Module IIS_FTPDirectory_Delete
             With .Item(3)
                 .Index = 3
                 .NameText = "FTPSite"
-                .InputControlType = InputControlTypes.transparentTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -37,7 +37,7 @@ Module IIS_FTPDirectory_Delete
             With .Item(4)
                 .Index = 4
                 .NameText = "ParentVirtualPath"
-                .InputControlType = InputControlTypes.transparentTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' ParentVirtualPath is optional and set to join onto the FTPSite text before it.
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -47,7 +47,7 @@ Module IIS_FTPDirectory_Delete
             With .Item(5)
                 .Index = 5
                 .NameText = "VirtualDirectoryName"
-                .InputControlType = InputControlTypes.transparentTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 ' Unlike in the create list, the folder name here joins onto the previous text and
                 ' has no QuoteIfSpace.

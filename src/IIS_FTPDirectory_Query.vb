@@ -27,7 +27,7 @@ Module IIS_FTPDirectory_Query
             With .Item(3)
                 .Index = 3
                 .NameText = "FTPSite"
-                .InputControlType = InputControlTypes.transparentTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -37,7 +37,7 @@ Module IIS_FTPDirectory_Query
             With .Item(4)
                 .Index = 4
                 .NameText = "ParentVirtualPath"
-                .InputControlType = InputControlTypes.transparentTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' ParentVirtualPath is not required and is set to join onto the FTPSite text.
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_

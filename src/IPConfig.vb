@@ -28,7 +28,7 @@ Module IPConfig
         TempListviewItem.Index = 0
         TempListviewItem.NameText = "All"
         TempListviewItem.Switch = "/all"
-        TempListviewItem.InputControlType = Form1.MyListviewItemStruct.InputControlTypes.CheckBox
+        TempListviewItem.InputControlType = Form1.InputControlTypeEnum.CheckBox
         TempListviewItem.ExclusiveToAll = True
         TempListviewItem.PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
         ' In this list SyntaxID is Index + 2, running from 2 on All to 11 on Help.
@@ -41,7 +41,7 @@ Module IPConfig
         TempListviewItem.Index = 1
         TempListviewItem.NameText = "Renew"
         TempListviewItem.Switch = "/renew"
-        TempListviewItem.InputControlType = Form1.MyListviewItemStruct.InputControlTypes.CheckBoxTextBoxCombo
+        TempListviewItem.InputControlType = Form1.InputControlTypeEnum.CheckBoxWithTextBox
         TempListviewItem.QuoteIfSpace = True
         TempListviewItem.ExclusiveToAll = True
         TempListviewItem.PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -52,7 +52,7 @@ Module IPConfig
         TempListviewItem.Index = 2
         TempListviewItem.NameText = "Release"
         TempListviewItem.Switch = "/release"
-        TempListviewItem.InputControlType = Form1.MyListviewItemStruct.InputControlTypes.CheckBoxTextBoxCombo
+        TempListviewItem.InputControlType = Form1.InputControlTypeEnum.CheckBoxWithTextBox
         TempListviewItem.QuoteIfSpace = True
         TempListviewItem.ExclusiveToAll = True
         TempListviewItem.PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -62,7 +62,7 @@ Module IPConfig
         TempListviewItem.Index = 3
         TempListviewItem.NameText = "FlushDNS"
         TempListviewItem.Switch = "/flushdns"
-        TempListviewItem.InputControlType = Form1.MyListviewItemStruct.InputControlTypes.CheckBox
+        TempListviewItem.InputControlType = Form1.InputControlTypeEnum.CheckBox
         TempListviewItem.ExclusiveToAll = True
         TempListviewItem.PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
         TempListviewItem.SyntaxID = 5
@@ -72,7 +72,7 @@ Module IPConfig
         TempListviewItem.Index = 4
         TempListviewItem.NameText = "DisplayDNS"
         TempListviewItem.Switch = "/displaydns"
-        TempListviewItem.InputControlType = Form1.MyListviewItemStruct.InputControlTypes.CheckBox
+        TempListviewItem.InputControlType = Form1.InputControlTypeEnum.CheckBox
         TempListviewItem.ExclusiveToAll = True
         TempListviewItem.PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
         TempListviewItem.SyntaxID = 6
@@ -82,7 +82,7 @@ Module IPConfig
         TempListviewItem.Index = 5
         TempListviewItem.NameText = "RegisterDNS"
         TempListviewItem.Switch = "/registerdns"
-        TempListviewItem.InputControlType = Form1.MyListviewItemStruct.InputControlTypes.CheckBox
+        TempListviewItem.InputControlType = Form1.InputControlTypeEnum.CheckBox
         TempListviewItem.ExclusiveToAll = True
         TempListviewItem.PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
         TempListviewItem.SyntaxID = 7
@@ -92,7 +92,7 @@ Module IPConfig
         TempListviewItem.Index = 6
         TempListviewItem.NameText = "ShowClassID"
         TempListviewItem.Switch = "/showclassid"
-        TempListviewItem.InputControlType = Form1.MyListviewItemStruct.InputControlTypes.TextBox
+        TempListviewItem.InputControlType = Form1.InputControlTypeEnum.TextBox
         TempListviewItem.QuoteIfSpace = True
         TempListviewItem.ExclusiveToAll = True
         TempListviewItem.PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -103,7 +103,7 @@ Module IPConfig
         TempListviewItem.Index = 7
         TempListviewItem.NameText = "SetClassID"
         TempListviewItem.Switch = "/setclassid "
-        TempListviewItem.InputControlType = Form1.MyListviewItemStruct.InputControlTypes.TextBox
+        TempListviewItem.InputControlType = Form1.InputControlTypeEnum.TextBox
         TempListviewItem.QuoteIfSpace = True
         TempListviewItem.ExclusiveToAll = True
         TempListviewItem.PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -113,7 +113,7 @@ Module IPConfig
         TempListviewItem = Nothing
         TempListviewItem.Index = 8
         TempListviewItem.NameText = "ClassID"
-        TempListviewItem.InputControlType = Form1.MyListviewItemStruct.InputControlTypes.TextBox
+        TempListviewItem.InputControlType = Form1.InputControlTypeEnum.TextBox
         TempListviewItem.QuoteIfSpace = True
         ' ClassID is the only entry with ExemptFromExclusiveToAll rather than ExclusiveToAll. It
         ' has no Switch, so it contributes only its typed value.

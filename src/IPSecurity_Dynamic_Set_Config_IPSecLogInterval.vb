@@ -29,7 +29,7 @@ Module IPSecurity_Dynamic_Set_Config_IPSecLogInterval
             .Switch = "value="
             ' This is a text box instead of a combo box. No ComboBoxItems are set up, so no list
             ' limits what is typed, although IsRequired is still set.
-            .InputControlType = MyInputControlTypesEnum.MultiLineTextBoxType
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .IsRequired = True
 

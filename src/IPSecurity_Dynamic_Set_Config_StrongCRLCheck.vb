@@ -27,7 +27,7 @@ Module IPSecurity_Dynamic_Set_Config_StrongCRLCheck
             .Index = 0
             .NameText = "Value"
             .Switch = "value="
-            .InputControlType = MyInputControlTypesEnum.ComboBoxType
+            .InputControlType = InputControlTypeEnum.ComboBox
             .QuoteIfSpace = True
             .IsRequired = True
 

@@ -29,7 +29,7 @@ Module IPSecurity_Dynamic_Set_MMPolicy 'to view netsh ipsecurity dynamic set mmp
                 .Index = 0
                 .NameText = "Name"
                 .Switch = "name="
-                .InputControlType = ControlType_.TextBox_
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -41,7 +41,7 @@ Module IPSecurity_Dynamic_Set_MMPolicy 'to view netsh ipsecurity dynamic set mmp
                 .Index = 1
                 .NameText = "QuickModesPerMainMode"
                 .Switch = "qmpermm="
-                .InputControlType = ControlType_.TextBox_
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -52,7 +52,7 @@ Module IPSecurity_Dynamic_Set_MMPolicy 'to view netsh ipsecurity dynamic set mmp
                 .Index = 2
                 .NameText = "MMLifeTime"
                 .Switch = "mmlifetime="
-                .InputControlType = ControlType_.TextBox_
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -63,7 +63,7 @@ Module IPSecurity_Dynamic_Set_MMPolicy 'to view netsh ipsecurity dynamic set mmp
                 .Index = 3
                 .NameText = "SoftSAExpirationTime"
                 .Switch = "softsaexpirationtime="
-                .InputControlType = ControlType_.TextBox_
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -74,7 +74,7 @@ Module IPSecurity_Dynamic_Set_MMPolicy 'to view netsh ipsecurity dynamic set mmp
                 .Index = 4
                 .NameText = "MMSecMethods"
                 .Switch = "mmsecmethods="
-                .InputControlType = ControlType_.TextBox_
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 11

@@ -27,7 +27,7 @@ Module IPSecurity_Dynamic_Set_QMPolicy 'to view netsh ipsecurity dynamic set Qmp
                 .Index = 0
                 .NameText = "Name"
                 .Switch = "name="
-                .InputControlType = ControlType_.TextBox_
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -40,7 +40,7 @@ Module IPSecurity_Dynamic_Set_QMPolicy 'to view netsh ipsecurity dynamic set Qmp
                 .Index = 1
                 .NameText = "Soft"
                 .Switch = "soft="
-                .InputControlType = ControlType_.ComboBox_
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ' ReDim takes the upper bound, so 1 gives two entries. ComboBoxItems.Count has to
                 ' be kept equal to that length by hand.
                 ReDim .ComboBoxItems.Item(1)
@@ -57,7 +57,7 @@ Module IPSecurity_Dynamic_Set_QMPolicy 'to view netsh ipsecurity dynamic set Qmp
                 .Index = 2
                 .NameText = "PFSGroup"
                 .Switch = "pfsgroup="
-                .InputControlType = ControlType_.ComboBox_
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ' Upper bound 4 holds the five group choices, matching Count = 5 below.
                 ReDim .ComboBoxItems.Item(4)
                 .ComboBoxItems.Count = 5
@@ -75,7 +75,7 @@ Module IPSecurity_Dynamic_Set_QMPolicy 'to view netsh ipsecurity dynamic set Qmp
                 .Index = 3
                 .NameText = "QMSecMethods"
                 .Switch = "qmsecmethods="
-                .InputControlType = ControlType_.TextBox_
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

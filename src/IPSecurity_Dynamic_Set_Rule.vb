@@ -28,7 +28,7 @@ Module IPSecurity_Dynamic_Set_Rule 'to view netsh ipsecurity dynamic set rule he
                 .Index = 0
                 .NameText = "SourceAddr"
                 .Switch = "srcaddr="
-                .InputControlType = ControlType_.TextBox_
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -40,7 +40,7 @@ Module IPSecurity_Dynamic_Set_Rule 'to view netsh ipsecurity dynamic set rule he
                 .Index = 1
                 .NameText = "DestinationAddr"
                 .Switch = "dstaddr="
-                .InputControlType = ControlType_.TextBox_
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -52,7 +52,7 @@ Module IPSecurity_Dynamic_Set_Rule 'to view netsh ipsecurity dynamic set rule he
                 .Index = 2
                 .NameText = "MMPolicy"
                 .Switch = "mmpolicy="
-                .InputControlType = ControlType_.TextBox_
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -67,7 +67,7 @@ Module IPSecurity_Dynamic_Set_Rule 'to view netsh ipsecurity dynamic set rule he
                 .Index = 3
                 .NameText = "QMPolicy"
                 .Switch = "qmpolicy="
-                .InputControlType = ControlType_.TextBox_
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -80,7 +80,7 @@ Module IPSecurity_Dynamic_Set_Rule 'to view netsh ipsecurity dynamic set rule he
                 .Switch = "protocol="
                 ' This is the only item using the editable combo type, with five preset protocols.
                 ' Its switches are upper case, unlike the other lists.
-                .InputControlType = ControlType_.EditableComboBox_
+                .InputControlType = InputControlTypeEnum.EditableComboBox
                 ' Upper bound 4 gives five entries, so Count is 5.
                 ReDim .ComboBoxItems.Item(4)
                 .ComboBoxItems.Count = 5
@@ -100,7 +100,7 @@ Module IPSecurity_Dynamic_Set_Rule 'to view netsh ipsecurity dynamic set rule he
                 .Index = 5
                 .NameText = "SourcePort"
                 .Switch = "srcport="
-                .InputControlType = ControlType_.TextBox_
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -112,7 +112,7 @@ Module IPSecurity_Dynamic_Set_Rule 'to view netsh ipsecurity dynamic set rule he
                 .Index = 6
                 .NameText = "DestinationPort"
                 .Switch = "dstport="
-                .InputControlType = ControlType_.TextBox_
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -124,7 +124,7 @@ Module IPSecurity_Dynamic_Set_Rule 'to view netsh ipsecurity dynamic set rule he
                 .Index = 7
                 .NameText = "Mirrored"
                 .Switch = "mirrored="
-                .InputControlType = ControlType_.ComboBox_
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ' IsRequired is set here but not on Kerberos, which offers the same two values.
                 .IsRequired = True
                 ReDim .ComboBoxItems.Item(1)
@@ -140,7 +140,7 @@ Module IPSecurity_Dynamic_Set_Rule 'to view netsh ipsecurity dynamic set rule he
                 .Index = 8
                 .NameText = "ConnectionType"
                 .Switch = "conntype="
-                .InputControlType = ControlType_.ComboBox_
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .IsRequired = True
                 ' Upper bound 2 holds the three connection types.
                 ReDim .ComboBoxItems.Item(2)
@@ -158,7 +158,7 @@ Module IPSecurity_Dynamic_Set_Rule 'to view netsh ipsecurity dynamic set rule he
                 .Index = 9
                 .NameText = "ActionInbound"
                 .Switch = "actioninbound="
-                .InputControlType = ControlType_.ComboBox_
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ' Inbound and outbound carry the same three choices in separate arrays, so editing
                 ' one list leaves the other unchanged.
                 ReDim .ComboBoxItems.Item(2)
@@ -176,7 +176,7 @@ Module IPSecurity_Dynamic_Set_Rule 'to view netsh ipsecurity dynamic set rule he
                 .Index = 10
                 .NameText = "ActionOutbound"
                 .Switch = "actionoutbound="
-                .InputControlType = ControlType_.ComboBox_
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ReDim .ComboBoxItems.Item(2)
                 .ComboBoxItems.Count = 3
                 .ComboBoxItems.Item(0).NameText = "Permit" : .ComboBoxItems.Item(0).Switch = "permit"
@@ -191,7 +191,7 @@ Module IPSecurity_Dynamic_Set_Rule 'to view netsh ipsecurity dynamic set rule he
                 .Index = 11
                 .NameText = "SourceMask"
                 .Switch = "srcmask="
-                .InputControlType = ControlType_.TextBox_
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -202,7 +202,7 @@ Module IPSecurity_Dynamic_Set_Rule 'to view netsh ipsecurity dynamic set rule he
                 .Index = 12
                 .NameText = "DestinationMask"
                 .Switch = "dstmask="
-                .InputControlType = ControlType_.TextBox_
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -214,7 +214,7 @@ Module IPSecurity_Dynamic_Set_Rule 'to view netsh ipsecurity dynamic set rule he
                 .Index = 13
                 .NameText = "TunnelDstAddress"
                 .Switch = "tunneldstaddress="
-                .InputControlType = ControlType_.TextBox_
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -225,7 +225,7 @@ Module IPSecurity_Dynamic_Set_Rule 'to view netsh ipsecurity dynamic set rule he
                 .Index = 14
                 .NameText = "Kerberos"
                 .Switch = "kerberos="
-                .InputControlType = ControlType_.ComboBox_
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ReDim .ComboBoxItems.Item(1)
                 .ComboBoxItems.Count = 2
                 .ComboBoxItems.Item(0).NameText = "No" : .ComboBoxItems.Item(0).Switch = "no"
@@ -239,7 +239,7 @@ Module IPSecurity_Dynamic_Set_Rule 'to view netsh ipsecurity dynamic set rule he
                 .Index = 15
                 .NameText = "PresharedKey"
                 .Switch = "psk="
-                .InputControlType = ControlType_.TextBox_
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -250,7 +250,7 @@ Module IPSecurity_Dynamic_Set_Rule 'to view netsh ipsecurity dynamic set rule he
                 .Index = 16
                 .NameText = "RootCA"
                 .Switch = "rootca="
-                .InputControlType = ControlType_.TextBox_
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -49,7 +49,7 @@ Friend Module IPSecurity_Dynamic_Show_QMFilter
             ' name=all.
             .Item(0).NameText = "Name"
             .Item(0).Switch = "name="
-            .Item(0).InputControlType = modMain.InputControlType.ComboBox
+            .Item(0).InputControlType = InputControlTypeEnum.ComboBox
             ' ReDim takes the upper bound, not the size. Bound 0 gives one choice slot, which
             ' matches Count = 1 below, and the two must be changed together.
             ReDim .Item(0).ComboBoxItems.Item(0)
@@ -72,7 +72,7 @@ Friend Module IPSecurity_Dynamic_Show_QMFilter
             .Item(1).Switch = "type="
             ' This editable combo carries its own two choices, generic and specific, instead of
             ' the common yes/no list. Bound 1 matches Count = 2.
-            .Item(1).InputControlType = modMain.InputControlType.YesNoComboEditable
+            .Item(1).InputControlType = InputControlTypeEnum.EditableComboBox
             .Item(1).QuoteIfSpace = True
             ReDim .Item(1).ComboBoxItems.Item(1)
             .Item(1).ComboBoxItems.Count = 2
@@ -88,7 +88,7 @@ Friend Module IPSecurity_Dynamic_Show_QMFilter
             .Item(2).Index = 2
             .Item(2).NameText = "SourceAddress"
             .Item(2).Switch = "srcaddr="
-            .Item(2).InputControlType = modMain.InputControlType.TextBox
+            .Item(2).InputControlType = InputControlTypeEnum.TextBox
             .Item(2).QuoteIfSpace = True
             .Item(2).ConcatenateTextValueToPrevText = True
             .Item(2).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -98,7 +98,7 @@ Friend Module IPSecurity_Dynamic_Show_QMFilter
             .Item(3).Index = 3
             .Item(3).NameText = "SourceMask"
             .Item(3).Switch = "srcmask="
-            .Item(3).InputControlType = modMain.InputControlType.TextBox
+            .Item(3).InputControlType = InputControlTypeEnum.TextBox
             .Item(3).QuoteIfSpace = True
             .Item(3).ConcatenateTextValueToPrevText = True
             .Item(3).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -108,7 +108,7 @@ Friend Module IPSecurity_Dynamic_Show_QMFilter
             .Item(4).Index = 4
             .Item(4).NameText = "DestinationAddress"
             .Item(4).Switch = "dstaddr="
-            .Item(4).InputControlType = modMain.InputControlType.TextBox
+            .Item(4).InputControlType = InputControlTypeEnum.TextBox
             .Item(4).QuoteIfSpace = True
             .Item(4).ConcatenateTextValueToPrevText = True
             .Item(4).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -118,7 +118,7 @@ Friend Module IPSecurity_Dynamic_Show_QMFilter
             .Item(5).Index = 5
             .Item(5).NameText = "DestinationMask"
             .Item(5).Switch = "dstmask="
-            .Item(5).InputControlType = modMain.InputControlType.TextBox
+            .Item(5).InputControlType = InputControlTypeEnum.TextBox
             .Item(5).QuoteIfSpace = True
             .Item(5).ConcatenateTextValueToPrevText = True
             .Item(5).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -128,7 +128,7 @@ Friend Module IPSecurity_Dynamic_Show_QMFilter
             .Item(6).Index = 6
             .Item(6).NameText = "Protocol"
             .Item(6).Switch = "protocol="
-            .Item(6).InputControlType = modMain.InputControlType.ComboBox
+            .Item(6).InputControlType = InputControlTypeEnum.ComboBox
             ' Upper bound 4 gives five protocol slots, matching Count = 5. The protocol switch
             ' text is upper case, while the type and action choices are lower case.
             ReDim .Item(6).ComboBoxItems.Item(4)
@@ -152,7 +152,7 @@ Friend Module IPSecurity_Dynamic_Show_QMFilter
             .Item(7).Index = 7
             .Item(7).NameText = "SourcePort"
             .Item(7).Switch = "srcport="
-            .Item(7).InputControlType = modMain.InputControlType.TextBox
+            .Item(7).InputControlType = InputControlTypeEnum.TextBox
             .Item(7).QuoteIfSpace = True
             .Item(7).ConcatenateTextValueToPrevText = True
             .Item(7).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -162,7 +162,7 @@ Friend Module IPSecurity_Dynamic_Show_QMFilter
             .Item(8).Index = 8
             .Item(8).NameText = "DestinationPort"
             .Item(8).Switch = "dstport="
-            .Item(8).InputControlType = modMain.InputControlType.TextBox
+            .Item(8).InputControlType = InputControlTypeEnum.TextBox
             .Item(8).QuoteIfSpace = True
             .Item(8).ConcatenateTextValueToPrevText = True
             .Item(8).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -172,7 +172,7 @@ Friend Module IPSecurity_Dynamic_Show_QMFilter
             .Item(9).Index = 9
             .Item(9).NameText = "ActionInbound"
             .Item(9).Switch = "actioninbound="
-            .Item(9).InputControlType = modMain.InputControlType.YesNoComboEditable
+            .Item(9).InputControlType = InputControlTypeEnum.EditableComboBox
             ' Bound 2 gives the three action choices, matching Count = 3. The same list is
             ' repeated for ActionOutbound, so a change here must be made there too.
             ReDim .Item(9).ComboBoxItems.Item(2)
@@ -191,7 +191,7 @@ Friend Module IPSecurity_Dynamic_Show_QMFilter
             .Item(10).Index = 10
             .Item(10).NameText = "ActionOutbound"
             .Item(10).Switch = "actionoutbound="
-            .Item(10).InputControlType = modMain.InputControlType.YesNoComboEditable
+            .Item(10).InputControlType = InputControlTypeEnum.EditableComboBox
             ReDim .Item(10).ComboBoxItems.Item(2)
             .Item(10).ComboBoxItems.Count = 3
             .Item(10).ComboBoxItems.Item(0).NameText = "Permit"
@@ -208,7 +208,7 @@ Friend Module IPSecurity_Dynamic_Show_QMFilter
             .Item(11).Index = 11
             .Item(11).NameText = "ResolveDNS"
             .Item(11).Switch = "resolvedns="
-            .Item(11).InputControlType = modMain.InputControlType.YesNoComboEditable
+            .Item(11).InputControlType = InputControlTypeEnum.EditableComboBox
             .Item(11).QuoteIfSpace = True
             ' Takes the common yesNoCombO_ list instead of building one, so no ReDim or Count is
             ' set for this row.
@@ -224,8 +224,8 @@ Friend Module IPSecurity_Dynamic_Show_QMFilter
             ' the path follows it, for example "> filters.txt". The save-file dialog supplies that
             ' path.
             .Item(12).Switch = "> "
-            .Item(12).InputControlType = modMain.InputControlType.TextBox
-            .Item(12).BrowseDialogType = modMain.BrowseDialogTypes.SaveFile
+            .Item(12).InputControlType = InputControlTypeEnum.TextBox
+            .Item(12).BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
             .Item(12).QuoteIfSpace = True
             .Item(12).ConcatenateTextValueToPrevText = True
             ' The output row uses colour group 2, which sets it apart from the filter options in

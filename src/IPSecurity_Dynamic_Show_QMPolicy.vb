@@ -45,7 +45,7 @@ Friend Module IPSecurity_Dynamic_Show_QMPolicy
             .Item(0).Index = 0
             .Item(0).NameText = "Name"
             .Item(0).Switch = "name="
-            .Item(0).InputControlType = modMain.InputControlType.ComboBox
+            .Item(0).InputControlType = InputControlTypeEnum.ComboBox
             ' Bound 0 gives the single "All" choice, matching Count = 1 on the next line.
             ReDim .Item(0).ComboBoxItems.Item(0)
             .Item(0).ComboBoxItems.Count = 1
@@ -63,8 +63,8 @@ Friend Module IPSecurity_Dynamic_Show_QMPolicy
             ' Redirection switch with a trailing space, for example "> policy.txt". In this list
             ' the output row stays in colour group 1.
             .Item(1).Switch = "> "
-            .Item(1).InputControlType = modMain.InputControlType.TextBox
-            .Item(1).BrowseDialogType = modMain.BrowseDialogTypes.SaveFile
+            .Item(1).InputControlType = InputControlTypeEnum.TextBox
+            .Item(1).BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
             .Item(1).QuoteIfSpace = True
             .Item(1).ConcatenateTextValueToPrevText = True
             .Item(1).PermanentBgColor = globalItemGroup_1_BackgroundColoR_

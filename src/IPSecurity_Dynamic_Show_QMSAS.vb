@@ -47,7 +47,7 @@ Friend Module IPSecurity_Dynamic_Show_QMSAS
             ' the word stands alone in the command instead of forming a name=value pair.
             .Item(0).NameText = "All"
             .Item(0).Switch = "all"
-            .Item(0).InputControlType = modMain.InputControlType.ToggleButtonCheckBox
+            .Item(0).InputControlType = InputControlTypeEnum.CheckBox
             .Item(0).QuoteIfSpace = True
             ' ExclusiveList is set only on this row in this list. Keep its text exactly as
             ' written.
@@ -60,7 +60,7 @@ Friend Module IPSecurity_Dynamic_Show_QMSAS
             .Item(1).Index = 1
             .Item(1).NameText = "SourceAddress"
             .Item(1).Switch = "srcaddr="
-            .Item(1).InputControlType = modMain.InputControlType.TextBox
+            .Item(1).InputControlType = InputControlTypeEnum.TextBox
             .Item(1).QuoteIfSpace = True
             .Item(1).ConcatenateTextValueToPrevText = True
             .Item(1).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -70,7 +70,7 @@ Friend Module IPSecurity_Dynamic_Show_QMSAS
             .Item(2).Index = 2
             .Item(2).NameText = "DestinationAddress"
             .Item(2).Switch = "dstaddr="
-            .Item(2).InputControlType = modMain.InputControlType.TextBox
+            .Item(2).InputControlType = InputControlTypeEnum.TextBox
             .Item(2).QuoteIfSpace = True
             .Item(2).ConcatenateTextValueToPrevText = True
             .Item(2).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -80,7 +80,7 @@ Friend Module IPSecurity_Dynamic_Show_QMSAS
             .Item(3).Index = 3
             .Item(3).NameText = "Protocol"
             .Item(3).Switch = "protocol="
-            .Item(3).InputControlType = modMain.InputControlType.ComboBox
+            .Item(3).InputControlType = InputControlTypeEnum.ComboBox
             ' Bound 4 holds the five protocol choices, matching Count = 5.
             ReDim .Item(3).ComboBoxItems.Item(4)
             .Item(3).ComboBoxItems.Count = 5
@@ -103,7 +103,7 @@ Friend Module IPSecurity_Dynamic_Show_QMSAS
             .Item(4).Index = 4
             .Item(4).NameText = "Format"
             .Item(4).Switch = "format="
-            .Item(4).InputControlType = modMain.InputControlType.YesNoComboEditable
+            .Item(4).InputControlType = InputControlTypeEnum.EditableComboBox
             .Item(4).QuoteIfSpace = True
             ' Bound 1 holds the two format choices, list and table, matching Count = 2. The value
             ' joins the switch, for example format=table.
@@ -121,7 +121,7 @@ Friend Module IPSecurity_Dynamic_Show_QMSAS
             .Item(5).Index = 5
             .Item(5).NameText = "ResolveDNS"
             .Item(5).Switch = "resolvedns="
-            .Item(5).InputControlType = modMain.InputControlType.YesNoComboEditable
+            .Item(5).InputControlType = InputControlTypeEnum.EditableComboBox
             .Item(5).QuoteIfSpace = True
             ' Uses the common yesNoCombO_ list, so there is no local ReDim or Count for this row.
             .Item(5).ComboBoxItems = yesNoCombO_
@@ -135,8 +135,8 @@ Friend Module IPSecurity_Dynamic_Show_QMSAS
             ' Redirection with a trailing space, for example "> sas.txt", with the path taken from
             ' the save-file dialog. In this list the output row stays in colour group 1.
             .Item(6).Switch = "> "
-            .Item(6).InputControlType = modMain.InputControlType.TextBox
-            .Item(6).BrowseDialogType = modMain.BrowseDialogTypes.SaveFile
+            .Item(6).InputControlType = InputControlTypeEnum.TextBox
+            .Item(6).BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
             .Item(6).QuoteIfSpace = True
             .Item(6).ConcatenateTextValueToPrevText = True
             .Item(6).PermanentBgColor = globalItemGroup_1_BackgroundColoR_

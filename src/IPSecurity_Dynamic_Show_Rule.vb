@@ -45,7 +45,7 @@ Friend Module IPSecurity_Dynamic_Show_Rule
             .Item(0).NameText = "Type"
             ' The value joins the switch as one token, for example type=tunnel.
             .Item(0).Switch = "type="
-            .Item(0).InputControlType = modMain.InputControlType.YesNoComboEditable
+            .Item(0).InputControlType = InputControlTypeEnum.EditableComboBox
             .Item(0).QuoteIfSpace = True
             ' Bound 1 gives the transport and tunnel choices. Count must stay 2 to match.
             ReDim .Item(0).ComboBoxItems.Item(1)
@@ -62,7 +62,7 @@ Friend Module IPSecurity_Dynamic_Show_Rule
             .Item(1).Index = 1
             .Item(1).NameText = "SourceAddress"
             .Item(1).Switch = "srcaddr="
-            .Item(1).InputControlType = modMain.InputControlType.TextBox
+            .Item(1).InputControlType = InputControlTypeEnum.TextBox
             .Item(1).QuoteIfSpace = True
             .Item(1).ConcatenateTextValueToPrevText = True
             .Item(1).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -72,7 +72,7 @@ Friend Module IPSecurity_Dynamic_Show_Rule
             .Item(2).Index = 2
             .Item(2).NameText = "SourceMask"
             .Item(2).Switch = "srcmask="
-            .Item(2).InputControlType = modMain.InputControlType.TextBox
+            .Item(2).InputControlType = InputControlTypeEnum.TextBox
             .Item(2).QuoteIfSpace = True
             .Item(2).ConcatenateTextValueToPrevText = True
             .Item(2).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -84,7 +84,7 @@ Friend Module IPSecurity_Dynamic_Show_Rule
             .Item(3).Index = 3
             .Item(3).NameText = "DestinationAddress"
             .Item(3).Switch = "dstaddr="
-            .Item(3).InputControlType = modMain.InputControlType.TextBox
+            .Item(3).InputControlType = InputControlTypeEnum.TextBox
             .Item(3).QuoteIfSpace = True
             .Item(3).ConcatenateTextValueToPrevText = True
             .Item(3).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -94,7 +94,7 @@ Friend Module IPSecurity_Dynamic_Show_Rule
             .Item(4).Index = 4
             .Item(4).NameText = "DestinationMask"
             .Item(4).Switch = "dstmask="
-            .Item(4).InputControlType = modMain.InputControlType.TextBox
+            .Item(4).InputControlType = InputControlTypeEnum.TextBox
             .Item(4).QuoteIfSpace = True
             .Item(4).ConcatenateTextValueToPrevText = True
             .Item(4).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -104,7 +104,7 @@ Friend Module IPSecurity_Dynamic_Show_Rule
             .Item(5).Index = 5
             .Item(5).NameText = "Protocol"
             .Item(5).Switch = "protocol="
-            .Item(5).InputControlType = modMain.InputControlType.ComboBox
+            .Item(5).InputControlType = InputControlTypeEnum.ComboBox
             ' Bound 4 holds the five protocol choices, matching Count = 5.
             ReDim .Item(5).ComboBoxItems.Item(4)
             .Item(5).ComboBoxItems.Count = 5
@@ -127,7 +127,7 @@ Friend Module IPSecurity_Dynamic_Show_Rule
             .Item(6).Index = 6
             .Item(6).NameText = "SourcePort"
             .Item(6).Switch = "srcport="
-            .Item(6).InputControlType = modMain.InputControlType.TextBox
+            .Item(6).InputControlType = InputControlTypeEnum.TextBox
             .Item(6).QuoteIfSpace = True
             .Item(6).ConcatenateTextValueToPrevText = True
             .Item(6).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -137,7 +137,7 @@ Friend Module IPSecurity_Dynamic_Show_Rule
             .Item(7).Index = 7
             .Item(7).NameText = "DestinationPort"
             .Item(7).Switch = "dstport="
-            .Item(7).InputControlType = modMain.InputControlType.TextBox
+            .Item(7).InputControlType = InputControlTypeEnum.TextBox
             .Item(7).QuoteIfSpace = True
             .Item(7).ConcatenateTextValueToPrevText = True
             .Item(7).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -147,7 +147,7 @@ Friend Module IPSecurity_Dynamic_Show_Rule
             .Item(8).Index = 8
             .Item(8).NameText = "ActionInbound"
             .Item(8).Switch = "actioninbound="
-            .Item(8).InputControlType = modMain.InputControlType.YesNoComboEditable
+            .Item(8).InputControlType = InputControlTypeEnum.EditableComboBox
             ' Bound 2 gives the three action choices, matching Count = 3. The same list is built
             ' again for ActionOutbound.
             ReDim .Item(8).ComboBoxItems.Item(2)
@@ -166,7 +166,7 @@ Friend Module IPSecurity_Dynamic_Show_Rule
             .Item(9).Index = 9
             .Item(9).NameText = "ActionOutbound"
             .Item(9).Switch = "actionoutbound="
-            .Item(9).InputControlType = modMain.InputControlType.YesNoComboEditable
+            .Item(9).InputControlType = InputControlTypeEnum.EditableComboBox
             ReDim .Item(9).ComboBoxItems.Item(2)
             .Item(9).ComboBoxItems.Count = 3
             .Item(9).ComboBoxItems.Item(0).NameText = "Permit"
@@ -183,7 +183,7 @@ Friend Module IPSecurity_Dynamic_Show_Rule
             .Item(10).Index = 10
             .Item(10).NameText = "ResolveDNS"
             .Item(10).Switch = "resolvedns="
-            .Item(10).InputControlType = modMain.InputControlType.YesNoComboEditable
+            .Item(10).InputControlType = InputControlTypeEnum.EditableComboBox
             .Item(10).QuoteIfSpace = True
             ' Uses the common yesNoCombO_ list, so no ReDim or Count is set here.
             .Item(10).ComboBoxItems = yesNoCombO_
@@ -197,8 +197,8 @@ Friend Module IPSecurity_Dynamic_Show_Rule
             ' Redirection switch with a trailing space, for example "> rules.txt", with the path
             ' from the save-file dialog.
             .Item(11).Switch = "> "
-            .Item(11).InputControlType = modMain.InputControlType.TextBox
-            .Item(11).BrowseDialogType = modMain.BrowseDialogTypes.SaveFile
+            .Item(11).InputControlType = InputControlTypeEnum.TextBox
+            .Item(11).BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
             .Item(11).QuoteIfSpace = True
             .Item(11).ConcatenateTextValueToPrevText = True
             ' Colour group 2 sets the output row apart from the rule options in group 1.

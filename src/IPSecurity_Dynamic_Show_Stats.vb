@@ -45,7 +45,7 @@ Friend Module IPSecurity_Dynamic_Show_Stats
             .Item(0).NameText = "Type"
             ' The value joins the switch as one token, for example type=ike.
             .Item(0).Switch = "type="
-            .Item(0).InputControlType = modMain.InputControlType.YesNoComboEditable
+            .Item(0).InputControlType = InputControlTypeEnum.EditableComboBox
             .Item(0).QuoteIfSpace = True
             ' Bound 2 gives the three choices all, ike and ipsec, matching Count = 3.
             ReDim .Item(0).ComboBoxItems.Item(2)
@@ -64,8 +64,8 @@ Friend Module IPSecurity_Dynamic_Show_Stats
             .Item(1).Index = 1
             .Item(1).NameText = "OutputToFile"
             .Item(1).Switch = "> "
-            .Item(1).InputControlType = modMain.InputControlType.TextBox
-            .Item(1).BrowseDialogType = modMain.BrowseDialogTypes.SaveFile
+            .Item(1).InputControlType = InputControlTypeEnum.TextBox
+            .Item(1).BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
             .Item(1).QuoteIfSpace = True
             .Item(1).ConcatenateTextValueToPrevText = True
             ' Colour group 2 separates the output row from the Type row in group 1.

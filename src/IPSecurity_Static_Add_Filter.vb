@@ -25,7 +25,7 @@ Module IPSecurity_Static_Add_Filter
                 ' filterlist=Servers, or filterlist="Web Servers" once QuoteIfSpace quotes a value
                 ' containing a space.
                 .Switch = "filterlist="
-                .InputControlType = InputControlTypeList.textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 ' FilterList, SourceAddress and DestinationAddress are the only required entries;
                 ' the masks, ports, protocol and description are optional.
@@ -41,7 +41,7 @@ Module IPSecurity_Static_Add_Filter
                 .Index = 1
                 .NameText = "SourceAddress"
                 .Switch = "srcaddr="
-                .InputControlType = InputControlTypeList.textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -54,7 +54,7 @@ Module IPSecurity_Static_Add_Filter
                 .Index = 2
                 .NameText = "SourceMask"
                 .Switch = "srcmask="
-                .InputControlType = InputControlTypeList.textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -65,7 +65,7 @@ Module IPSecurity_Static_Add_Filter
                 .Index = 3
                 .NameText = "DestinationAddress"
                 .Switch = "dstaddr="
-                .InputControlType = InputControlTypeList.textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -78,7 +78,7 @@ Module IPSecurity_Static_Add_Filter
                 .Index = 4
                 .NameText = "DestinationMask"
                 .Switch = "dstmask="
-                .InputControlType = InputControlTypeList.textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -90,7 +90,7 @@ Module IPSecurity_Static_Add_Filter
                 .Index = 5
                 .NameText = "Description"
                 .Switch = "description="
-                .InputControlType = InputControlTypeList.textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -104,7 +104,7 @@ Module IPSecurity_Static_Add_Filter
                 .Switch = "protocol="
                 ' DropDown rather than the DropDownList used by Mirrored, so the protocol text is
                 ' not limited to the five listed choices.
-                .InputControlType = InputControlTypeList.comboboxDropDown
+                .InputControlType = InputControlTypeEnum.EditableComboBox
                 ' Upper bound 4 gives the five protocols counted below. Their switch values are
                 ' uppercase, for example protocol=TCP.
                 .ComboBoxItems.Item = New Form1.MyComboBoxItemStruct(4) {}
@@ -135,7 +135,7 @@ Module IPSecurity_Static_Add_Filter
                 .Index = 7
                 .NameText = "Mirrored"
                 .Switch = "mirrored="
-                .InputControlType = InputControlTypeList.comboboxDropDownList
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ' The yes/no choices come from the shared yesNoCombO_, which the FilterAction list
                 ' also uses.
                 .ComboBoxItems = yesNoCombO_
@@ -150,7 +150,7 @@ Module IPSecurity_Static_Add_Filter
                 .Index = 8
                 .NameText = "SourcePort"
                 .Switch = "srcport="
-                .InputControlType = InputControlTypeList.textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -162,7 +162,7 @@ Module IPSecurity_Static_Add_Filter
                 .Index = 9
                 .NameText = "DestinationPort"
                 .Switch = "dstport="
-                .InputControlType = InputControlTypeList.textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

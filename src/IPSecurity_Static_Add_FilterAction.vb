@@ -16,7 +16,7 @@ Module IPSecurity_Static_Add_FilterAction
                 .Index = 0
                 .NameText = "Name"
                 .Switch = "name="
-                .InputControlType = InputControlTypeList.textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 ' Name is the only required entry in this list.
                 .IsRequired = True
@@ -30,7 +30,7 @@ Module IPSecurity_Static_Add_FilterAction
                 .Index = 1
                 .NameText = "Description"
                 .Switch = "description="
-                .InputControlType = InputControlTypeList.textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -41,7 +41,7 @@ Module IPSecurity_Static_Add_FilterAction
                 .Index = 2
                 .NameText = "QMPFS"
                 .Switch = "qmpfs="
-                .InputControlType = InputControlTypeList.comboboxDropDownList
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .QuoteIfSpace = True
                 .ComboBoxItems = yesNoCombO_
                 .ConcatenateTextValueToPrevText = True
@@ -54,7 +54,7 @@ Module IPSecurity_Static_Add_FilterAction
                 .Index = 3
                 .NameText = "InPass"
                 .Switch = "inpass="
-                .InputControlType = InputControlTypeList.comboboxDropDownList
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .QuoteIfSpace = True
                 .ComboBoxItems = yesNoCombO_
                 .ConcatenateTextValueToPrevText = True
@@ -67,7 +67,7 @@ Module IPSecurity_Static_Add_FilterAction
                 .Index = 4
                 .NameText = "Soft"
                 .Switch = "soft="
-                .InputControlType = InputControlTypeList.comboboxDropDownList
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ' Soft, QMPFS and InPass all take their choices from yesNoCombO_, the same list
                 ' the Filter entry Mirrored uses.
                 .ComboBoxItems = yesNoCombO_
@@ -81,7 +81,7 @@ Module IPSecurity_Static_Add_FilterAction
                 .Index = 5
                 .NameText = "Action"
                 .Switch = "action="
-                .InputControlType = InputControlTypeList.comboboxDropDownList
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ' Three actions, upper bound 2. The switch values are lowercase, for example
                 ' action=block.
                 .ComboBoxItems.Item = New Form1.MyComboBoxItemStruct(2) {}
@@ -107,7 +107,7 @@ Module IPSecurity_Static_Add_FilterAction
                 .Switch = "qmsecmethods="
                 ' Free text with no list of choices, and unlike the other text entries it has no
                 ' QuoteIfSpace.
-                .InputControlType = InputControlTypeList.textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 13

@@ -21,7 +21,7 @@ Module IPSecurity_Static_Add_FilterList
                 .Index = 0
                 .NameText = "Name"
                 .Switch = "name="
-                .InputControlType = InputControlTypeList.textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -33,7 +33,7 @@ Module IPSecurity_Static_Add_FilterList
                 .Index = 1
                 .NameText = "Description"
                 .Switch = "description="
-                .InputControlType = InputControlTypeList.textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -41,7 +41,7 @@ Module RemoteAccess_IP_Add_Range
             ' The '=' is part of the switch string, so the value typed into the box does not
             ' carry it.
             .Switch = "from="
-            .InputControlType = Form1.InputControlTypeEnum.InputTextBox
+            .InputControlType = Form1.InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -55,7 +55,7 @@ Module RemoteAccess_IP_Add_Range
             .Index = 1
             .NameText = "To"
             .Switch = "to="
-            .InputControlType = Form1.InputControlTypeEnum.InputTextBox
+            .InputControlType = Form1.InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -102,7 +102,7 @@ Module RemoteAccess_IP_Add
         With MyListView.Item(0)
             .NameText = "Range"
             .Switch = "range"
-            .SyntaxID = Form1.SyntaxIDEnum.listviewitem
+            .SyntaxID = structures.synTaxIDenum.listviewitem
             .Index = 0
 
             ' Building this menu also builds the whole range sublist, so any change to that
@@ -140,7 +140,7 @@ Module RemoteAccess_IP_Delete_Range
             .Index = 0
             .NameText = "From"
             .Switch = "from="
-            .InputControlType = Form1.InputControlTypeEnum.InputTextBox
+            .InputControlType = Form1.InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -152,7 +152,7 @@ Module RemoteAccess_IP_Delete_Range
             .Index = 1
             .NameText = "To"
             .Switch = "to="
-            .InputControlType = Form1.InputControlTypeEnum.InputTextBox
+            .InputControlType = Form1.InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -197,7 +197,7 @@ Module RemoteAccess_IP_Delete
         With MyListView.Item(0)
             .NameText = "Range"
             .Switch = "range"
-            .SyntaxID = Form1.SyntaxIDEnum.listviewitem
+            .SyntaxID = structures.synTaxIDenum.listviewitem
             .Index = 0
 
             .SubListviewItems = InitializeNetshRemoteAccessIPDeleteRangeData()
@@ -206,7 +206,7 @@ Module RemoteAccess_IP_Delete
         With MyListView.Item(1)
             .NameText = "Pool"
             .Switch = "pool"
-            .SyntaxID = Form1.SyntaxIDEnum.listviewitem
+            .SyntaxID = structures.synTaxIDenum.listviewitem
             .Index = 1
             .ExecuteOnDBLClick = True
             ' Pool gets no SubListviewItems. IsLeaf with ExecuteOnDBLClick marks it as a
@@ -250,7 +250,7 @@ Module RemoteAccess_IP_Dump
             ' entered as C:\ras.txt therefore reads "> C:\ras.txt" after the command.
             .Switch = "> "
             ' Not marked IsRequired, so dump can be built without a file.
-            .InputControlType = Form1.InputControlTypeEnum.InputTextBox
+            .InputControlType = Form1.InputControlTypeEnum.TextBox
             .BrowseDialogType = 2
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
@@ -297,7 +297,7 @@ Module RemoteAccess_IP_Set_Access
             .Index = 0
             .NameText = "Mode"
             .Switch = "mode="
-            .InputControlType = Form1.InputControlTypeEnum.InputComboBox
+            .InputControlType = Form1.InputControlTypeEnum.ComboBox
             .QuoteIfSpace = True
             ' Combo entries follow the same sizing rule as the items: upper bound 1 for Count
             ' 2. NameText is the label and Switch the word placed after mode=.
@@ -351,7 +351,7 @@ Module RemoteAccess_IP_Set_AddrAssign
             .Index = 0
             .NameText = "Method"
             .Switch = "method="
-            .InputControlType = Form1.InputControlTypeEnum.InputComboBox
+            .InputControlType = Form1.InputControlTypeEnum.ComboBox
             .QuoteIfSpace = True
             ReDim .ComboBoxItems.Item(1)
             .ComboBoxItems.Count = 2
@@ -404,7 +404,7 @@ Module RemoteAccess_IP_Set_AddrRequest
             .Index = 0
             .NameText = "mode"
             .Switch = "mode="
-            .InputControlType = Form1.InputControlTypeEnum.InputComboBox
+            .InputControlType = Form1.InputControlTypeEnum.ComboBox
             .QuoteIfSpace = True
             ReDim .ComboBoxItems.Item(1)
             .ComboBoxItems.Count = 2
@@ -456,7 +456,7 @@ Module RemoteAccess_IP_Set_BroadcastNameResolution
             .Index = 0
             .NameText = "mode"
             .Switch = "mode="
-            .InputControlType = Form1.InputControlTypeEnum.InputComboBox
+            .InputControlType = Form1.InputControlTypeEnum.ComboBox
             .QuoteIfSpace = True
             .IsRequired = True
             ' Reuses the shared enabled/disabled entries instead of filling ComboBoxItems
@@ -506,7 +506,7 @@ Module RemoteAccess_IP_Set_Negotiation
             .Index = 0
             .NameText = "mode"
             .Switch = "mode="
-            .InputControlType = Form1.InputControlTypeEnum.InputComboBox
+            .InputControlType = Form1.InputControlTypeEnum.ComboBox
             .QuoteIfSpace = True
             ReDim .ComboBoxItems.Item(1)
             .ComboBoxItems.Count = 2

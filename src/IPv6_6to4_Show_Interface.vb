@@ -20,7 +20,7 @@ Module IPv6_6to4_Show_Interface
                 .Index = 0
                 .NameText = "Name"
                 .Switch = "name="
-                .InputControlType = Form1.MyListviewItemStruct.ControlType.TextBox
+                .InputControlType = Form1.InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 ' The typed text is joined to "name=", quoted when it holds a space.
                 .ConcatenateTextValueToPrevText = True

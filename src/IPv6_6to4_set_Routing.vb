@@ -21,7 +21,7 @@ Module IPv6_6to4_set_Routing
                 .Index = 0
                 .NameText = "Routing"
                 .Switch = "routing="
-                .InputControlType = Form1.MyListviewItemStruct.ControlType.ComboBox
+                .InputControlType = Form1.InputControlTypeEnum.ComboBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -48,7 +48,7 @@ Module IPv6_6to4_set_Routing
                 .Index = 1
                 .NameText = "SiteLocals"
                 .Switch = "sitelocals="
-                .InputControlType = Form1.MyListviewItemStruct.ControlType.ComboBox
+                .InputControlType = Form1.InputControlTypeEnum.ComboBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -21,7 +21,7 @@ Module IPv6_6to4_set_State
                 .Index = 0
                 .NameText = "State"
                 .Switch = "state="
-                .InputControlType = Form1.MyListviewItemStruct.ControlType.ComboBox
+                .InputControlType = Form1.InputControlTypeEnum.ComboBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -47,7 +47,7 @@ Module IPv6_6to4_set_State
                 .Index = 1
                 .NameText = "UndoOnStop"
                 .Switch = "undoonstop="
-                .InputControlType = Form1.MyListviewItemStruct.ControlType.ComboBox
+                .InputControlType = Form1.InputControlTypeEnum.ComboBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -21,7 +21,7 @@ Module IPv6_IPv6_Add_6over4Tunnel
             .Index = 0
             .NameText = "Interface"
             .Switch = "interface="
-            .InputControlType = Form1.MyControlType.ControlContainsText
+            .InputControlType = Form1.InputControlTypeEnum.TextBox
             ' Interface names can contain spaces, and an unquoted space would split the value into
             ' two arguments.
             .QuoteIfSpace = True
@@ -39,7 +39,7 @@ Module IPv6_IPv6_Add_6over4Tunnel
             .Index = 1
             .NameText = "LocalIPv4Addr"
             .Switch = "localaddress="
-            .InputControlType = Form1.MyControlType.ControlContainsText
+            .InputControlType = Form1.InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -53,7 +53,7 @@ Module IPv6_IPv6_Add_6over4Tunnel
             .Index = 2
             .NameText = "Store"
             .Switch = "store="
-            .InputControlType = Form1.MyControlType.ControlIsCombobox
+            .InputControlType = Form1.InputControlTypeEnum.ComboBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_

@@ -22,7 +22,7 @@ Module IPv6_IPv6_Add_Address
             .Index = 0
             .NameText = "Interface"
             .Switch = "interface="
-            .InputControlType = Form1.MyControlType.ControlContainsText
+            .InputControlType = Form1.InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             ' Interface and address are the only required fields. Type, both lifetimes and Store
             ' may be left out.
@@ -38,7 +38,7 @@ Module IPv6_IPv6_Add_Address
             .NameText = "LocalIPv4Addr"
             ' The shown name is LocalIPv4Addr, but the value is written after "address=".
             .Switch = "address="
-            .InputControlType = Form1.MyControlType.ControlContainsText
+            .InputControlType = Form1.InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .IsRequired = True
@@ -50,7 +50,7 @@ Module IPv6_IPv6_Add_Address
             .Index = 2
             .NameText = "Type"
             .Switch = "type="
-            .InputControlType = Form1.MyControlType.ControlIsCombobox
+            .InputControlType = Form1.InputControlTypeEnum.ComboBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
 
@@ -73,7 +73,7 @@ Module IPv6_IPv6_Add_Address
 
             ' Both lifetimes are free text, and nothing at this level checks their format or
             ' range.
-            .InputControlType = Form1.MyControlType.ControlContainsText
+            .InputControlType = Form1.InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
 
@@ -86,7 +86,7 @@ Module IPv6_IPv6_Add_Address
             .Index = 4
             .NameText = "PreferredLifeTime"
             .Switch = "preferredlifetime="
-            .InputControlType = Form1.MyControlType.ControlContainsText
+            .InputControlType = Form1.InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
 
@@ -99,7 +99,7 @@ Module IPv6_IPv6_Add_Address
             .Index = 5
             .NameText = "Store"
             .Switch = "store="
-            .InputControlType = Form1.MyControlType.ControlIsCombobox
+            .InputControlType = Form1.InputControlTypeEnum.ComboBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
 

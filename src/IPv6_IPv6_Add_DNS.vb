@@ -28,7 +28,7 @@ Module IPv6_IPv6_Add_DNS
                 .Index = 0
                 .NameText = "Interface"
                 .Switch = "interface="
-                .InputControlType = globalENUMS.InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -41,7 +41,7 @@ Module IPv6_IPv6_Add_DNS
                 .Index = 1
                 .NameText = "Address"
                 .Switch = "address="
-                .InputControlType = globalENUMS.InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -53,7 +53,7 @@ Module IPv6_IPv6_Add_DNS
                 .Index = 2
                 .NameText = "Index"
                 .Switch = "index="
-                .InputControlType = globalENUMS.InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True

@@ -27,7 +27,7 @@ Module IPv6_IPv6_Add_PrefixPolicy
                 .Index = 0
                 .NameText = "Prefix"
                 .Switch = "prefix="
-                .InputControlType = globalENUMS.InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -39,7 +39,7 @@ Module IPv6_IPv6_Add_PrefixPolicy
                 .Index = 1
                 .NameText = "Precedence"
                 .Switch = "precedence="
-                .InputControlType = globalENUMS.InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -51,7 +51,7 @@ Module IPv6_IPv6_Add_PrefixPolicy
                 .Index = 2
                 .NameText = "Label"
                 .Switch = "label="
-                .InputControlType = globalENUMS.InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -65,7 +65,7 @@ Module IPv6_IPv6_Add_PrefixPolicy
                 .Switch = "store="
                 ' Store is a fixed choice rather than free text. Unlike the three text fields
                 ' above, it sets no IsRequired.
-                .InputControlType = globalENUMS.InputControlType.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_

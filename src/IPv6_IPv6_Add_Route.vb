@@ -27,7 +27,7 @@ Module IPv6_IPv6_Add_Route
                 .Index = 0
                 .NameText = "Prefix"
                 .Switch = "prefix="
-                .InputControlType = globalENUMS.InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -39,7 +39,7 @@ Module IPv6_IPv6_Add_Route
                 .Index = 1
                 .NameText = "Interface"
                 .Switch = "interface="
-                .InputControlType = globalENUMS.InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -53,7 +53,7 @@ Module IPv6_IPv6_Add_Route
                 ' From NextHop onward, no entry sets IsRequired, so only Prefix and Interface are
                 ' required.
                 .Switch = "nexthop="
-                .InputControlType = globalENUMS.InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -64,7 +64,7 @@ Module IPv6_IPv6_Add_Route
                 .Index = 3
                 .NameText = "SitePrefixLength"
                 .Switch = "siteprefixlength="
-                .InputControlType = globalENUMS.InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -75,7 +75,7 @@ Module IPv6_IPv6_Add_Route
                 .Index = 4
                 .NameText = "Metric"
                 .Switch = "metric="
-                .InputControlType = globalENUMS.InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -86,7 +86,7 @@ Module IPv6_IPv6_Add_Route
                 .Index = 5
                 .NameText = "Publish"
                 .Switch = "publish="
-                .InputControlType = globalENUMS.InputControlType.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -113,7 +113,7 @@ Module IPv6_IPv6_Add_Route
                 .Index = 6
                 .NameText = "ValidLifeTime"
                 .Switch = "validlifetime="
-                .InputControlType = globalENUMS.InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -124,7 +124,7 @@ Module IPv6_IPv6_Add_Route
                 .Index = 7
                 .NameText = "PreferredLifeTime"
                 .Switch = "preferredlifetime="
-                .InputControlType = globalENUMS.InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -137,7 +137,7 @@ Module IPv6_IPv6_Add_Route
                 ' own literal, so a change to one is not picked up by the others.
                 .NameText = "Store"
                 .Switch = "store="
-                .InputControlType = globalENUMS.InputControlType.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_

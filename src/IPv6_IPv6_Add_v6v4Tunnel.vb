@@ -27,7 +27,7 @@ Module IPv6_IPv6_Add_v6v4Tunnel
                 .Index = 0
                 .NameText = "Interface"
                 .Switch = "interface="
-                .InputControlType = globalENUMS.InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -41,7 +41,7 @@ Module IPv6_IPv6_Add_v6v4Tunnel
                 ' Here the shown name and the switch differ (LocalIPv4Addr against
                 ' "localaddress="), so neither can be derived from the other.
                 .Switch = "localaddress="
-                .InputControlType = globalENUMS.InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .IsRequired = True
@@ -53,7 +53,7 @@ Module IPv6_IPv6_Add_v6v4Tunnel
                 .Index = 2
                 .NameText = "RemoteIPv4Addr"
                 .Switch = "remoteaddress="
-                .InputControlType = globalENUMS.InputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .IsRequired = True
@@ -67,7 +67,7 @@ Module IPv6_IPv6_Add_v6v4Tunnel
                 .Switch = "neighbordiscovery="
                 ' The display labels differ from the written values; for example, "Enable" gives
                 ' "neighbordiscovery=enabled".
-                .InputControlType = globalENUMS.InputControlType.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -90,7 +90,7 @@ Module IPv6_IPv6_Add_v6v4Tunnel
                 .Index = 4
                 .NameText = "Store"
                 .Switch = "store="
-                .InputControlType = globalENUMS.InputControlType.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_

@@ -34,7 +34,7 @@ Module IPv6_IPv6_Set_Mobility
                 .Index = 0 'no meaning
                 .NameText = "Security"
                 .Switch = "security="
-                .InputControlType = MyControlTypeEnum.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -60,7 +60,7 @@ Module IPv6_IPv6_Set_Mobility
                 .Switch = "bindingcachelimit="
                 ' A free-text option creates no ComboBoxItems array, unlike the combo options
                 ' around it.
-                .InputControlType = MyControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -73,7 +73,7 @@ Module IPv6_IPv6_Set_Mobility
                 .Index = 2 'no meaning
                 .NameText = "CorrespondentNode"
                 .Switch = "correspondentnode="
-                .InputControlType = MyControlTypeEnum.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -94,7 +94,7 @@ Module IPv6_IPv6_Set_Mobility
                 .Index = 3 'no meaning
                 .NameText = "Store"
                 .Switch = "store="
-                .InputControlType = MyControlTypeEnum.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

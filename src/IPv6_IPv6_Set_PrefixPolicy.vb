@@ -34,7 +34,7 @@ Module IPv6_IPv6_Set_PrefixPolicy
                 .Switch = "prefix="
                 ' Textbox and TextBox name the same enum member, since Visual Basic identifiers
                 ' ignore case.
-                .InputControlType = MyControlTypeEnum.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 ' Prefix, Precedence and Label are all flagged IsRequired. Store is the only
                 ' optional value before Help, and it has no IsRequired line.
@@ -50,7 +50,7 @@ Module IPv6_IPv6_Set_PrefixPolicy
                 .Index = 1 'no meaning
                 .NameText = "Precedence"
                 .Switch = "precedence="
-                .InputControlType = MyControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -64,7 +64,7 @@ Module IPv6_IPv6_Set_PrefixPolicy
                 .Index = 2 'no meaning
                 .NameText = "Label"
                 .Switch = "label="
-                .InputControlType = MyControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -78,7 +78,7 @@ Module IPv6_IPv6_Set_PrefixPolicy
                 .Index = 3 'no meaning
                 .NameText = "Store"
                 .Switch = "store="
-                .InputControlType = MyControlTypeEnum.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

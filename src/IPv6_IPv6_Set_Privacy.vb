@@ -31,7 +31,7 @@ Module IPv6_IPv6_Set_Privacy
                 .Index = 0 'no meaning
                 .NameText = "State"
                 .Switch = "state="
-                .InputControlType = MyControlTypeEnum.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -56,7 +56,7 @@ Module IPv6_IPv6_Set_Privacy
                 ' IsRequired, and this table sets no range for them.
                 .NameText = "MaxDADAttempts"
                 .Switch = "maxdadattempts="
-                .InputControlType = MyControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -69,7 +69,7 @@ Module IPv6_IPv6_Set_Privacy
                 .Index = 2 'no meaning
                 .NameText = "MaxValidLifeTime"
                 .Switch = "maxvalidlifetime="
-                .InputControlType = MyControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -82,7 +82,7 @@ Module IPv6_IPv6_Set_Privacy
                 .Index = 3 'no meaning
                 .NameText = "MaxPreferredLifeTime"
                 .Switch = "maxpreferredlifetime="
-                .InputControlType = MyControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -95,7 +95,7 @@ Module IPv6_IPv6_Set_Privacy
                 .Index = 4 'no meaning
                 .NameText = "RegenerateTime"
                 .Switch = "regeneratetime="
-                .InputControlType = MyControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -108,7 +108,7 @@ Module IPv6_IPv6_Set_Privacy
                 .Index = 5 'no meaning
                 .NameText = "MaxRandomTime"
                 .Switch = "maxrandomtime="
-                .InputControlType = MyControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -121,7 +121,7 @@ Module IPv6_IPv6_Set_Privacy
                 .Index = 6 'no meaning
                 .NameText = "RandomTime"
                 .Switch = "randomtime="
-                .InputControlType = MyControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -136,7 +136,7 @@ Module IPv6_IPv6_Set_Privacy
                 .Index = 7 'no meaning
                 .NameText = "Store"
                 .Switch = "store="
-                .InputControlType = MyControlTypeEnum.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

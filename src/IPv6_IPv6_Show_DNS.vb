@@ -20,7 +20,7 @@ Module IPv6_IPv6_Show_DNS
             .Index = 0
             .NameText = "Interface"
             .Switch = "interface="
-            .InputControlType = INPUTCONTROLTYPES.InputTextbox  'an enum can have an underlying Type: http://msdn2.microsoft.com/en-us/library/sbbt4032(VS.80).aspx
+            .InputControlType = InputControlTypeEnum.TextBox  'an enum can have an underlying Type: http://msdn2.microsoft.com/en-us/library/sbbt4032(VS.80).aspx
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

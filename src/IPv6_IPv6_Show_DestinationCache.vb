@@ -22,7 +22,7 @@ Module IPv6_IPv6_Show_DestinationCache
             .Index = 0
             .NameText = "Interface"
             .Switch = "interface="
-            .InputControlType = INPUTCONTROLTYPES.InputTextbox  'an enum can have an underlying Type: http://msdn2.microsoft.com/en-us/library/sbbt4032(VS.80).aspx
+            .InputControlType = InputControlTypeEnum.TextBox  'an enum can have an underlying Type: http://msdn2.microsoft.com/en-us/library/sbbt4032(VS.80).aspx
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -33,7 +33,7 @@ Module IPv6_IPv6_Show_DestinationCache
             .Index = 1
             .NameText = "IPv6Address"
             .Switch = "address="
-            .InputControlType = INPUTCONTROLTYPES.InputTextbox  'an enum can have an underlying Type: http://msdn2.microsoft.com/en-us/library/sbbt4032(VS.80).aspx
+            .InputControlType = InputControlTypeEnum.TextBox  'an enum can have an underlying Type: http://msdn2.microsoft.com/en-us/library/sbbt4032(VS.80).aspx
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -17,7 +17,7 @@ Module IPv6_IPv6_Show_Global
             .Index = 0
             .NameText = "Store"
             .Switch = "store="
-            .InputControlType = INPUTCONTROLTYPES.InputComboBox  'an enum can have an underlying Type: http://msdn2.microsoft.com/en-us/library/sbbt4032(VS.80).aspx
+            .InputControlType = InputControlTypeEnum.ComboBox  'an enum can have an underlying Type: http://msdn2.microsoft.com/en-us/library/sbbt4032(VS.80).aspx
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

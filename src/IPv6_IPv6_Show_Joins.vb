@@ -19,7 +19,7 @@ Module IPv6_IPv6_Show_Joins
             .Index = 0
             .NameText = "Interface"
             .Switch = "interface="
-            .InputControlType = INPUTCONTROLTYPES.InputTextbox  'an enum can have an underlying Type: http://msdn2.microsoft.com/en-us/library/sbbt4032(VS.80).aspx
+            .InputControlType = InputControlTypeEnum.TextBox  'an enum can have an underlying Type: http://msdn2.microsoft.com/en-us/library/sbbt4032(VS.80).aspx
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -30,7 +30,7 @@ Module IPv6_IPv6_Show_Joins
             .NameText = "Level"
             .Switch = "level="
             ' Level uses a combo box with two preset choices instead of a text box.
-            .InputControlType = INPUTCONTROLTYPES.InputComboBox  'an enum can have an underlying Type: http://msdn2.microsoft.com/en-us/library/sbbt4032(VS.80).aspx
+            .InputControlType = InputControlTypeEnum.ComboBox  'an enum can have an underlying Type: http://msdn2.microsoft.com/en-us/library/sbbt4032(VS.80).aspx
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

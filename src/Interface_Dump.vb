@@ -35,7 +35,7 @@ Module Interface_Dump
                 .InputControlType = InputControlTypeEnum.TextBox
                 ' Uses a Save dialog because the path names a file to be written. Unlike Name in
                 ' the add and delete forms, this option is not marked IsRequired.
-                .BrowseDialogType = BrowseDialogTypeEnum._Save
+                .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -31,7 +31,7 @@ Module LDIFDE
                 .Index = 0
                 .NameText = "Import"
                 .Switch = "-i"
-                .InputControlType = structures.INPUTCONTROLSENUM.CHECKBOX
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 ' SyntaxID runs from 3 to 26 across this list, one higher per item.
                 .SyntaxID = 3
@@ -44,11 +44,11 @@ Module LDIFDE
                 .Index = 1
                 .NameText = "FileName"
                 .Switch = "-f"
-                .InputControlType = structures.INPUTCONTROLSENUM.TEXTBOX
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' The filter uses the file-dialog format of a description and a pattern separated
                 ' by "|". More file types are added as further description|pattern pairs.
                 .FileFilterString = "Lightweight Directory File(*.ldf)|*.ldf"
-                .BrowseDialogType = Form1.BROWSEDIALOGTYPEENUM.OPENFILEDIALOG_
+                .BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
                 ' FileName is the only item in this list marked required.
                 .IsRequired = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -61,7 +61,7 @@ Module LDIFDE
                 .Index = 2
                 .NameText = "ServerName"
                 .Switch = "-s"
-                .InputControlType = structures.INPUTCONTROLSENUM.TEXTBOX
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 5
 
@@ -73,7 +73,7 @@ Module LDIFDE
                 .Index = 3
                 .NameText = "ReplaceString(s)"
                 .Switch = "-c"
-                .InputControlType = structures.INPUTCONTROLSENUM.TEXTBOX
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 6
             End With
@@ -84,7 +84,7 @@ Module LDIFDE
                 .Index = 4
                 .NameText = "Verbose"
                 .Switch = "-v"
-                .InputControlType = structures.INPUTCONTROLSENUM.CHECKBOX
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 7
             End With
@@ -97,8 +97,8 @@ Module LDIFDE
                 .Switch = "-j"
                 ' A folder browser is used here, so the chosen value is a folder path rather than
                 ' a file.
-                .BrowseDialogType = Form1.BROWSEDIALOGTYPEENUM.FOLDERBROWSERDIALOG_
-                .InputControlType = structures.INPUTCONTROLSENUM.TEXTBOX
+                .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 8
             End With
@@ -109,7 +109,7 @@ Module LDIFDE
                 .Index = 6
                 .NameText = "LDAPPortNumber"
                 .Switch = "-t"
-                .InputControlType = structures.INPUTCONTROLSENUM.TEXTBOX
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 9
             End With
@@ -120,7 +120,7 @@ Module LDIFDE
                 .Index = 7
                 .NameText = "UnicodeFormat"
                 .Switch = "-u"
-                .InputControlType = structures.INPUTCONTROLSENUM.CHECKBOX
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 10
             End With
@@ -131,7 +131,7 @@ Module LDIFDE
                 .Index = 8
                 .NameText = "Timeout"
                 .Switch = "-w"
-                .InputControlType = structures.INPUTCONTROLSENUM.TEXTBOX
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 11
             End With
@@ -142,7 +142,7 @@ Module LDIFDE
                 .Index = 9
                 .NameText = "SASLEncryption"
                 .Switch = "-h"
-                .InputControlType = structures.INPUTCONTROLSENUM.CHECKBOX
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 12
             End With
@@ -154,7 +154,7 @@ Module LDIFDE
                 .Index = 10
                 .NameText = "RootDN"
                 .Switch = "-d"
-                .InputControlType = structures.INPUTCONTROLSENUM.TEXTBOX
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_
                 .SyntaxID = 13
             End With
@@ -165,7 +165,7 @@ Module LDIFDE
                 .Index = 11
                 .NameText = "LDAPFilter"
                 .Switch = "-r"
-                .InputControlType = structures.INPUTCONTROLSENUM.TEXTBOX
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_
                 .SyntaxID = 14
             End With
@@ -176,7 +176,7 @@ Module LDIFDE
                 .NameText = "Scope"
                 .Switch = "-p"
                 .Index = 12
-                .InputControlType = structures.INPUTCONTROLSENUM.COMBOBOX
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_
                 .SyntaxID = 15
                 ' ReDim to 2 gives three slots for the three scope values, which matches Count =
@@ -198,7 +198,7 @@ Module LDIFDE
                 .Index = 13
                 .NameText = "ReturnLDAPAttribs"
                 .Switch = "-l"
-                .InputControlType = structures.INPUTCONTROLSENUM.TEXTBOX
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_
                 .SyntaxID = 16
             End With
@@ -209,7 +209,7 @@ Module LDIFDE
                 .Index = 14
                 .NameText = "OmitLDAPAttribs"
                 .Switch = "-o"
-                .InputControlType = structures.INPUTCONTROLSENUM.TEXTBOX
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_
                 .SyntaxID = 17
             End With
@@ -220,7 +220,7 @@ Module LDIFDE
                 .Index = 15
                 .NameText = "DisablePagedSearches"
                 .Switch = "-g"
-                .InputControlType = structures.INPUTCONTROLSENUM.CHECKBOX
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_
                 .SyntaxID = 18
             End With
@@ -231,7 +231,7 @@ Module LDIFDE
                 .Index = 16
                 .NameText = "SAMLogicExport"
                 .Switch = "-m"
-                .InputControlType = structures.INPUTCONTROLSENUM.CHECKBOX
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_
                 .SyntaxID = 19
             End With
@@ -242,7 +242,7 @@ Module LDIFDE
                 .Index = 17
                 .NameText = "OmitBinaryExport"
                 .Switch = "-n"
-                .InputControlType = structures.INPUTCONTROLSENUM.CHECKBOX
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_
                 .SyntaxID = 20
             End With
@@ -253,7 +253,7 @@ Module LDIFDE
                 .Index = 18
                 .NameText = "IgnoreErrors"
                 .Switch = "-k"
-                .InputControlType = structures.INPUTCONTROLSENUM.CHECKBOX
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
                 .SyntaxID = 21
             End With
@@ -267,7 +267,7 @@ Module LDIFDE
                 ' combo selects between the two.
                 .Switch = ""
                 .Index = 19
-                .InputControlType = structures.INPUTCONTROLSENUM.COMBOBOX
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
                 .SyntaxID = 22
                 ReDim .ComboBoxItems.Item(1)
@@ -284,7 +284,7 @@ Module LDIFDE
                 .Index = 20
                 .NameText = "Threads"
                 .Switch = "-q"
-                .InputControlType = structures.INPUTCONTROLSENUM.TEXTBOX
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
                 .SyntaxID = 23
             End With
@@ -295,7 +295,7 @@ Module LDIFDE
                 .Index = 21
                 .NameText = "UserDN&Pwd"
                 .Switch = "-a"
-                .InputControlType = structures.INPUTCONTROLSENUM.TEXTBOX
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_4_BackgroundColoR_
                 .SyntaxID = 24
             End With
@@ -307,7 +307,7 @@ Module LDIFDE
                 .Index = 22
                 .NameText = "UserDomainPwd"
                 .Switch = "-b"
-                .InputControlType = structures.INPUTCONTROLSENUM.TEXTBOX
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_4_BackgroundColoR_
                 .SyntaxID = 25
             End With

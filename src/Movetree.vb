@@ -37,7 +37,7 @@ Module Movetree
                 .ComboBoxItems.Item(3).NameText = "Check"
                 .ComboBoxItems.Item(3).Switch = "/check"
                 .ForceTextValueAsSwitch = True
-                .InputControlType = structures.INPUTCONTROLSENUM.COMBOBOX
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .IsRequired = True
                 .PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_
                 .SyntaxID = 3
@@ -49,7 +49,7 @@ Module Movetree
                 .Index = 1
                 .NameText = "SourceServerFQPrimaryDNSName"
                 .Switch = "/s"
-                .InputControlType = structures.INPUTCONTROLSENUM.TEXTBOX
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' Both source and destination server names are required and are quoted when they
                 ' contain a space.
                 .QuoteIfSpace = True
@@ -64,7 +64,7 @@ Module Movetree
                 .Index = 2
                 .NameText = "DestinationServerFQPrimaryDNSName"
                 .Switch = "/d"
-                .InputControlType = structures.INPUTCONTROLSENUM.TEXTBOX
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .QuoteIfSpace = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -78,7 +78,7 @@ Module Movetree
                 .NameText = "SourceSubtreeRootDN"
                 ' Unlike the destination subtree below, the source subtree is not marked required.
                 .Switch = "/sdn"
-                .InputControlType = structures.INPUTCONTROLSENUM.TEXTBOX
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 6
@@ -90,7 +90,7 @@ Module Movetree
                 .Index = 4
                 .NameText = "DestinationSubtreeRootDN"
                 .Switch = "/ddn"
-                .InputControlType = structures.INPUTCONTROLSENUM.TEXTBOX
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -105,7 +105,7 @@ Module Movetree
                 .Index = 5
                 .NameText = "Domain\Username"
                 .Switch = "/u"
-                .InputControlType = structures.INPUTCONTROLSENUM.TEXTBOX
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
                 .SyntaxID = 8
             End With
@@ -116,7 +116,7 @@ Module Movetree
                 .Index = 6
                 .NameText = "Password"
                 .Switch = "/p"
-                .InputControlType = structures.INPUTCONTROLSENUM.TEXTBOX
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
                 .SyntaxID = 9
             End With
@@ -127,7 +127,7 @@ Module Movetree
                 .Index = 7
                 .NameText = "Verbose"
                 .Switch = "/verbose"
-                .InputControlType = structures.INPUTCONTROLSENUM.CHECKBOX
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
                 .SyntaxID = 10
             End With

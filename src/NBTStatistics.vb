@@ -26,7 +26,7 @@ Module NBTStatistics
         ' so the case of these strings must be kept. Option Compare Text only affects comparisons
         ' made in this file, and this module makes none.
         TempListviewItem.Switch = "-a"
-        TempListviewItem.InputControlType = Form1.MyListviewItemStruct.InputControlTypes.TextBox
+        TempListviewItem.InputControlType = Form1.InputControlTypeEnum.TextBox
         TempListviewItem.PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
         ' SyntaxID is Index + 2 here, from 2 on RemoteName to 12 on Help.
         TempListviewItem.SyntaxID = 2
@@ -36,7 +36,7 @@ Module NBTStatistics
         TempListviewItem.Index = 1
         TempListviewItem.NameText = "IPAddress"
         TempListviewItem.Switch = "-A"
-        TempListviewItem.InputControlType = Form1.MyListviewItemStruct.InputControlTypes.TextBox
+        TempListviewItem.InputControlType = Form1.InputControlTypeEnum.TextBox
         TempListviewItem.PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
         TempListviewItem.SyntaxID = 3
         InitializeNBTStatisticsData.Item(1) = TempListviewItem
@@ -45,7 +45,7 @@ Module NBTStatistics
         TempListviewItem.Index = 2
         TempListviewItem.NameText = "ShowNameCache"
         TempListviewItem.Switch = "-c"
-        TempListviewItem.InputControlType = Form1.MyListviewItemStruct.InputControlTypes.CheckBox
+        TempListviewItem.InputControlType = Form1.InputControlTypeEnum.CheckBox
         TempListviewItem.PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
         TempListviewItem.SyntaxID = 4
         InitializeNBTStatisticsData.Item(2) = TempListviewItem
@@ -54,7 +54,7 @@ Module NBTStatistics
         TempListviewItem.Index = 3
         TempListviewItem.NameText = "ShowLocalNameTable"
         TempListviewItem.Switch = "-n"
-        TempListviewItem.InputControlType = Form1.MyListviewItemStruct.InputControlTypes.CheckBox
+        TempListviewItem.InputControlType = Form1.InputControlTypeEnum.CheckBox
         TempListviewItem.PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
         TempListviewItem.SyntaxID = 5
         InitializeNBTStatisticsData.Item(3) = TempListviewItem
@@ -63,7 +63,7 @@ Module NBTStatistics
         TempListviewItem.Index = 4
         TempListviewItem.NameText = "ShowResolvedNames"
         TempListviewItem.Switch = "-r"
-        TempListviewItem.InputControlType = Form1.MyListviewItemStruct.InputControlTypes.CheckBox
+        TempListviewItem.InputControlType = Form1.InputControlTypeEnum.CheckBox
         TempListviewItem.PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
         TempListviewItem.SyntaxID = 6
         InitializeNBTStatisticsData.Item(4) = TempListviewItem
@@ -72,7 +72,7 @@ Module NBTStatistics
         TempListviewItem.Index = 5
         TempListviewItem.NameText = "Reload"
         TempListviewItem.Switch = "-R"
-        TempListviewItem.InputControlType = Form1.MyListviewItemStruct.InputControlTypes.CheckBox
+        TempListviewItem.InputControlType = Form1.InputControlTypeEnum.CheckBox
         TempListviewItem.PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
         TempListviewItem.SyntaxID = 7
         InitializeNBTStatisticsData.Item(5) = TempListviewItem
@@ -82,7 +82,7 @@ Module NBTStatistics
         TempListviewItem.NameText = "ReleaseRefresh"
         ' -RR is a switch of its own, not -R given twice.
         TempListviewItem.Switch = "-RR"
-        TempListviewItem.InputControlType = Form1.MyListviewItemStruct.InputControlTypes.CheckBox
+        TempListviewItem.InputControlType = Form1.InputControlTypeEnum.CheckBox
         TempListviewItem.PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
         TempListviewItem.SyntaxID = 8
         InitializeNBTStatisticsData.Item(6) = TempListviewItem
@@ -93,7 +93,7 @@ Module NBTStatistics
         ' in the name.
         TempListviewItem.NameText = "(-s)ShowSessionsByName"
         TempListviewItem.Switch = "-s"
-        TempListviewItem.InputControlType = Form1.MyListviewItemStruct.InputControlTypes.CheckBox
+        TempListviewItem.InputControlType = Form1.InputControlTypeEnum.CheckBox
         TempListviewItem.PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
         TempListviewItem.SyntaxID = 9
         InitializeNBTStatisticsData.Item(7) = TempListviewItem
@@ -102,7 +102,7 @@ Module NBTStatistics
         TempListviewItem.Index = 8
         TempListviewItem.NameText = "(-S)ShowSessionsByIP"
         TempListviewItem.Switch = "-S"
-        TempListviewItem.InputControlType = Form1.MyListviewItemStruct.InputControlTypes.CheckBox
+        TempListviewItem.InputControlType = Form1.InputControlTypeEnum.CheckBox
         TempListviewItem.PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
         TempListviewItem.SyntaxID = 10
         InitializeNBTStatisticsData.Item(8) = TempListviewItem
@@ -112,7 +112,7 @@ Module NBTStatistics
         ' RefreshInterval has no Switch because nbtstat takes the interval as a bare number of
         ' seconds, e.g. 5.
         TempListviewItem.NameText = "RefreshInterval"
-        TempListviewItem.InputControlType = Form1.MyListviewItemStruct.InputControlTypes.TextBox
+        TempListviewItem.InputControlType = Form1.InputControlTypeEnum.TextBox
         TempListviewItem.PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
         TempListviewItem.SyntaxID = 11
         InitializeNBTStatisticsData.Item(9) = TempListviewItem

@@ -23,7 +23,7 @@ Module NTBackup_Declarations
             ' go wrong if the two drifted apart.
             .Item(0).Index = 0
             .Item(0).NameText = "Backup"
-            .Item(0).InputControlType = Form1.MyInputControlType.Checkbox
+            .Item(0).InputControlType = InputControlTypeEnum.CheckBox
             .Item(0).IsChecked = True
             .Item(0).IsCheckedInListview = True 'IsRequired is true, but we'll just show it as checked, but not disabled or dimmed
             ' The switch is the bare word "Backup" with no slash. It is required and read-only, so
@@ -35,7 +35,7 @@ Module NTBackup_Declarations
             .Item(0).PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
 
             .Item(1).Index = 1
-            .Item(1).InputControlType = Form1.MyInputControlType.Checkbox
+            .Item(1).InputControlType = InputControlTypeEnum.CheckBox
             .Item(1).NameText = "SystemState"
             .Item(1).Switch = "SystemState"
             .Item(1).SyntaxID = 3
@@ -43,11 +43,11 @@ Module NTBackup_Declarations
 
 
             .Item(2).Index = 2
-            .Item(2).InputControlType = Form1.MyInputControlType.Textbox
+            .Item(2).InputControlType = InputControlTypeEnum.TextBox
             ' This option has no Switch, so the selected path appears on its own. It is required,
             ' and a path with spaces gets quoted.
             .Item(2).NameText = "SelectionFile"
-            .Item(2).BrowseDialogType = Form1.MyBrowseDialogType.OpenFileDialoG_
+            .Item(2).BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
             .Item(2).FileFilterString = "Backup Selection files(*.bks)|*.bks|All files (*.*)|*.*"
             .Item(2).QuoteIfSpace = True  'space is a concern
             .Item(2).SyntaxID = 4
@@ -55,7 +55,7 @@ Module NTBackup_Declarations
             .Item(2).PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
 
             .Item(3).Index = 3
-            .Item(3).InputControlType = Form1.MyInputControlType.Textbox
+            .Item(3).InputControlType = InputControlTypeEnum.TextBox
             .Item(3).NameText = "JobName"
             .Item(3).QuoteIfSpace = True 'space might be a concern
             .Item(3).Switch = "/J"
@@ -63,7 +63,7 @@ Module NTBackup_Declarations
             .Item(3).PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
 
             .Item(4).Index = 4
-            .Item(4).InputControlType = Form1.MyInputControlType.Textbox
+            .Item(4).InputControlType = InputControlTypeEnum.TextBox
             .Item(4).NameText = "PoolName"
             .Item(4).QuoteIfSpace = True 'space is a concern
             .Item(4).Switch = "/P"
@@ -75,7 +75,7 @@ Module NTBackup_Declarations
             .Item(4).PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
 
             .Item(5).Index = 5
-            .Item(5).InputControlType = Form1.MyInputControlType.Textbox
+            .Item(5).InputControlType = InputControlTypeEnum.TextBox
             .Item(5).NameText = "GUIDName"
             .Item(5).QuoteIfSpace = True 'space is a concern
             .Item(5).Switch = "/G"
@@ -84,7 +84,7 @@ Module NTBackup_Declarations
             .Item(5).PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
 
             .Item(6).Index = 6
-            .Item(6).InputControlType = Form1.MyInputControlType.Textbox
+            .Item(6).InputControlType = InputControlTypeEnum.TextBox
             .Item(6).NameText = "TapeName"
             .Item(6).QuoteIfSpace = True 'space is a concern
             .Item(6).Switch = "/T"
@@ -93,7 +93,7 @@ Module NTBackup_Declarations
             .Item(6).PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
 
             .Item(7).Index = 7
-            .Item(7).InputControlType = Form1.MyInputControlType.Textbox
+            .Item(7).InputControlType = InputControlTypeEnum.TextBox
             .Item(7).NameText = "MediaName"
             .Item(7).QuoteIfSpace = True 'space is a concern
             .Item(7).Switch = "/N"
@@ -102,9 +102,9 @@ Module NTBackup_Declarations
             .Item(7).PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
 
             .Item(8).Index = 8
-            .Item(8).InputControlType = Form1.MyInputControlType.Textbox
+            .Item(8).InputControlType = InputControlTypeEnum.TextBox
             .Item(8).NameText = "BackupFileName"
-            .Item(8).BrowseDialogType = Form1.MyBrowseDialogType.SaveFileDialoG_
+            .Item(8).BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
             .Item(8).FileFilterString = "Backup files(*.bkf)|*.bkf"
             .Item(8).QuoteIfSpace = True 'space is a concern
             .Item(8).Switch = "/F"
@@ -115,7 +115,7 @@ Module NTBackup_Declarations
             .Item(8).PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
 
             .Item(9).Index = 9
-            .Item(9).InputControlType = Form1.MyInputControlType.Textbox
+            .Item(9).InputControlType = InputControlTypeEnum.TextBox
             .Item(9).NameText = "Description"
             .Item(9).QuoteIfSpace = True 'space is a concern
             .Item(9).Switch = "/D"
@@ -123,7 +123,7 @@ Module NTBackup_Declarations
             .Item(9).PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
 
             .Item(10).Index = 10
-            .Item(10).InputControlType = Form1.MyInputControlType.Textbox
+            .Item(10).InputControlType = InputControlTypeEnum.TextBox
             .Item(10).NameText = "ServerDirServiceFile"
             .Item(10).QuoteIfSpace = True 'space is a concern
             .Item(10).Switch = "/DS"
@@ -133,7 +133,7 @@ Module NTBackup_Declarations
             .Item(10).PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
 
             .Item(11).Index = 11
-            .Item(11).InputControlType = Form1.MyInputControlType.Textbox
+            .Item(11).InputControlType = InputControlTypeEnum.TextBox
             .Item(11).NameText = "ServerInfoStoreFile"
             .Item(11).QuoteIfSpace = True 'space is a concern
             .Item(11).Switch = "/IS"
@@ -141,7 +141,7 @@ Module NTBackup_Declarations
             .Item(11).PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
 
             .Item(12).Index = 12
-            .Item(12).InputControlType = Form1.MyInputControlType.Checkbox
+            .Item(12).InputControlType = InputControlTypeEnum.CheckBox
             .Item(12).NameText = "AppendBackup"
             .Item(12).Switch = "/A"
             .Item(12).SyntaxID = 14
@@ -151,7 +151,7 @@ Module NTBackup_Declarations
             .Item(12).PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_
 
             .Item(13).Index = 13
-            .Item(13).InputControlType = Form1.MyInputControlType.Dropdown
+            .Item(13).InputControlType = InputControlTypeEnum.ComboBox
             .Item(13).NameText = "Verify"
             .Item(13).Switch = "/V:" 'NTBackup considers ":" as switch delimiter, as Veritys and restricts are used like this too: /R:Yes, /V:No and /RS:Yes
             ' The switch ends in ":", and the chosen value is joined straight onto it. Picking Yes
@@ -162,7 +162,7 @@ Module NTBackup_Declarations
             .Item(13).PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_
 
             .Item(14).Index = 14
-            .Item(14).InputControlType = Form1.MyInputControlType.Dropdown
+            .Item(14).InputControlType = InputControlTypeEnum.ComboBox
             .Item(14).NameText = "Restrict"
             .Item(14).Switch = "/R:"
             .Item(14).ConcatenateTextValueToPrevText = True
@@ -171,7 +171,7 @@ Module NTBackup_Declarations
             .Item(14).PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_
 
             .Item(15).Index = 15
-            .Item(15).InputControlType = Form1.MyInputControlType.Dropdown
+            .Item(15).InputControlType = InputControlTypeEnum.ComboBox
             .Item(15).NameText = "Logging"
             .Item(15).Switch = "/L:"
             .Item(15).ConcatenateTextValueToPrevText = True
@@ -189,7 +189,7 @@ Module NTBackup_Declarations
             .Item(15).ComboBoxItems.Item(2).Switch = "n"
 
             .Item(16).Index = 16
-            .Item(16).InputControlType = Form1.MyInputControlType.Dropdown
+            .Item(16).InputControlType = InputControlTypeEnum.ComboBox
             .Item(16).NameText = "BackupType"
             ' This has no trailing colon and is not flagged to concatenate, unlike the other
             ' dropdowns. Keep both in step if the output form changes.
@@ -212,7 +212,7 @@ Module NTBackup_Declarations
             .Item(16).ComboBoxItems.Item(4).Switch = "Daily"
 
             .Item(17).Index = 17
-            .Item(17).InputControlType = Form1.MyInputControlType.Dropdown
+            .Item(17).InputControlType = InputControlTypeEnum.ComboBox
             .Item(17).NameText = "RemoteStorageData" '... because listview does not support ":" in text
             .Item(17).Switch = "/RS:"
             .Item(17).ComboBoxItems = structures.yesNoCombO_
@@ -221,7 +221,7 @@ Module NTBackup_Declarations
             .Item(17).PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_
 
             .Item(18).Index = 18
-            .Item(18).InputControlType = Form1.MyInputControlType.Dropdown
+            .Item(18).InputControlType = InputControlTypeEnum.ComboBox
             .Item(18).NameText = "HardwareCompression"
             .Item(18).Switch = "/HC:"
             .Item(18).ConcatenateTextValueToPrevText = True
@@ -230,7 +230,7 @@ Module NTBackup_Declarations
             .Item(18).PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_
 
             .Item(19).Index = 19
-            .Item(19).InputControlType = Form1.MyInputControlType.Dropdown
+            .Item(19).InputControlType = InputControlTypeEnum.ComboBox
             .Item(19).NameText = "VolumeShadow"
             .Item(19).Switch = "/SNAP:"
             .Item(19).ConcatenateTextValueToPrevText = True

@@ -5,6 +5,7 @@ Option Strict On
 ''' Input group for the Popups setting: one required field picked from onOffCombo_.
 ''' </summary>
 Module NTDSUtility_Popups
+    Private Const LISTVIEW_ITEM_NOT_SELECTED As Integer = -1
     Public Function InitializeNTDSUtilityPopupsData() As Form1.MyListviewItemsStruct
         Dim NTDSUtilityPopupsData As Form1.MyListviewItemsStruct
         With NTDSUtilityPopupsData
@@ -38,6 +39,7 @@ Module NTDSUtility_Popups
 End Module
 
 Module NTDSUtility_Roles
+    Private Const LISTVIEW_ITEM_NOT_SELECTED As Integer = -1
     Public Function InitializeNTDSUtilityRolesData() As Form1.MyListviewItemsStruct
         Dim NTDSUtilityRolesListview As Form1.MyListviewItemsStruct
         With NTDSUtilityRolesListview
@@ -75,6 +77,7 @@ End Module
 ''' Input group for Connect to server: one required text field for the server name.
 ''' </summary>
 Module NTDSUtility_SecAcctMgmt_ConnToServer
+    Private Const LISTVIEW_ITEM_NOT_SELECTED As Integer = -1
     Public Function InitializeNTDSUtilitySecAcctMgmtConnToServerData() As Form1.MyListviewItemsStruct
         Dim NTDSUtilitySecAcctMgmtConnToServerData As Form1.MyListviewItemsStruct
         With NTDSUtilitySecAcctMgmtConnToServerData
@@ -97,6 +100,7 @@ Module NTDSUtility_SecAcctMgmt_ConnToServer
 End Module
 
 Module NTDSUtility_SecAcctMgmt_LogFile
+    Private Const LISTVIEW_ITEM_NOT_SELECTED As Integer = -1
     Public Function InitializeNTDSUtilitySecAcctMgmtLogFileData() As Form1.MyListviewItemsStruct
         Dim NTDSUtilitySecAcctMgmtLogFileData As Form1.MyListviewItemsStruct
         With NTDSUtilitySecAcctMgmtLogFileData
@@ -119,6 +123,7 @@ Module NTDSUtility_SecAcctMgmt_LogFile
 End Module
 
 Module NTDSUtility_SecAcctMgmt
+    Private Const LISTVIEW_ITEM_NOT_SELECTED As Integer = -1
     Public Function InitializeNTDSUtilitySecAcctMgmtData() As Form1.MyListviewItemsStruct
         Dim NTDSUtilitySecAcctMgmtData As Form1.MyListviewItemsStruct
         With NTDSUtilitySecAcctMgmtData
@@ -146,6 +151,7 @@ End Module
 ''' Input group for Reset Password on server: one required text field for the domain controller.
 ''' </summary>
 Module NTDSUtility_SetDSRMPwd_ResetPwdOnSrv
+    Private Const LISTVIEW_ITEM_NOT_SELECTED As Integer = -1
     Public Function InitializeNTDSUtilitySetDSRMPwdResetPwdOnSrvData() As Form1.MyListviewItemsStruct
         Dim NTDSUtilitySetDSRMPwdResetPwdOnSrvData As Form1.MyListviewItemsStruct
         With NTDSUtilitySetDSRMPwdResetPwdOnSrvData
@@ -168,6 +174,7 @@ Module NTDSUtility_SetDSRMPwd_ResetPwdOnSrv
 End Module
 
 Module NTDSUtility_SetDSRMPwd
+    Private Const LISTVIEW_ITEM_NOT_SELECTED As Integer = -1
     Public Function InitializeNTDSUtilitySetDSRMPwdData() As Form1.MyListviewItemsStruct
         Dim NTDSUtilitySetDSRMPwdData As Form1.MyListviewItemsStruct
         With NTDSUtilitySetDSRMPwdData
@@ -190,6 +197,7 @@ End Module
 ''' Input group for Get: one required text field for the record number.
 ''' </summary>
 Module NTDSUtility_SmticDBAnalysis_GetRecord
+    Private Const LISTVIEW_ITEM_NOT_SELECTED As Integer = -1
     Public Function InitializeNTDSUtilitySmticDBAnalysisGetRecordData() As Form1.MyListviewItemsStruct
         Dim NTDSUtilitySmticDBAnalysisGetRecordData As Form1.MyListviewItemsStruct
         With NTDSUtilitySmticDBAnalysisGetRecordData
@@ -215,6 +223,7 @@ End Module
 ''' Input group for Verbose: one required field picked from yesNoCombO_.
 ''' </summary>
 Module NTDSUtility_SmticDBAnalysis_VerboseMode
+    Private Const LISTVIEW_ITEM_NOT_SELECTED As Integer = -1
     Public Function InitializeNTDSUtilitySmticDBAnalysisVerboseModeData() As Form1.MyListviewItemsStruct
         Dim NTDSUtilitySmticDBAnalysisVerboseModeData As Form1.MyListviewItemsStruct
         With NTDSUtilitySmticDBAnalysisVerboseModeData
@@ -240,6 +249,7 @@ Module NTDSUtility_SmticDBAnalysis_VerboseMode
 End Module
 
 Module NTDSUtility_SmticDBAnalysis
+    Private Const LISTVIEW_ITEM_NOT_SELECTED As Integer = -1
     Public Function InitializeNTDSUtilitySmticDBAnalysisData() As Form1.MyListviewItemsStruct
         Dim NTDSUtilitySmticDBAnalysisData As Form1.MyListviewItemsStruct
         With NTDSUtilitySmticDBAnalysisData
@@ -263,6 +273,7 @@ Module NTDSUtility_SmticDBAnalysis
 End Module
 
 Module NTDSUtility
+    Private Const LISTVIEW_ITEM_NOT_SELECTED As Integer = -1
     ''' <summary>
     ''' Builds the whole menu tree in one call, because each entry calls the initializer of its own
     ''' sub-list straight away. Every call therefore makes new arrays at every level. A new menu
@@ -308,6 +319,7 @@ Module NTDSUtility
 End Module
 
 Module NTDSUtilityAuthRestore
+    Private Const LISTVIEW_ITEM_NOT_SELECTED As Integer = -1
     Public Function InitializeNTDSUtilityAuthRestoreData() As Form1.MyListviewItemsStruct
         Dim NTDSUtilityAuthRestoreData As Form1.MyListviewItemsStruct
         With NTDSUtilityAuthRestoreData
@@ -334,6 +346,7 @@ End Module
 ''' Single required text field for the version number used by the verinc restore.
 ''' </summary>
 Module NTDSUtilityAuthRestoreDataBaseVerInc
+    Private Const LISTVIEW_ITEM_NOT_SELECTED As Integer = -1
     Public Function InitializeNTDSUtilityAuthRestoreDataBaseVerIncData() As Form1.MyListviewItemsStruct
         Dim NTDSUtilityAuthRestoreDataBaseVerIncData As Form1.MyListviewItemsStruct
         With NTDSUtilityAuthRestoreDataBaseVerIncData
@@ -361,6 +374,7 @@ End Module
 ''' Single required text field for the object name used by the subtree restore.
 ''' </summary>
 Module NTDSUtilityAuthRestoreSubtree
+    Private Const LISTVIEW_ITEM_NOT_SELECTED As Integer = -1
     Public Function InitializeNTDSUtilityAuthRestoreSubtreeData() As Form1.MyListviewItemsStruct
         Dim NTDSUtilityAuthRestoreSubtreeData As Form1.MyListviewItemsStruct
         With NTDSUtilityAuthRestoreSubtreeData

@@ -20,7 +20,7 @@ Module NTDSUtilityAuthRestoreSubtreeVerInc
                 ' value.
                 .Index = 0
                 .NameText = "FullyDistinguishedObjectName"
-                .InputControlType = InputControlType.TEXT_VALUE
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = CommandSyntaxList.TextItemSyntax
@@ -34,7 +34,7 @@ Module NTDSUtilityAuthRestoreSubtreeVerInc
                 ' The version number goes out behind the "verinc" switch, in SwitchItemSyntax,
                 ' unlike the object name above it.
                 .Switch = "verinc"
-                .InputControlType = InputControlType.TEXT_VALUE
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = CommandSyntaxList.SwitchItemSyntax

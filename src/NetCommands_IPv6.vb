@@ -23,7 +23,7 @@ Module IPv6_IPv6_Delete_Address
             .Index = 0
             .NameText = "Interface"
             .Switch = "interface="
-            .InputControlType = structures.InputControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
 
             .QuoteIfSpace = True
             ' Marked required, unlike Store below, which may be left out.
@@ -43,7 +43,7 @@ Module IPv6_IPv6_Delete_Address
             .Index = 1
             .NameText = "IPv6Address"
             .Switch = "address="
-            .InputControlType = structures.InputControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
 
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
@@ -62,7 +62,7 @@ Module IPv6_IPv6_Delete_Address
             .Index = 2
             .NameText = "Store"
             .Switch = "store="
-            .InputControlType = structures.InputControlType.comboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
 
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
@@ -117,7 +117,7 @@ Module IPv6_IPv6_Delete_DestinationCache
             .Index = 0
             .NameText = "Interface"
             .Switch = "interface="
-            .InputControlType = structures.InputControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
 
             .QuoteIfSpace = True
             .IsRequired = True
@@ -132,7 +132,7 @@ Module IPv6_IPv6_Delete_DestinationCache
             .Index = 1
             .NameText = "IPv6Address"
             .Switch = "address="
-            .InputControlType = structures.InputControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
 
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
@@ -173,7 +173,7 @@ Module IPv6_IPv6_Delete_DNS
             .Index = 0
             .NameText = "Interface"
             .Switch = "interface="
-            .InputControlType = structures.InputControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
 
             .QuoteIfSpace = True
             .IsRequired = True
@@ -189,7 +189,7 @@ Module IPv6_IPv6_Delete_DNS
             .Index = 1
             .NameText = "IPv6Address"
             .Switch = "address="
-            .InputControlType = structures.InputControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
 
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
@@ -230,7 +230,7 @@ Module IPv6_IPv6_Delete_Interface
             .Index = 0
             .NameText = "Interface"
             .Switch = "interface="
-            .InputControlType = structures.InputControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
 
             .QuoteIfSpace = True
             .IsRequired = True
@@ -247,7 +247,7 @@ Module IPv6_IPv6_Delete_Interface
             .Index = 1
             .NameText = "Store"
             .Switch = "store="
-            .InputControlType = structures.InputControlType.comboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
 
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
@@ -298,7 +298,7 @@ Module IPv6_IPv6_Delete_Neighbors
             .Index = 0
             .NameText = "Interface"
             .Switch = "interface="
-            .InputControlType = structures.InputControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .IsRequired = True
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
@@ -314,7 +314,7 @@ Module IPv6_IPv6_Delete_Neighbors
             .Index = 1
             .NameText = "IPv6Address"
             .Switch = "address="
-            .InputControlType = structures.InputControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
 
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True

@@ -44,7 +44,7 @@ Module NetDiagnostics
             MyListviewItemStruct.Index = MyItemIndex
             MyListviewItemStruct.NameText = "QuietOutput(errors only)"
             MyListviewItemStruct.Switch = "/q"
-            MyListviewItemStruct.InputControlType = structures.MyControlType.Checkbox
+            MyListviewItemStruct.InputControlType = InputControlTypeEnum.CheckBox
 
             MyListviewItemStruct.PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             MyListviewItemStruct.SyntaxID = My_command_ID
@@ -60,7 +60,7 @@ Module NetDiagnostics
             MyListviewItemStruct.Index = MyItemIndex
             MyListviewItemStruct.NameText = "VerboseOutput"
             MyListviewItemStruct.Switch = "/v"
-            MyListviewItemStruct.InputControlType = structures.MyControlType.Checkbox
+            MyListviewItemStruct.InputControlType = InputControlTypeEnum.CheckBox
 
             MyListviewItemStruct.PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             MyListviewItemStruct.SyntaxID = My_command_ID
@@ -76,7 +76,7 @@ Module NetDiagnostics
             MyListviewItemStruct.Index = MyItemIndex
             MyListviewItemStruct.NameText = "LogOutputToNetDiag.log"
             MyListviewItemStruct.Switch = "/l"
-            MyListviewItemStruct.InputControlType = structures.MyControlType.Checkbox
+            MyListviewItemStruct.InputControlType = InputControlTypeEnum.CheckBox
 
             MyListviewItemStruct.PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             MyListviewItemStruct.SyntaxID = My_command_ID
@@ -92,7 +92,7 @@ Module NetDiagnostics
             MyListviewItemStruct.Index = MyItemIndex
             MyListviewItemStruct.NameText = "EvenMoreVerbose"
             MyListviewItemStruct.Switch = "/debug"
-            MyListviewItemStruct.InputControlType = structures.MyControlType.Checkbox
+            MyListviewItemStruct.InputControlType = InputControlTypeEnum.CheckBox
 
             MyListviewItemStruct.PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             MyListviewItemStruct.SyntaxID = My_command_ID
@@ -111,7 +111,7 @@ Module NetDiagnostics
             ' The switch ends in a colon and is flagged to be joined with the typed text, so the
             ' domain follows "/d:" directly.
             MyListviewItemStruct.ConcatenateTextValueToPrevText = True
-            MyListviewItemStruct.InputControlType = structures.MyControlType.Textbox
+            MyListviewItemStruct.InputControlType = InputControlTypeEnum.TextBox
 
             MyListviewItemStruct.PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             MyListviewItemStruct.SyntaxID = My_command_ID
@@ -127,7 +127,7 @@ Module NetDiagnostics
             MyListviewItemStruct.Index = MyItemIndex
             MyListviewItemStruct.NameText = "Fix"
             MyListviewItemStruct.Switch = "/fix"
-            MyListviewItemStruct.InputControlType = structures.MyControlType.Checkbox
+            MyListviewItemStruct.InputControlType = InputControlTypeEnum.CheckBox
 
             MyListviewItemStruct.PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             MyListviewItemStruct.SyntaxID = My_command_ID
@@ -143,7 +143,7 @@ Module NetDiagnostics
             MyListviewItemStruct.Index = MyItemIndex
             MyListviewItemStruct.NameText = "EnumerateDCMachineAccounts"
             MyListviewItemStruct.Switch = "/DcAccountEnum"
-            MyListviewItemStruct.InputControlType = structures.MyControlType.Checkbox
+            MyListviewItemStruct.InputControlType = InputControlTypeEnum.CheckBox
 
             MyListviewItemStruct.PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             MyListviewItemStruct.SyntaxID = My_command_ID
@@ -222,7 +222,7 @@ Module NetDiagnostics
                 .ComboBoxItems.Item(24).NameText = "Winsock Test"
                 .ComboBoxItems.Item(24).Switch = "Winsock"
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = structures.MyControlType.Combobox
+                .InputControlType = InputControlTypeEnum.ComboBox
 
                 ' Group 2 colour sets the two test pickers apart from the group 1 flags above.
                 .PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
@@ -292,7 +292,7 @@ Module NetDiagnostics
                 .ComboBoxItems.Item(21).NameText = "Winsock Test"
                 .ComboBoxItems.Item(21).Switch = "Winsock"
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = structures.MyControlType.Combobox
+                .InputControlType = InputControlTypeEnum.ComboBox
 
                 .PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
                 .SyntaxID = My_command_ID

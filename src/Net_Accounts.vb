@@ -31,7 +31,7 @@ Module Net_Accounts
             TempListviewItem.Index = 0
             TempListviewItem.NameText = "ForceLogOff"
             TempListviewItem.Switch = "/forcelogoff:"
-            TempListviewItem.InputControlType = Form1.MyListviewItemStruct.InputControlTypes.TextBox
+            TempListviewItem.InputControlType = Form1.InputControlTypeEnum.TextBox
             TempListviewItem.QuoteIfSpace = True
             ' net accounts expects the switch and its value as one token, e.g. /minpwlen:8. That
             ' is why Switch keeps its trailing colon and ConcatenateTextValueToPrevText is set.
@@ -44,7 +44,7 @@ Module Net_Accounts
             TempListviewItem.Index = 1
             TempListviewItem.NameText = "MinPwdLenth"
             TempListviewItem.Switch = "/minpwlen:"
-            TempListviewItem.InputControlType = Form1.MyListviewItemStruct.InputControlTypes.TextBox
+            TempListviewItem.InputControlType = Form1.InputControlTypeEnum.TextBox
             TempListviewItem.QuoteIfSpace = True
             TempListviewItem.ConcatenateTextValueToPrevText = True
             TempListviewItem.PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
@@ -55,7 +55,7 @@ Module Net_Accounts
             TempListviewItem.Index = 2
             TempListviewItem.NameText = "MaxPwdAge"
             TempListviewItem.Switch = "/maxpwage:"
-            TempListviewItem.InputControlType = Form1.MyListviewItemStruct.InputControlTypes.TextBox
+            TempListviewItem.InputControlType = Form1.InputControlTypeEnum.TextBox
             TempListviewItem.QuoteIfSpace = True
             TempListviewItem.ConcatenateTextValueToPrevText = True
             TempListviewItem.PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
@@ -66,7 +66,7 @@ Module Net_Accounts
             TempListviewItem.Index = 3
             TempListviewItem.NameText = "MinPwdAge"
             TempListviewItem.Switch = "/minpwage:"
-            TempListviewItem.InputControlType = Form1.MyListviewItemStruct.InputControlTypes.TextBox
+            TempListviewItem.InputControlType = Form1.InputControlTypeEnum.TextBox
             TempListviewItem.QuoteIfSpace = True
             TempListviewItem.ConcatenateTextValueToPrevText = True
             TempListviewItem.PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
@@ -77,7 +77,7 @@ Module Net_Accounts
             TempListviewItem.Index = 4
             TempListviewItem.NameText = "UniquePwd"
             TempListviewItem.Switch = "/uniquepw:"
-            TempListviewItem.InputControlType = Form1.MyListviewItemStruct.InputControlTypes.TextBox
+            TempListviewItem.InputControlType = Form1.InputControlTypeEnum.TextBox
             TempListviewItem.QuoteIfSpace = True
             TempListviewItem.ConcatenateTextValueToPrevText = True
             TempListviewItem.PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
@@ -88,7 +88,7 @@ Module Net_Accounts
             TempListviewItem.Index = 5
             TempListviewItem.NameText = "Domain"
             TempListviewItem.Switch = "/domain"
-            TempListviewItem.InputControlType = Form1.MyListviewItemStruct.InputControlTypes.CheckBox
+            TempListviewItem.InputControlType = Form1.InputControlTypeEnum.CheckBox
             TempListviewItem.PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_
             TempListviewItem.SyntaxID = 8
             InitializeNetAccountsData.Item(5) = TempListviewItem

@@ -28,7 +28,7 @@ Module Net_Computer
             ' ComputerName has no Switch because net computer takes the name as a bare argument,
             ' e.g. \\PC01.
             TempListviewItem.NameText = "ComputerName"
-            TempListviewItem.InputControlType = Form1.MyListviewItemStruct.InputControlTypes.TextBox
+            TempListviewItem.InputControlType = Form1.InputControlTypeEnum.TextBox
             TempListviewItem.QuoteIfSpace = True
             TempListviewItem.IsRequired = True
             TempListviewItem.PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -39,7 +39,7 @@ Module Net_Computer
             TempListviewItem.Index = 1
             TempListviewItem.NameText = "Add/Delete"
             TempListviewItem.Switch = ""
-            TempListviewItem.InputControlType = Form1.MyListviewItemStruct.InputControlTypes.ComboBox
+            TempListviewItem.InputControlType = Form1.InputControlTypeEnum.ComboBox
             TempListviewItem.ComboBoxItems.Count = 2
             ' After the reset to Nothing above, this ReDim creates a new array for this entry.
             ' Count 2 gives Item(0) and Item(1).

@@ -20,7 +20,7 @@ Module Net_Config
         Dim TempListviewItem As Form1.MyListviewItemStruct = Nothing
         TempListviewItem.Index = 0
         TempListviewItem.NameText = "Service"
-        TempListviewItem.InputControlType = Form1.MyListviewItemStruct.InputControlTypes.ComboBox
+        TempListviewItem.InputControlType = Form1.InputControlTypeEnum.ComboBox
         TempListviewItem.ComboBoxItems.Count = 2
         ReDim TempListviewItem.ComboBoxItems.Item(TempListviewItem.ComboBoxItems.Count - 1)
         TempListviewItem.ComboBoxItems.Item(0).NameText = "Server"
@@ -38,7 +38,7 @@ Module Net_Config
         TempListviewItem.NameText = "Configuration(S)"
         ' QuoteIfSpace is left off here, so a value that contains spaces is not flagged for
         ' quoting as one argument.
-        TempListviewItem.InputControlType = Form1.MyListviewItemStruct.InputControlTypes.TextBox
+        TempListviewItem.InputControlType = Form1.InputControlTypeEnum.TextBox
         TempListviewItem.PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
         TempListviewItem.SyntaxID = 4
         InitializeNetConfigData.Item(1) = TempListviewItem

@@ -30,7 +30,7 @@ Module Net_Continue
             ' Service has no Switch, so its typed name is the whole argument. QuoteIfSpace is set
             ' for names that contain spaces.
             TempListviewItem.NameText = "Service"
-            TempListviewItem.InputControlType = Form1.MyListviewItemStruct.InputControlTypes.TextBox
+            TempListviewItem.InputControlType = Form1.InputControlTypeEnum.TextBox
             TempListviewItem.IsRequired = True
             TempListviewItem.QuoteIfSpace = True
             TempListviewItem.PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_

@@ -23,7 +23,7 @@ Module Net_File
         ' ID has no Switch because net file takes the open file's id as a bare number, e.g. net
         ' file 12 /close.
         TempListviewItem.NameText = "ID"
-        TempListviewItem.InputControlType = Form1.MyListviewItemStruct.InputControlTypes.TextBox
+        TempListviewItem.InputControlType = Form1.InputControlTypeEnum.TextBox
         TempListviewItem.QuoteIfSpace = True
         TempListviewItem.PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
         TempListviewItem.SyntaxID = 3
@@ -34,7 +34,7 @@ Module Net_File
         TempListviewItem.Index = 1
         TempListviewItem.NameText = "Close"
         TempListviewItem.Switch = "/close"
-        TempListviewItem.InputControlType = Form1.MyListviewItemStruct.InputControlTypes.CheckBox
+        TempListviewItem.InputControlType = Form1.InputControlTypeEnum.CheckBox
         TempListviewItem.PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
         TempListviewItem.SyntaxID = 4
         InitializeNetFileData.Item(1) = TempListviewItem

@@ -25,7 +25,7 @@ Module Net_Group
 
             TempListviewItem.Index = 0
             TempListviewItem.NameText = "GroupName"
-            TempListviewItem.InputControlType = Form1.MyListviewItemStruct.InputControlTypes.TextBox
+            TempListviewItem.InputControlType = Form1.InputControlTypeEnum.TextBox
             TempListviewItem.QuoteIfSpace = True
             TempListviewItem.PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             TempListviewItem.SyntaxID = 3
@@ -36,7 +36,7 @@ Module Net_Group
             ' Unlike GroupName, QuoteIfSpace is left off here, so a space-separated list of names
             ' is not flagged for quoting as one value.
             TempListviewItem.NameText = "UserName(s)"
-            TempListviewItem.InputControlType = Form1.MyListviewItemStruct.InputControlTypes.TextBox
+            TempListviewItem.InputControlType = Form1.InputControlTypeEnum.TextBox
             TempListviewItem.PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             TempListviewItem.SyntaxID = 4
             InitializeNetGroupData.Item(1) = TempListviewItem
@@ -45,7 +45,7 @@ Module Net_Group
             TempListviewItem.Index = 2
             TempListviewItem.NameText = "Comment"
             TempListviewItem.Switch = "/comment:"
-            TempListviewItem.InputControlType = Form1.MyListviewItemStruct.InputControlTypes.TextBox
+            TempListviewItem.InputControlType = Form1.InputControlTypeEnum.TextBox
             TempListviewItem.QuoteIfSpace = True
             ' Switch and value form one token, and a value with spaces is flagged for quoting,
             ' e.g. /comment:"Sales staff".
@@ -63,7 +63,7 @@ Module Net_Group
             ' Add and Delete each name the other's switch in ExclusiveList. Renaming either Switch
             ' needs the matching change in the other entry's ExclusiveList.
             TempListviewItem.ExclusiveList = "/delete-"
-            TempListviewItem.InputControlType = Form1.MyListviewItemStruct.InputControlTypes.CheckBox
+            TempListviewItem.InputControlType = Form1.InputControlTypeEnum.CheckBox
             TempListviewItem.PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
             TempListviewItem.SyntaxID = 5
             InitializeNetGroupData.Item(3) = TempListviewItem
@@ -73,7 +73,7 @@ Module Net_Group
             TempListviewItem.NameText = "Delete"
             TempListviewItem.Switch = "/delete"
             TempListviewItem.ExclusiveList = "/add-"
-            TempListviewItem.InputControlType = Form1.MyListviewItemStruct.InputControlTypes.CheckBox
+            TempListviewItem.InputControlType = Form1.InputControlTypeEnum.CheckBox
             TempListviewItem.PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
             TempListviewItem.SyntaxID = 7
             InitializeNetGroupData.Item(4) = TempListviewItem
@@ -82,7 +82,7 @@ Module Net_Group
             TempListviewItem.Index = 5
             TempListviewItem.NameText = "Domain"
             TempListviewItem.Switch = "/domain"
-            TempListviewItem.InputControlType = Form1.MyListviewItemStruct.InputControlTypes.CheckBox
+            TempListviewItem.InputControlType = Form1.InputControlTypeEnum.CheckBox
             TempListviewItem.PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_
             TempListviewItem.SyntaxID = 8
             InitializeNetGroupData.Item(5) = TempListviewItem

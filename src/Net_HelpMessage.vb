@@ -19,7 +19,7 @@ Module Net_HelpMessage
             With .Item(0)
                 .Index = 0
                 .NameText = "MessageNumber"
-                .InputControlType = enumInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = enumSyntaxTypeID.NetHelpMsg_1_SWITCH_TextBox

@@ -20,7 +20,7 @@ Module Net_LocalGroup
             With .Item(0)
                 .Index = 0
                 .NameText = "GroupName"
-                .InputControlType = enumInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = enumSyntaxTypeID.NetLocalGro_1_SWITCH_TextBox
@@ -30,7 +30,7 @@ Module Net_LocalGroup
                 .NameText = "User/GroupName(s)"
                 ' QuoteIfSpace is left off here. The field may hold several space-separated names,
                 ' and net localgroup takes them as separate arguments.
-                .InputControlType = enumInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = enumSyntaxTypeID.NetLocalGro_2_SWITCH_TextBox
             End With
@@ -40,7 +40,7 @@ Module Net_LocalGroup
                 ' The value belongs directly after the colon, as in /comment:"Sales staff".
                 ' QuoteIfSpace wraps a comment that contains spaces.
                 .Switch = "/comment:"
-                .InputControlType = enumInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -53,7 +53,7 @@ Module Net_LocalGroup
                 ' Each ExclusiveList entry ends with "-" and names another item's switch. Add and
                 ' Delete list each other, so both sides must change together.
                 .ExclusiveList = "/delete-"
-                .InputControlType = enumInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .SyntaxID = enumSyntaxTypeID.NetLocalGro_5_SWITCH_Checkbox
             End With
@@ -62,7 +62,7 @@ Module Net_LocalGroup
                 .NameText = "Delete"
                 .Switch = "/delete"
                 .ExclusiveList = "/add-"
-                .InputControlType = enumInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .SyntaxID = enumSyntaxTypeID.NetLocalGro_7_SWITCH_Checkbox
             End With
@@ -70,7 +70,7 @@ Module Net_LocalGroup
                 .Index = 5
                 .NameText = "Domain"
                 .Switch = "/domain"
-                .InputControlType = enumInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .SyntaxID = enumSyntaxTypeID.NetLocalGro_8_SWITCH_Checkbox
             End With

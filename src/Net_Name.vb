@@ -18,7 +18,7 @@ Module Net_Name
             With .Item(0)
                 .Index = 0
                 .NameText = "Name"
-                .InputControlType = enumInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = enumSyntaxTypeID.NetName_1_SWITCH_TextBox
@@ -30,7 +30,7 @@ Module Net_Name
                 ' The exclusion is declared on both items. Removing "/delete-" here while Delete
                 ' keeps "/add-" would leave the rule one-sided.
                 .ExclusiveList = "/delete-"
-                .InputControlType = enumInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .SyntaxID = enumSyntaxTypeID.NetName_2_SWITCH_Checkbox
             End With
@@ -39,7 +39,7 @@ Module Net_Name
                 .NameText = "Delete"
                 .Switch = "/delete"
                 .ExclusiveList = "/add-"
-                .InputControlType = enumInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .SyntaxID = enumSyntaxTypeID.NetName_3_SWITCH_Checkbox
             End With

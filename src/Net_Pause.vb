@@ -23,7 +23,7 @@ Module Net_Pause
                 With .Item(0)
                     .Index = 0
                     .NameText = "Service"
-                    .InputControlType = enumInputControlType.TextBox
+                    .InputControlType = InputControlTypeEnum.TextBox
                     .IsRequired = True
                     .QuoteIfSpace = True
                     .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -18,7 +18,7 @@ Module Net_Print_Job
             With .Item(0)
                 .Index = 0
                 .NameText = "ComputerName"
-                .InputControlType = enumInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = enumSyntaxTypeID.NetPrintJo_4_SWITCH_TextBox
@@ -26,7 +26,7 @@ Module Net_Print_Job
             With .Item(1)
                 .Index = 1
                 .NameText = "JobNumber"
-                .InputControlType = enumInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = enumSyntaxTypeID.NetPrintJo_5_SWITCH_TextBox
@@ -37,7 +37,7 @@ Module Net_Print_Job
                 ' The item's own switch stays empty because the three actions below carry their
                 ' own switches: Hold gives /hold, Release /release, Delete /delete.
                 .Switch = ""
-                .InputControlType = enumInputControlType.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .ForceTextValueAsSwitch = True
                 ' ComboBoxItems.Count must match the entries filled in. ReDim sizes the array from
                 ' it, here to indices 0 to 2.

@@ -19,7 +19,7 @@ Module Net_Print_Queue
                 ' The name text shows the expected form, with computer and share joined by a
                 ' backslash. QuoteIfSpace wraps the value when a share name contains a space.
                 .NameText = "Computer\Share"
-                .InputControlType = enumInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

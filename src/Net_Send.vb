@@ -18,7 +18,7 @@ Module Net_Send
             With .Item(0)
                 .Index = 0
                 .NameText = "Name"
-                .InputControlType = enumInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 ' Name, "*", /domain and /users exclude one another, and each entry ends with "-".
                 ' Name has no switch, so the other items refer to it by its NameText.
@@ -31,7 +31,7 @@ Module Net_Send
                 .NameText = "AllNamesInGroup"
                 ' The literal "*" is the net send recipient meaning every name in the group.
                 .Switch = "*"
-                .InputControlType = enumInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .QuoteIfSpace = True
                 .ExclusiveList = "-" & "Name" & "-" & "/domain" & "-" & "/users" & "-"
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -43,7 +43,7 @@ Module Net_Send
                 .Switch = "/domain"
                 ' The checkbox adds /domain. TextboxOnlySwitch ":" joins an optional domain name
                 ' to it, as in /domain:name.
-                .InputControlType = enumInputControlType.CheckBoxWithTextbox
+                .InputControlType = InputControlTypeEnum.CheckBoxWithTextBox
                 .TextboxOnlySwitch = ":"
                 .QuoteIfSpace = True
                 .ExclusiveList = "-" & "Name" & "-" & "*" & "-" & "/users" & "-"
@@ -55,7 +55,7 @@ Module Net_Send
                 .Index = 3
                 .NameText = "AllUsersConnectedToServer"
                 .Switch = "/users"
-                .InputControlType = enumInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .ExclusiveList = "-" & "Name" & "-" & "*" & "-" & "/domain" & "-"
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = enumSyntaxTypeID.NetSend_4_SWITCH_Checkbox
@@ -63,7 +63,7 @@ Module Net_Send
             With .Item(4)
                 .Index = 4
                 .NameText = "Message"
-                .InputControlType = enumInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 ' Message is the only required field. None of the four recipient items is marked
                 ' required, so the recipient may be left out.

@@ -17,7 +17,7 @@ Module Net_Session
             With .Item(0)
                 .Index = 0
                 .NameText = "ComputerName"
-                .InputControlType = enumInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = enumSyntaxTypeID.NetSession_1_SWITCH_TextBox
@@ -28,7 +28,7 @@ Module Net_Session
                 .Switch = "/delete"
                 ' /delete has no ExclusiveList and is not required. With ComputerName blank, net
                 ' session ends all sessions; with a name, it ends only that computer's sessions.
-                .InputControlType = enumInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .SyntaxID = enumSyntaxTypeID.NetSession_2_SWITCH_Checkbox
             End With

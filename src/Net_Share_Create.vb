@@ -20,8 +20,8 @@ Module Net_Share_Create
                 ' The share name and the path go together in this one field, as in Docs=C:\Docs.
                 ' QuoteIfSpace covers paths with spaces.
                 .NameText = "ShareName=Drive:Path"
-                .InputControlType = enumInputControlType.TextBox
-                .BrowseDialogType = enumDialogBoxType.FolderBrowserDialog
+                .InputControlType = InputControlTypeEnum.TextBox
+                .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
                 .QuoteIfSpace = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = enumSyntaxTypeID.NetShare_6_SWITCH_TextBox
@@ -32,7 +32,7 @@ Module Net_Share_Create
                 ' The colon switches in this list take their value right after the colon, as in
                 ' /grant:user,permission, and each one sets ConcatenateTextValueToPrevText.
                 .Switch = "/grant:"
-                .InputControlType = enumInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = enumSyntaxTypeID.NetShare_23_SWITCH_TextBox
@@ -44,7 +44,7 @@ Module Net_Share_Create
                 ' /users: and /unlimited exclude each other. The entry "/users:-" keeps the colon,
                 ' matching this switch text.
                 .ExclusiveList = "/unlimited-"
-                .InputControlType = enumInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = enumSyntaxTypeID.NetShare_26_SWITCH_TextBox
@@ -54,7 +54,7 @@ Module Net_Share_Create
                 .NameText = "UnlimitedUsers"
                 .Switch = "/unlimited"
                 .ExclusiveList = "/users:-"
-                .InputControlType = enumInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = enumSyntaxTypeID.NetShare_27_SWITCH_Checkbox
@@ -63,7 +63,7 @@ Module Net_Share_Create
                 .Index = 4
                 .NameText = "Remark"
                 .Switch = "/remark:"
-                .InputControlType = enumInputControlType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -73,7 +73,7 @@ Module Net_Share_Create
                 .Index = 5
                 .NameText = "Caching"
                 .Switch = "/cache:"
-                .InputControlType = enumInputControlType.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ' Count is set before the ReDim, which sizes the array to four entries, indices 0
                 ' to 3. The chosen entry's switch follows /cache:, e.g. /cache:documents.
                 .ComboBoxItems.Count = 4

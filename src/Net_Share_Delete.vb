@@ -18,8 +18,8 @@ Module Net_Share_Delete
             With .Item(0)
                 .Index = 0
                 .NameText = "Share/device/Path"
-                .InputControlType = enumInputControlType.TextBox
-                .BrowseDialogType = enumDialogBoxType.FolderBrowserDialog
+                .InputControlType = InputControlTypeEnum.TextBox
+                .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -33,7 +33,7 @@ Module Net_Share_Delete
                 ' builds delete commands.
                 .IsCheckedInListview = True
                 .IsChecked = True
-                .InputControlType = enumInputControlType.CheckBox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .IsReadOnly = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

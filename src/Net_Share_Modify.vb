@@ -19,7 +19,7 @@ Module Net_Share_Modify
             With .Item(0)
                 .Index = 0
                 .NameText = "ShareName"
-                .InputControlType = structures.inputControlTypeEnum_.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 3
@@ -35,7 +35,7 @@ Module Net_Share_Modify
                 ' Exclusion entries must match the other item's Switch exactly, colon included,
                 ' and each entry is ended by a dash.
                 .ExclusiveList = "/unlimited-"
-                .InputControlType = structures.inputControlTypeEnum_.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 4
@@ -46,7 +46,7 @@ Module Net_Share_Modify
                 .NameText = "UnlimitedUsers"
                 .Switch = "/unlimited"
                 .ExclusiveList = "/users:-"
-                .InputControlType = structures.inputControlTypeEnum_.Checkbox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 5
@@ -58,7 +58,7 @@ Module Net_Share_Modify
                 .NameText = "Remark"
                 ' Remarks often contain spaces, hence QuoteIfSpace.
                 .Switch = "/remark:"
-                .InputControlType = structures.inputControlTypeEnum_.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -72,7 +72,7 @@ Module Net_Share_Modify
                 .Switch = "/cache:"
                 ' The chosen entry's Switch text follows the colon, so Documents gives
                 ' /cache:documents.
-                .InputControlType = structures.inputControlTypeEnum_.Combobox
+                .InputControlType = InputControlTypeEnum.ComboBox
 
                 ' Count is set before the ReDim below, which sizes the entries from it. A Count of
                 ' 4 gives slots 0 to 3.

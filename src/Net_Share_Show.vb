@@ -20,7 +20,7 @@ Module Net_Share_Show
             With .Item(0)
                 .Index = 0
                 .NameText = "ShareName"
-                .InputControlType = structures.inputControlTypeEnum_.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 3

@@ -32,7 +32,7 @@ Module Net_Start
                 .SyntaxID = 3
                 .Index = 0
                 ' Service names can contain spaces, hence QuoteIfSpace.
-                .InputControlType = structures.inputControlTypeEnum_.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .QuoteIfSpace = True
             End With

@@ -32,7 +32,7 @@ Module Net_Statistics
 
                 ' This item has no Switch of its own and no text box, so its value comes only from
                 ' the chosen entry: server or workstation.
-                .InputControlType = structures.inputControlTypeEnum_.ComboboxNoSwitch
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .ComboBoxItems.Count = 2
                 ' ComboBoxItems.Count must be set before this ReDim, which sizes the entries from
                 ' it. A Count of 2 gives entries 0 and 1.

@@ -30,7 +30,7 @@ Module Net_Stop
                 .NameText = "Service"
                 .SyntaxID = 3
                 .Index = 0
-                .InputControlType = structures.inputControlTypeEnum_.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' Required here but not in Net Start, because net stop needs a service name while
                 ' net start without one lists the running services.
                 .IsRequired = True

@@ -18,7 +18,7 @@ Module Net_Time_NTP
                 .NameText = "ComputerName"
                 .SyntaxID = 3
                 .Index = 0
-                .InputControlType = structures.inputControlTypeEnum_.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .QuoteIfSpace = True
             End With
@@ -30,7 +30,7 @@ Module Net_Time_NTP
                 ' ExclusiveList holds switch texts, each ended by a dash. QuerySNTP and SetSNTP
                 ' name each other, making them mutually exclusive.
                 .ExclusiveList = "/setsntp-"
-                .InputControlType = structures.inputControlTypeEnum_.Checkbox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .IsRequired = True
             End With
@@ -43,7 +43,7 @@ Module Net_Time_NTP
                 ' typed text and is joined without a space, e.g. /setsntp:server.
                 .TextboxOnlySwitch = ":"
                 .ExclusiveList = "/querysntp-"
-                .InputControlType = structures.inputControlTypeEnum_.ComboboxAndTextbox
+                .InputControlType = InputControlTypeEnum.CheckBoxWithTextBox
                 .ConcatenateTextValueToPrevText = True
                 .QuoteIfSpace = True
                 .IsRequired = True

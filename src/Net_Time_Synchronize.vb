@@ -16,7 +16,7 @@ Module Net_Time_Synchronize
                 .NameText = "ComputerName"
                 .SyntaxID = 3
                 .Index = 0
-                .InputControlType = structures.inputControlTypeEnum_.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .QuoteIfSpace = True
                 ' ComputerName, /domain and /rtsdomain each exclude the other two. ComputerName
@@ -32,7 +32,7 @@ Module Net_Time_Synchronize
                 ' a typed name.
                 .TextboxOnlySwitch = ":"
                 .ExclusiveList = "/rtsdomain-ComputerName-"
-                .InputControlType = structures.inputControlTypeEnum_.ComboboxAndTextbox
+                .InputControlType = InputControlTypeEnum.CheckBoxWithTextBox
                 .ConcatenateTextValueToPrevText = True
                 .QuoteIfSpace = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -45,7 +45,7 @@ Module Net_Time_Synchronize
                 .Switch = "/rtsdomain"
                 .TextboxOnlySwitch = ":"
                 .ExclusiveList = "/domain-ComputerName-"
-                .InputControlType = structures.inputControlTypeEnum_.ComboboxAndTextbox
+                .InputControlType = InputControlTypeEnum.CheckBoxWithTextBox
                 .ConcatenateTextValueToPrevText = True
                 .QuoteIfSpace = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -58,7 +58,7 @@ Module Net_Time_Synchronize
                 ' /set appears in no exclusion list, so it can be combined with any of the three
                 ' targets.
                 .Switch = "/set"
-                .InputControlType = structures.inputControlTypeEnum_.Checkbox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             End With
 

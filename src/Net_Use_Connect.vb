@@ -18,7 +18,7 @@ Module Net_Use_Connect
             With .Item(0)
                 .NameText = "DeviceName"                'Connect 0
                 .Index = 0
-                .InputControlType = structures.inputControlTypeEnum_.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 3
@@ -26,7 +26,7 @@ Module Net_Use_Connect
             With .Item(1)                                   'Connect 1
                 .NameText = "ComputerName\Share\Volume"
                 .Index = 1
-                .InputControlType = structures.inputControlTypeEnum_.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 ' Neither path item has a Switch, so each one excludes the other by NameText
                 ' between dashes. Renaming either NameText means updating both lists.
@@ -38,7 +38,7 @@ Module Net_Use_Connect
                 .NameText = "HTTPServer"
                 .Index = 2
                 .ExclusiveList = "-ComputerName\Share\Volume-"
-                .InputControlType = structures.inputControlTypeEnum_.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 5
@@ -47,7 +47,7 @@ Module Net_Use_Connect
                 ' Password has no Switch and is placed bare after the target, as net use expects.
                 .NameText = "Password"
                 .Index = 3
-                .InputControlType = structures.inputControlTypeEnum_.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 6
@@ -57,7 +57,7 @@ Module Net_Use_Connect
                 ' The name is joined straight to the colon, e.g. /user:DOMAIN\name.
                 .Switch = "/user:"
                 .Index = 4
-                .InputControlType = structures.inputControlTypeEnum_.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
@@ -67,7 +67,7 @@ Module Net_Use_Connect
                 .NameText = "SaveCredentials"
                 .Switch = "/savecred"
                 .Index = 5
-                .InputControlType = structures.inputControlTypeEnum_.Checkbox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 ' SyntaxID is 9 here and 8 on SmartCard, the opposite of their Index order of 5
                 ' and 6. Index matches the slot throughout this list.
@@ -77,7 +77,7 @@ Module Net_Use_Connect
                 .NameText = "SmartCard"
                 .Switch = "/smartcard"
                 .Index = 6
-                .InputControlType = structures.inputControlTypeEnum_.Checkbox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 8
             End With
@@ -88,7 +88,7 @@ Module Net_Use_Connect
                 ' /delete and /persistent: exclude each other, and the entry keeps the colon so it
                 ' matches that Switch exactly.
                 .ExclusiveList = "/persistent:-"
-                .InputControlType = structures.inputControlTypeEnum_.Checkbox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 10
             End With
@@ -97,7 +97,7 @@ Module Net_Use_Connect
                 .Switch = "/persistent:"
                 .Index = 8
                 .ExclusiveList = "/delete-"
-                .InputControlType = structures.inputControlTypeEnum_.Combobox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ' The choices come from the shared structures.yesNoCombO_ list; net use takes
                 ' /persistent:yes or /persistent:no.
                 .ComboBoxItems = structures.yesNoCombO_

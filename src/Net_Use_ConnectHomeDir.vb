@@ -18,7 +18,7 @@ Module Net_Use_ConnectHomeDir
             With .Item(0)                       '0=DeviceName
                 .NameText = "DeviceName"
                 .Index = 0
-                .InputControlType = structures.inputControlTypeEnum_.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True                              'Device Name is required
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -29,7 +29,7 @@ Module Net_Use_ConnectHomeDir
                 ' /home takes no value of its own, so it is a checkbox.
                 .Switch = "/home"
                 .Index = 1
-                .InputControlType = structures.inputControlTypeEnum_.Checkbox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 4
             End With
@@ -38,7 +38,7 @@ Module Net_Use_ConnectHomeDir
                 .Index = 2
                 ' Password has no Switch, so it is given as a bare value after /home, as net use
                 ' expects.
-                .InputControlType = structures.inputControlTypeEnum_.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 5

@@ -34,8 +34,8 @@ Module Netsh_AAAA_Dump
             ' The trailing space belongs to the switch, keeping the redirect sign apart from the
             ' file name typed in the box.
             .Switch = "> "
-            .InputControlType = structures.InputControlype.TextBox_n_ButtonBrowse
-            .BrowseDialogType = structures.BrowseDialogType.SaveFileDialog
+            .InputControlType = InputControlTypeEnum.TextBox
+            .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -30,8 +30,8 @@ Module Netsh_AAAA_Set_Config
             ' reordering.
             .Index = 0
             .Switch = "blob="
-            .InputControlType = InputControlTypeConst.TextBoxGroup
-            .BrowseDialogType = BrowseDialogTypeConst.BrowseFile
+            .InputControlType = InputControlTypeEnum.TextBox
+            .BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
             .IsRequired = True
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
@@ -47,7 +47,7 @@ Module Netsh_AAAA_Set_Config
             .NameText = "Type"
             .Switch = "type="
             .Index = 1
-            .InputControlType = InputControlTypeConst.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .ConcatenateTextValueToPrevText = True
             .SyntaxID = 5

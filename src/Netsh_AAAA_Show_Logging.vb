@@ -29,8 +29,8 @@ Module Netsh_AAAA_Show_Logging
             ' The trailing space keeps the redirection operator apart from the file name that
             ' follows it.
             .Switch = "> "
-            .InputControlType = InputControlTypeConst.TextBoxGroup
-            .BrowseDialogType = BrowseDialogTypeConst.BrowseSaveAsFile
+            .InputControlType = InputControlTypeEnum.TextBox
+            .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -22,7 +22,7 @@ Module RPC_Add
 
             .Item(0).Index = 0
             .Item(0).NameText = "Subnet(s)"
-            .Item(0).InputControlType = Form1.ControlType.txtbox
+            .Item(0).InputControlType = Form1.InputControlTypeEnum.TextBox
             ' Unlike the IPX and WINS text fields, this one leaves QuoteIfSpace unset.
             .Item(0).IsRequired = True
 
@@ -69,7 +69,7 @@ Module RPC_Delete
 
             .Item(0).Index = 0
             .Item(0).NameText = "Subnet(s)"
-            .Item(0).InputControlType = Form1.ControlType.txtbox
+            .Item(0).InputControlType = Form1.InputControlTypeEnum.TextBox
             .Item(0).IsRequired = True
 
             .Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -113,7 +113,7 @@ Module RPC_Dump
             ' named in this field. ConcatenateTextValueToPrevText keeps the path right after
             ' it.
             .Item(0).Switch = "> "
-            .Item(0).InputControlType = Form1.ControlType.txtbox
+            .Item(0).InputControlType = Form1.InputControlTypeEnum.TextBox
             .Item(0).BrowseDialogType = 2
             .Item(0).QuoteIfSpace = True
             .Item(0).ConcatenateTextValueToPrevText = True

@@ -33,7 +33,7 @@ Module Routing_IPX_Show_Interface
             ' or reordered.
             .Item(0).Index = 0
             .Item(0).NameText = "InterfaceName"
-            .Item(0).InputControlType = Form1.ControlType.txtbox
+            .Item(0).InputControlType = Form1.InputControlTypeEnum.TextBox
             .Item(0).QuoteIfSpace = True
             .Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .Item(0).SyntaxID = 7
@@ -77,7 +77,7 @@ Module Routing_IPX_Show_Route
 
             .Item(0).Index = 0
             .Item(0).NameText = "Network"
-            .Item(0).InputControlType = Form1.ControlType.txtbox
+            .Item(0).InputControlType = Form1.InputControlTypeEnum.TextBox
             .Item(0).QuoteIfSpace = True
             .Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .Item(0).SyntaxID = 7
@@ -119,14 +119,14 @@ Module Routing_IPX_Show_Service
 
             .Item(0).Index = 0
             .Item(0).NameText = "ServiceType"
-            .Item(0).InputControlType = Form1.ControlType.txtbox
+            .Item(0).InputControlType = Form1.InputControlTypeEnum.TextBox
             .Item(0).QuoteIfSpace = True
             .Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .Item(0).SyntaxID = 7
 
             .Item(1).Index = 1
             .Item(1).NameText = "ServiceName"
-            .Item(1).InputControlType = Form1.ControlType.txtbox
+            .Item(1).InputControlType = Form1.InputControlTypeEnum.TextBox
             .Item(1).QuoteIfSpace = True
             .Item(1).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .Item(1).SyntaxID = 8
@@ -163,7 +163,7 @@ Module Routing_IPX_Show_StaticRoute
 
             .Item(0).Index = 0
             .Item(0).NameText = "InterfaceName"
-            .Item(0).InputControlType = Form1.ControlType.txtbox
+            .Item(0).InputControlType = Form1.InputControlTypeEnum.TextBox
             .Item(0).QuoteIfSpace = True
             ' InterfaceName is required here but optional under show interface. For that
             ' reason the StaticRoute entry in the show menu does not set ExecuteOnDBLClick.
@@ -173,7 +173,7 @@ Module Routing_IPX_Show_StaticRoute
 
             .Item(1).Index = 1
             .Item(1).NameText = "Network"
-            .Item(1).InputControlType = Form1.ControlType.txtbox
+            .Item(1).InputControlType = Form1.InputControlTypeEnum.TextBox
             .Item(1).QuoteIfSpace = True
             .Item(1).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .Item(1).SyntaxID = 8
@@ -213,7 +213,7 @@ Module Routing_IPX_Show_StaticService
 
             .Item(0).Index = 0
             .Item(0).NameText = "InterfaceName"
-            .Item(0).InputControlType = Form1.ControlType.txtbox
+            .Item(0).InputControlType = Form1.InputControlTypeEnum.TextBox
             .Item(0).QuoteIfSpace = True
             .Item(0).IsRequired = True
             .Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -221,14 +221,14 @@ Module Routing_IPX_Show_StaticService
 
             .Item(1).Index = 1
             .Item(1).NameText = "ServiceType"
-            .Item(1).InputControlType = Form1.ControlType.txtbox
+            .Item(1).InputControlType = Form1.InputControlTypeEnum.TextBox
             .Item(1).QuoteIfSpace = True
             .Item(1).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .Item(1).SyntaxID = 8
 
             .Item(2).Index = 2
             .Item(2).NameText = "ServiceName"
-            .Item(2).InputControlType = Form1.ControlType.txtbox
+            .Item(2).InputControlType = Form1.InputControlTypeEnum.TextBox
             .Item(2).QuoteIfSpace = True
             .Item(2).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .Item(2).SyntaxID = 9
@@ -354,7 +354,7 @@ Module Routing_IPX_Update
             ' example name=Internal. The item also sets ConcatenateTextValueToPrevText so the
             ' value follows the switch.
             .Item(0).Switch = "name="
-            .Item(0).InputControlType = Form1.ControlType.txtbox
+            .Item(0).InputControlType = Form1.InputControlTypeEnum.TextBox
             .Item(0).QuoteIfSpace = True
             ' Required field. To match, the Update entry in the routing IPX menu leaves
             ' ExecuteOnDBLClick unset.

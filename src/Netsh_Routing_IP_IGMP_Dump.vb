@@ -39,9 +39,9 @@ Module Routing_IP_Dump
         ' The switch is the shell's > redirection, so the chosen path receives the dump text.
         result.Item(0).Switch = ">"
 
-        result.Item(0).InputControlType = Form1.controlType.textButtonControl
+        result.Item(0).InputControlType = Form1.InputControlTypeEnum.TextBox
         ' A save dialog is used because the target file is written, not read.
-        result.Item(0).BrowseDialogType = Form1.dialogType.saveDialoG
+        result.Item(0).BrowseDialogType = Form1.BrowseDialogTypeEnum.SaveFileDialog
         result.Item(0).QuoteIfSpace = True
         result.Item(0).PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
         result.Item(0).SyntaxID = 7
@@ -93,8 +93,8 @@ Module Routing_IP_IGMP_Dump
         ' Output goes through > redirection to the file picked in the save dialog.
         result.Item(0).Switch = ">"
 
-        result.Item(0).InputControlType = Form1.controlType.textButtonControl
-        result.Item(0).BrowseDialogType = Form1.dialogType.saveDialoG
+        result.Item(0).InputControlType = Form1.InputControlTypeEnum.TextBox
+        result.Item(0).BrowseDialogType = Form1.BrowseDialogTypeEnum.SaveFileDialog
         result.Item(0).QuoteIfSpace = True
         result.Item(0).PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
         result.Item(0).SyntaxID = 7

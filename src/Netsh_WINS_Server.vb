@@ -26,7 +26,7 @@ Module WINS_Dump
             ' Same redirection as the RPC dump table: "> " followed directly by the path typed
             ' in this field.
             .Item(0).Switch = "> "
-            .Item(0).InputControlType = Form1.ControlType.txtbox
+            .Item(0).InputControlType = InputControlTypeEnum.TextBox
             .Item(0).BrowseDialogType = 2
             .Item(0).QuoteIfSpace = True
             .Item(0).ConcatenateTextValueToPrevText = True
@@ -74,7 +74,7 @@ Module WINS_Server_Add_Filter
             .Item(0).Index = 0
             .Item(0).NameText = "ID"
             .Item(0).Switch = "id="
-            .Item(0).InputControlType = Form1.ControlType.txtbox
+            .Item(0).InputControlType = InputControlTypeEnum.TextBox
             .Item(0).QuoteIfSpace = True
             .Item(0).IsRequired = True
             .Item(0).ConcatenateTextValueToPrevText = True
@@ -88,7 +88,7 @@ Module WINS_Server_Add_Filter
             ' passed as a single argument.
             .Item(1).QuoteIfSpace = True
             .Item(1).IsRequired = True
-            .Item(1).InputControlType = Form1.ControlType.txtbox
+            .Item(1).InputControlType = InputControlTypeEnum.TextBox
             .Item(1).ConcatenateTextValueToPrevText = True
             .Item(1).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .Item(1).SyntaxID = 7

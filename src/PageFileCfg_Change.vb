@@ -65,7 +65,7 @@ Module PageFileCfg_Change
         ' on both sides. Edit both entries if one changes.
         TempStruct.ExclusiveList = "-/SYS-"
         TempStruct.IsRequired = True
-        TempStruct.InputControlType = InputControlTypeEnum.InputTextBox
+        TempStruct.InputControlType = InputControlTypeEnum.TextBox
         TempStruct.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TempStruct.SyntaxID = MylistviewItemSyntaxCounter
         InitializePageFileCfgChangeData.Item(MylistviewItemCounter) = TempStruct
@@ -78,7 +78,7 @@ Module PageFileCfg_Change
         TempStruct.Switch = "/M"
         TempStruct.ExclusiveList = "-/SYS-"
         TempStruct.IsRequired = True
-        TempStruct.InputControlType = InputControlTypeEnum.InputTextBox
+        TempStruct.InputControlType = InputControlTypeEnum.TextBox
         TempStruct.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TempStruct.SyntaxID = MylistviewItemSyntaxCounter
         InitializePageFileCfgChangeData.Item(MylistviewItemCounter) = TempStruct
@@ -92,7 +92,7 @@ Module PageFileCfg_Change
         ' Each entry is wrapped in dashes, so "-/M-/I-" holds /M and /I.
         TempStruct.ExclusiveList = "-/M-/I-"
         TempStruct.IsRequired = True
-        TempStruct.InputControlType = InputControlTypeEnum.InputCheckBox
+        TempStruct.InputControlType = InputControlTypeEnum.CheckBox
         TempStruct.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TempStruct.SyntaxID = MylistviewItemSyntaxCounter
         InitializePageFileCfgChangeData.Item(MylistviewItemCounter) = TempStruct
@@ -104,7 +104,7 @@ Module PageFileCfg_Change
         TempStruct.NameText = "VolumeLetter(s)"
         TempStruct.Switch = "/VO"
         TempStruct.IsRequired = True
-        TempStruct.InputControlType = InputControlTypeEnum.InputTextBox
+        TempStruct.InputControlType = InputControlTypeEnum.TextBox
         TempStruct.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TempStruct.SyntaxID = MylistviewItemSyntaxCounter
         InitializePageFileCfgChangeData.Item(MylistviewItemCounter) = TempStruct

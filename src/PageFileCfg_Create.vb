@@ -65,7 +65,7 @@ Module PageFileCfg_Create
         ' mutual.
         TempStruct.ExclusiveList = "-/SYS-"
         TempStruct.IsRequired = True
-        TempStruct.InputControlType = InputControlTypeEnum.InputTextBox
+        TempStruct.InputControlType = InputControlTypeEnum.TextBox
         TempStruct.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TempStruct.SyntaxID = MylistviewItemSyntaxCounter
         InitializePageFileCfgCreateData.Item(MylistviewItemCounter) = TempStruct
@@ -78,7 +78,7 @@ Module PageFileCfg_Create
         TempStruct.Switch = "/M"
         TempStruct.ExclusiveList = "-/SYS-"
         TempStruct.IsRequired = True
-        TempStruct.InputControlType = InputControlTypeEnum.InputTextBox
+        TempStruct.InputControlType = InputControlTypeEnum.TextBox
         TempStruct.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TempStruct.SyntaxID = MylistviewItemSyntaxCounter
         InitializePageFileCfgCreateData.Item(MylistviewItemCounter) = TempStruct
@@ -91,7 +91,7 @@ Module PageFileCfg_Create
         TempStruct.Switch = "/SYS"
         TempStruct.ExclusiveList = "-/M-/I-"
         TempStruct.IsRequired = True
-        TempStruct.InputControlType = InputControlTypeEnum.InputCheckBox
+        TempStruct.InputControlType = InputControlTypeEnum.CheckBox
         TempStruct.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TempStruct.SyntaxID = MylistviewItemSyntaxCounter
         InitializePageFileCfgCreateData.Item(MylistviewItemCounter) = TempStruct
@@ -105,7 +105,7 @@ Module PageFileCfg_Create
         ' VolumeLetter(s) has no ExclusiveList. It sits beside the size and system-managed
         ' switches.
         TempStruct.IsRequired = True
-        TempStruct.InputControlType = InputControlTypeEnum.InputTextBox
+        TempStruct.InputControlType = InputControlTypeEnum.TextBox
         TempStruct.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TempStruct.SyntaxID = MylistviewItemSyntaxCounter
         InitializePageFileCfgCreateData.Item(MylistviewItemCounter) = TempStruct

@@ -61,7 +61,7 @@ Module PageFileCfg_Delete
         TempStruct.NameText = "VolumeLetter(s)"
         TempStruct.Switch = "/VO"
         TempStruct.IsRequired = True
-        TempStruct.InputControlType = InputControlTypeEnum.InputTextBox
+        TempStruct.InputControlType = InputControlTypeEnum.TextBox
         TempStruct.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TempStruct.SyntaxID = MylistviewItemSyntaxCounter
         InitializePageFileCfgDeleteData.Item(MylistviewItemCounter) = TempStruct

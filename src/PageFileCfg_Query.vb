@@ -76,7 +76,7 @@ Module PageFileCfg_Query
         TempStruct.ComboBoxItems.Item(2).NameText = "CSV"
         TempStruct.ComboBoxItems.Item(2).Switch = "CSV"
 
-        TempStruct.InputControlType = InputControlTypeEnum.InputComboBox
+        TempStruct.InputControlType = InputControlTypeEnum.ComboBox
         TempStruct.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TempStruct.SyntaxID = MylistviewItemSyntaxCounter
         InitializePageFileCfgQueryData.Item(MylistviewItemCounter) = TempStruct
@@ -87,7 +87,7 @@ Module PageFileCfg_Query
         TempStruct.Index = MylistviewItemCounter
         TempStruct.NameText = "NoColumnHeader"
         TempStruct.Switch = "/NH"
-        TempStruct.InputControlType = InputControlTypeEnum.InputCheckBox
+        TempStruct.InputControlType = InputControlTypeEnum.CheckBox
         TempStruct.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         TempStruct.SyntaxID = MylistviewItemSyntaxCounter
         InitializePageFileCfgQueryData.Item(MylistviewItemCounter) = TempStruct

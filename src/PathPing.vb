@@ -27,7 +27,7 @@ Module PathPing
                 .Index = 1
                 .NameText = "DoNotResolveAddressesToHostNames"
                 .Switch = "-n"
-                .InputControlType = Form1.InputControlTypes.Checkbox
+                .InputControlType = Form1.InputControlTypeEnum.CheckBox
                 ' Items 1 to 7 share group 1, the two IP-version items share group 2, and items 10
                 ' to 12 share group 3.
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -39,7 +39,7 @@ Module PathPing
                 .Index = 2
                 .NameText = "MaximumHops"
                 .Switch = "-h"
-                .InputControlType = Form1.InputControlTypes.TextBox
+                .InputControlType = Form1.InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = Form1.SyntaxIdentities.pathping_mh
@@ -50,7 +50,7 @@ Module PathPing
                 .Index = 3
                 .NameText = "LooseSourceRouteAlongHostList"
                 .Switch = "-g"
-                .InputControlType = Form1.InputControlTypes.TextBox
+                .InputControlType = Form1.InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = Form1.SyntaxIdentities.pathping_lsr
@@ -62,7 +62,7 @@ Module PathPing
                 .Index = 4
                 .NameText = "PingWaitPeriod"
                 .Switch = "-p"
-                .InputControlType = Form1.InputControlTypes.TextBox
+                .InputControlType = Form1.InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = Form1.SyntaxIdentities.pathping_wp
@@ -74,7 +74,7 @@ Module PathPing
                 .Index = 5
                 .NameText = "NumberOfQueriesPerHop"
                 .Switch = "-q"
-                .InputControlType = Form1.InputControlTypes.TextBox
+                .InputControlType = Form1.InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = Form1.SyntaxIdentities.pathping_q
             End With
@@ -84,7 +84,7 @@ Module PathPing
                 .Index = 6
                 .NameText = "ReplyWaitTimeout"
                 .Switch = "-w"
-                .InputControlType = Form1.InputControlTypes.TextBox
+                .InputControlType = Form1.InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = Form1.SyntaxIdentities.pathping_w
             End With
@@ -94,7 +94,7 @@ Module PathPing
                 .Index = 7
                 .NameText = "SourceIPAddress"
                 .Switch = "-i"
-                .InputControlType = Form1.InputControlTypes.TextBox
+                .InputControlType = Form1.InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = Form1.SyntaxIdentities.pathping_i
@@ -106,7 +106,7 @@ Module PathPing
                 .Index = 8
                 .NameText = "ForceIPv4"
                 .Switch = "-4"
-                .InputControlType = Form1.InputControlTypes.Checkbox
+                .InputControlType = Form1.InputControlTypeEnum.CheckBox
                 .QuoteIfSpace = True
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .SyntaxID = Form1.SyntaxIdentities.pathping_4
@@ -116,7 +116,7 @@ Module PathPing
                 .Index = 9
                 .NameText = "ForceIPv6"
                 .Switch = "-6"
-                .InputControlType = Form1.InputControlTypes.Checkbox
+                .InputControlType = Form1.InputControlTypeEnum.CheckBox
                 .QuoteIfSpace = True
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .SyntaxID = Form1.SyntaxIdentities.pathping_6
@@ -127,7 +127,7 @@ Module PathPing
                 .Index = 10
                 .NameText = "TestRSVPPathConnectivity"
                 .Switch = "-P"
-                .InputControlType = Form1.InputControlTypes.Checkbox
+                .InputControlType = Form1.InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .SyntaxID = Form1.SyntaxIdentities.pathping_rsvp
             End With
@@ -137,7 +137,7 @@ Module PathPing
                 .Index = 11
                 .NameText = "TestHopsForRSVPAwareness"
                 .Switch = "-R"
-                .InputControlType = Form1.InputControlTypes.Checkbox
+                .InputControlType = Form1.InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .SyntaxID = Form1.SyntaxIdentities.pathping_rsvpn
             End With
@@ -147,7 +147,7 @@ Module PathPing
                 .Index = 12
                 .NameText = "TestHopsConnectivityWithL2PriorityTags"
                 .Switch = "-T"
-                .InputControlType = Form1.InputControlTypes.Checkbox
+                .InputControlType = Form1.InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .SyntaxID = Form1.SyntaxIdentities.pathping_t
             End With
@@ -161,7 +161,7 @@ Module PathPing
                 ' Switch, so its entry is a bare value. It is the only item marked IsRequired.
                 .Index = 0
                 .NameText = "TargetName"
-                .InputControlType = Form1.InputControlTypes.TextBox
+                .InputControlType = Form1.InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_6_BackgroundColoR_

@@ -26,7 +26,7 @@ Module Ping
                 .Index = 1
                 .NameText = "Continuous"
                 .Switch = "-t"
-                .InputControlType = Form1.InputControlTypes.Checkbox
+                .InputControlType = Form1.InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = Form1.SyntaxIdentities.ping_t
             End With
@@ -36,7 +36,7 @@ Module Ping
                 .Index = 2
                 .NameText = "ResolveAddressesToHosts"
                 .Switch = "-a"
-                .InputControlType = Form1.InputControlTypes.Checkbox
+                .InputControlType = Form1.InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = Form1.SyntaxIdentities.ping_a
             End With
@@ -46,7 +46,7 @@ Module Ping
                 .Index = 3
                 .NameText = "NunberOfEchoRequests"
                 .Switch = "-n"
-                .InputControlType = Form1.InputControlTypes.TextBox
+                .InputControlType = Form1.InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = Form1.SyntaxIdentities.ping_n
@@ -58,7 +58,7 @@ Module Ping
                 .Index = 4
                 .NameText = "SendBufferSize"
                 .Switch = "-l"
-                .InputControlType = Form1.InputControlTypes.TextBox
+                .InputControlType = Form1.InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = Form1.SyntaxIdentities.ping_l
@@ -69,7 +69,7 @@ Module Ping
                 .Index = 5
                 .NameText = "DontFragmentFlagInPacket"
                 .Switch = "-f"
-                .InputControlType = Form1.InputControlTypes.Checkbox
+                .InputControlType = Form1.InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = Form1.SyntaxIdentities.ping_f
             End With
@@ -79,7 +79,7 @@ Module Ping
                 .Index = 6
                 .NameText = "TTL"
                 .Switch = "-i"
-                .InputControlType = Form1.InputControlTypes.TextBox
+                .InputControlType = Form1.InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = Form1.SyntaxIdentities.ping_i
             End With
@@ -89,7 +89,7 @@ Module Ping
                 .Index = 7
                 .NameText = "TypeOfService"
                 .Switch = "-v"
-                .InputControlType = Form1.InputControlTypes.TextBox
+                .InputControlType = Form1.InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = Form1.SyntaxIdentities.ping_v
@@ -100,7 +100,7 @@ Module Ping
                 .Index = 8
                 .NameText = "RecordRouteForCountHops"
                 .Switch = "-r"
-                .InputControlType = Form1.InputControlTypes.TextBox
+                .InputControlType = Form1.InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .SyntaxID = Form1.SyntaxIdentities.ping_r
             End With
@@ -110,7 +110,7 @@ Module Ping
                 .Index = 9
                 .NameText = "TimeStampForCountHops"
                 .Switch = "-s"
-                .InputControlType = Form1.InputControlTypes.TextBox
+                .InputControlType = Form1.InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
                 .SyntaxID = Form1.SyntaxIdentities.ping_s
@@ -124,7 +124,7 @@ Module Ping
                 ' -j and -k each name the other in their ExclusiveList, in the same "-x-" form. If
                 ' either switch changes, change both entries so the pair stays symmetric.
                 .ExclusiveList = "-k-"
-                .InputControlType = Form1.InputControlTypes.TextBox
+                .InputControlType = Form1.InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .SyntaxID = Form1.SyntaxIdentities.ping_j
             End With
@@ -136,7 +136,7 @@ Module Ping
                 .Switch = "-k"
                 ' Mirrors the -j entry above.
                 .ExclusiveList = "-j-"
-                .InputControlType = Form1.InputControlTypes.TextBox
+                .InputControlType = Form1.InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .SyntaxID = Form1.SyntaxIdentities.ping_k
             End With
@@ -146,7 +146,7 @@ Module Ping
                 .Index = 12
                 .NameText = "ReplyWaitTimeout"
                 .Switch = "-w"
-                .InputControlType = Form1.InputControlTypes.TextBox
+                .InputControlType = Form1.InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                 .SyntaxID = Form1.SyntaxIdentities.ping_w
             End With
@@ -159,7 +159,7 @@ Module Ping
                 .Index = 13
                 .NameText = "TraceRoundTripPath"
                 .Switch = "-R"
-                .InputControlType = Form1.InputControlTypes.Checkbox
+                .InputControlType = Form1.InputControlTypeEnum.CheckBox
                 .QuoteIfSpace = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = Form1.SyntaxIdentities.ping_roundtrip
@@ -170,7 +170,7 @@ Module Ping
                 .Index = 14
                 .NameText = "SourceAddress"
                 .Switch = "-S"
-                .InputControlType = Form1.InputControlTypes.TextBox
+                .InputControlType = Form1.InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = Form1.SyntaxIdentities.ping_source
@@ -182,7 +182,7 @@ Module Ping
                 .Index = 15
                 .NameText = "ForceIPv4"
                 .Switch = "-4"
-                .InputControlType = Form1.InputControlTypes.Checkbox
+                .InputControlType = Form1.InputControlTypeEnum.CheckBox
                 .QuoteIfSpace = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = Form1.SyntaxIdentities.ping_4
@@ -193,7 +193,7 @@ Module Ping
                 .Index = 16
                 .NameText = "ForceIPv6"
                 .Switch = "-6"
-                .InputControlType = Form1.InputControlTypes.Checkbox
+                .InputControlType = Form1.InputControlTypeEnum.CheckBox
                 .QuoteIfSpace = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = Form1.SyntaxIdentities.ping_6
@@ -206,7 +206,7 @@ Module Ping
                 ' and IsRequired marks it as the one entry that must be filled.
                 .Index = 0
                 .NameText = "TargetName"
-                .InputControlType = Form1.InputControlTypes.TextBox
+                .InputControlType = Form1.InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_6_BackgroundColoR_

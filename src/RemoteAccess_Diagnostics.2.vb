@@ -31,7 +31,7 @@ Module RemoteAccess_Diagnostics_Show_Logs
             .Index = 0
             .NameText = "Type"
             .Switch = "type="
-            .InputControlType = Form1.InputControlTypeEnum.InputComboBox
+            .InputControlType = Form1.InputControlTypeEnum.ComboBox
             ' The type choice, file or email, decides what the destination field should hold.
             ReDim .ComboBoxItems.Item(1)
             .ComboBoxItems.Count = 2
@@ -50,7 +50,7 @@ Module RemoteAccess_Diagnostics_Show_Logs
             .Index = 1
             .NameText = "Destination"
             .Switch = "destination="
-            .InputControlType = Form1.InputControlTypeEnum.InputTextBox
+            .InputControlType = Form1.InputControlTypeEnum.TextBox
             ' Uses the same BrowseDialogType as the output file field of the dump list.
             .BrowseDialogType = 2
             .QuoteIfSpace = True
@@ -65,7 +65,7 @@ Module RemoteAccess_Diagnostics_Show_Logs
             .Index = 2
             .NameText = "Compression"
             .Switch = "compression="
-            .InputControlType = Form1.InputControlTypeEnum.InputComboBox
+            .InputControlType = Form1.InputControlTypeEnum.ComboBox
             ' Not marked IsRequired, unlike type and destination.
             .ComboBoxItems = structures.enabledDisabledCombo_
             .QuoteIfSpace = True
@@ -79,7 +79,7 @@ Module RemoteAccess_Diagnostics_Show_Logs
             .Index = 3
             .NameText = "Hours"
             .Switch = "hours="
-            .InputControlType = Form1.InputControlTypeEnum.InputTextBox
+            .InputControlType = Form1.InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -91,7 +91,7 @@ Module RemoteAccess_Diagnostics_Show_Logs
             .Index = 4
             .NameText = "Verbose"
             .Switch = "verbose="
-            .InputControlType = Form1.InputControlTypeEnum.InputComboBox
+            .InputControlType = Form1.InputControlTypeEnum.ComboBox
             .ComboBoxItems = structures.enabledDisabledCombo_
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
@@ -138,7 +138,7 @@ Module RemoteAccess_Diagnostics_Show_RASTracing
             .Index = 0
             .NameText = "Component"
             .Switch = "component="
-            .InputControlType = Form1.InputControlTypeEnum.InputTextBox
+            .InputControlType = Form1.InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -183,7 +183,7 @@ Module RemoteAccess_Diagnostics_Show
         With MyListView.Item(0)
             .NameText = "All"
             .Switch = "all"
-            .SyntaxID = Form1.SyntaxIDEnum.listviewitem
+            .SyntaxID = structures.synTaxIDenum.listviewitem
             .Index = 0
 
             ' Each sublist is built while this list is built, so one call here builds the
@@ -195,7 +195,7 @@ Module RemoteAccess_Diagnostics_Show
         With MyListView.Item(1)
             .NameText = "CMTracing"
             .Switch = "cmtracing"
-            .SyntaxID = Form1.SyntaxIDEnum.listviewitem
+            .SyntaxID = structures.synTaxIDenum.listviewitem
             .Index = 1
             .ExecuteOnDBLClick = True
             .IsLeaf = True
@@ -205,7 +205,7 @@ Module RemoteAccess_Diagnostics_Show
         With MyListView.Item(2)
             .NameText = "Configuration"
             .Switch = "configuration"
-            .SyntaxID = Form1.SyntaxIDEnum.listviewitem
+            .SyntaxID = structures.synTaxIDenum.listviewitem
             .Index = 2
 
             .SubListviewItems = InitializeNetshRemoteAccessDiagnosticsShowConfigurationData()
@@ -215,7 +215,7 @@ Module RemoteAccess_Diagnostics_Show
         With MyListView.Item(3)
             .NameText = "Installation"
             .Switch = "installation"
-            .SyntaxID = Form1.SyntaxIDEnum.listviewitem
+            .SyntaxID = structures.synTaxIDenum.listviewitem
             .Index = 3
 
             .SubListviewItems = InitializeNetshRemoteAccessDiagnosticsShowInstallationData()
@@ -231,7 +231,7 @@ Module RemoteAccess_Diagnostics_Show
         With MyListView.Item(4)
             .NameText = "Logs"
             .Switch = "logs"
-            .SyntaxID = Form1.SyntaxIDEnum.listviewitem
+            .SyntaxID = structures.synTaxIDenum.listviewitem
             .Index = 4
 
             .SubListviewItems = InitializeNetshRemoteAccessDiagnosticsShowLogsData()
@@ -242,7 +242,7 @@ Module RemoteAccess_Diagnostics_Show
         With MyListView.Item(5)
             .NameText = "ModemTracing"
             .Switch = "modemtracing"
-            .SyntaxID = Form1.SyntaxIDEnum.listviewitem
+            .SyntaxID = structures.synTaxIDenum.listviewitem
             .Index = 5
             .ExecuteOnDBLClick = True
             .IsLeaf = True
@@ -252,7 +252,7 @@ Module RemoteAccess_Diagnostics_Show
         With MyListView.Item(6)
             .NameText = "RASTracing"
             .Switch = "rastracing"
-            .SyntaxID = Form1.SyntaxIDEnum.listviewitem
+            .SyntaxID = structures.synTaxIDenum.listviewitem
             .Index = 6
             .ExecuteOnDBLClick = True
             .IsLeaf = True
@@ -267,7 +267,7 @@ Module RemoteAccess_Diagnostics_Show
             ' The label and switch differ here: the menu shows SecEventLog, but the command
             ' gets securityeventlog.
             .Switch = "securityeventlog"
-            .SyntaxID = Form1.SyntaxIDEnum.listviewitem
+            .SyntaxID = structures.synTaxIDenum.listviewitem
             .Index = 7
             .ExecuteOnDBLClick = True
             .IsLeaf = True
@@ -277,7 +277,7 @@ Module RemoteAccess_Diagnostics_Show
         With MyListView.Item(8)
             .NameText = "TraceFacilities"
             .Switch = "tracefacilities"
-            .SyntaxID = Form1.SyntaxIDEnum.listviewitem
+            .SyntaxID = structures.synTaxIDenum.listviewitem
             .Index = 8
             .ExecuteOnDBLClick = True
             .IsLeaf = True
@@ -311,7 +311,7 @@ Module RemoteAccess_Diagnostics
             .NameText = "Dump"
             .Switch = "dump"
             ' These entries use the literal SyntaxID 4, where the menus below them use
-            ' SyntaxIDEnum.listviewitem.
+            ' synTaxIDenum.listviewitem.
             .SyntaxID = 4
             .Index = 0
             .ExecuteOnDBLClick = True

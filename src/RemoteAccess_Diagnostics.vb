@@ -36,7 +36,7 @@ Module RemoteAccess_Diagnostics_Show_Configuration
             .Index = 0
             .NameText = "Type"
             .Switch = "type="
-            .InputControlType = enumMyInputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' Type fills its own two-entry list. NameText is the label shown, and Switch holds the
             ' lower-case value, file or email.
             .comboboxitems.Count = 2
@@ -61,10 +61,10 @@ Module RemoteAccess_Diagnostics_Show_Configuration
             .Index = 1
             .NameText = "Destination"
             .Switch = "destination="
-            .InputControlType = enumMyInputControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' The browse dialog fills this text box with a chosen file path. The text box also
             ' accepts typed input.
-            .BrowseDialogType = enumMyBrowseDialogType.File
+            .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
             .QuoteIfSpace = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -79,7 +79,7 @@ Module RemoteAccess_Diagnostics_Show_Configuration
             .Index = 2
             .NameText = "Compression"
             .Switch = "compression="
-            .InputControlType = enumMyInputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' Compression takes its choices from the shared enabledDisabledCombo_ list. Any change
             ' to that list reaches every item that uses it.
             .comboboxitems = enabledDisabledCombo_
@@ -98,7 +98,7 @@ Module RemoteAccess_Diagnostics_Show_Configuration
             .Switch = "hours="
             ' Hours is a plain text box with no combo list and no browse dialog, so nothing in
             ' this item limits the entry to a number.
-            .InputControlType = enumMyInputControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .permanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -112,7 +112,7 @@ Module RemoteAccess_Diagnostics_Show_Configuration
             .Index = 4
             .NameText = "Verbose"
             .Switch = "verbose="
-            .InputControlType = enumMyInputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .comboboxitems = enabledDisabledCombo_
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
@@ -167,7 +167,7 @@ Module RemoteAccess_Diagnostics_Set_CMTracing
             .Index = 0
             .NameText = "State"
             .Switch = "state="
-            .InputControlType = enumMyInputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' State takes its choices from the shared enabledDisabledCombo_ list, so it offers
             ' exactly what that list holds.
             .comboboxitems = enabledDisabledCombo_
@@ -223,7 +223,7 @@ Module RemoteAccess_Diagnostics_Set_ModemTracing
             .Index = 0
             .NameText = "State"
             .Switch = "state="
-            .InputControlType = enumMyInputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .comboboxitems = enabledDisabledCombo_
             .QuoteIfSpace = True
             .IsRequired = True
@@ -277,7 +277,7 @@ Module RemoteAccess_Diagnostics_Set_RASTracing
             .NameText = "Component"
             ' Component is free text and required, and it sits before State in the list.
             .Switch = "Component="
-            .InputControlType = enumMyInputControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -292,7 +292,7 @@ Module RemoteAccess_Diagnostics_Set_RASTracing
             .Index = 1
             .NameText = "State"
             .Switch = "state="
-            .InputControlType = enumMyInputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .comboboxitems = enabledDisabledCombo_
             .QuoteIfSpace = True
             .IsRequired = True
@@ -346,7 +346,7 @@ Module RemoteAccess_Diagnostics_Set_SecurityEventLog
             .Index = 0
             .NameText = "State"
             .Switch = "state="
-            .InputControlType = enumMyInputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .comboboxitems = enabledDisabledCombo_
             .QuoteIfSpace = True
             .IsRequired = True
@@ -399,7 +399,7 @@ Module RemoteAccess_Diagnostics_Set_TraceFacilities
             .Index = 0
             .NameText = "State"
             .Switch = "state="
-            .InputControlType = enumMyInputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             ' State builds its own three-entry list instead of using enabledDisabledCombo_,
             ' because TraceFacilities also takes clear. The shared list feeds the State,
             ' Compression and Verbose items of the other lists, so adding clear to it would offer
@@ -530,7 +530,7 @@ Module RemoteAccess_Diagnostics_Show_All
             .Index = 0
             .NameText = "Type"
             .Switch = "type="
-            .InputControlType = enumMyInputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .comboboxitems.Count = 2
             ReDim .comboboxitems.Item(.comboboxitems.Count - 1)
             .comboboxitems.Item(0).NameText = "File"
@@ -551,8 +551,8 @@ Module RemoteAccess_Diagnostics_Show_All
             .Index = 1
             .NameText = "Destination"
             .Switch = "destination="
-            .InputControlType = enumMyInputControlType.TextBox
-            .BrowseDialogType = enumMyBrowseDialogType.File
+            .InputControlType = InputControlTypeEnum.TextBox
+            .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
             .QuoteIfSpace = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -567,7 +567,7 @@ Module RemoteAccess_Diagnostics_Show_All
             .Index = 2
             .NameText = "Compression"
             .Switch = "compression="
-            .InputControlType = enumMyInputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .comboboxitems = enabledDisabledCombo_
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
@@ -582,7 +582,7 @@ Module RemoteAccess_Diagnostics_Show_All
             .Index = 3
             .NameText = "Hours"
             .Switch = "hours="
-            .InputControlType = enumMyInputControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .permanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -596,7 +596,7 @@ Module RemoteAccess_Diagnostics_Show_All
             .Index = 4
             .NameText = "Verbose"
             .Switch = "verbose="
-            .InputControlType = enumMyInputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .comboboxitems = enabledDisabledCombo_
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
@@ -651,7 +651,7 @@ Module RemoteAccess_Diagnostics_Show_Installation
             .Index = 0
             .NameText = "Type"
             .Switch = "type="
-            .InputControlType = enumMyInputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .comboboxitems.Count = 2
             ReDim .comboboxitems.Item(.comboboxitems.Count - 1)
             .comboboxitems.Item(0).NameText = "File"
@@ -672,8 +672,8 @@ Module RemoteAccess_Diagnostics_Show_Installation
             .Index = 1
             .NameText = "Destination"
             .Switch = "destination="
-            .InputControlType = enumMyInputControlType.TextBox
-            .BrowseDialogType = enumMyBrowseDialogType.File
+            .InputControlType = InputControlTypeEnum.TextBox
+            .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
             .QuoteIfSpace = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -688,7 +688,7 @@ Module RemoteAccess_Diagnostics_Show_Installation
             .Index = 2
             .NameText = "Compression"
             .Switch = "compression="
-            .InputControlType = enumMyInputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .comboboxitems = enabledDisabledCombo_
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
@@ -703,7 +703,7 @@ Module RemoteAccess_Diagnostics_Show_Installation
             .Index = 3
             .NameText = "Hours"
             .Switch = "hours="
-            .InputControlType = enumMyInputControlType.TextBox
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .permanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -717,7 +717,7 @@ Module RemoteAccess_Diagnostics_Show_Installation
             .Index = 4
             .NameText = "Verbose"
             .Switch = "verbose="
-            .InputControlType = enumMyInputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .comboboxitems = enabledDisabledCombo_
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
@@ -771,8 +771,8 @@ Module RemoteAccess_Diagnostics_Dump
             ' The switch is the shell's output redirect operator followed by a space, so the path
             ' typed here names the file the dump is written to. The item is not marked required.
             .Switch = "> "
-            .InputControlType = enumMyInputControlType.TextBox
-            .BrowseDialogType = enumMyBrowseDialogType.File
+            .InputControlType = InputControlTypeEnum.TextBox
+            .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .permanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -29,7 +29,7 @@ Module RemoteAccess_RemoteAccess_Add_RegisteredServer
                 ' Neither Domain nor Server sets IsRequired, so both may be left empty.
                 .NameText = "Domain"
                 .Switch = "domain="
-                .InputControlType = Form1.ControlType.TextBoxWithoutBrowse
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -39,7 +39,7 @@ Module RemoteAccess_RemoteAccess_Add_RegisteredServer
                 .Index = 1
                 .NameText = "Server"
                 .Switch = "server="
-                .InputControlType = Form1.ControlType.TextBoxWithoutBrowse
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_

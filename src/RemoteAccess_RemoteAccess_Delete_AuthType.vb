@@ -23,7 +23,7 @@ Module RemoteAccess_RemoteAccess_Delete_AuthType
                 .Index = 0
                 .NameText = "Type"
                 .Switch = "Type="
-                .InputControlType = Form1.ControlType.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .QuoteIfSpace = True
                 ' The combo list has its own Count, separate from ITEMS_COUNT. Adding a seventh
                 ' type means raising Count to 7 and filling Item(6).

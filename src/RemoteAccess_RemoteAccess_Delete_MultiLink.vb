@@ -26,7 +26,7 @@ Module RemoteAccess_RemoteAccess_Delete_MultiLink
                 .Index = 0
                 .NameText = "Type"
                 .Switch = "Type="
-                .InputControlType = Form1.ControlType.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
 
                 .QuoteIfSpace = True
                 With .ComboBoxItems

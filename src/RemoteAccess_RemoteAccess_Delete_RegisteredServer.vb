@@ -28,7 +28,7 @@ Module RemoteAccess_RemoteAccess_Delete_RegisteredServer
                 ' Domain and Server set no IsRequired, so either or both may be left empty.
                 .NameText = "Domain"
                 .Switch = "domain="
-                .InputControlType = Form1.ControlType.TextBoxWithoutBrowse
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -38,7 +38,7 @@ Module RemoteAccess_RemoteAccess_Delete_RegisteredServer
                 .Index = 1
                 .NameText = "Server"
                 .Switch = "server="
-                .InputControlType = Form1.ControlType.TextBoxWithoutBrowse
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_

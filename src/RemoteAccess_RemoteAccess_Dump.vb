@@ -25,8 +25,8 @@ Module RemoteAccess_RemoteAccess_Dump
                 ' The trailing space keeps the redirect sign apart from the file name that
                 ' follows, as in "> rras.txt".
                 .Switch = "> "
-                .InputControlType = Form1.ControlType.TextBoxWithoutBrowse
-                .BrowseDialogType = Form1.DialogType.SaveFileDialog
+                .InputControlType = InputControlTypeEnum.TextBox
+                .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_

@@ -23,7 +23,7 @@ Module RemoteAccess_RemoteAccess_Set_AuthMode
                 .Index = 0
                 .NameText = "Type"
                 .Switch = "Type="
-                .InputControlType = Form1.ControlType.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
 
                 .QuoteIfSpace = True
                 ' The combo has three entries. Changing them means updating Count and the ReDim'd

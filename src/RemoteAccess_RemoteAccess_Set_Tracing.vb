@@ -26,7 +26,7 @@ Module RemoteAccess_RemoteAccess_Set_Tracing
                 ' Component is a free-text box, so no list limits what is typed. A value such as
                 ' "*" passes through as entered.
                 .Switch = "Component="
-                .InputControlType = Form1.ControlType.TextBoxWithoutBrowse
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -38,7 +38,7 @@ Module RemoteAccess_RemoteAccess_Set_Tracing
                 .Index = 1
                 .NameText = "State"
                 .Switch = "state="
-                .InputControlType = Form1.ControlType.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ' State reuses the common enabled/disabled list from structures instead of
                 ' building its own entries.
                 .ComboBoxItems = structures.enabledDisabledCombo_

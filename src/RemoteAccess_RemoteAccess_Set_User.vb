@@ -28,7 +28,7 @@ Module RemoteAccess_RemoteAccess_Set_User
                 .Index = 0
                 .NameText = "Name"
                 .Switch = "name="
-                .InputControlType = Form1.ControlType.TextBoxWithoutBrowse
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -40,7 +40,7 @@ Module RemoteAccess_RemoteAccess_Set_User
                 .Index = 1
                 .NameText = "DialIn"
                 .Switch = "dialin="
-                .InputControlType = Form1.ControlType.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
 
                 .QuoteIfSpace = True
                 ' DialIn has three choices. The Count set here sizes only this combo list, not the
@@ -63,7 +63,7 @@ Module RemoteAccess_RemoteAccess_Set_User
                 .Index = 2
                 .NameText = "CallBackPolicy"
                 .Switch = "cbpolicy="
-                .InputControlType = Form1.ControlType.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
 
                 .QuoteIfSpace = True
                 ' Here IsRequired is set before the list is built. The order of assignments inside
@@ -88,7 +88,7 @@ Module RemoteAccess_RemoteAccess_Set_User
                 .Index = 3
                 .NameText = "CallBackNumber"
                 .Switch = "cbnumber="
-                .InputControlType = Form1.ControlType.TextBoxWithoutBrowse
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_

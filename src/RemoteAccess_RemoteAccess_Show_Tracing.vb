@@ -29,7 +29,7 @@ Module RemoteAccess_RemoteAccess_Show_Tracing
                 .Index = 0
                 .NameText = "Component"
                 .Switch = "Component="
-                .InputControlType = CmdInputType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 ' The typed value is appended straight after "Component=", giving e.g.
                 ' Component=value.

@@ -24,7 +24,7 @@ Module RemoteAccess_RemoteAccess_Show_User
                 .Index = 0
                 .NameText = "Name"
                 .Switch = "name="
-                .InputControlType = CmdInputType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -36,7 +36,7 @@ Module RemoteAccess_RemoteAccess_Show_User
                 .Index = 1
                 .NameText = "Mode"
                 .Switch = "mode="
-                .InputControlType = CmdInputType.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
 
                 .QuoteIfSpace = True
                 .ComboBoxItems.Count = 2

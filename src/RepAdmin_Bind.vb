@@ -52,7 +52,7 @@ Module RepAdmin_Bind
                 ' other target rows, so renaming one of those rows means changing this list in
                 ' each row where the name appears.
                 .ExclusiveList = "-site:-gc:-FSMOType-FSMO_DN/RDN-"
-                .InputControlType = InputControlType.TEXT_VALUE
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = ItemCounter
             End With
@@ -70,7 +70,7 @@ Module RepAdmin_Bind
                 ' The site name is joined straight onto "site:" instead of following it as a
                 ' separate value.
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = InputControlType.TEXT_VALUE
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = ItemCounter
             End With
@@ -85,7 +85,7 @@ Module RepAdmin_Bind
                 .NameText = "AllGCsInEnterprise"
                 .Switch = "gc:"
                 .ExclusiveList = "-DCName-site:-FSMOType-FSMO_DN/RDN-"
-                .InputControlType = InputControlType.CHECK_BOX
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = ItemCounter
             End With
@@ -128,7 +128,7 @@ Module RepAdmin_Bind
                 ' The list shows a role name, but the text emitted is the chosen entry's Switch.
                 ' Choosing "RID Master", for example, emits "fsmo_rid:".
                 .ForceTextValueAsSwitch = True 'The text is not the value, so we need to show the appropriate switch 
-                .InputControlType = InputControlType.COMBO_BOX
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = ItemCounter
             End With
@@ -145,7 +145,7 @@ Module RepAdmin_Bind
                 ' The DN is joined directly onto the role switch picked in the row before. For
                 ' example, "fsmo_pdc:" followed by the DN.
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = InputControlType.TEXT_VALUE
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = ItemCounter
             End With

@@ -48,7 +48,7 @@ Module RepAdmin_BridgeHeads
                 ' Switch. Renaming one of those rows means changing this list in each row where
                 ' the name appears.
                 .ExclusiveList = "-site:-gc:-FSMOType-FSMO_DN/RDN-"
-                .InputControlType = InputControlType.TEXT_VALUE
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = ItemCounter
             End With
@@ -64,7 +64,7 @@ Module RepAdmin_BridgeHeads
                 .Switch = "site:"
                 .ExclusiveList = "-DCName-gc:-FSMOType-FSMO_DN/RDN-"
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = InputControlType.TEXT_VALUE
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = ItemCounter
             End With
@@ -79,7 +79,7 @@ Module RepAdmin_BridgeHeads
                 .NameText = "AllGCsInEnterprise"
                 .Switch = "gc:"
                 .ExclusiveList = "-DCName-site:-FSMOType-FSMO_DN/RDN-"
-                .InputControlType = InputControlType.CHECK_BOX
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = ItemCounter
             End With
@@ -119,7 +119,7 @@ Module RepAdmin_BridgeHeads
                 ' The role name is only shown in the list. The text emitted is the chosen entry's
                 ' Switch.
                 .ForceTextValueAsSwitch = True 'The text is not the value, so we need to show the appropriate switch 
-                .InputControlType = InputControlType.COMBO_BOX
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = ItemCounter
             End With
@@ -135,7 +135,7 @@ Module RepAdmin_BridgeHeads
                 .ExclusiveList = "-DCName-site:-gc:-"
                 ' The DN is joined straight onto the role switch chosen in the row before.
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = InputControlType.TEXT_VALUE
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = ItemCounter
             End With
@@ -151,7 +151,7 @@ Module RepAdmin_BridgeHeads
                 .Index = i
                 .NameText = "Verbose"
                 .Switch = "/verbose"
-                .InputControlType = InputControlType.CHECK_BOX
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
                 .SyntaxID = ItemCounter
             End With

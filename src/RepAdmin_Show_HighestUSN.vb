@@ -54,7 +54,7 @@ Friend Module RepAdmin_Show_HighestUSN
         ' DCName, SiteName, AllGCsInEnterprise, FSMOType and FSMO_DN/RDN are all marked required,
         ' yet each excludes the target choices it lists.
         SubItemInitialization.IsRequired = True
-        SubItemInitialization.InputControlType = InputTypes.TextBox
+        SubItemInitialization.InputControlType = InputControlTypeEnum.TextBox
         SubItemInitialization.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         SubItemInitialization.SyntaxID = SyntaxID
         PopulateData.Item(j) = SubItemInitialization
@@ -70,7 +70,7 @@ Friend Module RepAdmin_Show_HighestUSN
         SubItemInitialization.ExclusiveList = "-DCName-gc:-FSMOType-FSMO_DN/RDN-"
         SubItemInitialization.IsRequired = True
         SubItemInitialization.ConcatenateTextValueToPrevText = True
-        SubItemInitialization.InputControlType = InputTypes.TextBox
+        SubItemInitialization.InputControlType = InputControlTypeEnum.TextBox
         SubItemInitialization.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         SubItemInitialization.SyntaxID = SyntaxID
         PopulateData.Item(j) = SubItemInitialization
@@ -83,7 +83,7 @@ Friend Module RepAdmin_Show_HighestUSN
         SubItemInitialization.Switch = "gc:"
         SubItemInitialization.ExclusiveList = "-DCName-site:-FSMOType-FSMO_DN/RDN-"
         SubItemInitialization.IsRequired = True
-        SubItemInitialization.InputControlType = InputTypes.CheckBox
+        SubItemInitialization.InputControlType = InputControlTypeEnum.CheckBox
         SubItemInitialization.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         SubItemInitialization.SyntaxID = SyntaxID
         PopulateData.Item(j) = SubItemInitialization
@@ -112,7 +112,7 @@ Friend Module RepAdmin_Show_HighestUSN
         SubItemInitialization.ComboBoxItems.Item(5).Switch = "fsmo_schema:"
         SubItemInitialization.ForceTextValueAsSwitch = True
         SubItemInitialization.IsRequired = True
-        SubItemInitialization.InputControlType = InputTypes.ComboBox
+        SubItemInitialization.InputControlType = InputControlTypeEnum.ComboBox
         SubItemInitialization.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         SubItemInitialization.SyntaxID = SyntaxID
         PopulateData.Item(j) = SubItemInitialization
@@ -128,7 +128,7 @@ Friend Module RepAdmin_Show_HighestUSN
         SubItemInitialization.ExclusiveList = "-DCName-site:-gc:-"
         SubItemInitialization.IsRequired = True
         SubItemInitialization.ConcatenateTextValueToPrevText = True
-        SubItemInitialization.InputControlType = InputTypes.TextBox
+        SubItemInitialization.InputControlType = InputControlTypeEnum.TextBox
         SubItemInitialization.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         SubItemInitialization.SyntaxID = SyntaxID
         PopulateData.Item(j) = SubItemInitialization
@@ -139,7 +139,7 @@ Friend Module RepAdmin_Show_HighestUSN
         SubItemInitialization.Index = j
         SubItemInitialization.NameText = "NamingContext"
         SubItemInitialization.IsRequired = True
-        SubItemInitialization.InputControlType = InputTypes.TextBox
+        SubItemInitialization.InputControlType = InputControlTypeEnum.TextBox
         ' Group colours set the naming context and the flags (group 2) apart from the target
         ' choices in group 1.
         SubItemInitialization.PermanentBgColor = GlobalItemGroup_4_BackgroundColoR_
@@ -152,7 +152,7 @@ Friend Module RepAdmin_Show_HighestUSN
         SubItemInitialization.Index = j
         SubItemInitialization.NameText = "NoCache"
         SubItemInitialization.Switch = "/nocache"
-        SubItemInitialization.InputControlType = InputTypes.CheckBox
+        SubItemInitialization.InputControlType = InputControlTypeEnum.CheckBox
         SubItemInitialization.PermanentBgColor = GlobalItemGroup_2_BackgroundColoR_
         SubItemInitialization.SyntaxID = SyntaxID
         PopulateData.Item(j) = SubItemInitialization
@@ -163,7 +163,7 @@ Friend Module RepAdmin_Show_HighestUSN
         SubItemInitialization.Index = j
         SubItemInitialization.NameText = "Latency"
         SubItemInitialization.Switch = "/latency"
-        SubItemInitialization.InputControlType = InputTypes.CheckBox
+        SubItemInitialization.InputControlType = InputControlTypeEnum.CheckBox
         SubItemInitialization.PermanentBgColor = GlobalItemGroup_2_BackgroundColoR_
         SubItemInitialization.SyntaxID = SyntaxID
         PopulateData.Item(j) = SubItemInitialization

@@ -43,7 +43,7 @@ Friend Module RepAdmin_Show_ISM
         SubItemInitialization.Index = j
         SubItemInitialization.NameText = "TransportDN"
         ' Not marked required and excludes nothing.
-        SubItemInitialization.InputControlType = InputTypes.TextBox
+        SubItemInitialization.InputControlType = InputControlTypeEnum.TextBox
         SubItemInitialization.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         SubItemInitialization.SyntaxID = SyntaxID
         PopulateData.Item(j) = SubItemInitialization
@@ -54,7 +54,7 @@ Friend Module RepAdmin_Show_ISM
         SubItemInitialization.Index = j
         SubItemInitialization.NameText = "Verbose"
         SubItemInitialization.Switch = "/verbose"
-        SubItemInitialization.InputControlType = InputTypes.CheckBox
+        SubItemInitialization.InputControlType = InputControlTypeEnum.CheckBox
         SubItemInitialization.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         SubItemInitialization.SyntaxID = SyntaxID
         PopulateData.Item(j) = SubItemInitialization

@@ -45,7 +45,7 @@ Friend Module RepAdmin_Show_Message
         ' Names NTDSMSG by its Switch, slash included, rather than by its NameText.
         SubItemInitialization.ExclusiveList = "-DSEventID-/NTDSMSG-"
         SubItemInitialization.IsRequired = True
-        SubItemInitialization.InputControlType = InputTypes.TextBox
+        SubItemInitialization.InputControlType = InputControlTypeEnum.TextBox
         SubItemInitialization.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         SubItemInitialization.SyntaxID = SyntaxID
         PopulateData.Item(j) = SubItemInitialization
@@ -59,7 +59,7 @@ Friend Module RepAdmin_Show_Message
         ' options are marked required.
         SubItemInitialization.ExclusiveList = "-Win32Error-"
         SubItemInitialization.IsRequired = True
-        SubItemInitialization.InputControlType = InputTypes.TextBox
+        SubItemInitialization.InputControlType = InputControlTypeEnum.TextBox
         SubItemInitialization.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         SubItemInitialization.SyntaxID = SyntaxID
         PopulateData.Item(j) = SubItemInitialization
@@ -72,7 +72,7 @@ Friend Module RepAdmin_Show_Message
         SubItemInitialization.Switch = "/NTDSMSG"
         SubItemInitialization.ExclusiveList = "-Win32Error-"
         SubItemInitialization.IsRequired = True
-        SubItemInitialization.InputControlType = InputTypes.CheckBox
+        SubItemInitialization.InputControlType = InputControlTypeEnum.CheckBox
         SubItemInitialization.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         SubItemInitialization.SyntaxID = SyntaxID
         PopulateData.Item(j) = SubItemInitialization

@@ -44,7 +44,7 @@ Friend Module RepAdmin_Show_NCSigList
         SubItemInitialization.NameText = "DCName"
         ' None of the target choices here is marked required; they only exclude one another.
         SubItemInitialization.ExclusiveList = "-site:-gc:-FSMOType-FSMO_DN/RDN-"
-        SubItemInitialization.InputControlType = InputTypes.TextBox
+        SubItemInitialization.InputControlType = InputControlTypeEnum.TextBox
         SubItemInitialization.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         SubItemInitialization.SyntaxID = SyntaxID
         PopulateData.Item(j) = SubItemInitialization
@@ -58,7 +58,7 @@ Friend Module RepAdmin_Show_NCSigList
         SubItemInitialization.Switch = "site:"
         SubItemInitialization.ExclusiveList = "-DCName-gc:-FSMOType-FSMO_DN/RDN-"
         SubItemInitialization.ConcatenateTextValueToPrevText = True
-        SubItemInitialization.InputControlType = InputTypes.TextBox
+        SubItemInitialization.InputControlType = InputControlTypeEnum.TextBox
         SubItemInitialization.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         SubItemInitialization.SyntaxID = SyntaxID
         PopulateData.Item(j) = SubItemInitialization
@@ -70,7 +70,7 @@ Friend Module RepAdmin_Show_NCSigList
         SubItemInitialization.NameText = "AllGCsInEnterprise"
         SubItemInitialization.Switch = "gc:"
         SubItemInitialization.ExclusiveList = "-DCName-site:-FSMOType-FSMO_DN/RDN-"
-        SubItemInitialization.InputControlType = InputTypes.CheckBox
+        SubItemInitialization.InputControlType = InputControlTypeEnum.CheckBox
         SubItemInitialization.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         SubItemInitialization.SyntaxID = SyntaxID
         PopulateData.Item(j) = SubItemInitialization
@@ -98,7 +98,7 @@ Friend Module RepAdmin_Show_NCSigList
         SubItemInitialization.ComboBoxItems.Item(5).NameText = "Schema Master"
         SubItemInitialization.ComboBoxItems.Item(5).Switch = "fsmo_schema:"
         SubItemInitialization.ForceTextValueAsSwitch = True
-        SubItemInitialization.InputControlType = InputTypes.ComboBox
+        SubItemInitialization.InputControlType = InputControlTypeEnum.ComboBox
         SubItemInitialization.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         SubItemInitialization.SyntaxID = SyntaxID
         PopulateData.Item(j) = SubItemInitialization
@@ -113,7 +113,7 @@ Friend Module RepAdmin_Show_NCSigList
         SubItemInitialization.NameText = "FSMO_DN/RDN"
         SubItemInitialization.ExclusiveList = "-DCName-site:-gc:-"
         SubItemInitialization.ConcatenateTextValueToPrevText = True
-        SubItemInitialization.InputControlType = InputTypes.TextBox
+        SubItemInitialization.InputControlType = InputControlTypeEnum.TextBox
         SubItemInitialization.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         SubItemInitialization.SyntaxID = SyntaxID
         PopulateData.Item(j) = SubItemInitialization

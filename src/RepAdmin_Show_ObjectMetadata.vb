@@ -45,7 +45,7 @@ Friend Module RepAdmin_Show_ObjectMetadata
         ' The target choices here are not marked required and only exclude one another. ObjectDN
         ' is the one required option.
         SubItemInitialization.ExclusiveList = "-site:-gc:-FSMOType-FSMO_DN/RDN-"
-        SubItemInitialization.InputControlType = InputTypes.TextBox
+        SubItemInitialization.InputControlType = InputControlTypeEnum.TextBox
         SubItemInitialization.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         SubItemInitialization.SyntaxID = SyntaxID
         PopulateData.Item(j) = SubItemInitialization
@@ -59,7 +59,7 @@ Friend Module RepAdmin_Show_ObjectMetadata
         SubItemInitialization.Switch = "site:"
         SubItemInitialization.ExclusiveList = "-DCName-gc:-FSMOType-FSMO_DN/RDN-"
         SubItemInitialization.ConcatenateTextValueToPrevText = True
-        SubItemInitialization.InputControlType = InputTypes.TextBox
+        SubItemInitialization.InputControlType = InputControlTypeEnum.TextBox
         SubItemInitialization.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         SubItemInitialization.SyntaxID = SyntaxID
         PopulateData.Item(j) = SubItemInitialization
@@ -71,7 +71,7 @@ Friend Module RepAdmin_Show_ObjectMetadata
         SubItemInitialization.NameText = "AllGCsInEnterprise"
         SubItemInitialization.Switch = "gc:"
         SubItemInitialization.ExclusiveList = "-DCName-site:-FSMOType-FSMO_DN/RDN-"
-        SubItemInitialization.InputControlType = InputTypes.CheckBox
+        SubItemInitialization.InputControlType = InputControlTypeEnum.CheckBox
         SubItemInitialization.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         SubItemInitialization.SyntaxID = SyntaxID
         PopulateData.Item(j) = SubItemInitialization
@@ -99,7 +99,7 @@ Friend Module RepAdmin_Show_ObjectMetadata
         SubItemInitialization.ComboBoxItems.Item(5).NameText = "Schema Master"
         SubItemInitialization.ComboBoxItems.Item(5).Switch = "fsmo_schema:"
         SubItemInitialization.ForceTextValueAsSwitch = True
-        SubItemInitialization.InputControlType = InputTypes.ComboBox
+        SubItemInitialization.InputControlType = InputControlTypeEnum.ComboBox
         SubItemInitialization.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         SubItemInitialization.SyntaxID = SyntaxID
         PopulateData.Item(j) = SubItemInitialization
@@ -114,7 +114,7 @@ Friend Module RepAdmin_Show_ObjectMetadata
         SubItemInitialization.NameText = "FSMO_DN/RDN"
         SubItemInitialization.ExclusiveList = "-DCName-site:-gc:-"
         SubItemInitialization.ConcatenateTextValueToPrevText = True
-        SubItemInitialization.InputControlType = InputTypes.TextBox
+        SubItemInitialization.InputControlType = InputControlTypeEnum.TextBox
         SubItemInitialization.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         SubItemInitialization.SyntaxID = SyntaxID
         PopulateData.Item(j) = SubItemInitialization
@@ -128,7 +128,7 @@ Friend Module RepAdmin_Show_ObjectMetadata
         ' A distinguished name can contain spaces, hence QuoteIfSpace.
         SubItemInitialization.QuoteIfSpace = True
         SubItemInitialization.IsRequired = True
-        SubItemInitialization.InputControlType = InputTypes.TextBox
+        SubItemInitialization.InputControlType = InputControlTypeEnum.TextBox
         ' ObjectDN, NoCache and Linked share group 4, setting them apart from the target choices
         ' in group 1.
         SubItemInitialization.PermanentBgColor = GlobalItemGroup_4_BackgroundColoR_
@@ -141,7 +141,7 @@ Friend Module RepAdmin_Show_ObjectMetadata
         SubItemInitialization.Index = j
         SubItemInitialization.NameText = "NoCache"
         SubItemInitialization.Switch = "/nocache"
-        SubItemInitialization.InputControlType = InputTypes.CheckBox
+        SubItemInitialization.InputControlType = InputControlTypeEnum.CheckBox
         SubItemInitialization.PermanentBgColor = GlobalItemGroup_4_BackgroundColoR_
         SubItemInitialization.SyntaxID = SyntaxID
         PopulateData.Item(j) = SubItemInitialization
@@ -152,7 +152,7 @@ Friend Module RepAdmin_Show_ObjectMetadata
         SubItemInitialization.Index = j
         SubItemInitialization.NameText = "Linked"
         SubItemInitialization.Switch = "/linked"
-        SubItemInitialization.InputControlType = InputTypes.CheckBox
+        SubItemInitialization.InputControlType = InputControlTypeEnum.CheckBox
         SubItemInitialization.PermanentBgColor = GlobalItemGroup_4_BackgroundColoR_
         SubItemInitialization.SyntaxID = SyntaxID
         PopulateData.Item(j) = SubItemInitialization

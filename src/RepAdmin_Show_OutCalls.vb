@@ -52,7 +52,7 @@ Module RepAdmin_Show_OutCalls
         ' (DCName, FSMOType, FSMO_DN/RDN) or by Switch (site:, gc:). Renaming a field or a switch
         ' means updating every list that mentions it.
         myListviewItem.ExclusiveList = "-site:-gc:-FSMOType-FSMO_DN/RDN-"
-        myListviewItem.InputControlType = Form1.MyInputControlTypes.TextBox
+        myListviewItem.InputControlType = InputControlTypeEnum.TextBox
         myListviewItem.PermanentBgColor = Structures.GlobalItemGroup_1_BackgroundColoR_
         myListviewItem.SyntaxID = mySyntaxID
         myListViewItems.Item(myIndex) = myListviewItem
@@ -67,7 +67,7 @@ Module RepAdmin_Show_OutCalls
         myListviewItem.Switch = "site:"
         myListviewItem.ExclusiveList = "-DCName-gc:-FSMOType-FSMO_DN/RDN-"
         myListviewItem.ConcatenateTextValueToPrevText = True
-        myListviewItem.InputControlType = Form1.MyInputControlTypes.TextBox
+        myListviewItem.InputControlType = InputControlTypeEnum.TextBox
         myListviewItem.PermanentBgColor = Structures.GlobalItemGroup_1_BackgroundColoR_
         myListviewItem.SyntaxID = mySyntaxID
         myListViewItems.Item(myIndex) = myListviewItem
@@ -79,7 +79,7 @@ Module RepAdmin_Show_OutCalls
         myListviewItem.NameText = "AllGCsInEnterprise"
         myListviewItem.Switch = "gc:"
         myListviewItem.ExclusiveList = "-DCName-site:-FSMOType-FSMO_DN/RDN-"
-        myListviewItem.InputControlType = Form1.MyInputControlTypes.CheckBox
+        myListviewItem.InputControlType = InputControlTypeEnum.CheckBox
         myListviewItem.PermanentBgColor = Structures.GlobalItemGroup_1_BackgroundColoR_
         myListviewItem.SyntaxID = mySyntaxID
         myListViewItems.Item(myIndex) = myListviewItem
@@ -110,7 +110,7 @@ Module RepAdmin_Show_OutCalls
         myListviewItem.ComboBoxItems.Item(5).NameText = "Schema Master"
         myListviewItem.ComboBoxItems.Item(5).Switch = "fsmo_schema:"
         myListviewItem.ForceTextValueAsSwitch = True
-        myListviewItem.InputControlType = Form1.MyInputControlTypes.ComboBox
+        myListviewItem.InputControlType = InputControlTypeEnum.ComboBox
         myListviewItem.PermanentBgColor = Structures.GlobalItemGroup_1_BackgroundColoR_
         myListviewItem.SyntaxID = mySyntaxID
         myListViewItems.Item(myIndex) = myListviewItem
@@ -122,7 +122,7 @@ Module RepAdmin_Show_OutCalls
         myListviewItem.NameText = "FSMO_DN/RDN"
         myListviewItem.ExclusiveList = "-DCName-site:-gc:-"
         myListviewItem.ConcatenateTextValueToPrevText = True
-        myListviewItem.InputControlType = Form1.MyInputControlTypes.TextBox
+        myListviewItem.InputControlType = InputControlTypeEnum.TextBox
         myListviewItem.PermanentBgColor = Structures.GlobalItemGroup_1_BackgroundColoR_
         myListviewItem.SyntaxID = mySyntaxID
         myListViewItems.Item(myIndex) = myListviewItem

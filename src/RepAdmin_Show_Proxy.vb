@@ -52,7 +52,7 @@ Module RepAdmin_Show_Proxy
         ' ExclusiveList entries are separated by dashes. They refer to other fields by NameText or
         ' by Switch (site:, gc:), so a rename has to be repeated in each list.
         myListviewItem.ExclusiveList = "-site:-gc:-FSMOType-FSMO_DN/RDN-"
-        myListviewItem.InputControlType = Form1.MyInputControlTypes.TextBox
+        myListviewItem.InputControlType = InputControlTypeEnum.TextBox
         myListviewItem.PermanentBgColor = Structures.GlobalItemGroup_1_BackgroundColoR_
         myListviewItem.SyntaxID = mySyntaxID
         myListViewItems.Item(myIndex) = myListviewItem
@@ -67,7 +67,7 @@ Module RepAdmin_Show_Proxy
         myListviewItem.Switch = "site:"
         myListviewItem.ExclusiveList = "-DCName-gc:-FSMOType-FSMO_DN/RDN-"
         myListviewItem.ConcatenateTextValueToPrevText = True
-        myListviewItem.InputControlType = Form1.MyInputControlTypes.TextBox
+        myListviewItem.InputControlType = InputControlTypeEnum.TextBox
         myListviewItem.PermanentBgColor = Structures.GlobalItemGroup_1_BackgroundColoR_
         myListviewItem.SyntaxID = mySyntaxID
         myListViewItems.Item(myIndex) = myListviewItem
@@ -79,7 +79,7 @@ Module RepAdmin_Show_Proxy
         myListviewItem.NameText = "AllGCsInEnterprise"
         myListviewItem.Switch = "gc:"
         myListviewItem.ExclusiveList = "-DCName-site:-FSMOType-FSMO_DN/RDN-"
-        myListviewItem.InputControlType = Form1.MyInputControlTypes.CheckBox
+        myListviewItem.InputControlType = InputControlTypeEnum.CheckBox
         myListviewItem.PermanentBgColor = Structures.GlobalItemGroup_1_BackgroundColoR_
         myListviewItem.SyntaxID = mySyntaxID
         myListViewItems.Item(myIndex) = myListviewItem
@@ -110,7 +110,7 @@ Module RepAdmin_Show_Proxy
         myListviewItem.ComboBoxItems.Item(5).NameText = "Schema Master"
         myListviewItem.ComboBoxItems.Item(5).Switch = "fsmo_schema:"
         myListviewItem.ForceTextValueAsSwitch = True
-        myListviewItem.InputControlType = Form1.MyInputControlTypes.ComboBox
+        myListviewItem.InputControlType = InputControlTypeEnum.ComboBox
         myListviewItem.PermanentBgColor = Structures.GlobalItemGroup_1_BackgroundColoR_
         myListviewItem.SyntaxID = mySyntaxID
         myListViewItems.Item(myIndex) = myListviewItem
@@ -122,7 +122,7 @@ Module RepAdmin_Show_Proxy
         myListviewItem.NameText = "FSMO_DN/RDN"
         myListviewItem.ExclusiveList = "-DCName-site:-gc:-"
         myListviewItem.ConcatenateTextValueToPrevText = True
-        myListviewItem.InputControlType = Form1.MyInputControlTypes.TextBox
+        myListviewItem.InputControlType = InputControlTypeEnum.TextBox
         myListviewItem.PermanentBgColor = Structures.GlobalItemGroup_1_BackgroundColoR_
         myListviewItem.SyntaxID = mySyntaxID
         myListViewItems.Item(myIndex) = myListviewItem
@@ -135,7 +135,7 @@ Module RepAdmin_Show_Proxy
         ' NamingContext and ObjectDN exclude only each other. Neither one blocks the server
         ' selectors.
         myListviewItem.ExclusiveList = "-ObjectDN-"
-        myListviewItem.InputControlType = Form1.MyInputControlTypes.TextBox
+        myListviewItem.InputControlType = InputControlTypeEnum.TextBox
         myListviewItem.PermanentBgColor = Structures.GlobalItemGroup_4_BackgroundColoR_
         myListviewItem.SyntaxID = mySyntaxID
         myListViewItems.Item(myIndex) = myListviewItem
@@ -146,7 +146,7 @@ Module RepAdmin_Show_Proxy
         myListviewItem.Index = myIndex
         myListviewItem.NameText = "ObjectDN"
         myListviewItem.ExclusiveList = "-NamingContext-"
-        myListviewItem.InputControlType = Form1.MyInputControlTypes.TextBox
+        myListviewItem.InputControlType = InputControlTypeEnum.TextBox
         myListviewItem.PermanentBgColor = Structures.GlobalItemGroup_4_BackgroundColoR_
         myListviewItem.SyntaxID = mySyntaxID
         myListViewItems.Item(myIndex) = myListviewItem
@@ -158,7 +158,7 @@ Module RepAdmin_Show_Proxy
         ' MatchString has no switch and no exclusions, so it can be filled in alongside any other
         ' field.
         myListviewItem.NameText = "MatchString"
-        myListviewItem.InputControlType = Form1.MyInputControlTypes.TextBox
+        myListviewItem.InputControlType = InputControlTypeEnum.TextBox
         myListviewItem.PermanentBgColor = Structures.GlobalItemGroup_5_BackgroundColoR_
         myListviewItem.SyntaxID = mySyntaxID
         myListViewItems.Item(myIndex) = myListviewItem
@@ -170,7 +170,7 @@ Module RepAdmin_Show_Proxy
         myListviewItem.NameText = "MovedObject"
         ' This switch includes its leading slash, in contrast to the site:, gc: and role switches.
         myListviewItem.Switch = "/movedobject"
-        myListviewItem.InputControlType = Form1.MyInputControlTypes.CheckBox
+        myListviewItem.InputControlType = InputControlTypeEnum.CheckBox
         myListviewItem.PermanentBgColor = Structures.GlobalItemGroup_5_BackgroundColoR_
         myListviewItem.SyntaxID = mySyntaxID
         myListViewItems.Item(myIndex) = myListviewItem

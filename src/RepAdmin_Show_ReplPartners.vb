@@ -49,7 +49,7 @@ Module RepAdmin_Show_ReplPartners
         ' (DCName, FSMOType, FSMO_DN/RDN) or by Switch (site:, gc:), so a rename must be repeated
         ' in every list.
         myListviewItem.ExclusiveList = "-site:-gc:-FSMOType-FSMO_DN/RDN-"
-        myListviewItem.InputControlType = Form1.MyInputControlTypes.TextBox
+        myListviewItem.InputControlType = InputControlTypeEnum.TextBox
         myListviewItem.PermanentBgColor = Structures.GlobalItemGroup_1_BackgroundColoR_
         myListviewItem.SyntaxID = mySyntaxID
         myListViewItems.Item(myIndex) = myListviewItem
@@ -64,7 +64,7 @@ Module RepAdmin_Show_ReplPartners
         myListviewItem.Switch = "site:"
         myListviewItem.ExclusiveList = "-DCName-gc:-FSMOType-FSMO_DN/RDN-"
         myListviewItem.ConcatenateTextValueToPrevText = True
-        myListviewItem.InputControlType = Form1.MyInputControlTypes.TextBox
+        myListviewItem.InputControlType = InputControlTypeEnum.TextBox
         myListviewItem.PermanentBgColor = Structures.GlobalItemGroup_1_BackgroundColoR_
         myListviewItem.SyntaxID = mySyntaxID
         myListViewItems.Item(myIndex) = myListviewItem
@@ -76,7 +76,7 @@ Module RepAdmin_Show_ReplPartners
         myListviewItem.NameText = "AllGCsInEnterprise"
         myListviewItem.Switch = "gc:"
         myListviewItem.ExclusiveList = "-DCName-site:-FSMOType-FSMO_DN/RDN-"
-        myListviewItem.InputControlType = Form1.MyInputControlTypes.CheckBox
+        myListviewItem.InputControlType = InputControlTypeEnum.CheckBox
         myListviewItem.PermanentBgColor = Structures.GlobalItemGroup_1_BackgroundColoR_
         myListviewItem.SyntaxID = mySyntaxID
         myListViewItems.Item(myIndex) = myListviewItem
@@ -106,7 +106,7 @@ Module RepAdmin_Show_ReplPartners
         myListviewItem.ComboBoxItems.Item(5).NameText = "Schema Master"
         myListviewItem.ComboBoxItems.Item(5).Switch = "fsmo_schema:"
         myListviewItem.ForceTextValueAsSwitch = True
-        myListviewItem.InputControlType = Form1.MyInputControlTypes.ComboBox
+        myListviewItem.InputControlType = InputControlTypeEnum.ComboBox
         myListviewItem.PermanentBgColor = Structures.GlobalItemGroup_1_BackgroundColoR_
         myListviewItem.SyntaxID = mySyntaxID
         myListViewItems.Item(myIndex) = myListviewItem
@@ -118,7 +118,7 @@ Module RepAdmin_Show_ReplPartners
         myListviewItem.NameText = "FSMO_DN/RDN"
         myListviewItem.ExclusiveList = "-DCName-site:-gc:-"
         myListviewItem.ConcatenateTextValueToPrevText = True
-        myListviewItem.InputControlType = Form1.MyInputControlTypes.TextBox
+        myListviewItem.InputControlType = InputControlTypeEnum.TextBox
         myListviewItem.PermanentBgColor = Structures.GlobalItemGroup_1_BackgroundColoR_
         myListviewItem.SyntaxID = mySyntaxID
         myListViewItems.Item(myIndex) = myListviewItem
@@ -130,7 +130,7 @@ Module RepAdmin_Show_ReplPartners
         ' SourceDCObjectGUID and NamingContext have no ExclusiveList, so either one, both or
         ' neither can be filled in.
         myListviewItem.NameText = "SourceDCObjectGUID"
-        myListviewItem.InputControlType = Form1.MyInputControlTypes.TextBox
+        myListviewItem.InputControlType = InputControlTypeEnum.TextBox
         myListviewItem.PermanentBgColor = Structures.GlobalItemGroup_4_BackgroundColoR_
         myListviewItem.SyntaxID = mySyntaxID
         myListViewItems.Item(myIndex) = myListviewItem
@@ -140,7 +140,7 @@ Module RepAdmin_Show_ReplPartners
         mySyntaxID = mySyntaxID + 1
         myListviewItem.Index = myIndex
         myListviewItem.NameText = "NamingContext"
-        myListviewItem.InputControlType = Form1.MyInputControlTypes.TextBox
+        myListviewItem.InputControlType = InputControlTypeEnum.TextBox
         myListviewItem.PermanentBgColor = Structures.GlobalItemGroup_4_BackgroundColoR_
         myListviewItem.SyntaxID = mySyntaxID
         myListViewItems.Item(myIndex) = myListviewItem
@@ -153,7 +153,7 @@ Module RepAdmin_Show_ReplPartners
         ' The option checkboxes store their full switch including the slash, and none of them
         ' excludes another.
         myListviewItem.Switch = "/verbose"
-        myListviewItem.InputControlType = Form1.MyInputControlTypes.CheckBox
+        myListviewItem.InputControlType = InputControlTypeEnum.CheckBox
         myListviewItem.PermanentBgColor = Structures.GlobalItemGroup_4_BackgroundColoR_
         myListviewItem.SyntaxID = mySyntaxID
         myListViewItems.Item(myIndex) = myListviewItem
@@ -164,7 +164,7 @@ Module RepAdmin_Show_ReplPartners
         myListviewItem.Index = myIndex
         myListviewItem.NameText = "NoCache"
         myListviewItem.Switch = "/nocache"
-        myListviewItem.InputControlType = Form1.MyInputControlTypes.CheckBox
+        myListviewItem.InputControlType = InputControlTypeEnum.CheckBox
         myListviewItem.PermanentBgColor = Structures.GlobalItemGroup_4_BackgroundColoR_
         myListviewItem.SyntaxID = mySyntaxID
         myListViewItems.Item(myIndex) = myListviewItem
@@ -175,7 +175,7 @@ Module RepAdmin_Show_ReplPartners
         myListviewItem.Index = myIndex
         myListviewItem.NameText = "RepSto"
         myListviewItem.Switch = "/repsto"
-        myListviewItem.InputControlType = Form1.MyInputControlTypes.CheckBox
+        myListviewItem.InputControlType = InputControlTypeEnum.CheckBox
         myListviewItem.PermanentBgColor = Structures.GlobalItemGroup_4_BackgroundColoR_
         myListviewItem.SyntaxID = mySyntaxID
         myListViewItems.Item(myIndex) = myListviewItem
@@ -186,7 +186,7 @@ Module RepAdmin_Show_ReplPartners
         myListviewItem.Index = myIndex
         myListviewItem.NameText = "DisplayConnectionObjects"
         myListviewItem.Switch = "/conn"
-        myListviewItem.InputControlType = Form1.MyInputControlTypes.CheckBox
+        myListviewItem.InputControlType = InputControlTypeEnum.CheckBox
         myListviewItem.PermanentBgColor = Structures.GlobalItemGroup_4_BackgroundColoR_
         myListviewItem.SyntaxID = mySyntaxID
         myListViewItems.Item(myIndex) = myListviewItem
@@ -197,7 +197,7 @@ Module RepAdmin_Show_ReplPartners
         myListviewItem.Index = myIndex
         myListviewItem.NameText = "DisplayAllReplicationPartners"
         myListviewItem.Switch = "/all"
-        myListviewItem.InputControlType = Form1.MyInputControlTypes.CheckBox
+        myListviewItem.InputControlType = InputControlTypeEnum.CheckBox
         myListviewItem.PermanentBgColor = Structures.GlobalItemGroup_4_BackgroundColoR_
         myListviewItem.SyntaxID = mySyntaxID
         myListViewItems.Item(myIndex) = myListviewItem
@@ -208,7 +208,7 @@ Module RepAdmin_Show_ReplPartners
         myListviewItem.Index = myIndex
         myListviewItem.NameText = "ErrorsOnly"
         myListviewItem.Switch = "/errorsonly"
-        myListviewItem.InputControlType = Form1.MyInputControlTypes.CheckBox
+        myListviewItem.InputControlType = InputControlTypeEnum.CheckBox
         myListviewItem.PermanentBgColor = Structures.GlobalItemGroup_4_BackgroundColoR_
         myListviewItem.SyntaxID = mySyntaxID
         myListViewItems.Item(myIndex) = myListviewItem
@@ -219,7 +219,7 @@ Module RepAdmin_Show_ReplPartners
         myListviewItem.Index = myIndex
         myListviewItem.NameText = "InterSite"
         myListviewItem.Switch = "/intersite"
-        myListviewItem.InputControlType = Form1.MyInputControlTypes.CheckBox
+        myListviewItem.InputControlType = InputControlTypeEnum.CheckBox
         myListviewItem.PermanentBgColor = Structures.GlobalItemGroup_4_BackgroundColoR_
         myListviewItem.SyntaxID = mySyntaxID
         myListViewItems.Item(myIndex) = myListviewItem

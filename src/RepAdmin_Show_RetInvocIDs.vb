@@ -48,7 +48,7 @@ Module RepAdmin_Show_RetInvocIDs
         ' ExclusiveList entries are separated by dashes. They name other fields by NameText or by
         ' Switch (site:, gc:), so a rename must be repeated wherever it appears.
         myListviewItem.ExclusiveList = "-site:-gc:-FSMOType-FSMO_DN/RDN-"
-        myListviewItem.InputControlType = Form1.MyInputControlTypes.TextBox
+        myListviewItem.InputControlType = InputControlTypeEnum.TextBox
         myListviewItem.PermanentBgColor = Structures.GlobalItemGroup_1_BackgroundColoR_
         myListviewItem.SyntaxID = mySyntaxID
         myListViewItems.Item(myIndex) = myListviewItem
@@ -63,7 +63,7 @@ Module RepAdmin_Show_RetInvocIDs
         myListviewItem.Switch = "site:"
         myListviewItem.ExclusiveList = "-DCName-gc:-FSMOType-FSMO_DN/RDN-"
         myListviewItem.ConcatenateTextValueToPrevText = True
-        myListviewItem.InputControlType = Form1.MyInputControlTypes.TextBox
+        myListviewItem.InputControlType = InputControlTypeEnum.TextBox
         myListviewItem.PermanentBgColor = Structures.GlobalItemGroup_1_BackgroundColoR_
         myListviewItem.SyntaxID = mySyntaxID
         myListViewItems.Item(myIndex) = myListviewItem
@@ -75,7 +75,7 @@ Module RepAdmin_Show_RetInvocIDs
         myListviewItem.NameText = "AllGCsInEnterprise"
         myListviewItem.Switch = "gc:"
         myListviewItem.ExclusiveList = "-DCName-site:-FSMOType-FSMO_DN/RDN-"
-        myListviewItem.InputControlType = Form1.MyInputControlTypes.CheckBox
+        myListviewItem.InputControlType = InputControlTypeEnum.CheckBox
         myListviewItem.PermanentBgColor = Structures.GlobalItemGroup_1_BackgroundColoR_
         myListviewItem.SyntaxID = mySyntaxID
         myListViewItems.Item(myIndex) = myListviewItem
@@ -105,7 +105,7 @@ Module RepAdmin_Show_RetInvocIDs
         myListviewItem.ComboBoxItems.Item(5).NameText = "Schema Master"
         myListviewItem.ComboBoxItems.Item(5).Switch = "fsmo_schema:"
         myListviewItem.ForceTextValueAsSwitch = True
-        myListviewItem.InputControlType = Form1.MyInputControlTypes.ComboBox
+        myListviewItem.InputControlType = InputControlTypeEnum.ComboBox
         myListviewItem.PermanentBgColor = Structures.GlobalItemGroup_1_BackgroundColoR_
         myListviewItem.SyntaxID = mySyntaxID
         myListViewItems.Item(myIndex) = myListviewItem
@@ -117,7 +117,7 @@ Module RepAdmin_Show_RetInvocIDs
         myListviewItem.NameText = "FSMO_DN/RDN"
         myListviewItem.ExclusiveList = "-DCName-site:-gc:-"
         myListviewItem.ConcatenateTextValueToPrevText = True
-        myListviewItem.InputControlType = Form1.MyInputControlTypes.TextBox
+        myListviewItem.InputControlType = InputControlTypeEnum.TextBox
         myListviewItem.PermanentBgColor = Structures.GlobalItemGroup_1_BackgroundColoR_
         myListviewItem.SyntaxID = mySyntaxID
         myListViewItems.Item(myIndex) = myListviewItem

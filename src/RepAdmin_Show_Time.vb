@@ -57,7 +57,7 @@ Module RepAdmin_Show_Time
         With A_ListViewItem
             .Index = C
             .NameText = "DSTimeValue"
-            .InputControlType = structures.InputControlTypes.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             .SyntaxID = GroupID
         End With

@@ -60,7 +60,7 @@ Module RepAdmin_Show_Trust
             ' in "-". The site and gc items are named by their switch text and the rest by
             ' NameText.
             .ExclusiveList = "-site:-gc:-FSMOType-FSMO_DN/RDN-"
-            .InputControlType = structures.InputControlTypes.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             .SyntaxID = GroupID
         End With
@@ -78,7 +78,7 @@ Module RepAdmin_Show_Trust
             .ExclusiveList = "-DCName-gc:-FSMOType-FSMO_DN/RDN-"
             .ConcatenateTextValueToPrevText = True
 
-            .InputControlType = structures.InputControlTypes.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             .SyntaxID = GroupID
 
@@ -96,7 +96,7 @@ Module RepAdmin_Show_Trust
             .NameText = "AllGCsInEnterprise"
             .Switch = "gc:"
             .ExclusiveList = "-DCName-site:-FSMOType-FSMO_DN/RDN-"
-            .InputControlType = structures.InputControlTypes.Checkbox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             .SyntaxID = GroupID
         End With
@@ -132,7 +132,7 @@ Module RepAdmin_Show_Trust
             .ComboBoxItems.Item(5).Switch = "fsmo_schema:"
             .ForceTextValueAsSwitch = True
 
-            .InputControlType = structures.InputControlTypes.Radio
+            .InputControlType = InputControlTypeEnum.ComboBox
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             .SyntaxID = GroupID
 
@@ -152,7 +152,7 @@ Module RepAdmin_Show_Trust
             ' FSMOType.
             .ConcatenateTextValueToPrevText = True
 
-            .InputControlType = structures.InputControlTypes.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             .SyntaxID = GroupID
         End With

@@ -58,7 +58,7 @@ Module RepAdmin_Show_Value
             ' DCName, site, gc and the role-holder pair are alternative targets. The site and gc
             ' items are listed by switch text, the others by NameText.
             .ExclusiveList = "-site:-gc:-FSMOType-FSMO_DN/RDN-"
-            .InputControlType = structures.InputControlTypes.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             .SyntaxID = GroupID
         End With
@@ -76,7 +76,7 @@ Module RepAdmin_Show_Value
             .ExclusiveList = "-DCName-gc:-FSMOType-FSMO_DN/RDN-"
             .ConcatenateTextValueToPrevText = True
 
-            .InputControlType = structures.InputControlTypes.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             .SyntaxID = GroupID
 
@@ -94,7 +94,7 @@ Module RepAdmin_Show_Value
             .NameText = "AllGCsInEnterprise"
             .Switch = "gc:"
             .ExclusiveList = "-DCName-site:-FSMOType-FSMO_DN/RDN-"
-            .InputControlType = structures.InputControlTypes.Checkbox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             .SyntaxID = GroupID
         End With
@@ -129,7 +129,7 @@ Module RepAdmin_Show_Value
             .ComboBoxItems.Item(5).Switch = "fsmo_schema:"
             .ForceTextValueAsSwitch = True
 
-            .InputControlType = structures.InputControlTypes.Radio
+            .InputControlType = InputControlTypeEnum.ComboBox
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             .SyntaxID = GroupID
 
@@ -150,7 +150,7 @@ Module RepAdmin_Show_Value
             ' Joined onto the text before it, so this item must stay directly after FSMOType.
             .ConcatenateTextValueToPrevText = True
 
-            .InputControlType = structures.InputControlTypes.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             .SyntaxID = GroupID
         End With
@@ -169,7 +169,7 @@ Module RepAdmin_Show_Value
             ' ObjectDN is the only required input here. The attribute, value and cache fields may
             ' be left empty.
             .IsRequired = True
-            .InputControlType = structures.InputControlTypes.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             ' The group 4 colour sets the object and attribute inputs apart from the group 1
             ' target choices above.
             .PermanentBgColor = structures.globalItemGroup_4_BackgroundColoR_
@@ -187,7 +187,7 @@ Module RepAdmin_Show_Value
         With A_ListViewItem
             .Index = C
             .NameText = "AttributeName"
-            .InputControlType = structures.InputControlTypes.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = structures.globalItemGroup_4_BackgroundColoR_
             .SyntaxID = GroupID
         End With
@@ -203,7 +203,7 @@ Module RepAdmin_Show_Value
             .Index = C
             .NameText = "ValueDN"
             .QuoteIfSpace = True
-            .InputControlType = structures.InputControlTypes.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = structures.globalItemGroup_4_BackgroundColoR_
             .SyntaxID = GroupID
         End With
@@ -219,7 +219,7 @@ Module RepAdmin_Show_Value
             .Index = C
             .NameText = "NoCache"
             .Switch = "/nocache"
-            .InputControlType = structures.InputControlTypes.Checkbox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = structures.globalItemGroup_4_BackgroundColoR_
             .SyntaxID = GroupID
 

@@ -56,7 +56,7 @@ Module RepAdmin_Syncall
             ' DC is the only required input. The naming context and flags may be left empty.
             .IsRequired = True
 
-            .InputControlType = structures.InputControlTypes.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = structures.globalItemGroup_4_BackgroundColoR_
             .SyntaxID = GroupID
 
@@ -73,7 +73,7 @@ Module RepAdmin_Syncall
             .NameText = "NamingContext"
             ' A naming context DN can contain spaces. Quoting keeps it a single argument.
             .QuoteIfSpace = True
-            .InputControlType = structures.InputControlTypes.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .PermanentBgColor = structures.globalItemGroup_4_BackgroundColoR_
             .SyntaxID = GroupID
         End With
@@ -87,7 +87,7 @@ Module RepAdmin_Syncall
         With A_ListViewItem
             .Index = C
             .NameText = "Flags"
-            .InputControlType = structures.InputControlTypes.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
 
             .PermanentBgColor = structures.globalItemGroup_4_BackgroundColoR_
             .SyntaxID = GroupID

@@ -72,7 +72,7 @@ Module RepAdmin_Replicate
 
     ' Here the target group is marked required; the summary list leaves it optional.
     MyListviewItem.IsRequired = True
-    MyListviewItem.InputControlType = ControlTypes.ComboBoxEdit
+    MyListviewItem.InputControlType = InputControlTypeEnum.TextBox
     ' Group 1 colour marks the target options; the source and switch options below use group 4.
     MyListviewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
     MyListviewItem.SyntaxID = SyntaxID
@@ -90,7 +90,7 @@ Module RepAdmin_Replicate
     ' The site name is joined onto the site: switch with no space, so a site called Branch1 gives
     ' site:Branch1.
     MyListviewItem.ConcatenateTextValueToPrevText = True
-    MyListviewItem.InputControlType = ControlTypes.ComboBoxEdit
+    MyListviewItem.InputControlType = InputControlTypeEnum.TextBox
     MyListviewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
     MyListviewItem.SyntaxID = SyntaxID
     MyListviewItems.Item(i) = MyListviewItem
@@ -104,7 +104,7 @@ Module RepAdmin_Replicate
     MyListviewItem.Switch = "gc:"
     MyListviewItem.ExclusiveList = "-DCName-site:-FSMOType-FSMO_DN/RDN-"
     MyListviewItem.IsRequired = True
-    MyListviewItem.InputControlType = ControlTypes.CheckBox
+    MyListviewItem.InputControlType = InputControlTypeEnum.CheckBox
     MyListviewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
     MyListviewItem.SyntaxID = SyntaxID
     MyListviewItems.Item(i) = MyListviewItem
@@ -137,7 +137,7 @@ Module RepAdmin_Replicate
     ' it, as in fsmo_rid: followed by the object name.
     MyListviewItem.ForceTextValueAsSwitch = True
     MyListviewItem.IsRequired = True
-    MyListviewItem.InputControlType = ControlTypes.ComboBox
+    MyListviewItem.InputControlType = InputControlTypeEnum.ComboBox
     MyListviewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
     MyListviewItem.SyntaxID = SyntaxID
     MyListviewItems.Item(i) = MyListviewItem
@@ -153,7 +153,7 @@ Module RepAdmin_Replicate
     ' This item must stay directly after FSMOType, because its value is joined to the text
     ' produced by the item before it.
     MyListviewItem.ConcatenateTextValueToPrevText = True
-    MyListviewItem.InputControlType = ControlTypes.ComboBoxEdit
+    MyListviewItem.InputControlType = InputControlTypeEnum.TextBox
     MyListviewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
     MyListviewItem.SyntaxID = SyntaxID
     MyListviewItems.Item(i) = MyListviewItem
@@ -171,7 +171,7 @@ Module RepAdmin_Replicate
     ' present.
     MyListviewItem.QuoteIfSpace = True
     MyListviewItem.IsRequired = True
-    MyListviewItem.InputControlType = ControlTypes.ComboBoxEdit
+    MyListviewItem.InputControlType = InputControlTypeEnum.TextBox
     MyListviewItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
     MyListviewItem.SyntaxID = SyntaxID
     MyListviewItems.Item(i) = MyListviewItem
@@ -184,7 +184,7 @@ Module RepAdmin_Replicate
     MyListviewItem.NameText = "NamingContext"
     MyListviewItem.QuoteIfSpace = True
     MyListviewItem.IsRequired = True
-    MyListviewItem.InputControlType = ControlTypes.ComboBoxEdit
+    MyListviewItem.InputControlType = InputControlTypeEnum.TextBox
     MyListviewItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
     MyListviewItem.SyntaxID = SyntaxID
     MyListviewItems.Item(i) = MyListviewItem
@@ -198,7 +198,7 @@ Module RepAdmin_Replicate
     MyListviewItem.Switch = "/allsources"
     MyListviewItem.ExclusiveList = "-SourceDCName-"
     MyListviewItem.IsRequired = True
-    MyListviewItem.InputControlType = ControlTypes.CheckBox
+    MyListviewItem.InputControlType = InputControlTypeEnum.CheckBox
     MyListviewItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
     MyListviewItem.SyntaxID = SyntaxID
     MyListviewItems.Item(i) = MyListviewItem
@@ -210,7 +210,7 @@ Module RepAdmin_Replicate
     MyListviewItem.Index = i
     MyListviewItem.NameText = "Force"
     MyListviewItem.Switch = "/force"
-    MyListviewItem.InputControlType = ControlTypes.CheckBox
+    MyListviewItem.InputControlType = InputControlTypeEnum.CheckBox
     MyListviewItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
     MyListviewItem.SyntaxID = SyntaxID
     MyListviewItems.Item(i) = MyListviewItem
@@ -222,7 +222,7 @@ Module RepAdmin_Replicate
     MyListviewItem.Index = i
     MyListviewItem.NameText = "Asynchronous"
     MyListviewItem.Switch = "/async"
-    MyListviewItem.InputControlType = ControlTypes.CheckBox
+    MyListviewItem.InputControlType = InputControlTypeEnum.CheckBox
     MyListviewItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
     MyListviewItem.SyntaxID = SyntaxID
     MyListviewItems.Item(i) = MyListviewItem
@@ -234,7 +234,7 @@ Module RepAdmin_Replicate
     MyListviewItem.Index = i
     MyListviewItem.NameText = "FullReplication"
     MyListviewItem.Switch = "/full"
-    MyListviewItem.InputControlType = ControlTypes.CheckBox
+    MyListviewItem.InputControlType = InputControlTypeEnum.CheckBox
     MyListviewItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
     MyListviewItem.SyntaxID = SyntaxID
     MyListviewItems.Item(i) = MyListviewItem
@@ -247,7 +247,7 @@ Module RepAdmin_Replicate
     MyListviewItem.Index = i
     MyListviewItem.NameText = "AddRef"
     MyListviewItem.Switch = "/addref"
-    MyListviewItem.InputControlType = ControlTypes.CheckBox
+    MyListviewItem.InputControlType = InputControlTypeEnum.CheckBox
     MyListviewItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
     MyListviewItem.SyntaxID = SyntaxID
     MyListviewItems.Item(i) = MyListviewItem
@@ -259,7 +259,7 @@ Module RepAdmin_Replicate
     MyListviewItem.Index = i
     MyListviewItem.NameText = "ReadOnly"
     MyListviewItem.Switch = "/readonly"
-    MyListviewItem.InputControlType = ControlTypes.CheckBox
+    MyListviewItem.InputControlType = InputControlTypeEnum.CheckBox
     MyListviewItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
     MyListviewItem.SyntaxID = SyntaxID
     MyListviewItems.Item(i) = MyListviewItem
@@ -330,7 +330,7 @@ Module RepAdmin_ReplSingleObj
     MyListviewItem.Index = i
     MyListviewItem.NameText = "DCName"
     MyListviewItem.ExclusiveList = "-site:-gc:-FSMOType-FSMO_DN/RDN-"
-    MyListviewItem.InputControlType = ControlTypes.ComboBoxEdit
+    MyListviewItem.InputControlType = InputControlTypeEnum.TextBox
     MyListviewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
     MyListviewItem.IsRequired = True
     MyListviewItem.SyntaxID = SyntaxID
@@ -346,7 +346,7 @@ Module RepAdmin_ReplSingleObj
     MyListviewItem.ExclusiveList = "-DCName-gc:-FSMOType-FSMO_DN/RDN-"
     MyListviewItem.ConcatenateTextValueToPrevText = True
     MyListviewItem.IsRequired = True
-    MyListviewItem.InputControlType = ControlTypes.ComboBoxEdit
+    MyListviewItem.InputControlType = InputControlTypeEnum.TextBox
     MyListviewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
     MyListviewItem.SyntaxID = SyntaxID
     MyListviewItems.Item(i) = MyListviewItem
@@ -360,7 +360,7 @@ Module RepAdmin_ReplSingleObj
     MyListviewItem.Switch = "gc:"
     MyListviewItem.ExclusiveList = "-DCName-site:-FSMOType-FSMO_DN/RDN-"
     MyListviewItem.IsRequired = True
-    MyListviewItem.InputControlType = ControlTypes.CheckBox
+    MyListviewItem.InputControlType = InputControlTypeEnum.CheckBox
     MyListviewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
     MyListviewItem.SyntaxID = SyntaxID
     MyListviewItems.Item(i) = MyListviewItem
@@ -388,7 +388,7 @@ Module RepAdmin_ReplSingleObj
     MyListviewItem.ComboBoxItems.Item(5).Switch = "fsmo_schema:"
     MyListviewItem.ForceTextValueAsSwitch = True
     MyListviewItem.IsRequired = True
-    MyListviewItem.InputControlType = ControlTypes.ComboBox
+    MyListviewItem.InputControlType = InputControlTypeEnum.ComboBox
     MyListviewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
     MyListviewItem.SyntaxID = SyntaxID
     MyListviewItems.Item(i) = MyListviewItem
@@ -404,7 +404,7 @@ Module RepAdmin_ReplSingleObj
     ' Unlike the start-replication list, this role object name is quoted when it holds a space.
     MyListviewItem.QuoteIfSpace = True
     MyListviewItem.ConcatenateTextValueToPrevText = True
-    MyListviewItem.InputControlType = ControlTypes.ComboBoxEdit
+    MyListviewItem.InputControlType = InputControlTypeEnum.TextBox
     MyListviewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
     MyListviewItem.SyntaxID = SyntaxID
     MyListviewItems.Item(i) = MyListviewItem
@@ -416,7 +416,7 @@ Module RepAdmin_ReplSingleObj
     MyListviewItem.Index = i
     MyListviewItem.NameText = "DSASourceGUID"
     MyListviewItem.IsRequired = True
-    MyListviewItem.InputControlType = ControlTypes.ComboBoxEdit
+    MyListviewItem.InputControlType = InputControlTypeEnum.TextBox
     MyListviewItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
     MyListviewItem.SyntaxID = SyntaxID
     MyListviewItems.Item(i) = MyListviewItem
@@ -431,7 +431,7 @@ Module RepAdmin_ReplSingleObj
     MyListviewItem.IsRequired = True
     ' Object distinguished names often contain spaces, so the value is quoted when needed.
     MyListviewItem.QuoteIfSpace = True
-    MyListviewItem.InputControlType = ControlTypes.ComboBoxEdit
+    MyListviewItem.InputControlType = InputControlTypeEnum.TextBox
     MyListviewItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
     MyListviewItem.SyntaxID = SyntaxID
     MyListviewItems.Item(i) = MyListviewItem
@@ -500,7 +500,7 @@ Module RepAdmin_ReplSummary
     MyListviewItem.Index = i
     MyListviewItem.NameText = "DCName"
     MyListviewItem.ExclusiveList = "-site:-gc:-FSMOType-FSMO_DN/RDN-"
-    MyListviewItem.InputControlType = ControlTypes.ComboBoxEdit
+    MyListviewItem.InputControlType = InputControlTypeEnum.TextBox
     MyListviewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
     MyListviewItem.SyntaxID = SyntaxID
     MyListviewItems.Item(i) = MyListviewItem
@@ -514,7 +514,7 @@ Module RepAdmin_ReplSummary
     MyListviewItem.Switch = "site:"
     MyListviewItem.ExclusiveList = "-DCName-gc:-FSMOType-FSMO_DN/RDN-"
     MyListviewItem.ConcatenateTextValueToPrevText = True
-    MyListviewItem.InputControlType = ControlTypes.ComboBoxEdit
+    MyListviewItem.InputControlType = InputControlTypeEnum.TextBox
     MyListviewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
     MyListviewItem.SyntaxID = SyntaxID
     MyListviewItems.Item(i) = MyListviewItem
@@ -527,7 +527,7 @@ Module RepAdmin_ReplSummary
     MyListviewItem.NameText = "AllGCsInEnterprise"
     MyListviewItem.Switch = "gc:"
     MyListviewItem.ExclusiveList = "-DCName-site:-FSMOType-FSMO_DN/RDN-"
-    MyListviewItem.InputControlType = ControlTypes.CheckBox
+    MyListviewItem.InputControlType = InputControlTypeEnum.CheckBox
     MyListviewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
     MyListviewItem.SyntaxID = SyntaxID
     MyListviewItems.Item(i) = MyListviewItem
@@ -554,7 +554,7 @@ Module RepAdmin_ReplSummary
     MyListviewItem.ComboBoxItems.Item(5).NameText = "Schema Master"
     MyListviewItem.ComboBoxItems.Item(5).Switch = "fsmo_schema:"
     MyListviewItem.ForceTextValueAsSwitch = True
-    MyListviewItem.InputControlType = ControlTypes.ComboBox
+    MyListviewItem.InputControlType = InputControlTypeEnum.ComboBox
     MyListviewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
     MyListviewItem.SyntaxID = SyntaxID
     MyListviewItems.Item(i) = MyListviewItem
@@ -567,7 +567,7 @@ Module RepAdmin_ReplSummary
     MyListviewItem.NameText = "FSMO_DN/RDN"
     MyListviewItem.ExclusiveList = "-DCName-site:-gc:-"
     MyListviewItem.ConcatenateTextValueToPrevText = True
-    MyListviewItem.InputControlType = ControlTypes.ComboBoxEdit
+    MyListviewItem.InputControlType = InputControlTypeEnum.TextBox
     MyListviewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
     MyListviewItem.SyntaxID = SyntaxID
     MyListviewItems.Item(i) = MyListviewItem
@@ -579,7 +579,7 @@ Module RepAdmin_ReplSummary
     MyListviewItem.Index = i
     MyListviewItem.NameText = "BySource"
     MyListviewItem.Switch = "/bysrc"
-    MyListviewItem.InputControlType = ControlTypes.CheckBox
+    MyListviewItem.InputControlType = InputControlTypeEnum.CheckBox
     MyListviewItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
     MyListviewItem.SyntaxID = SyntaxID
     MyListviewItems.Item(i) = MyListviewItem
@@ -591,7 +591,7 @@ Module RepAdmin_ReplSummary
     MyListviewItem.Index = i
     MyListviewItem.NameText = "ByDestination"
     MyListviewItem.Switch = "/bydest"
-    MyListviewItem.InputControlType = ControlTypes.CheckBox
+    MyListviewItem.InputControlType = InputControlTypeEnum.CheckBox
     MyListviewItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
     MyListviewItem.SyntaxID = SyntaxID
     MyListviewItems.Item(i) = MyListviewItem
@@ -603,7 +603,7 @@ Module RepAdmin_ReplSummary
     MyListviewItem.Index = i
     MyListviewItem.NameText = "ErrorsOnly"
     MyListviewItem.Switch = "/errorsonly"
-    MyListviewItem.InputControlType = ControlTypes.CheckBox
+    MyListviewItem.InputControlType = InputControlTypeEnum.CheckBox
     MyListviewItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
     MyListviewItem.SyntaxID = SyntaxID
     MyListviewItems.Item(i) = MyListviewItem
@@ -632,7 +632,7 @@ Module RepAdmin_ReplSummary
     MyListviewItem.ComboBoxItems.Item(5).NameText = "Unresponsive"
     MyListviewItem.ComboBoxItems.Item(5).Switch = "unresponsive"
     MyListviewItem.ConcatenateTextValueToPrevText = True
-    MyListviewItem.InputControlType = ControlTypes.ComboBox
+    MyListviewItem.InputControlType = InputControlTypeEnum.ComboBox
     MyListviewItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
     MyListviewItem.SyntaxID = SyntaxID
     MyListviewItems.Item(i) = MyListviewItem

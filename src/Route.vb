@@ -29,7 +29,7 @@ Module Route
 
                 .Switch = "-f"
 
-                .InputControlType = Form1.InputControlTypes.Checkbox
+                .InputControlType = Form1.InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = Form1.SyntaxIdentities.route_f
 
@@ -40,7 +40,7 @@ Module Route
                 .Index = 1
                 .NameText = "Persistent"
                 .Switch = "-p"
-                .InputControlType = Form1.InputControlTypes.Checkbox
+                .InputControlType = Form1.InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = Form1.SyntaxIdentities.route_p
             End With
@@ -50,7 +50,7 @@ Module Route
             With .Item(2)
                 .NameText = "Command"
                 .Index = 2
-                .InputControlType = Form1.InputControlTypes.ComboBox
+                .InputControlType = Form1.InputControlTypeEnum.ComboBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .IsRequired = True
                 .SyntaxID = Form1.SyntaxIdentities.route_command
@@ -77,7 +77,7 @@ Module Route
                 ' METRIC use keyword switches instead of dash options.
                 .Index = 3
                 .NameText = "Destination"
-                .InputControlType = Form1.InputControlTypes.TextBox
+                .InputControlType = Form1.InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = Form1.SyntaxIdentities.route_dest
             End With
@@ -87,7 +87,7 @@ Module Route
                 .Index = 4
                 .NameText = "DestinationMask"
                 .Switch = "MASK"
-                .InputControlType = Form1.InputControlTypes.TextBox
+                .InputControlType = Form1.InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = Form1.SyntaxIdentities.route_dest_mask
             End With
@@ -96,7 +96,7 @@ Module Route
             With .Item(5)
                 .Index = 5
                 .NameText = "Gateway"
-                .InputControlType = Form1.InputControlTypes.TextBox
+                .InputControlType = Form1.InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = Form1.SyntaxIdentities.route_gateway
             End With
@@ -106,7 +106,7 @@ Module Route
                 .Index = 6
                 .NameText = "InterfaceNumber"
                 .Switch = "IF"
-                .InputControlType = Form1.InputControlTypes.TextBox
+                .InputControlType = Form1.InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = Form1.SyntaxIdentities.route_interface
             End With
@@ -116,7 +116,7 @@ Module Route
                 .Index = 7
                 .NameText = "RouteMetric"
                 .Switch = "METRIC"
-                .InputControlType = Form1.InputControlTypes.TextBox
+                .InputControlType = Form1.InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = Form1.SyntaxIdentities.route_metric
             End With

@@ -26,7 +26,7 @@ Module Routing_IPX_Add_Filter
         With InterfaceNameItem
             .Index = 0
             .NameText = "InterfaceName"
-            .InputControlType = EnumInputControlType.TextInput
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .IsRequired = True
             .PermanentBgColor = CommandXpress.structures.globalItemGroup_1_BackgroundColoR_
@@ -37,7 +37,7 @@ Module Routing_IPX_Add_Filter
         With UnSpecifiedGroupItem
             .Index = 1
             .NameText = "Mode"
-            .InputControlType = EnumInputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .QuoteIfSpace = True
             .IsRequired = True
             ' Mode is required and offers only Input and Output. Count 2 matches the bound-1
@@ -64,7 +64,7 @@ Module Routing_IPX_Add_Filter
             ' together when adding a keyword. Group 2 colour marks the three source items, and
             ' group 3 marks the destination items.
             .Switch = "SRCNET="
-            .InputControlType = EnumInputControlType.TextInput
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = CommandXpress.structures.globalItemGroup_2_BackgroundColoR_
@@ -76,7 +76,7 @@ Module Routing_IPX_Add_Filter
             .Index = 3
             .NameText = "SourceNode"
             .Switch = "SRCNODE="
-            .InputControlType = EnumInputControlType.TextInput
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = CommandXpress.structures.globalItemGroup_2_BackgroundColoR_
@@ -88,7 +88,7 @@ Module Routing_IPX_Add_Filter
             .Index = 4
             .NameText = "SourceSocket"
             .Switch = "SRCSOCKET="
-            .InputControlType = EnumInputControlType.TextInput
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = CommandXpress.structures.globalItemGroup_2_BackgroundColoR_
@@ -100,7 +100,7 @@ Module Routing_IPX_Add_Filter
             .Index = 5
             .NameText = "DestinationNetMask"
             .Switch = "DSTNET="
-            .InputControlType = EnumInputControlType.TextInput
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = CommandXpress.structures.globalItemGroup_3_BackgroundColoR_
@@ -112,7 +112,7 @@ Module Routing_IPX_Add_Filter
             .Index = 6
             .NameText = "DestinationNode"
             .Switch = "DSTNODE="
-            .InputControlType = EnumInputControlType.TextInput
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = CommandXpress.structures.globalItemGroup_3_BackgroundColoR_
@@ -124,7 +124,7 @@ Module Routing_IPX_Add_Filter
             .Index = 7
             .NameText = "DestinationSocket"
             .Switch = "DSTSOCKET="
-            .InputControlType = EnumInputControlType.TextInput
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = CommandXpress.structures.globalItemGroup_3_BackgroundColoR_
@@ -138,7 +138,7 @@ Module Routing_IPX_Add_Filter
             ' Packet type shares the group 1 colour with the required items but is not marked
             ' required.
             .Switch = "PKTTYPE="
-            .InputControlType = EnumInputControlType.TextInput
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = CommandXpress.structures.globalItemGroup_1_BackgroundColoR_
@@ -151,7 +151,7 @@ Module Routing_IPX_Add_Filter
             .NameText = "Log"
             .Switch = "LOG"
             ' Log is an on/off flag with no "=" and no concatenation.
-            .InputControlType = EnumInputControlType.RadioCheckbox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = CommandXpress.structures.globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 16
         End With

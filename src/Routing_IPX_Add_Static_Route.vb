@@ -22,7 +22,7 @@ Module Routing_IPX_Add_Static_Route
         With InterfaceNameItem
             .Index = 0
             .NameText = "InterfaceName"
-            .InputControlType = EnumInputControlType.TextInput
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .IsRequired = True
             .PermanentBgColor = CommandXpress.structures.globalItemGroup_1_BackgroundColoR_
@@ -33,7 +33,7 @@ Module Routing_IPX_Add_Static_Route
         With NetworkItem
             .Index = 1
             .NameText = "Network"
-            .InputControlType = EnumInputControlType.TextInput
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .IsRequired = True
             .PermanentBgColor = CommandXpress.structures.globalItemGroup_1_BackgroundColoR_
@@ -47,7 +47,7 @@ Module Routing_IPX_Add_Static_Route
             .Index = 2
             .NameText = "NextHopMACAddress"
             .Switch = "NEXTHOPMACADDRESS="
-            .InputControlType = EnumInputControlType.TextInput
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -60,7 +60,7 @@ Module Routing_IPX_Add_Static_Route
             .Index = 3
             .NameText = "Ticks"
             .Switch = "TICKS="
-            .InputControlType = EnumInputControlType.TextInput
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -73,7 +73,7 @@ Module Routing_IPX_Add_Static_Route
             .Index = 4
             .NameText = "Hops"
             .Switch = "HOPS="
-            .InputControlType = EnumInputControlType.TextInput
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True

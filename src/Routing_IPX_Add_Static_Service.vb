@@ -20,7 +20,7 @@ Module Routing_IPX_Add_Static_Service
         With InterfaceNameItem
             .Index = 0
             .NameText = "InterfaceName"
-            .InputControlType = EnumInputControlType.TextInput
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .IsRequired = True
             .PermanentBgColor = CommandXpress.structures.globalItemGroup_1_BackgroundColoR_
@@ -33,7 +33,7 @@ Module Routing_IPX_Add_Static_Service
         With ServiceTypeItem
             .Index = 1
             .NameText = "ServiceType"
-            .InputControlType = EnumInputControlType.TextInput
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .IsRequired = True
             .PermanentBgColor = CommandXpress.structures.globalItemGroup_1_BackgroundColoR_
@@ -44,7 +44,7 @@ Module Routing_IPX_Add_Static_Service
         With ServiceNameItem
             .Index = 2
             .NameText = "ServiceName"
-            .InputControlType = EnumInputControlType.TextInput
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .IsRequired = True
             .PermanentBgColor = CommandXpress.structures.globalItemGroup_1_BackgroundColoR_
@@ -58,7 +58,7 @@ Module Routing_IPX_Add_Static_Service
             .Index = 3
             .NameText = "Network"
             .Switch = "NETWORK="
-            .InputControlType = EnumInputControlType.TextInput
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = CommandXpress.structures.globalItemGroup_1_BackgroundColoR_
@@ -70,7 +70,7 @@ Module Routing_IPX_Add_Static_Service
             .Index = 4
             .NameText = "Node"
             .Switch = "NODE="
-            .InputControlType = EnumInputControlType.TextInput
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = CommandXpress.structures.globalItemGroup_2_BackgroundColoR_
@@ -82,7 +82,7 @@ Module Routing_IPX_Add_Static_Service
             .Index = 5
             .NameText = "Socket"
             .Switch = "SOCKET="
-            .InputControlType = EnumInputControlType.TextInput
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = CommandXpress.structures.globalItemGroup_2_BackgroundColoR_
@@ -94,7 +94,7 @@ Module Routing_IPX_Add_Static_Service
             .Index = 6
             .NameText = "Hops"
             .Switch = "HOPS="
-            .InputControlType = EnumInputControlType.TextInput
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = CommandXpress.structures.globalItemGroup_2_BackgroundColoR_

@@ -25,7 +25,7 @@ Module Routing_IPX_Delete_Filter
         With InterfaceNameItem
             .Index = 0
             .NameText = "InterfaceName"
-            .InputControlType = EnumInputControlType.TextInput
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .IsRequired = True
             .PermanentBgColor = CommandXpress.structures.globalItemGroup_1_BackgroundColoR_
@@ -37,7 +37,7 @@ Module Routing_IPX_Delete_Filter
         With UnSpecifiedGroupItem
             .Index = 1
             .NameText = "Mode"
-            .InputControlType = EnumInputControlType.ComboBox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .QuoteIfSpace = True
             .IsRequired = True
             .ComboBoxItems.Count = 2
@@ -61,7 +61,7 @@ Module Routing_IPX_Delete_Filter
             ' Every switch ending in "=" also sets ConcatenateTextValueToPrevText. Group 2 colour
             ' marks the source items, and group 3 marks the destination items.
             .Switch = "SRCNET="
-            .InputControlType = EnumInputControlType.TextInput
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = CommandXpress.structures.globalItemGroup_2_BackgroundColoR_
@@ -73,7 +73,7 @@ Module Routing_IPX_Delete_Filter
             .Index = 3
             .NameText = "SourceNode"
             .Switch = "SRCNODE="
-            .InputControlType = EnumInputControlType.TextInput
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = CommandXpress.structures.globalItemGroup_2_BackgroundColoR_
@@ -85,7 +85,7 @@ Module Routing_IPX_Delete_Filter
             .Index = 4
             .NameText = "SourceSocket"
             .Switch = "SRCSOCKET="
-            .InputControlType = EnumInputControlType.TextInput
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = CommandXpress.structures.globalItemGroup_2_BackgroundColoR_
@@ -97,7 +97,7 @@ Module Routing_IPX_Delete_Filter
             .Index = 5
             .NameText = "DestinationNetMask"
             .Switch = "DSTNET="
-            .InputControlType = EnumInputControlType.TextInput
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = CommandXpress.structures.globalItemGroup_3_BackgroundColoR_
@@ -109,7 +109,7 @@ Module Routing_IPX_Delete_Filter
             .Index = 6
             .NameText = "DestinationNode"
             .Switch = "DSTNODE="
-            .InputControlType = EnumInputControlType.TextInput
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = CommandXpress.structures.globalItemGroup_3_BackgroundColoR_
@@ -121,7 +121,7 @@ Module Routing_IPX_Delete_Filter
             .Index = 7
             .NameText = "DestinationSocket"
             .Switch = "DSTSOCKET="
-            .InputControlType = EnumInputControlType.TextInput
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = CommandXpress.structures.globalItemGroup_3_BackgroundColoR_
@@ -135,7 +135,7 @@ Module Routing_IPX_Delete_Filter
             ' Packet type shares the group 1 colour with the required items but is not marked
             ' required.
             .Switch = "PKTTYPE="
-            .InputControlType = EnumInputControlType.TextInput
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = CommandXpress.structures.globalItemGroup_1_BackgroundColoR_

@@ -20,7 +20,7 @@ Module Routing_IPX_Delete_Interface
         With UnSpecifiedGroupItem0
             .Index = 0
             .NameText = "InterfaceName"
-            .InputControlType = EnumInputControlType.TextInput
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .IsRequired = True
             .PermanentBgColor = CommandXpress.structures.globalItemGroup_1_BackgroundColoR_

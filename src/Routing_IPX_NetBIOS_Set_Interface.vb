@@ -66,7 +66,7 @@ Module Routing_IPX_NetBIOS_Set_Interface
 
         ' This field uses the drop-down list control type, while BroadcastAccept above uses the
         ' plain combo box type.
-        an_item.InputControlType = InputControlTypeEnum.COMBOBOX_DROPDOWNLIST
+        an_item.InputControlType = InputControlTypeEnum.ComboBox
         an_item.Switch = "BCASTDELIVER="
         ' Count = 4 with ReDim Count - 1 gives slots 0 to 3; NameText holds the shown label and
         ' Switch the upper-case keyword.

@@ -24,7 +24,7 @@ Module Routing_IPX_RIP_Add_Filter
             With .Item(0)
                 .Index = 0
                 .NameText = "InterfaceName"
-                .InputControlType = Form1.SubControlType.TextBox
+                .InputControlType = Form1.InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 ' The interface and mode fields share colour group 1. The network and mask fields
@@ -38,7 +38,7 @@ Module Routing_IPX_RIP_Add_Filter
             With .Item(1)
                 .Index = 1
                 .NameText = "Mode"
-                .InputControlType = Form1.SubControlType.ComboBox
+                .InputControlType = Form1.InputControlTypeEnum.ComboBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .ComboBoxItems.Count = 2
@@ -55,7 +55,7 @@ Module Routing_IPX_RIP_Add_Filter
             With .Item(2)
                 .Index = 2
                 .NameText = "Network"
-                .InputControlType = Form1.SubControlType.TextBox
+                .InputControlType = Form1.InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
@@ -65,7 +65,7 @@ Module Routing_IPX_RIP_Add_Filter
             With .Item(3)
                 .Index = 3
                 .NameText = "Mask"
-                .InputControlType = Form1.SubControlType.TextBox
+                .InputControlType = Form1.InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_

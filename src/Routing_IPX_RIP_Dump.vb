@@ -23,10 +23,10 @@ Module Routing_IPX_RIP_Dump
                 ' The trailing space in "> " keeps the redirect sign apart from the file name
                 ' joined after it, for example "> rip.txt".
                 .Switch = "> "
-                .InputControlType = Form1.SubControlType.TextBox
+                .InputControlType = Form1.InputControlTypeEnum.TextBox
                 ' Picking the path through a save dialog lets the user name a file that does not
                 ' yet exist.
-                .BrowseDialogType = Form1.BrowseDialogType.SaveFileDialog
+                .BrowseDialogType = Form1.BrowseDialogTypeEnum.SaveFileDialog
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_

@@ -22,7 +22,7 @@ Module Routing_IPX_RIP_Set_Filter
             With .Item(0)
                 .Index = 0
                 .NameText = "InterfaceName"
-                .InputControlType = Form1.SubControlType.TextBox
+                .InputControlType = Form1.InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -34,7 +34,7 @@ Module Routing_IPX_RIP_Set_Filter
             With .Item(1)
                 .Index = 1
                 .NameText = "Mode"
-                .InputControlType = Form1.SubControlType.ComboBox
+                .InputControlType = Form1.InputControlTypeEnum.ComboBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .ComboBoxItems.Count = 2
@@ -50,7 +50,7 @@ Module Routing_IPX_RIP_Set_Filter
             With .Item(2)
                 .Index = 2
                 .NameText = "Action"
-                .InputControlType = Form1.SubControlType.ComboBox
+                .InputControlType = Form1.InputControlTypeEnum.ComboBox
                 .ComboBoxItems.Count = 2
                 ' Each choice's display text and its switch are paired by the same index.
                 ReDim .ComboBoxItems.Item(.ComboBoxItems.Count - 1)

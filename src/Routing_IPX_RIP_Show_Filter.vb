@@ -20,7 +20,7 @@ Module Routing_IPX_RIP_Show_Filter
             With .Item(0)
                 .Index = 0
                 .NameText = "InterfaceName"
-                .InputControlType = Form1.SubControlType.TextBox
+                .InputControlType = Form1.InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -32,7 +32,7 @@ Module Routing_IPX_RIP_Show_Filter
             With .Item(1)
                 .Index = 1
                 .NameText = "Mode"
-                .InputControlType = Form1.SubControlType.ComboBox
+                .InputControlType = Form1.InputControlTypeEnum.ComboBox
                 ' Mode does not set IsRequired here, unlike the add, delete and set filter lists.
                 ' It is the only field in this list left optional.
                 .QuoteIfSpace = True

@@ -21,7 +21,7 @@ Module Routing_IPX_SAP_Add_Filter
             With .Item(0)
                 .Index = 0
                 .NameText = "InterfaceName"
-                .InputControlType = Form1.SubControlType.TextBox
+                .InputControlType = Form1.InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 ' The interface and mode fields share colour group 1. The service type and name
@@ -35,7 +35,7 @@ Module Routing_IPX_SAP_Add_Filter
             With .Item(1)
                 .Index = 1
                 .NameText = "Mode"
-                .InputControlType = Form1.SubControlType.ComboBox
+                .InputControlType = Form1.InputControlTypeEnum.ComboBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .ComboBoxItems.Count = 2
@@ -52,7 +52,7 @@ Module Routing_IPX_SAP_Add_Filter
             With .Item(2)
                 .Index = 2
                 .NameText = "ServiceType"
-                .InputControlType = Form1.SubControlType.TextBox
+                .InputControlType = Form1.InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
@@ -62,7 +62,7 @@ Module Routing_IPX_SAP_Add_Filter
             With .Item(3)
                 .Index = 3
                 .NameText = "ServiceName"
-                .InputControlType = Form1.SubControlType.TextBox
+                .InputControlType = Form1.InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_

@@ -22,7 +22,7 @@ Module Routing_IPX_SAP_Delete_Filter
             With .Item(0)
                 .Index = 0
                 .NameText = "InterfaceName"
-                .InputControlType = Form1.SubControlType.TextBox
+                .InputControlType = Form1.InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 ' The interface and mode fields share colour group 1. The service type and name
@@ -36,7 +36,7 @@ Module Routing_IPX_SAP_Delete_Filter
             With .Item(1)
                 .Index = 1
                 .NameText = "Mode"
-                .InputControlType = Form1.SubControlType.ComboBox
+                .InputControlType = Form1.InputControlTypeEnum.ComboBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .ComboBoxItems.Count = 2
@@ -53,7 +53,7 @@ Module Routing_IPX_SAP_Delete_Filter
             With .Item(2)
                 .Index = 2
                 .NameText = "ServiceType"
-                .InputControlType = Form1.SubControlType.TextBox
+                .InputControlType = Form1.InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
@@ -63,7 +63,7 @@ Module Routing_IPX_SAP_Delete_Filter
             With .Item(3)
                 .Index = 3
                 .NameText = "ServiceName"
-                .InputControlType = Form1.SubControlType.TextBox
+                .InputControlType = Form1.InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_

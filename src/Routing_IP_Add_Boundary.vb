@@ -27,7 +27,7 @@ Module Routing_IP_Add_Boundary
                 .NameText = "InterfaceName"
                 .Switch = "name="
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = CmdInputType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 ' name= is the only row marked as required here.
                 .IsRequired = True
@@ -43,7 +43,7 @@ Module Routing_IP_Add_Boundary
                 .NameText = "GroupAddress"
                 .Switch = "grpaddr="
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = CmdInputType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 7
@@ -55,7 +55,7 @@ Module Routing_IP_Add_Boundary
                 .Index = 2
                 .NameText = "GroupMask"
                 .Switch = "grpmask="
-                .InputControlType = CmdInputType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -67,7 +67,7 @@ Module Routing_IP_Add_Boundary
                 .Index = 3
                 .NameText = "ScopeName"
                 .Switch = "scopename="
-                .InputControlType = CmdInputType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

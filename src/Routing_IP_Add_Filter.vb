@@ -26,7 +26,7 @@ Module Routing_IP_Add_Filter
                 .NameText = "InterfaceName"
                 .Switch = "name="
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = CmdInputType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 ' Colour groups follow the syntax: group 1 for the interface and filter type,
@@ -43,7 +43,7 @@ Module Routing_IP_Add_Filter
                 .Switch = "filtertype="
                 ' A fixed list, so the user must pick one of the three values. The Switch text
                 ' (DIAL, INPUT or OUTPUT) is what follows "filtertype=".
-                .InputControlType = CmdInputType.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ' Here ReDim comes before Count. Both must describe the same three choices.
                 ReDim .ComboBoxItems.Item(2)
                 .ComboBoxItems.Count = 3
@@ -64,7 +64,7 @@ Module Routing_IP_Add_Filter
                 .Index = 2
                 .NameText = "SourceAddress"
                 .Switch = "srcaddr="
-                .InputControlType = CmdInputType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .IsRequired = True
@@ -77,7 +77,7 @@ Module Routing_IP_Add_Filter
                 .Index = 3
                 .NameText = "SourceMask"
                 .Switch = "srcmask="
-                .InputControlType = CmdInputType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .IsRequired = True
@@ -91,7 +91,7 @@ Module Routing_IP_Add_Filter
                 .Index = 4
                 .NameText = "DestinationAddress"
                 .Switch = "dstaddr="
-                .InputControlType = CmdInputType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .IsRequired = True
@@ -104,7 +104,7 @@ Module Routing_IP_Add_Filter
                 .Index = 5
                 .NameText = "DestinationMask"
                 .Switch = "dstmask="
-                .InputControlType = CmdInputType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .IsRequired = True
@@ -119,7 +119,7 @@ Module Routing_IP_Add_Filter
                 .Switch = "proto="
                 ' An editable list: the five entries are offered, but the control also takes
                 ' typed text.
-                .InputControlType = CmdInputType.EditableComboBox
+                .InputControlType = InputControlTypeEnum.EditableComboBox
                 ' Five protocol entries give an upper bound of 4. Count must stay at the
                 ' number of entries.
                 ReDim .ComboBoxItems.Item(4)
@@ -145,7 +145,7 @@ Module Routing_IP_Add_Filter
                 .Index = 7
                 .NameText = "SourcePort"
                 .Switch = "srcport="
-                .InputControlType = CmdInputType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 ' The syntax line allows ports 0 to 65535. Nothing in this table restricts the
@@ -159,7 +159,7 @@ Module Routing_IP_Add_Filter
                 .Index = 8
                 .NameText = "DestinationPort"
                 .Switch = "dstport="
-                .InputControlType = CmdInputType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
@@ -171,7 +171,7 @@ Module Routing_IP_Add_Filter
                 .Index = 9
                 .NameText = "Type"
                 .Switch = "type="
-                .InputControlType = CmdInputType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
@@ -183,7 +183,7 @@ Module Routing_IP_Add_Filter
                 .Index = 10
                 .NameText = "Code"
                 .Switch = "code="
-                .InputControlType = CmdInputType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_4_BackgroundColoR_

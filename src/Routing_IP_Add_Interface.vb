@@ -28,7 +28,7 @@ Module Routing_IP_Add_Interface
                 ' The value is appended right after "name=". This row must be filled before
                 ' the command is complete.
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = CmdInputType.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -40,7 +40,7 @@ Module Routing_IP_Add_Interface
                 .Index = 1
                 .NameText = "State"
                 .Switch = "state="
-                .InputControlType = CmdInputType.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 ' The state choices come from the shared enableDisableCombo_ list, so this row
                 ' offers whatever that list holds when the function runs.
                 .ComboBoxItems = enableDisableCombo_

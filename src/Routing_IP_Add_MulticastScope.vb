@@ -20,7 +20,7 @@ Module Routing_IP_Add_MulticastScope
 
         'ListView Item #0
         item.NameText = "GroupAddress"
-        item.InputControlType = ItemInputControlType_TextBox
+        item.InputControlType = InputControlTypeEnum.TextBox
 
         item.Switch = "grpaddr="
         item.Index = 0
@@ -37,7 +37,7 @@ Module Routing_IP_Add_MulticastScope
 
         'ListView Item #1
         item.NameText = "GroupMask"
-        item.InputControlType = ItemInputControlType_TextBox
+        item.InputControlType = InputControlTypeEnum.TextBox
 
         item.Switch = "grpmask="
         item.Index = 1
@@ -55,7 +55,7 @@ Module Routing_IP_Add_MulticastScope
 
         'ListView Item #2
         item.NameText = "ScopeName"
-        item.InputControlType = ItemInputControlType_TextBox
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.Switch = "scopename="
         item.Index = 2
 

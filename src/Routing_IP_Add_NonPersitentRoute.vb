@@ -22,7 +22,7 @@ Module Routing_IP_Add_NonPersitentRoute
 
         ' Index always equals the array slot the item is stored in.
         item.NameText = "DestinationAddress"
-        item.InputControlType = ItemInputControlType_TextBox
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.Switch = "dest="
         item.Index = 0
         item.SyntaxID = 6
@@ -37,7 +37,7 @@ Module Routing_IP_Add_NonPersitentRoute
 
         'ListView Item #1
         item.NameText = "DestinationMask"
-        item.InputControlType = ItemInputControlType_TextBox
+        item.InputControlType = InputControlTypeEnum.TextBox
         ' The value goes right after the switch, for example mask=255.255.255.0.
         item.Switch = "mask="
         item.Index = 1
@@ -54,7 +54,7 @@ Module Routing_IP_Add_NonPersitentRoute
 
         'ListView Item #2
         item.NameText = "InterfaceName/Index"
-        item.InputControlType = ItemInputControlType_TextBox
+        item.InputControlType = InputControlTypeEnum.TextBox
 
         ' This interface field takes a name or an index and is not required. The persistent route
         ' list asks for a name and requires it.
@@ -70,7 +70,7 @@ Module Routing_IP_Add_NonPersitentRoute
 
         'ListView Item #3
         item.NameText = "NextHop"
-        item.InputControlType = ItemInputControlType_TextBox
+        item.InputControlType = InputControlTypeEnum.TextBox
         ' NextHop sets no QuoteIfSpace. The reset after the previous item keeps that flag False.
         item.Switch = "nhop="
         item.Index = 3
@@ -86,7 +86,7 @@ Module Routing_IP_Add_NonPersitentRoute
 
         'ListView Item #4
         item.NameText = "Preference"
-        item.InputControlType = ItemInputControlType_TextBox
+        item.InputControlType = InputControlTypeEnum.TextBox
 
         item.Switch = "preference="
         item.Index = 4
@@ -101,7 +101,7 @@ Module Routing_IP_Add_NonPersitentRoute
 
         'ListView Item #5
         item.NameText = "Metric"
-        item.InputControlType = ItemInputControlType_TextBox
+        item.InputControlType = InputControlTypeEnum.TextBox
 
         item.Switch = "metric="
         item.Index = 5
@@ -117,7 +117,7 @@ Module Routing_IP_Add_NonPersitentRoute
         'ListView Item #6
         item.NameText = "View"
         ' Fixed choice list, so the value can only be one of the three switches below.
-        item.InputControlType = ItemInputControlType_ComboBox
+        item.InputControlType = InputControlTypeEnum.ComboBox
 
         item.Switch = "view="
         item.Index = 6

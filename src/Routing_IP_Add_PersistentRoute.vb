@@ -21,7 +21,7 @@ Module Routing_IP_Add_PersistentRoute
         Dim item As Form1.MyListviewItemStruct
 
         item.NameText = "DestinationAddress"
-        item.InputControlType = ItemInputControlType_TextBox
+        item.InputControlType = InputControlTypeEnum.TextBox
         item.Switch = "dest="
         item.Index = 0
         item.SyntaxID = 6
@@ -37,7 +37,7 @@ Module Routing_IP_Add_PersistentRoute
         'ListView Item #1
         Dim item1 As Form1.MyListviewItemStruct
         item1.NameText = "DestinationMask"
-        item1.InputControlType = ItemInputControlType_TextBox
+        item1.InputControlType = InputControlTypeEnum.TextBox
         item1.Switch = "mask="
         item1.Index = 1
         item1.SyntaxID = 7
@@ -55,7 +55,7 @@ Module Routing_IP_Add_PersistentRoute
         ' Here the interface is given by name only and is required, unlike in the non-persistent
         ' list.
         item2.NameText = "InterfaceName"
-        item2.InputControlType = ItemInputControlType_TextBox
+        item2.InputControlType = InputControlTypeEnum.TextBox
 
         item2.Switch = "name="
         item2.Index = 2
@@ -72,7 +72,7 @@ Module Routing_IP_Add_PersistentRoute
         'ListView Item #3
         Dim item3 As Form1.MyListviewItemStruct
         item3.NameText = "NextHop"
-        item3.InputControlType = ItemInputControlType_TextBox
+        item3.InputControlType = InputControlTypeEnum.TextBox
         item3.Switch = "nhop="
         item3.Index = 3
         item3.SyntaxID = 9
@@ -89,7 +89,7 @@ Module Routing_IP_Add_PersistentRoute
         item4.NameText = "Protocol"
         ' Protocol is a two-choice list. It sets no QuoteIfSpace because neither switch, "static"
         ' or "nondod", holds a space.
-        item4.InputControlType = ItemInputControlType_ComboBox
+        item4.InputControlType = InputControlTypeEnum.ComboBox
 
         item4.Switch = "proto="
         item4.Index = 4
@@ -113,7 +113,7 @@ Module Routing_IP_Add_PersistentRoute
         Dim item5 As Form1.MyListviewItemStruct
 
         item5.NameText = "Preference"
-        item5.InputControlType = ItemInputControlType_TextBox
+        item5.InputControlType = InputControlTypeEnum.TextBox
         item5.Switch = "preference="
         item5.Index = 5
 
@@ -131,7 +131,7 @@ Module Routing_IP_Add_PersistentRoute
         Dim item6 As Form1.MyListviewItemStruct
 
         item6.NameText = "Metric"
-        item6.InputControlType = ItemInputControlType_TextBox
+        item6.InputControlType = InputControlTypeEnum.TextBox
 
         item6.Switch = "metric="
         item6.Index = 6
@@ -147,7 +147,7 @@ Module Routing_IP_Add_PersistentRoute
         Dim item7 As Form1.MyListviewItemStruct
 
         item7.NameText = "View"
-        item7.InputControlType = ItemInputControlType_ComboBox
+        item7.InputControlType = InputControlTypeEnum.ComboBox
 
         item7.Switch = "view="
         item7.Index = 7

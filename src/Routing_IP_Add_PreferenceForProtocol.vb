@@ -21,7 +21,7 @@ Module Routing_IP_Add_PreferenceForProtocol
         Dim item As Form1.MyListviewItemStruct
 
         item.NameText = "Protocol"
-        item.InputControlType = ItemInputControlType_ComboBox
+        item.InputControlType = InputControlTypeEnum.ComboBox
         item.Switch = "proto="
         item.Index = 0
         item.SyntaxID = 6
@@ -63,7 +63,7 @@ Module Routing_IP_Add_PreferenceForProtocol
         'ListView Item #1
         Dim item1 As Form1.MyListviewItemStruct
         item1.NameText = "PreferenceLevel"
-        item1.InputControlType = ItemInputControlType_TextBox
+        item1.InputControlType = InputControlTypeEnum.TextBox
 
         item1.Switch = "preflevel="
         item1.Index = 1

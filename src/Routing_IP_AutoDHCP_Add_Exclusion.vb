@@ -22,7 +22,7 @@ Module Routing_IP_AutoDHCP_Add_Exclusion
 
         'ListView Item #0
         item.NameText = "IPAddress"
-        item.InputControlType = ItemInputControlType_TextBox
+        item.InputControlType = InputControlTypeEnum.TextBox
 
         ' The typed address goes straight after "exclusion=", for example exclusion=10.0.0.5.
         item.Switch = "exclusion="

@@ -22,7 +22,7 @@ Module Routing_IP_AutoDHCP_Delete_Exclusion
 
         'ListView Item #0
         item.NameText = "IPAddress"
-        item.InputControlType = ItemInputControlType_TextBox
+        item.InputControlType = InputControlTypeEnum.TextBox
 
         ' The switch ends in "=" and ConcatenateTextValueToPrevText is set, so the typed address
         ' goes right after it, as in exclusion=10.0.0.5.

@@ -22,7 +22,7 @@ Module Routing_IP_AutoDHCP_Dump
 
         'ListView Item #0
         item.NameText = "OutputToFile"
-        item.InputControlType = ItemInputControlType_TextBox
+        item.InputControlType = InputControlTypeEnum.TextBox
 
         ' The ">" switch redirects the command output to the typed path, which is quoted when it
         ' holds a space.

@@ -42,7 +42,7 @@ Module Routing_IP_IGMP_Delete_Interface
         result.Item(0).NameText = "InterfaceName"
         result.Item(0).Switch = "name="
 
-        result.Item(0).InputControlType = Form1.controlType.textButtonControl
+        result.Item(0).InputControlType = Form1.InputControlTypeEnum.TextBox
         result.Item(0).QuoteIfSpace = True
         result.Item(0).IsRequired = True
         result.Item(0).ConcatenateTextValueToPrevText = True

@@ -41,7 +41,7 @@ Module Routing_IP_IGMP_Install
         result.Item(0).NameText = "LogLevel"
         result.Item(0).Switch = "loglevel="
 
-        result.Item(0).InputControlType = Form1.controlType.comboBoxControl
+        result.Item(0).InputControlType = Form1.InputControlTypeEnum.ComboBox
         result.Item(0).QuoteIfSpace = True
 
 

@@ -43,7 +43,7 @@ Module Routing_IP_IGMP_Set_Interface
         result.Item(0).Switch = "name="
 
         ' The name is free text. QuoteIfSpace lets a name containing spaces go out in quotes.
-        result.Item(0).InputControlType = Form1.controlType.textButtonControl
+        result.Item(0).InputControlType = Form1.InputControlTypeEnum.TextBox
         result.Item(0).QuoteIfSpace = True
         result.Item(0).IsRequired = True
         result.Item(0).ConcatenateTextValueToPrevText = True
@@ -57,7 +57,7 @@ Module Routing_IP_IGMP_Set_Interface
         result.Item(1).NameText = "IGMPPrototype"
         result.Item(1).Switch = "igmpprototype="
 
-        result.Item(1).InputControlType = Form1.controlType.comboBoxControl
+        result.Item(1).InputControlType = Form1.InputControlTypeEnum.ComboBox
         result.Item(1).QuoteIfSpace = True
 
         ' Four protocol choices, so Count 4 against ReDim Item(3).
@@ -88,7 +88,7 @@ Module Routing_IP_IGMP_Set_Interface
         result.Item(2).NameText = "IFEnabled"
         result.Item(2).Switch = "ifenabled="
 
-        result.Item(2).InputControlType = Form1.controlType.comboBoxControl
+        result.Item(2).InputControlType = Form1.InputControlTypeEnum.ComboBox
         result.Item(2).QuoteIfSpace = True
         ' The choices come from structures.enableDisableCombo_ instead of a local list, so no
         ' Count or ReDim is needed here.
@@ -106,7 +106,7 @@ Module Routing_IP_IGMP_Set_Interface
 
         ' From here through entry 9 the settings are plain text boxes. This list applies no range
         ' check, so whatever is typed goes after the switch.
-        result.Item(3).InputControlType = Form1.controlType.textButtonControl
+        result.Item(3).InputControlType = Form1.InputControlTypeEnum.TextBox
         result.Item(3).QuoteIfSpace = True
         result.Item(3).ConcatenateTextValueToPrevText = True
         result.Item(3).PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -119,7 +119,7 @@ Module Routing_IP_IGMP_Set_Interface
         result.Item(4).NameText = "GenQueryInterval"
         result.Item(4).Switch = "genqueryinterval="
 
-        result.Item(4).InputControlType = Form1.controlType.textButtonControl
+        result.Item(4).InputControlType = Form1.InputControlTypeEnum.TextBox
         result.Item(4).QuoteIfSpace = True
         result.Item(4).ConcatenateTextValueToPrevText = True
         result.Item(4).PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -132,7 +132,7 @@ Module Routing_IP_IGMP_Set_Interface
         result.Item(5).NameText = "GenQueryRespTime"
         result.Item(5).Switch = "genqueryresptime="
 
-        result.Item(5).InputControlType = Form1.controlType.textButtonControl
+        result.Item(5).InputControlType = Form1.InputControlTypeEnum.TextBox
         result.Item(5).QuoteIfSpace = True
         result.Item(5).ConcatenateTextValueToPrevText = True
         result.Item(5).PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -145,7 +145,7 @@ Module Routing_IP_IGMP_Set_Interface
         result.Item(6).NameText = "StartUpQueryCount"
         result.Item(6).Switch = "startupquerycount="
 
-        result.Item(6).InputControlType = Form1.controlType.textButtonControl
+        result.Item(6).InputControlType = Form1.InputControlTypeEnum.TextBox
         result.Item(6).QuoteIfSpace = True
         result.Item(6).ConcatenateTextValueToPrevText = True
         result.Item(6).PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -158,7 +158,7 @@ Module Routing_IP_IGMP_Set_Interface
         result.Item(7).NameText = "StartUpQueryInterval"
         result.Item(7).Switch = "startupqueryinterval="
 
-        result.Item(7).InputControlType = Form1.controlType.textButtonControl
+        result.Item(7).InputControlType = Form1.InputControlTypeEnum.TextBox
         result.Item(7).QuoteIfSpace = True
         result.Item(7).ConcatenateTextValueToPrevText = True
         result.Item(7).PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -171,7 +171,7 @@ Module Routing_IP_IGMP_Set_Interface
         result.Item(8).NameText = "LastMemQueryCount"
         result.Item(8).Switch = "lastmemquerycount="
 
-        result.Item(8).InputControlType = Form1.controlType.textButtonControl
+        result.Item(8).InputControlType = Form1.InputControlTypeEnum.TextBox
         result.Item(8).QuoteIfSpace = True
         result.Item(8).ConcatenateTextValueToPrevText = True
         result.Item(8).PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -184,7 +184,7 @@ Module Routing_IP_IGMP_Set_Interface
         result.Item(9).NameText = "LastMemQueryInterval"
         result.Item(9).Switch = "lastmemqueryinterval="
 
-        result.Item(9).InputControlType = Form1.controlType.textButtonControl
+        result.Item(9).InputControlType = Form1.InputControlTypeEnum.TextBox
         result.Item(9).QuoteIfSpace = True
         result.Item(9).ConcatenateTextValueToPrevText = True
         result.Item(9).PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -197,7 +197,7 @@ Module Routing_IP_IGMP_Set_Interface
         result.Item(10).NameText = "AccNonRtrAlertPkts"
         result.Item(10).Switch = "accnonrtralertpkts="
 
-        result.Item(10).InputControlType = Form1.controlType.comboBoxControl
+        result.Item(10).InputControlType = Form1.InputControlTypeEnum.ComboBox
         ' The choices come from structures.yesNoCombO_. Unlike the other entries, QuoteIfSpace is
         ' not set here.
         result.Item(10).ComboBoxItems = structures.yesNoCombO_

@@ -44,7 +44,7 @@ Module Routing_IP_IGMP_Show_GroupTable
         result.Item(0).NameText = "Index"
         result.Item(0).Switch = "index="
 
-        result.Item(0).InputControlType = Form1.controlType.textButtonControl
+        result.Item(0).InputControlType = Form1.InputControlTypeEnum.TextBox
         result.Item(0).QuoteIfSpace = True
         result.Item(0).IsRequired = True
         result.Item(0).ConcatenateTextValueToPrevText = True
@@ -58,7 +58,7 @@ Module Routing_IP_IGMP_Show_GroupTable
         result.Item(1).NameText = "RefreshRate"
         result.Item(1).Switch = "rr="
 
-        result.Item(1).InputControlType = Form1.controlType.textButtonControl
+        result.Item(1).InputControlType = Form1.InputControlTypeEnum.TextBox
         result.Item(1).QuoteIfSpace = True
         result.Item(1).ConcatenateTextValueToPrevText = True
         result.Item(1).PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_

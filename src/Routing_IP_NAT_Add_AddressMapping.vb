@@ -71,7 +71,7 @@ Module Routing_IP_NAT_Add_AddressMapping
         myItem4.NameText = "InboundSessions"
         myItem4.Switch = "inboundsessions="
         ' A combo box instead of a text box, so only the listed choices can be picked.
-        myItem4.InputControlType = Form1.InputControlTypeEnum.COMBOBX
+        myItem4.InputControlType = Form1.InputControlTypeEnum.ComboBox
         myItem4.QuoteIfSpace = True ' wants to quote it if it has space
         myItem4.IsRequired = True
         ' The list is shared from structures, so editing that list changes every item that uses

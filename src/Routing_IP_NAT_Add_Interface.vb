@@ -47,7 +47,7 @@ Module Routing_IP_NAT_Add_Interface
         myItem2.Switch = "mode="
         ' Mode leaves IsRequired at its default of False, so a command can be built with the name
         ' alone.
-        myItem2.InputControlType = Form1.InputControlTypeEnum.COMBOBX
+        myItem2.InputControlType = Form1.InputControlTypeEnum.ComboBox
         myItem2.QuoteIfSpace = True ' wants to quote it if it has space
         ' Must equal the array length below: an upper bound of 5 gives six choices, 0 to 5.
         myItem2.ComboBoxItems.Count = 6

@@ -41,7 +41,7 @@ Module Routing_IP_OSPF_Delete_Interface
                 .Switch = "name="
 
 
-                .InputControlType = TEXT_CONTROL
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .QuoteIfSpace = True
 
@@ -66,7 +66,7 @@ Module Routing_IP_OSPF_Delete_Interface
 
                 .Switch = "addr="
 
-                .InputControlType = TEXT_CONTROL
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .QuoteIfSpace = True
 
@@ -89,7 +89,7 @@ Module Routing_IP_OSPF_Delete_Interface
 
                 .Switch = "mask="
 
-                .InputControlType = TEXT_CONTROL
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .QuoteIfSpace = True
 

@@ -41,7 +41,7 @@ Module Routing_IP_OSPF_Delete_Neighbor
                 .Switch = "name="
 
 
-                .InputControlType = TEXT_CONTROL
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .QuoteIfSpace = True
 
@@ -64,7 +64,7 @@ Module Routing_IP_OSPF_Delete_Neighbor
 
                 .Switch = "addr="
 
-                .InputControlType = TEXT_CONTROL
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .QuoteIfSpace = True
 
@@ -87,7 +87,7 @@ Module Routing_IP_OSPF_Delete_Neighbor
 
                 .Switch = "nbraddr="
 
-                .InputControlType = TEXT_CONTROL
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .QuoteIfSpace = True
 

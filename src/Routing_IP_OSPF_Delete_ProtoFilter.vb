@@ -35,7 +35,7 @@ Module Routing_IP_OSPF_Delete_ProtoFilter
 
                 .Switch = "filter="
 
-                .InputControlType = COMBO_BOX_CONTROL
+                .InputControlType = InputControlTypeEnum.ComboBox
 
                 .QuoteIfSpace = True
 

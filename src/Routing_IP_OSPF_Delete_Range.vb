@@ -36,7 +36,7 @@ Module Routing_IP_OSPF_Delete_Range
 
                 .Switch = "areaid="
 
-                .InputControlType = TEXT_CONTROL
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .QuoteIfSpace = True
 
@@ -63,7 +63,7 @@ Module Routing_IP_OSPF_Delete_Range
                 .Switch = "range="
 
 
-                .InputControlType = TEXT_CONTROL
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .IsRequired = True
 
@@ -85,7 +85,7 @@ Module Routing_IP_OSPF_Delete_Range
 
                 ' This entry sets no Switch and no ConcatenateTextValueToPrevText, so it has no
                 ' keyword of its own. The range= switch belongs to the entry above.
-                .InputControlType = TEXT_CONTROL
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .IsRequired = True
 

@@ -37,7 +37,7 @@ Module Routing_IP_OSPF_Delete_RouteFilter
                 .Switch = "filter="
 
 
-                .InputControlType = TEXT_CONTROL
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -58,7 +58,7 @@ Module Routing_IP_OSPF_Delete_RouteFilter
                 ' and the mask is still required.
                 .NameText = "FilterMask"
 
-                .InputControlType = TEXT_CONTROL
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
 

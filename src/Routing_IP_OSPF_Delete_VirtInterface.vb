@@ -39,7 +39,7 @@ Module Routing_IP_OSPF_Delete_VirtInterface
 
                 .Switch = "transareaid="
 
-                .InputControlType = TEXT_CONTROL
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -60,7 +60,7 @@ Module Routing_IP_OSPF_Delete_VirtInterface
 
                 .Switch = "virtnbrid="
 
-                .InputControlType = TEXT_CONTROL
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True

@@ -35,7 +35,7 @@ Module Routing_IP_OSPF_Dump
                 ' The > switch redirects the command's output into the named file.
                 .Switch = ">"
 
-                .InputControlType = TEXT_CONTROL
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .BrowseDialogType = 2
 

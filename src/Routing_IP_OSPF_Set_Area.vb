@@ -34,7 +34,7 @@ Module Routing_IP_OSPF_Set_Area
 
                 .Switch = "areaid="
 
-                .InputControlType = TEXT_CONTROL
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .QuoteIfSpace = True
 
@@ -57,7 +57,7 @@ Module Routing_IP_OSPF_Set_Area
 
                 .Switch = "auth="
 
-                .InputControlType = COMBO_BOX_CONTROL
+                .InputControlType = InputControlTypeEnum.ComboBox
 
                 .QuoteIfSpace = True
 
@@ -93,7 +93,7 @@ Module Routing_IP_OSPF_Set_Area
 
                 .Switch = "stubarea="
 
-                .InputControlType = COMBO_BOX_CONTROL
+                .InputControlType = InputControlTypeEnum.ComboBox
 
                 .QuoteIfSpace = True
 
@@ -119,7 +119,7 @@ Module Routing_IP_OSPF_Set_Area
 
                 .Switch = "metric="
 
-                .InputControlType = TEXT_CONTROL
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 ' Metric is the only required entry besides the area ID. QuoteIfSpace is left
                 ' unset on it.
@@ -142,7 +142,7 @@ Module Routing_IP_OSPF_Set_Area
 
                 .Switch = "sumadv="
 
-                .InputControlType = COMBO_BOX_CONTROL
+                .InputControlType = InputControlTypeEnum.ComboBox
 
                 .QuoteIfSpace = True
 

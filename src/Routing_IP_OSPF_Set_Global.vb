@@ -38,7 +38,7 @@ Module Routing_IP_OSPF_Set_Global
 
                 .Switch = "routerid="
 
-                .InputControlType = TEXT_CONTROL
+                .InputControlType = InputControlTypeEnum.TextBox
 
                 .QuoteIfSpace = True
 
@@ -63,7 +63,7 @@ Module Routing_IP_OSPF_Set_Global
 
                 .Switch = "asborder="
 
-                .InputControlType = COMBO_BOX_CONTROL
+                .InputControlType = InputControlTypeEnum.ComboBox
 
                 .QuoteIfSpace = True
 
@@ -89,7 +89,7 @@ Module Routing_IP_OSPF_Set_Global
 
                 .Switch = "loglevel="
 
-                .InputControlType = COMBO_BOX_CONTROL
+                .InputControlType = InputControlTypeEnum.ComboBox
 
                 .QuoteIfSpace = True
 

@@ -27,7 +27,7 @@ Friend Module Routing_IP_OSPF_Set_Interface
             .Index = 0
             .NameText = "InterfaceName"
             .Switch = "name="
-            .InputControlType = Form1.controlTypes.Text
+            .InputControlType = Form1.InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             ' Name and address are the only required entries. The remaining thirteen parameters
             ' may be left empty.
@@ -43,7 +43,7 @@ Friend Module Routing_IP_OSPF_Set_Interface
             .Index = 1
             .NameText = "Address"
             .Switch = "addr="
-            .InputControlType = Form1.controlTypes.Text
+            .InputControlType = Form1.InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -57,7 +57,7 @@ Friend Module Routing_IP_OSPF_Set_Interface
             .Index = 2
             .NameText = "SubnetMask"
             .Switch = "mask="
-            .InputControlType = Form1.controlTypes.Text
+            .InputControlType = Form1.InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -70,7 +70,7 @@ Friend Module Routing_IP_OSPF_Set_Interface
             .Index = 3
             .NameText = "State"
             .Switch = "state="
-            .InputControlType = Form1.controlTypes.ComboBox
+            .InputControlType = Form1.InputControlTypeEnum.ComboBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -85,7 +85,7 @@ Friend Module Routing_IP_OSPF_Set_Interface
             .Index = 4
             .NameText = "AreaID"
             .Switch = "areaid="
-            .InputControlType = Form1.controlTypes.Text
+            .InputControlType = Form1.InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -98,7 +98,7 @@ Friend Module Routing_IP_OSPF_Set_Interface
             .Index = 5
             .NameText = "Type"
             .Switch = "type="
-            .InputControlType = Form1.controlTypes.ComboBox
+            .InputControlType = Form1.InputControlTypeEnum.ComboBox
             .QuoteIfSpace = True
             ' Three entries, so the upper bound is 2. Each label maps to the short keyword written
             ' after type=. For example, "Point to point" gives type=p2p.
@@ -121,7 +121,7 @@ Friend Module Routing_IP_OSPF_Set_Interface
             .Index = 6
             .NameText = "Priority"
             .Switch = "prio="
-            .InputControlType = Form1.controlTypes.Text
+            .InputControlType = Form1.InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -136,7 +136,7 @@ Friend Module Routing_IP_OSPF_Set_Interface
             ' The timing and size fields from here on are plain text boxes. Nothing in this list
             ' limits them to numbers or to a range, so the typed text is used as entered.
             .Switch = "transdelay="
-            .InputControlType = Form1.controlTypes.Text
+            .InputControlType = Form1.InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -149,7 +149,7 @@ Friend Module Routing_IP_OSPF_Set_Interface
             .Index = 8
             .NameText = "RetransInterval"
             .Switch = "retrans="
-            .InputControlType = Form1.controlTypes.Text
+            .InputControlType = Form1.InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -162,7 +162,7 @@ Friend Module Routing_IP_OSPF_Set_Interface
             .Index = 9
             .NameText = "HelloInterval"
             .Switch = "hello="
-            .InputControlType = Form1.controlTypes.Text
+            .InputControlType = Form1.InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -175,7 +175,7 @@ Friend Module Routing_IP_OSPF_Set_Interface
             .Index = 10
             .NameText = "DeadInterval"
             .Switch = "dead="
-            .InputControlType = Form1.controlTypes.Text
+            .InputControlType = Form1.InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -188,7 +188,7 @@ Friend Module Routing_IP_OSPF_Set_Interface
             .Index = 11
             .NameText = "PollInterval"
             .Switch = "poll="
-            .InputControlType = Form1.controlTypes.Text
+            .InputControlType = Form1.InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -201,7 +201,7 @@ Friend Module Routing_IP_OSPF_Set_Interface
             .Index = 12
             .NameText = "Metric"
             .Switch = "metric="
-            .InputControlType = Form1.controlTypes.Text
+            .InputControlType = Form1.InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -214,7 +214,7 @@ Friend Module Routing_IP_OSPF_Set_Interface
             .Index = 13
             .NameText = "Password"
             .Switch = "password="
-            .InputControlType = Form1.controlTypes.Text
+            .InputControlType = Form1.InputControlTypeEnum.TextBox
             ' With QuoteIfSpace set, a password that contains a space is quoted, so it stays a
             ' single argument.
             .QuoteIfSpace = True
@@ -229,7 +229,7 @@ Friend Module Routing_IP_OSPF_Set_Interface
             .Index = 14
             .NameText = "MTUSize"
             .Switch = "mtu="
-            .InputControlType = Form1.controlTypes.Text
+            .InputControlType = Form1.InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_

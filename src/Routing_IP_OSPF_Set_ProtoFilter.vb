@@ -24,7 +24,7 @@ Friend Module Routing_IP_OSPF_Set_ProtoFilter
             .Index = 0
             .NameText = "Action"
             .Switch = "action="
-            .InputControlType = Form1.controlTypes.ComboBox
+            .InputControlType = Form1.InputControlTypeEnum.ComboBox
             .QuoteIfSpace = True
             .IsRequired = True
             ' Two choices need upper bound 1. "Drop" gives action=drop and "Accept" gives

@@ -25,7 +25,7 @@ Friend Module Routing_IP_OSPF_Set_VirtInterface
             .Index = 0
             .NameText = "TransitAreaID"
             .Switch = "transareaid="
-            .InputControlType = Form1.controlTypes.Text
+            .InputControlType = Form1.InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             ' Unlike the interface list, every parameter here is required, including the timing
             ' fields and the password.
@@ -41,7 +41,7 @@ Friend Module Routing_IP_OSPF_Set_VirtInterface
             .Index = 1
             .NameText = "VirtualNeighborID"
             .Switch = "virtnbrid="
-            .InputControlType = Form1.controlTypes.Text
+            .InputControlType = Form1.InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -58,7 +58,7 @@ Friend Module Routing_IP_OSPF_Set_VirtInterface
             .Index = 2
             .NameText = "TransitDelay"
             .Switch = "transdelay="
-            .InputControlType = Form1.controlTypes.Text
+            .InputControlType = Form1.InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -72,7 +72,7 @@ Friend Module Routing_IP_OSPF_Set_VirtInterface
             .Index = 3
             .NameText = "RetransInterval"
             .Switch = "retrans="
-            .InputControlType = Form1.controlTypes.Text
+            .InputControlType = Form1.InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -86,7 +86,7 @@ Friend Module Routing_IP_OSPF_Set_VirtInterface
             .Index = 4
             .NameText = "HelloInterval"
             .Switch = "hello="
-            .InputControlType = Form1.controlTypes.Text
+            .InputControlType = Form1.InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -100,7 +100,7 @@ Friend Module Routing_IP_OSPF_Set_VirtInterface
             .Index = 5
             .NameText = "DeadInterval"
             .Switch = "dead="
-            .InputControlType = Form1.controlTypes.Text
+            .InputControlType = Form1.InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True
@@ -114,7 +114,7 @@ Friend Module Routing_IP_OSPF_Set_VirtInterface
             .Index = 6
             .NameText = "Password"
             .Switch = "password="
-            .InputControlType = Form1.controlTypes.Text
+            .InputControlType = Form1.InputControlTypeEnum.TextBox
             ' With QuoteIfSpace set, a password that contains a space is quoted, so it stays a
             ' single argument.
             .QuoteIfSpace = True

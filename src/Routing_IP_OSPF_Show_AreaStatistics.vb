@@ -25,7 +25,7 @@ Friend Module Routing_IP_OSPF_Show_AreaStatistics
             .Index = 0
             .NameText = "Index"
             .Switch = "index="
-            .InputControlType = Form1.controlTypes.Text
+            .InputControlType = Form1.InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             ' Index is not required, so this entry may be left empty.
             .ConcatenateTextValueToPrevText = True
@@ -40,7 +40,7 @@ Friend Module Routing_IP_OSPF_Show_AreaStatistics
             .NameText = "RefreshRate"
             ' The field is labelled RefreshRate but is written as the short switch rr=.
             .Switch = "rr="
-            .InputControlType = Form1.controlTypes.Text
+            .InputControlType = Form1.InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_

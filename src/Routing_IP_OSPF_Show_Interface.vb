@@ -25,7 +25,7 @@ Friend Module Routing_IP_OSPF_Show_Interface
             .Index = 0
             .NameText = "InterfaceName"
             .Switch = "name="
-            .InputControlType = Form1.controlTypes.Text
+            .InputControlType = Form1.InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True

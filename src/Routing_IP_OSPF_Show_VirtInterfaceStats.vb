@@ -24,7 +24,7 @@ Module Routing_IP_OSPF_Show_VirtInterfaceStats
         CurrentItem.Index = 0
         CurrentItem.NameText = "Index"
         CurrentItem.Switch = "index="
-        CurrentItem.InputControlType = InputControlType.Text
+        CurrentItem.InputControlType = InputControlTypeEnum.TextBox
 
         CurrentItem.QuoteIfSpace = True
         CurrentItem.ConcatenateTextValueToPrevText = True
@@ -40,7 +40,7 @@ Module Routing_IP_OSPF_Show_VirtInterfaceStats
         CurrentItem.Index = 1
         CurrentItem.NameText = "RefreshRate"
         CurrentItem.Switch = "rr="
-        CurrentItem.InputControlType = InputControlType.Text
+        CurrentItem.InputControlType = InputControlTypeEnum.TextBox
 
         CurrentItem.QuoteIfSpace = True
         CurrentItem.ConcatenateTextValueToPrevText = True

@@ -27,7 +27,7 @@ Module Routing_IP_RIP_Add_AcceptFilter
         CurrentItem.Index = 0
         CurrentItem.NameText = "InterfaceName"
         CurrentItem.Switch = "name="
-        CurrentItem.InputControlType = InputControlType.Text
+        CurrentItem.InputControlType = InputControlTypeEnum.TextBox
         ' The interface name is flagged QuoteIfSpace, but the address pair below is not.
         CurrentItem.QuoteIfSpace = True
         CurrentItem.IsRequired = True
@@ -47,7 +47,7 @@ Module Routing_IP_RIP_Add_AcceptFilter
         CurrentItem.Index = 1
         CurrentItem.NameText = "AddressPair"
         CurrentItem.Switch = "addr="
-        CurrentItem.InputControlType = InputControlType.Text
+        CurrentItem.InputControlType = InputControlTypeEnum.TextBox
 
         CurrentItem.IsRequired = True
 

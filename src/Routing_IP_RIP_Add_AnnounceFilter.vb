@@ -27,7 +27,7 @@ Module Routing_IP_RIP_Add_AnnounceFilter
         CurrentItem.Index = 0
         CurrentItem.NameText = "InterfaceName"
         CurrentItem.Switch = "name="
-        CurrentItem.InputControlType = InputControlType.Text
+        CurrentItem.InputControlType = InputControlTypeEnum.TextBox
         ' Only the interface name is flagged QuoteIfSpace; the address pair is not.
         CurrentItem.QuoteIfSpace = True
         CurrentItem.IsRequired = True
@@ -48,7 +48,7 @@ Module Routing_IP_RIP_Add_AnnounceFilter
         CurrentItem.Index = 1
         CurrentItem.NameText = "AddressPair"
         CurrentItem.Switch = "addr="
-        CurrentItem.InputControlType = InputControlType.Text
+        CurrentItem.InputControlType = InputControlTypeEnum.TextBox
 
         CurrentItem.IsRequired = True
 

@@ -22,7 +22,7 @@ Module Routing_IP_RIP_Add_Interface
         CurrentItem.Index = 0
         CurrentItem.NameText = "InterfaceName"
         CurrentItem.Switch = "name="
-        CurrentItem.InputControlType = InputControlType.Text
+        CurrentItem.InputControlType = InputControlTypeEnum.TextBox
         CurrentItem.QuoteIfSpace = True
         ' InterfaceName is the only item flagged IsRequired in this list; every other option may
         ' be left empty.
@@ -46,7 +46,7 @@ Module Routing_IP_RIP_Add_Interface
         CurrentItem.Index = 1
         CurrentItem.NameText = "Metric"
         CurrentItem.Switch = "metric="
-        CurrentItem.InputControlType = InputControlType.Text
+        CurrentItem.InputControlType = InputControlTypeEnum.TextBox
 
         CurrentItem.QuoteIfSpace = True
 
@@ -64,7 +64,7 @@ Module Routing_IP_RIP_Add_Interface
         CurrentItem.Index = 2
         CurrentItem.NameText = "UpdateMode"
         CurrentItem.Switch = "updatemode="
-        CurrentItem.InputControlType = InputControlType.ComboBox
+        CurrentItem.InputControlType = InputControlTypeEnum.ComboBox
 
         CurrentItem.QuoteIfSpace = True
 
@@ -92,7 +92,7 @@ Module Routing_IP_RIP_Add_Interface
         CurrentItem.Index = 3
         CurrentItem.NameText = "Announce"
         CurrentItem.Switch = "announce="
-        CurrentItem.InputControlType = InputControlType.ComboBox
+        CurrentItem.InputControlType = InputControlTypeEnum.ComboBox
 
         CurrentItem.QuoteIfSpace = True
 
@@ -125,7 +125,7 @@ Module Routing_IP_RIP_Add_Interface
         CurrentItem.Index = 4
         CurrentItem.NameText = "Accept"
         CurrentItem.Switch = "accept="
-        CurrentItem.InputControlType = InputControlType.ComboBox
+        CurrentItem.InputControlType = InputControlTypeEnum.ComboBox
 
         CurrentItem.QuoteIfSpace = True
 
@@ -159,7 +159,7 @@ Module Routing_IP_RIP_Add_Interface
         CurrentItem.Index = 5
         CurrentItem.NameText = "ExpireInterval"
         CurrentItem.Switch = "expire="
-        CurrentItem.InputControlType = InputControlType.Text
+        CurrentItem.InputControlType = InputControlTypeEnum.TextBox
 
         CurrentItem.QuoteIfSpace = True
 
@@ -177,7 +177,7 @@ Module Routing_IP_RIP_Add_Interface
         CurrentItem.Index = 6
         CurrentItem.NameText = "RemoveInterval"
         CurrentItem.Switch = "remove="
-        CurrentItem.InputControlType = InputControlType.Text
+        CurrentItem.InputControlType = InputControlTypeEnum.TextBox
 
         CurrentItem.QuoteIfSpace = True
 
@@ -193,7 +193,7 @@ Module Routing_IP_RIP_Add_Interface
         CurrentItem.Index = 7
         CurrentItem.NameText = "UpdateInterval"
         CurrentItem.Switch = "update="
-        CurrentItem.InputControlType = InputControlType.Text
+        CurrentItem.InputControlType = InputControlTypeEnum.TextBox
 
         CurrentItem.QuoteIfSpace = True
 
@@ -209,7 +209,7 @@ Module Routing_IP_RIP_Add_Interface
         CurrentItem.Index = 8
         CurrentItem.NameText = "AuthorizationMode"
         CurrentItem.Switch = "authmode="
-        CurrentItem.InputControlType = InputControlType.ComboBox
+        CurrentItem.InputControlType = InputControlTypeEnum.ComboBox
 
         CurrentItem.QuoteIfSpace = True
 
@@ -235,7 +235,7 @@ Module Routing_IP_RIP_Add_Interface
 
         CurrentItem.NameText = "Tag"
         CurrentItem.Switch = "tag="
-        CurrentItem.InputControlType = InputControlType.Text
+        CurrentItem.InputControlType = InputControlTypeEnum.TextBox
 
         CurrentItem.QuoteIfSpace = True
 
@@ -252,7 +252,7 @@ Module Routing_IP_RIP_Add_Interface
 
         CurrentItem.NameText = "Unicast"
         CurrentItem.Switch = "unicast="
-        CurrentItem.InputControlType = InputControlType.ComboBox
+        CurrentItem.InputControlType = InputControlTypeEnum.ComboBox
 
         CurrentItem.QuoteIfSpace = True
 
@@ -280,7 +280,7 @@ Module Routing_IP_RIP_Add_Interface
 
         CurrentItem.NameText = "AcceptFiltMode"
         CurrentItem.Switch = "accfiltmode="
-        CurrentItem.InputControlType = InputControlType.ComboBox
+        CurrentItem.InputControlType = InputControlTypeEnum.ComboBox
 
         CurrentItem.QuoteIfSpace = True
 
@@ -308,7 +308,7 @@ Module Routing_IP_RIP_Add_Interface
 
         CurrentItem.NameText = "AnnounceFiltMode"
         CurrentItem.Switch = "annfiltmode="
-        CurrentItem.InputControlType = InputControlType.ComboBox
+        CurrentItem.InputControlType = InputControlTypeEnum.ComboBox
 
         CurrentItem.QuoteIfSpace = True
 
@@ -334,7 +334,7 @@ Module Routing_IP_RIP_Add_Interface
         CurrentItem.Index = 13
         CurrentItem.NameText = "Password"
         CurrentItem.Switch = "password="
-        CurrentItem.InputControlType = InputControlType.Text
+        CurrentItem.InputControlType = InputControlTypeEnum.TextBox
 
         CurrentItem.QuoteIfSpace = True
 

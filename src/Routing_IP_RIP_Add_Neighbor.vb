@@ -22,7 +22,7 @@ Module Routing_IP_RIP_Add_Neighbor
         CurrentItem.Index = 0
         CurrentItem.NameText = "InterfaceName"
         CurrentItem.Switch = "name="
-        CurrentItem.InputControlType = InputControlType.Text
+        CurrentItem.InputControlType = InputControlTypeEnum.TextBox
         CurrentItem.QuoteIfSpace = True
         CurrentItem.IsRequired = True
         ' Both inputs here set IsRequired and QuoteIfSpace together.
@@ -39,7 +39,7 @@ Module Routing_IP_RIP_Add_Neighbor
         CurrentItem.Index = 1
         CurrentItem.NameText = "Address"
         CurrentItem.Switch = "addr="
-        CurrentItem.InputControlType = InputControlType.Text
+        CurrentItem.InputControlType = InputControlTypeEnum.TextBox
 
         CurrentItem.QuoteIfSpace = True
         ' This address is flagged QuoteIfSpace, while the address pair in the filter lists is not.

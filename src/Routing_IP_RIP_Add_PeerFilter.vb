@@ -22,7 +22,7 @@ Module Routing_IP_RIP_Add_PeerFilter
         CurrentItem.Index = 0
         CurrentItem.NameText = "Server"
         CurrentItem.Switch = "server="
-        CurrentItem.InputControlType = InputControlType.Text
+        CurrentItem.InputControlType = InputControlTypeEnum.TextBox
         CurrentItem.QuoteIfSpace = True
         ' Server is the only input in this list, and it is required.
         CurrentItem.IsRequired = True

@@ -32,7 +32,7 @@ Module Routing_IP_RIP_Set_Interface
             ' The interface name is the only entry marked required here.
             temp1.IsRequired = True
             temp1.ConcatenateTextValueToPrevText = True
-            temp1.PermanentBgColor = globalItemGroup_1_BackgroundColor
+            temp1.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             temp1.SyntaxID = 7
             .Item(0) = temp1
 
@@ -45,7 +45,7 @@ Module Routing_IP_RIP_Set_Interface
             temp2.InputControlType = 1
             temp2.QuoteIfSpace = True
             temp2.ConcatenateTextValueToPrevText = True
-            temp2.PermanentBgColor = globalItemGroup_1_BackgroundColor
+            temp2.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             temp2.SyntaxID = 8
             .Item(1) = temp2
 
@@ -65,7 +65,7 @@ Module Routing_IP_RIP_Set_Interface
             temp3.ComboBoxItems.Item(1).NameText = "Periodic"
             temp3.ComboBoxItems.Item(1).Switch = "periodic"
             temp3.ConcatenateTextValueToPrevText = True
-            temp3.PermanentBgColor = globalItemGroup_1_BackgroundColor
+            temp3.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             temp3.SyntaxID = 9
             .Item(2) = temp3
 
@@ -89,7 +89,7 @@ Module Routing_IP_RIP_Set_Interface
             temp4.ComboBoxItems.Item(3).NameText = "RIPv2"
             temp4.ComboBoxItems.Item(3).Switch = "rip2"
             temp4.ConcatenateTextValueToPrevText = True
-            temp4.PermanentBgColor = globalItemGroup_2_BackgroundColor
+            temp4.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             temp4.SyntaxID = 10
             .Item(3) = temp4
 
@@ -111,7 +111,7 @@ Module Routing_IP_RIP_Set_Interface
             temp5.ComboBoxItems.Item(3).NameText = "RIPv2"
             temp5.ComboBoxItems.Item(3).Switch = "rip2"
             temp5.ConcatenateTextValueToPrevText = True
-            temp5.PermanentBgColor = globalItemGroup_2_BackgroundColor
+            temp5.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             temp5.SyntaxID = 11
             .Item(4) = temp5
 
@@ -124,7 +124,7 @@ Module Routing_IP_RIP_Set_Interface
             temp6.QuoteIfSpace = True
             temp6.ConcatenateTextValueToPrevText = True
             ' Group 3 gathers the three interval settings: expire, remove and update.
-            temp6.PermanentBgColor = globalItemGroup_3_BackgroundColor
+            temp6.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             temp6.SyntaxID = 12
             .Item(5) = temp6
 
@@ -136,7 +136,7 @@ Module Routing_IP_RIP_Set_Interface
             temp7.InputControlType = 1
             temp7.QuoteIfSpace = True
             temp7.ConcatenateTextValueToPrevText = True
-            temp7.PermanentBgColor = globalItemGroup_3_BackgroundColor
+            temp7.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             temp7.SyntaxID = 13
             .Item(6) = temp7
 
@@ -148,7 +148,7 @@ Module Routing_IP_RIP_Set_Interface
             temp8.InputControlType = 1
             temp8.QuoteIfSpace = True
             temp8.ConcatenateTextValueToPrevText = True
-            temp8.PermanentBgColor = globalItemGroup_3_BackgroundColor
+            temp8.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             temp8.SyntaxID = 14
             .Item(7) = temp8
 
@@ -167,7 +167,7 @@ Module Routing_IP_RIP_Set_Interface
             ' The password itself is entered through the separate Password entry in slot 13.
             temp9.ComboBoxItems.Item(1).Switch = "authsimplepassword"
             temp9.ConcatenateTextValueToPrevText = True
-            temp9.PermanentBgColor = globalItemGroup_4_BackgroundColor
+            temp9.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             temp9.SyntaxID = 15
             .Item(8) = temp9
 
@@ -179,7 +179,7 @@ Module Routing_IP_RIP_Set_Interface
             temp10.InputControlType = 1
             temp10.QuoteIfSpace = True
             temp10.ConcatenateTextValueToPrevText = True
-            temp10.PermanentBgColor = globalItemGroup_4_BackgroundColor
+            temp10.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             temp10.SyntaxID = 16
             .Item(9) = temp10
 
@@ -200,7 +200,7 @@ Module Routing_IP_RIP_Set_Interface
             temp11.ComboBoxItems.Item(2).NameText = "Disable Unicast Mode"
             temp11.ComboBoxItems.Item(2).Switch = "disable"
             temp11.ConcatenateTextValueToPrevText = True
-            temp11.PermanentBgColor = globalItemGroup_4_BackgroundColor
+            temp11.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             temp11.SyntaxID = 17
             .Item(10) = temp11
 
@@ -222,7 +222,7 @@ Module Routing_IP_RIP_Set_Interface
             temp12.ComboBoxItems.Item(2).NameText = "Disable"
             temp12.ComboBoxItems.Item(2).Switch = "disable"
             temp12.ConcatenateTextValueToPrevText = True
-            temp12.PermanentBgColor = globalItemGroup_5_BackgroundColor
+            temp12.PermanentBgColor = globalItemGroup_5_BackgroundColoR_
             temp12.SyntaxID = 18
             .Item(11) = temp12
 
@@ -242,7 +242,7 @@ Module Routing_IP_RIP_Set_Interface
             temp13.ComboBoxItems.Item(2).NameText = "Disable"
             temp13.ComboBoxItems.Item(2).Switch = "disable"
             temp13.ConcatenateTextValueToPrevText = True
-            temp13.PermanentBgColor = globalItemGroup_5_BackgroundColor
+            temp13.PermanentBgColor = globalItemGroup_5_BackgroundColoR_
             temp13.SyntaxID = 19
             .Item(12) = temp13
 
@@ -255,7 +255,7 @@ Module Routing_IP_RIP_Set_Interface
             temp14.QuoteIfSpace = True
             temp14.ConcatenateTextValueToPrevText = True
             ' Password is alone in group 6 and uses input type 1 like the other free-text entries.
-            temp14.PermanentBgColor = globalItemGroup_6_BackgroundColor
+            temp14.PermanentBgColor = globalItemGroup_6_BackgroundColoR_
             temp14.SyntaxID = 20
             .Item(13) = temp14
 
@@ -267,7 +267,7 @@ Module Routing_IP_RIP_Set_Interface
             help.NameText = "Help"
             help.Switch = "/?"
             help.ExecuteOnDBLClick = True
-            help.PermanentBgColor = globalHelpItemBackgroundColor
+            help.PermanentBgColor = globalHelpItemBackgroundColoR_
             help.IsHelpItem = True
             help.SyntaxID = 21
             .Item(14) = help

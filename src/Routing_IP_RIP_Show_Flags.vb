@@ -25,7 +25,7 @@ Module Routing_IP_RIP_Show_Flags
             temp1.QuoteIfSpace = True
             ' Unlike in Set Interface, the interface name here is not marked required.
             temp1.ConcatenateTextValueToPrevText = True
-            temp1.PermanentBgColor = globalItemGroup_1_BackgroundColor
+            temp1.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             temp1.SyntaxID = 7
             .Item(0) = temp1
 
@@ -35,7 +35,7 @@ Module Routing_IP_RIP_Show_Flags
             help.NameText = "Help"
             help.Switch = "/?"
             help.ExecuteOnDBLClick = True
-            help.PermanentBgColor = globalHelpItemBackgroundColor
+            help.PermanentBgColor = globalHelpItemBackgroundColoR_
             help.IsHelpItem = True
             ' Help uses SyntaxID 9, the same as in the other Show option lists, although no entry
             ' in this list has 8.

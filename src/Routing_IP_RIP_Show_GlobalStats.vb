@@ -26,7 +26,7 @@ Module Routing_IP_RIP_Show_GlobalStats
             temp1.InputControlType = 1
             temp1.QuoteIfSpace = True
             temp1.ConcatenateTextValueToPrevText = True
-            temp1.PermanentBgColor = globalItemGroup_1_BackgroundColor
+            temp1.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             temp1.SyntaxID = 7
             .Item(0) = temp1
 
@@ -36,7 +36,7 @@ Module Routing_IP_RIP_Show_GlobalStats
             help.NameText = "Help"
             help.Switch = "/?"
             help.ExecuteOnDBLClick = True
-            help.PermanentBgColor = globalHelpItemBackgroundColor
+            help.PermanentBgColor = globalHelpItemBackgroundColoR_
             help.IsHelpItem = True
             ' SyntaxID 9 matches Help in the other Show lists, and no entry here has 8.
             help.SyntaxID = 9

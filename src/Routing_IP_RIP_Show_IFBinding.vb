@@ -26,7 +26,7 @@ Module Routing_IP_RIP_Show_IFBinding
             temp1.InputControlType = 1
             temp1.QuoteIfSpace = True
             temp1.ConcatenateTextValueToPrevText = True
-            temp1.PermanentBgColor = globalItemGroup_1_BackgroundColor
+            temp1.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             temp1.SyntaxID = 7
             .Item(0) = temp1
 
@@ -38,7 +38,7 @@ Module Routing_IP_RIP_Show_IFBinding
             temp2.InputControlType = 1
             temp2.QuoteIfSpace = True
             temp2.ConcatenateTextValueToPrevText = True
-            temp2.PermanentBgColor = globalItemGroup_1_BackgroundColor
+            temp2.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             temp2.SyntaxID = 8
             .Item(1) = temp2
 
@@ -48,7 +48,7 @@ Module Routing_IP_RIP_Show_IFBinding
             help.NameText = "Help"
             help.Switch = "/?"
             help.ExecuteOnDBLClick = True
-            help.PermanentBgColor = globalHelpItemBackgroundColor
+            help.PermanentBgColor = globalHelpItemBackgroundColoR_
             help.IsHelpItem = True
             ' Help takes SyntaxID 9, directly after RefreshRate's 8, and keeps its own colour.
             help.SyntaxID = 9

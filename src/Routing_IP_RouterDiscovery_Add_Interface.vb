@@ -31,7 +31,7 @@ Module Routing_IP_RouterDiscovery_Add_Interface
                 .Index = 0
                 .NameText = "InterfaceName"
                 .Switch = "name="
-                .InputControlType = MyInputControlTypeEnum.NetCmdTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 ' Only the interface name is marked required. The other settings may be left out.
                 .IsRequired = True
@@ -43,7 +43,7 @@ Module Routing_IP_RouterDiscovery_Add_Interface
                 .Index = 1
                 .NameText = "Discovery"
                 .Switch = "disc="
-                .InputControlType = MyInputControlTypeEnum.NetCmdComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .QuoteIfSpace = True
                 ' Uses the common enable/disable choice list, as the filter and interface-state
                 ' items do.
@@ -57,7 +57,7 @@ Module Routing_IP_RouterDiscovery_Add_Interface
                 .NameText = "MinimumInterval"
                 .Switch = "minint="
                 ' Interval, life and level are free-text boxes with no range check in this list.
-                .InputControlType = MyInputControlTypeEnum.NetCmdTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 ' The group 3 colour sets the timing values apart from the group 1 name and
@@ -69,7 +69,7 @@ Module Routing_IP_RouterDiscovery_Add_Interface
                 .Index = 3
                 .NameText = "MaximumInterval"
                 .Switch = "maxint="
-                .InputControlType = MyInputControlTypeEnum.NetCmdTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -79,7 +79,7 @@ Module Routing_IP_RouterDiscovery_Add_Interface
                 .Index = 4
                 .NameText = "Life"
                 .Switch = "life="
-                .InputControlType = MyInputControlTypeEnum.NetCmdTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -89,7 +89,7 @@ Module Routing_IP_RouterDiscovery_Add_Interface
                 .Index = 5
                 .NameText = "Level"
                 .Switch = "level="
-                .InputControlType = MyInputControlTypeEnum.NetCmdTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_

@@ -29,7 +29,7 @@ Module Routing_IP_RouterDiscovery_Delete_Interface
                 .Index = 0
                 .NameText = "InterfaceName"
                 .Switch = "name="
-                .InputControlType = MyInputControlTypeEnum.NetCmdTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 ' Required here, unlike the show-interface list, where the name may be omitted.
                 .IsRequired = True

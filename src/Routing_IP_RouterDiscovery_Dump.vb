@@ -29,8 +29,8 @@ Module Routing_IP_RouterDiscovery_Dump
                 ' ">" redirects output to a file chosen with the save-file browse dialog.
                 ' QuoteIfSpace is set for paths containing spaces.
                 .Switch = ">"
-                .InputControlType = MyInputControlTypeEnum.NetCmdTextBox
-                .BrowseDialogType = MyBrowseButtonTypeEnum.NetCmdBrowseToSaveFile
+                .InputControlType = InputControlTypeEnum.TextBox
+                .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
                 .QuoteIfSpace = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 7

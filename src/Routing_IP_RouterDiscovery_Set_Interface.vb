@@ -31,7 +31,7 @@ Module Routing_IP_RouterDiscovery_Set_Interface
                 .Index = 0
                 .NameText = "InterfaceName"
                 .Switch = "name="
-                .InputControlType = MyInputControlTypeEnum.NetCmdTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 ' Only the interface name is marked required. Any of the remaining settings may be
                 ' omitted.
@@ -44,7 +44,7 @@ Module Routing_IP_RouterDiscovery_Set_Interface
                 .Index = 1
                 .NameText = "Discovery"
                 .Switch = "disc="
-                .InputControlType = MyInputControlTypeEnum.NetCmdComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .QuoteIfSpace = True
                 ' Uses the common enable/disable choice list shared with the add-interface list.
                 .ComboBoxItems = enableDisableCombo_
@@ -58,7 +58,7 @@ Module Routing_IP_RouterDiscovery_Set_Interface
                 .Switch = "minint="
                 ' Minimum, maximum, life and level are free text with no range or ordering check
                 ' in this list.
-                .InputControlType = MyInputControlTypeEnum.NetCmdTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 ' The group 3 colour separates the timing values from the group 1 name and
@@ -70,7 +70,7 @@ Module Routing_IP_RouterDiscovery_Set_Interface
                 .Index = 3
                 .NameText = "MaximumInterval"
                 .Switch = "maxint="
-                .InputControlType = MyInputControlTypeEnum.NetCmdTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -80,7 +80,7 @@ Module Routing_IP_RouterDiscovery_Set_Interface
                 .Index = 4
                 .NameText = "Life"
                 .Switch = "life="
-                .InputControlType = MyInputControlTypeEnum.NetCmdTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -90,7 +90,7 @@ Module Routing_IP_RouterDiscovery_Set_Interface
                 .Index = 5
                 .NameText = "Level"
                 .Switch = "level="
-                .InputControlType = MyInputControlTypeEnum.NetCmdTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_

@@ -29,7 +29,7 @@ Module Routing_IP_RouterDiscovery_Show_Interface
                 .Index = 0
                 .NameText = "InterfaceName"
                 .Switch = "name="
-                .InputControlType = MyInputControlTypeEnum.NetCmdTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' The name is not marked IsRequired, so the list can be completed without any
                 ' interface name.
                 .QuoteIfSpace = True

@@ -31,7 +31,7 @@ Module Routing_IP_Set_Filter
                 .NameText = "InterfaceName"
                 .Switch = "name="
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = MyInputControlTypeEnum.NetCmdTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -41,7 +41,7 @@ Module Routing_IP_Set_Filter
                 .Index = 1
                 .NameText = "FilterType"
                 .Switch = "filtertype="
-                .InputControlType = Form1.MyInputControlTypeEnum.NetCmdComboBox
+                .InputControlType = Form1.InputControlTypeEnum.ComboBox
                 ' This choice list is built inline rather than taken from a shared list. Bound 2
                 ' with Count 3 keeps the three choices in step.
                 ReDim .ComboBoxItems.Item(2)
@@ -63,7 +63,7 @@ Module Routing_IP_Set_Filter
                 .Index = 2
                 .NameText = "Action"
                 .Switch = "action="
-                .InputControlType = Form1.MyInputControlTypeEnum.NetCmdComboBox
+                .InputControlType = Form1.InputControlTypeEnum.ComboBox
                 ' Bound 1 gives two slots for the drop and forward choices, and Count 2 must
                 ' match.
                 ReDim .ComboBoxItems.Item(1)
@@ -80,7 +80,7 @@ Module Routing_IP_Set_Filter
                 .Index = 3
                 .NameText = "FragmentChecking"
                 .Switch = "fragcheck="
-                .InputControlType = Form1.MyInputControlTypeEnum.NetCmdComboBox
+                .InputControlType = Form1.InputControlTypeEnum.ComboBox
                 .ComboBoxItems = enableDisableCombo_
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_

@@ -32,7 +32,7 @@ Module Routing_IP_Set_Interface
                 .NameText = "InterfaceName"
                 .Switch = "name="
                 .ConcatenateTextValueToPrevText = True
-                .InputControlType = MyInputControlTypeEnum.NetCmdTextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -42,7 +42,7 @@ Module Routing_IP_Set_Interface
                 .Index = 1
                 .NameText = "State"
                 .Switch = "state="
-                .InputControlType = MyInputControlTypeEnum.NetCmdComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .ComboBoxItems = enableDisableCombo_
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

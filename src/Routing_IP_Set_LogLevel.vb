@@ -24,7 +24,7 @@ Module Routing_IP_Set_LogLevel
         tListviewItem.Index = 0
         tListviewItem.NameText = "LogLevel"
         tListviewItem.Switch = "loglevel="
-        tListviewItem.InputControlType = ControlTypes.ComboBox
+        tListviewItem.InputControlType = InputControlTypeEnum.ComboBox
         ' Four levels with upper bound 3, listed from none to info in order of rising detail.
         ' Error, at slot 1, is the default named above.
         ReDim tListviewItem.ComboBoxItems.Item(3)

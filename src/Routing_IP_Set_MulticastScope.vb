@@ -24,7 +24,7 @@ Module Routing_IP_Set_MulticastScope
         tListviewItem.NameText = "GroupAddress"
         tListviewItem.Switch = "grpaddr="
         tListviewItem.ConcatenateTextValueToPrevText = True '<- Critical for every guy you will have only one of them and he accepts a text value
-        tListviewItem.InputControlType = ControlTypes.TextBox
+        tListviewItem.InputControlType = InputControlTypeEnum.TextBox
         tListviewItem.QuoteIfSpace = True
         tListviewItem.IsRequired = True
         tListviewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -36,7 +36,7 @@ Module Routing_IP_Set_MulticastScope
         tListviewItem.Index = 1
         tListviewItem.NameText = "GroupMask"
         tListviewItem.Switch = "grpmask="
-        tListviewItem.InputControlType = ControlTypes.TextBox
+        tListviewItem.InputControlType = InputControlTypeEnum.TextBox
         tListviewItem.QuoteIfSpace = True
         tListviewItem.ConcatenateTextValueToPrevText = True
         tListviewItem.IsRequired = True
@@ -50,7 +50,7 @@ Module Routing_IP_Set_MulticastScope
         tListviewItem.Index = 2
         tListviewItem.NameText = "ScopeName"
         tListviewItem.Switch = "scopename="
-        tListviewItem.InputControlType = ControlTypes.TextBox
+        tListviewItem.InputControlType = InputControlTypeEnum.TextBox
         tListviewItem.QuoteIfSpace = True
         tListviewItem.IsRequired = True
         tListviewItem.ConcatenateTextValueToPrevText = True

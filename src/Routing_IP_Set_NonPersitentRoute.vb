@@ -25,7 +25,7 @@ Module Routing_IP_Set_NonPersitentRoute
         tListviewItem.Index = 0
         tListviewItem.NameText = "DestinationAddress"
         tListviewItem.Switch = "dest="
-        tListviewItem.InputControlType = ControlTypes.TextBox
+        tListviewItem.InputControlType = InputControlTypeEnum.TextBox
         tListviewItem.QuoteIfSpace = True '<- Critical for every guy you will have only one of them and he accepts a text value
         tListviewItem.ConcatenateTextValueToPrevText = True '<- Critical for every guy you will have only one of them and he accepts a text value
         tListviewItem.IsRequired = True
@@ -38,7 +38,7 @@ Module Routing_IP_Set_NonPersitentRoute
         tListviewItem.Index = 1
         tListviewItem.NameText = "DestinationMask"
         tListviewItem.Switch = "mask="
-        tListviewItem.InputControlType = ControlTypes.TextBox
+        tListviewItem.InputControlType = InputControlTypeEnum.TextBox
         tListviewItem.QuoteIfSpace = True '<- Critical for every guy you will have only one of them and he accepts a text value
         tListviewItem.ConcatenateTextValueToPrevText = True '<- Critical for every guy you will have only one of them and he accepts a text value
         tListviewItem.IsRequired = True
@@ -54,7 +54,7 @@ Module Routing_IP_Set_NonPersitentRoute
         ' the destination and mask, it is not marked required.
         tListviewItem.Switch = "nameorindex="
         tListviewItem.ConcatenateTextValueToPrevText = True '<- Critical for every guy you will have only one of them and he accepts a text value
-        tListviewItem.InputControlType = ControlTypes.TextBox
+        tListviewItem.InputControlType = InputControlTypeEnum.TextBox
         tListviewItem.QuoteIfSpace = True
         tListviewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tListviewItem.SyntaxID = 8
@@ -66,7 +66,7 @@ Module Routing_IP_Set_NonPersitentRoute
         tListviewItem.NameText = "NextHop"
         tListviewItem.Switch = "nhop="
         ' As in the persistent route list, next hop sets no QuoteIfSpace.
-        tListviewItem.InputControlType = ControlTypes.TextBox
+        tListviewItem.InputControlType = InputControlTypeEnum.TextBox
         tListviewItem.ConcatenateTextValueToPrevText = True
         tListviewItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         tListviewItem.SyntaxID = 9
@@ -79,7 +79,7 @@ Module Routing_IP_Set_NonPersitentRoute
         tListviewItem.Switch = "preference="
         ' Free text, so both the number form and the keyword form are taken as typed. No keyword
         ' list is offered.
-        tListviewItem.InputControlType = ControlTypes.TextBox
+        tListviewItem.InputControlType = InputControlTypeEnum.TextBox
         tListviewItem.QuoteIfSpace = True '<- Critical for every guy you will have only one of them and he accepts a text value
         tListviewItem.ConcatenateTextValueToPrevText = True '<- Critical for every guy you will have only one of them and he accepts a text value
         tListviewItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -91,7 +91,7 @@ Module Routing_IP_Set_NonPersitentRoute
         tListviewItem.Index = 5
         tListviewItem.NameText = "Metric"
         tListviewItem.Switch = "metric="
-        tListviewItem.InputControlType = ControlTypes.TextBox
+        tListviewItem.InputControlType = InputControlTypeEnum.TextBox
         tListviewItem.QuoteIfSpace = True '<- Critical for every guy you will have only one of them and he accepts a text value
         tListviewItem.ConcatenateTextValueToPrevText = True '<- Critical for every guy you will have only one of them and he accepts a text value
         tListviewItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -103,7 +103,7 @@ Module Routing_IP_Set_NonPersitentRoute
         tListviewItem.Index = 6
         tListviewItem.NameText = "View"
         tListviewItem.Switch = "view="
-        tListviewItem.InputControlType = ControlTypes.ComboBox
+        tListviewItem.InputControlType = InputControlTypeEnum.ComboBox
         ' Three views with upper bound 2. Keep Count at 3 unless the choices change.
         ReDim tListviewItem.ComboBoxItems.Item(2)
         tListviewItem.ComboBoxItems.Count = 3

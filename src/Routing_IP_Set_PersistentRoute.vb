@@ -25,7 +25,7 @@ Module Routing_IP_Set_PersistentRoute
         tListviewItem.Index = 0
         tListviewItem.NameText = "DestinationAddress"
         tListviewItem.Switch = "dest="
-        tListviewItem.InputControlType = ControlTypes.TextBox
+        tListviewItem.InputControlType = InputControlTypeEnum.TextBox
         tListviewItem.QuoteIfSpace = True '<- Critical for every guy you will have only one of them and he accepts a text value
         tListviewItem.ConcatenateTextValueToPrevText = True '<- Critical for every guy you will have only one of them and he accepts a text value
         tListviewItem.IsRequired = True
@@ -38,7 +38,7 @@ Module Routing_IP_Set_PersistentRoute
         tListviewItem.Index = 1
         tListviewItem.NameText = "DestinationMask"
         tListviewItem.Switch = "mask="
-        tListviewItem.InputControlType = ControlTypes.TextBox
+        tListviewItem.InputControlType = InputControlTypeEnum.TextBox
         tListviewItem.QuoteIfSpace = True '<- Critical for every guy you will have only one of them and he accepts a text value
         tListviewItem.ConcatenateTextValueToPrevText = True '<- Critical for every guy you will have only one of them and he accepts a text value
         tListviewItem.IsRequired = True
@@ -54,7 +54,7 @@ Module Routing_IP_Set_PersistentRoute
         ' above is used by the non persistent route list instead.
         tListviewItem.Switch = "name="
         tListviewItem.ConcatenateTextValueToPrevText = True '<- Critical for every guy you will have only one of them and he accepts a text value
-        tListviewItem.InputControlType = ControlTypes.TextBox
+        tListviewItem.InputControlType = InputControlTypeEnum.TextBox
         tListviewItem.QuoteIfSpace = True
         tListviewItem.IsRequired = True
         tListviewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -67,7 +67,7 @@ Module Routing_IP_Set_PersistentRoute
         tListviewItem.NameText = "NextHop"
         tListviewItem.Switch = "nhop="
         ' Next hop is the only text entry in this list that sets no QuoteIfSpace.
-        tListviewItem.InputControlType = ControlTypes.TextBox
+        tListviewItem.InputControlType = InputControlTypeEnum.TextBox
         tListviewItem.ConcatenateTextValueToPrevText = True
         tListviewItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         tListviewItem.SyntaxID = 9
@@ -80,7 +80,7 @@ Module Routing_IP_Set_PersistentRoute
         tListviewItem.Switch = "proto="
         ' Of the keywords above, only static and nondod are offered. No numeric protocol value is
         ' among the choices.
-        tListviewItem.InputControlType = ControlTypes.ComboBox
+        tListviewItem.InputControlType = InputControlTypeEnum.ComboBox
         ' Upper bound 1 gives two choices, so ComboBoxItems.Count is 2. NameText is the shown
         ' label and Switch is the keyword.
         ReDim tListviewItem.ComboBoxItems.Item(1)
@@ -101,7 +101,7 @@ Module Routing_IP_Set_PersistentRoute
         tListviewItem.Switch = "preference="
         ' Free text, so both the number form and the keyword form can be typed. No keyword list is
         ' offered here.
-        tListviewItem.InputControlType = ControlTypes.TextBox
+        tListviewItem.InputControlType = InputControlTypeEnum.TextBox
         tListviewItem.QuoteIfSpace = True '<- Critical for every guy you will have only one of them and he accepts a text value
         tListviewItem.ConcatenateTextValueToPrevText = True '<- Critical for every guy you will have only one of them and he accepts a text value
         tListviewItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -113,7 +113,7 @@ Module Routing_IP_Set_PersistentRoute
         tListviewItem.Index = 6
         tListviewItem.NameText = "Metric"
         tListviewItem.Switch = "metric="
-        tListviewItem.InputControlType = ControlTypes.TextBox
+        tListviewItem.InputControlType = InputControlTypeEnum.TextBox
         tListviewItem.QuoteIfSpace = True '<- Critical for every guy you will have only one of them and he accepts a text value
         tListviewItem.ConcatenateTextValueToPrevText = True '<- Critical for every guy you will have only one of them and he accepts a text value
         tListviewItem.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -125,7 +125,7 @@ Module Routing_IP_Set_PersistentRoute
         tListviewItem.Index = 7
         tListviewItem.NameText = "View"
         tListviewItem.Switch = "view="
-        tListviewItem.InputControlType = ControlTypes.ComboBox
+        tListviewItem.InputControlType = InputControlTypeEnum.ComboBox
         ' Upper bound 2 for three views, matching Count 3 set two lines below.
         ReDim tListviewItem.ComboBoxItems.Item(2)
         tListviewItem.QuoteIfSpace = True

@@ -22,7 +22,7 @@ Module Routing_IP_Set_PreferenceForProtocol
         tListviewItem.Index = 0
         tListviewItem.NameText = "Protocol"
         tListviewItem.Switch = "proto="
-        tListviewItem.InputControlType = ControlTypes.ComboBox
+        tListviewItem.InputControlType = InputControlTypeEnum.ComboBox
         ' Seven keywords with upper bound 6, so Count is 7. The choices are listed in alphabetical
         ' order of their shown names.
         ReDim tListviewItem.ComboBoxItems.Item(6)
@@ -53,7 +53,7 @@ Module Routing_IP_Set_PreferenceForProtocol
         tListviewItem.NameText = "PreferenceLevel"
         tListviewItem.Switch = "preflevel="
         ' Free text, so either a number or a keyword such as low can be entered.
-        tListviewItem.InputControlType = ControlTypes.TextBox
+        tListviewItem.InputControlType = InputControlTypeEnum.TextBox
         tListviewItem.QuoteIfSpace = True
         tListviewItem.IsRequired = True
         tListviewItem.ConcatenateTextValueToPrevText = True

@@ -26,7 +26,7 @@ Module Routing_IP_Show_BoundaryStats
         tListviewItem.Switch = "rr="
         ' The refresh rate in seconds is taken as free text. This entry sets no check that the
         ' text is a number.
-        tListviewItem.InputControlType = ControlTypes.TextBox
+        tListviewItem.InputControlType = InputControlTypeEnum.TextBox
         tListviewItem.QuoteIfSpace = True '<- Critical for every guy you will have only one of them and he accepts a text value
         tListviewItem.ConcatenateTextValueToPrevText = True '<- Critical for every guy you will have only one of them and he accepts a text value
         tListviewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -26,7 +26,7 @@ Module Routing_IP_Show_Filter
         tListviewItem.Index = 0
         tListviewItem.NameText = "InterfaceName"
         tListviewItem.Switch = "name="
-        tListviewItem.InputControlType = ControlTypes.TextBox
+        tListviewItem.InputControlType = InputControlTypeEnum.TextBox
         tListviewItem.QuoteIfSpace = True '<- Critical for every guy you will have only one of them and he accepts a text value
         tListviewItem.ConcatenateTextValueToPrevText = True '<- Critical for every guy you will have only one of them and he accepts a text value
         tListviewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -21,7 +21,7 @@ Module RunAs
             .Index = 0
             .NameText = "User"
             .Switch = "/user:"
-            .InputControlType = MyListviewItemInputTypes.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             ' The switch ends in a colon and the entered name is concatenated to it, as with the
             ' colon switches in Cipher.
@@ -33,9 +33,9 @@ Module RunAs
         With InitializeRunAsData.Item(1)
             .Index = 1
             .NameText = "Program"
-            .InputControlType = MyListviewItemInputTypes.Textbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
-            .BrowseDialogType = MyListviewItemBrowseTypes.AnyFileBrowsing
+            .BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
             .PermanentBgColor = globalItemGroup_4_BackgroundColoR_
             .SyntaxID = 8
         End With
@@ -45,7 +45,7 @@ Module RunAs
             .NameText = "LoadUserProfile"
             ' No Switch is set. The chosen combo entry's Switch supplies /profile or /noprofile.
             .ForceTextValueAsSwitch = True
-            .InputControlType = MyListviewItemInputTypes.ComboTextbox
+            .InputControlType = InputControlTypeEnum.EditableComboBox
             ' ReDim to upper bound 1 gives the two entries that Count declares.
             ReDim .ComboBoxItems.Item(1)
             .ComboBoxItems.Count = 2
@@ -61,7 +61,7 @@ Module RunAs
             .Index = 3
             .NameText = "UseCurrentEnvironment"
             .Switch = "/env"
-            .InputControlType = MyListviewItemInputTypes.Checkbox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 3
         End With
@@ -73,7 +73,7 @@ Module RunAs
             ' NetOnly and SaveCredentials each name the other's switch in ExclusiveList. Update
             ' both if either switch changes.
             .ExclusiveList = "/savecred-"
-            .InputControlType = MyListviewItemInputTypes.Checkbox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 4
         End With
@@ -82,7 +82,7 @@ Module RunAs
             .NameText = "SaveCredentials"
             .Switch = "/savecred"
             .ExclusiveList = "/netonly-"
-            .InputControlType = MyListviewItemInputTypes.Checkbox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 5
         End With
@@ -91,7 +91,7 @@ Module RunAs
             .Index = 6
             .NameText = "SmartCard"
             .Switch = "/smartcard"
-            .InputControlType = MyListviewItemInputTypes.Checkbox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 6
         End With

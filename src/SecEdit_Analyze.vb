@@ -20,8 +20,8 @@ Module SecEdit_Analyze
             .Index = 0
             .NameText = "DBFileName"
             .Switch = "/db"
-            .InputControlType = MyListviewItemInputTypes.Textbox
-            .BrowseDialogType = MyListviewItemBrowseTypes.AnyFileBrowsing
+            .InputControlType = InputControlTypeEnum.TextBox
+            .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
             .QuoteIfSpace = True
             ' The only entry in these lists marked IsRequired.
             .IsRequired = True
@@ -33,8 +33,8 @@ Module SecEdit_Analyze
             .Index = 1
             .NameText = "SecurityTemplateFileName"
             .Switch = "/cfg"
-            .BrowseDialogType = MyListviewItemBrowseTypes.AnyFileBrowsing
-            .InputControlType = MyListviewItemInputTypes.Textbox
+            .BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 4
@@ -44,7 +44,7 @@ Module SecEdit_Analyze
             .Index = 2
             .NameText = "Overwrite"
             .Switch = "/overwrite"
-            .InputControlType = MyListviewItemInputTypes.Checkbox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .SyntaxID = 5
         End With
@@ -53,8 +53,8 @@ Module SecEdit_Analyze
             .Index = 3
             .NameText = "LogFileName"
             .Switch = "/log"
-            .BrowseDialogType = MyListviewItemBrowseTypes.FileBrowsing
-            .InputControlType = MyListviewItemInputTypes.Textbox
+            .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxID = 6
@@ -64,7 +64,7 @@ Module SecEdit_Analyze
             .Index = 4
             .NameText = "QuietMode"
             .Switch = "/quiet"
-            .InputControlType = MyListviewItemInputTypes.Checkbox
+            .InputControlType = InputControlTypeEnum.CheckBox
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxID = 7
         End With

@@ -64,7 +64,7 @@ Module Shutdown
             ' seven, wrapped in dashes. This keeps the exclusion reciprocal across the whole
             ' group.
             ShutDown_DisplayGUI.ExclusiveList = "-l--s--r--a--p--h--e-"
-            ShutDown_DisplayGUI.InputControlType = InputControlTypeEnum.InputCheckBox
+            ShutDown_DisplayGUI.InputControlType = InputControlTypeEnum.CheckBox
             ShutDown_DisplayGUI.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             ' SyntaxIDs 2 to 9 follow slot order for the eight action switches. The later group
             ' does not follow slot order.
@@ -81,7 +81,7 @@ Module Shutdown
             ' -l is the only action switch that also lists -m and -d. Those two list only -l, so
             ' this pair stays reciprocal as well.
             Shutdown_LogOff.ExclusiveList = "-i--s--r--a--p--h--e--m--d-"
-            Shutdown_LogOff.InputControlType = InputControlTypeEnum.InputCheckBox
+            Shutdown_LogOff.InputControlType = InputControlTypeEnum.CheckBox
             Shutdown_LogOff.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             Shutdown_LogOff.SyntaxID = 3
             TreeStructure.Item(1) = Shutdown_LogOff
@@ -93,7 +93,7 @@ Module Shutdown
             Template_Shutdown.Index = 2
             Template_Shutdown.NameText = "Shutdown"
             Template_Shutdown.Switch = "-s"
-            Template_Shutdown.InputControlType = InputControlTypeEnum.InputCheckBox
+            Template_Shutdown.InputControlType = InputControlTypeEnum.CheckBox
             Template_Shutdown.ExclusiveList = "-l--i--r--a--p--h--e-"
             Template_Shutdown.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             Template_Shutdown.SyntaxID = 4
@@ -108,7 +108,7 @@ Module Shutdown
             Template_ShutdownAndRestart.NameText = "Shutdown&Restart"
             Template_ShutdownAndRestart.Switch = "-r"
             Template_ShutdownAndRestart.ExclusiveList = "-l--s--i--a--p--h--e-"
-            Template_ShutdownAndRestart.InputControlType = InputControlTypeEnum.InputCheckBox
+            Template_ShutdownAndRestart.InputControlType = InputControlTypeEnum.CheckBox
             Template_ShutdownAndRestart.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             Template_ShutdownAndRestart.SyntaxID = 5
             TreeStructure.Item(3) = Template_ShutdownAndRestart
@@ -121,7 +121,7 @@ Module Shutdown
             Template_AbortShutDown.NameText = "AbortShutdown"
             Template_AbortShutDown.Switch = "-a"
             Template_AbortShutDown.ExclusiveList = "-l--s--r--i--p--h--e-"
-            Template_AbortShutDown.InputControlType = InputControlTypeEnum.InputCheckBox
+            Template_AbortShutDown.InputControlType = InputControlTypeEnum.CheckBox
             Template_AbortShutDown.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             Template_AbortShutDown.SyntaxID = 6
             TreeStructure.Item(4) = Template_AbortShutDown
@@ -135,7 +135,7 @@ Module Shutdown
             Template_ShutDownLocalComputerWithnorWarnTimeout.NameText = "ShutdownLocalWithoutTimeoutOrWarning"
             Template_ShutDownLocalComputerWithnorWarnTimeout.Switch = "-p"
             Template_ShutDownLocalComputerWithnorWarnTimeout.ExclusiveList = "-l--s--r--a--i--h--e-"
-            Template_ShutDownLocalComputerWithnorWarnTimeout.InputControlType = InputControlTypeEnum.InputCheckBox
+            Template_ShutDownLocalComputerWithnorWarnTimeout.InputControlType = InputControlTypeEnum.CheckBox
             Template_ShutDownLocalComputerWithnorWarnTimeout.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             Template_ShutDownLocalComputerWithnorWarnTimeout.SyntaxID = 7
             TreeStructure.Item(5) = Template_ShutDownLocalComputerWithnorWarnTimeout
@@ -148,7 +148,7 @@ Module Shutdown
             Template_HybernateLocalComputer.NameText = "HybernateLocalComputer"
             Template_HybernateLocalComputer.Switch = "-h"
             Template_HybernateLocalComputer.ExclusiveList = "-l--s--r--a--p--i--e-"
-            Template_HybernateLocalComputer.InputControlType = InputControlTypeEnum.InputCheckBox
+            Template_HybernateLocalComputer.InputControlType = InputControlTypeEnum.CheckBox
             Template_HybernateLocalComputer.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             Template_HybernateLocalComputer.SyntaxID = 8
             TreeStructure.Item(6) = Template_HybernateLocalComputer
@@ -161,7 +161,7 @@ Module Shutdown
             Template_DocumentUnexpectedShutdownReason.NameText = "DocumentUnexpectedShutdownReason"
             Template_DocumentUnexpectedShutdownReason.Switch = "-e"
             Template_DocumentUnexpectedShutdownReason.ExclusiveList = "-l--s--r--a--p--h--i-"
-            Template_DocumentUnexpectedShutdownReason.InputControlType = InputControlTypeEnum.InputCheckBox
+            Template_DocumentUnexpectedShutdownReason.InputControlType = InputControlTypeEnum.CheckBox
             Template_DocumentUnexpectedShutdownReason.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             Template_DocumentUnexpectedShutdownReason.SyntaxID = 9
             TreeStructure.Item(7) = Template_DocumentUnexpectedShutdownReason
@@ -175,7 +175,7 @@ Module Shutdown
             TemplateTargetComputer.NameText = "TargetComputer"
             TemplateTargetComputer.Switch = "-m"
             TemplateTargetComputer.ExclusiveList = "-l-"
-            TemplateTargetComputer.InputControlType = InputControlTypeEnum.InputTextBox
+            TemplateTargetComputer.InputControlType = InputControlTypeEnum.TextBox
             ' QuoteIfSpace is set only on -m and -c. -t and -d are also text boxes but do not set
             ' it.
             TemplateTargetComputer.QuoteIfSpace = True
@@ -193,7 +193,7 @@ Module Shutdown
             Template_RestartShutDownTimeout.Index = 9
             Template_RestartShutDownTimeout.NameText = "TimeOutPeriod"
             Template_RestartShutDownTimeout.Switch = "-t"
-            Template_RestartShutDownTimeout.InputControlType = InputControlTypeEnum.InputTextBox
+            Template_RestartShutDownTimeout.InputControlType = InputControlTypeEnum.TextBox
             Template_RestartShutDownTimeout.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             Template_RestartShutDownTimeout.SyntaxID = 12
             TreeStructure.Item(9) = Template_RestartShutDownTimeout
@@ -205,7 +205,7 @@ Module Shutdown
             Template_restartShutdownComment.Index = 10
             Template_restartShutdownComment.NameText = "Restart/ShutdownReasonComment"
             Template_restartShutdownComment.Switch = "-c"
-            Template_restartShutdownComment.InputControlType = InputControlTypeEnum.InputTextBox
+            Template_restartShutdownComment.InputControlType = InputControlTypeEnum.TextBox
             Template_restartShutdownComment.QuoteIfSpace = True
             Template_restartShutdownComment.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             Template_restartShutdownComment.SyntaxID = 13
@@ -218,7 +218,7 @@ Module Shutdown
             Template_ForceCloseOpenAppWithShutdownRestart.Index = 11
             Template_ForceCloseOpenAppWithShutdownRestart.NameText = "ForcedApplicationClosing"
             Template_ForceCloseOpenAppWithShutdownRestart.Switch = "-f"
-            Template_ForceCloseOpenAppWithShutdownRestart.InputControlType = InputControlTypeEnum.InputCheckBox
+            Template_ForceCloseOpenAppWithShutdownRestart.InputControlType = InputControlTypeEnum.CheckBox
             Template_ForceCloseOpenAppWithShutdownRestart.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             ' -f sits in slot 11 but takes SyntaxID 10, below the 11 used by -m, so SyntaxID order
             ' differs from slot order here. Keep both values when moving this item.
@@ -234,7 +234,7 @@ Module Shutdown
             Template_HoldReasonForShutdownOrRestart.Switch = "-d"
             ' -d excludes only -l, the same as -m, and -l lists -d back.
             Template_HoldReasonForShutdownOrRestart.ExclusiveList = "-l-"
-            Template_HoldReasonForShutdownOrRestart.InputControlType = InputControlTypeEnum.InputTextBox
+            Template_HoldReasonForShutdownOrRestart.InputControlType = InputControlTypeEnum.TextBox
             Template_HoldReasonForShutdownOrRestart.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             Template_HoldReasonForShutdownOrRestart.SyntaxID = 14
             TreeStructure.Item(12) = Template_HoldReasonForShutdownOrRestart

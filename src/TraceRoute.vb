@@ -27,7 +27,7 @@ Module TraceRoute
                 ' written first, matching its slot.
                 .Index = 0
                 .NameText = "TargetName"
-                .InputControlType = Form1.InputControlTypes.TextBox
+                .InputControlType = Form1.InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -41,7 +41,7 @@ Module TraceRoute
                 .Index = 1
                 .NameText = "DontResolveAddressesToHosts"
                 .Switch = "-d"
-                .InputControlType = Form1.InputControlTypes.Checkbox
+                .InputControlType = Form1.InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = Form1.SyntaxIdentities.tracert_dnr
             End With
@@ -53,7 +53,7 @@ Module TraceRoute
                 .NameText = "MaximumHops"
                 .Switch = "-h"
                 .Index = 2
-                .InputControlType = Form1.InputControlTypes.TextBox
+                .InputControlType = Form1.InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = Form1.SyntaxIdentities.tracert_mh
             End With
@@ -64,7 +64,7 @@ Module TraceRoute
                 .Index = 3
                 .NameText = "LooseSourceRouteAlongHostList"
                 .Switch = "-j"
-                .InputControlType = Form1.InputControlTypes.TextBox
+                .InputControlType = Form1.InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = Form1.SyntaxIdentities.tracert_lsr
 
@@ -75,7 +75,7 @@ Module TraceRoute
                 .Index = 4
                 .NameText = "Timeout"
                 .Switch = "-w"
-                .InputControlType = Form1.InputControlTypes.TextBox
+                .InputControlType = Form1.InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = Form1.SyntaxIdentities.tracert_w
             End With
@@ -85,7 +85,7 @@ Module TraceRoute
                 .Index = 5
                 .NameText = "TraceRoundTripPath"
                 .Switch = "-R"
-                .InputControlType = Form1.InputControlTypes.Checkbox
+                .InputControlType = Form1.InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = Form1.SyntaxIdentities.tracert_R
             End With
@@ -96,7 +96,7 @@ Module TraceRoute
                 .NameText = "SourceAddress"
                 ' The switch is the uppercase -S.
                 .Switch = "-S"
-                .InputControlType = Form1.InputControlTypes.TextBox
+                .InputControlType = Form1.InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = Form1.SyntaxIdentities.tracert_S
@@ -107,7 +107,7 @@ Module TraceRoute
                 .Index = 7
                 .NameText = "ForceIPv4"
                 .Switch = "-4"
-                .InputControlType = Form1.InputControlTypes.Checkbox
+                .InputControlType = Form1.InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = Form1.SyntaxIdentities.tracert_4
             End With
@@ -116,7 +116,7 @@ Module TraceRoute
                 .Index = 8
                 .NameText = "ForceIPv6"
                 .Switch = "-6"
-                .InputControlType = Form1.InputControlTypes.Checkbox
+                .InputControlType = Form1.InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = Form1.SyntaxIdentities.tracert_6
             End With

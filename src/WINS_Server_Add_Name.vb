@@ -34,7 +34,7 @@ Module WINS_Server_Add_Name
                 .Index = 0
                 .NameText = "ComputerName"
                 .Switch = "name="
-                .InputControlType = InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
                 .QuoteIfSpace = True
@@ -47,7 +47,7 @@ Module WINS_Server_Add_Name
                 .Index = 1
                 .NameText = "EndChar"
                 .Switch = "endchar="
-                .InputControlType = InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -58,7 +58,7 @@ Module WINS_Server_Add_Name
                 .Index = 2
                 .NameText = "ScopeName"
                 .Switch = "scope="
-                .InputControlType = InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
                 .QuoteIfSpace = True
@@ -69,7 +69,7 @@ Module WINS_Server_Add_Name
                 .Index = 3
                 .NameText = "RecordType"
                 .Switch = "rectype="
-                .InputControlType = InputControlTypes.ComboBoxWithSwitch
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .QuoteIfSpace = True
                 ' Count 2 and the ReDim upper bound of 1 must agree, following the same rule as
                 ' the outer list.
@@ -88,7 +88,7 @@ Module WINS_Server_Add_Name
                 .Index = 4
                 .NameText = "Group"
                 .Switch = "group="
-                .InputControlType = InputControlTypes.ComboBoxWithSwitch
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .ComboBoxItems.Count = 5
                 ReDim .ComboBoxItems.Item(4)
                 .ComboBoxItems.Item(0).NameText = "Unique (Default)"
@@ -110,7 +110,7 @@ Module WINS_Server_Add_Name
                 .Index = 5
                 .NameText = "Node"
                 .Switch = "node="
-                .InputControlType = InputControlTypes.ComboBoxWithSwitch
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .ComboBoxItems.Count = 3
                 ReDim .ComboBoxItems.Item(2)
                 .ComboBoxItems.Item(0).NameText = "B Node"
@@ -130,7 +130,7 @@ Module WINS_Server_Add_Name
                 .Index = 6
                 .NameText = "NameRecordIP(s)"
                 .Switch = "ip="
-                .InputControlType = InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
                 .IsRequired = True

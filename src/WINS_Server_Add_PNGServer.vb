@@ -28,7 +28,7 @@ Module WINS_Server_Add_PNGServer
                 .Index = 0
                 .NameText = "Servers"
                 .Switch = "servers="
-                .InputControlType = InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
                 .IsRequired = True

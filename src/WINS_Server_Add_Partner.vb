@@ -29,7 +29,7 @@ Module WINS_Server_Add_Partner
                 .Index = 0
                 .NameText = "ServerIP"
                 .Switch = "server="
-                .InputControlType = InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
                 .QuoteIfSpace = True
@@ -41,7 +41,7 @@ Module WINS_Server_Add_Partner
                 .Index = 1
                 .NameText = "NetBIOS"
                 .Switch = "netbios="
-                .InputControlType = InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -52,7 +52,7 @@ Module WINS_Server_Add_Partner
                 .Index = 2
                 .NameText = "PartnerType"
                 .Switch = "type="
-                .InputControlType = InputControlTypes.ComboBoxWithSwitch
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .QuoteIfSpace = True
                 ' There are three choices, so the ReDim upper bound is 2. Here each switch value
                 ' matches its position, 0 to 2.

@@ -29,7 +29,7 @@ Module WINS_Server_Add_Server
                 .Index = 0
                 .NameText = "ServerName/IP"
                 .Switch = "server="
-                .InputControlType = InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
                 .QuoteIfSpace = True

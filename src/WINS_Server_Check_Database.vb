@@ -28,7 +28,7 @@ Module WINS_Server_Check_Database
                 .Index = 0
                 .NameText = "CheckReplicas"
                 .Switch = "all="
-                .InputControlType = InputControlTypes.ComboBoxWithSwitch
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .QuoteIfSpace = True
                 .ComboBoxItems.Count = 2
                 ' The upper bound of 1 matches Count 2.
@@ -48,7 +48,7 @@ Module WINS_Server_Check_Database
                 .Index = 1
                 .NameText = "Force"
                 .Switch = "force="
-                .InputControlType = InputControlTypes.ComboBoxWithSwitch
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .QuoteIfSpace = True
                 .ComboBoxItems.Count = 2
                 ReDim .ComboBoxItems.Item(1)

@@ -32,8 +32,8 @@ Module WINS_Server_Check_Name
                 ' The namefile and namelist entries each name the other in ExclusiveList. If
                 ' either switch text changes, the partner entry must change to match.
                 .ExclusiveList = "namelist=-"
-                .InputControlType = InputControlTypes.TextBox
-                .BrowseDialogType = BrowseDialogTypes.BrowseFileDialog
+                .InputControlType = InputControlTypeEnum.TextBox
+                .BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
                 .QuoteIfSpace = True
@@ -47,7 +47,7 @@ Module WINS_Server_Check_Name
                 .Switch = "namelist="
                 ' This points back at namefile=, completing the pair started above.
                 .ExclusiveList = "namefile=-"
-                .InputControlType = InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
                 .QuoteIfSpace = True
@@ -62,8 +62,8 @@ Module WINS_Server_Check_Name
                 ' The serverfile and serverlist entries reference each other in the same way as
                 ' the name pair.
                 .ExclusiveList = "serverlist=-"
-                .InputControlType = InputControlTypes.TextBox
-                .BrowseDialogType = BrowseDialogTypes.BrowseFileDialog
+                .InputControlType = InputControlTypeEnum.TextBox
+                .BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
                 .QuoteIfSpace = True
@@ -76,7 +76,7 @@ Module WINS_Server_Check_Name
                 .NameText = "ServerList"
                 .Switch = "serverlist="
                 .ExclusiveList = "serverfile=-"
-                .InputControlType = InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
                 .QuoteIfSpace = True
@@ -90,7 +90,7 @@ Module WINS_Server_Check_Name
                 ' For this checkbox the switch text already contains its value, "y", so no text is
                 ' appended after it.
                 .Switch = "Inclpartner=y"
-                .InputControlType = InputControlTypes.Checkbox
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 10
             End With

@@ -29,7 +29,7 @@ Module WINS_Server_Check_Version
                 .Index = 0
                 .NameText = "ServerIP"
                 .Switch = "server="
-                .InputControlType = InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
                 .QuoteIfSpace = True
@@ -41,10 +41,10 @@ Module WINS_Server_Check_Version
                 .Index = 1
                 .NameText = "FileName"
                 .Switch = "file="
-                .InputControlType = InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' The file field uses the folder browse dialog, while the file fields in check
                 ' name use the file dialog.
-                .BrowseDialogType = BrowseDialogTypes.BrowseFolderDialog
+                .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

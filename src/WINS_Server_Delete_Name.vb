@@ -28,7 +28,7 @@ Module WINS_Server_Delete_Name
                 .Index = 0
                 .NameText = "RegisteredName"
                 .Switch = "name="
-                .InputControlType = InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
                 .QuoteIfSpace = True
@@ -40,7 +40,7 @@ Module WINS_Server_Delete_Name
                 .Index = 1
                 .NameText = "EndChar"
                 .Switch = "endchar="
-                .InputControlType = InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 ' EndChar is required here, whereas the same field in add name leaves IsRequired
                 ' unset.
@@ -54,7 +54,7 @@ Module WINS_Server_Delete_Name
                 .Index = 2
                 .NameText = "ScopeName"
                 .Switch = "scope="
-                .InputControlType = InputControlTypes.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
                 .QuoteIfSpace = True

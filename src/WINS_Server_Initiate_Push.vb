@@ -21,7 +21,7 @@ Module WINS_Server_Initiate_Push
                 ' reordering items.
                 .Index = 0
                 .NameText = "ServerName/IP" : .Switch = "server="
-                .InputControlType = TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True : .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -32,7 +32,7 @@ Module WINS_Server_Initiate_Push
             With .Item(1)
                 .Index = 1
                 .NameText = "PropRequest" : .Switch = "propreq="
-                .InputControlType = ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

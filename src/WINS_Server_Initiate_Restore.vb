@@ -19,9 +19,9 @@ Module WINS_Server_Initiate_Restore
             With .Item(0)
                 .Index = 0
                 .NameText = "Directory" : .Switch = "dir="
-                .InputControlType = TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' A folder browse dialog is used because dir= takes a directory, not a file.
-                .BrowseDialogType = browsefolder
+                .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
                 .QuoteIfSpace = True : .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

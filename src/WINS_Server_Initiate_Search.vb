@@ -21,7 +21,7 @@ Module WINS_Server_Initiate_Search
             With .Item(0)
                 .Index = 0
                 .NameText = "RecordName" : .Switch = "name="
-                .InputControlType = TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True : .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -33,7 +33,7 @@ Module WINS_Server_Initiate_Search
             With .Item(1)
                 .Index = 1
                 .NameText = "EndChar" : .Switch = "endchar="
-                .InputControlType = TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -44,7 +44,7 @@ Module WINS_Server_Initiate_Search
             With .Item(2)
                 .Index = 2
                 .NameText = "Case" : .Switch = "case="
-                .InputControlType = ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -62,10 +62,10 @@ Module WINS_Server_Initiate_Search
             With .Item(3)
                 .Index = 3
                 .NameText = "FileName" : .Switch = "file="
-                .InputControlType = TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' A save dialog is used so that a file which does not exist yet can be chosen for
                 ' file=.
-                .BrowseDialogType = browsefilesave
+                .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

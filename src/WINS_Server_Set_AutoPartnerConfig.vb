@@ -19,7 +19,7 @@ Module WINS_Server_Set_AutoPartnerConfig
             With .Item(0)
                 .Index = 0
                 .NameText = "State" : .Switch = "state="
-                .InputControlType = ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -39,7 +39,7 @@ Module WINS_Server_Set_AutoPartnerConfig
                 .NameText = "Interval" : .Switch = "interval="
                 ' Interval, and TimeToLive below, are free text with no choice list, so this list
                 ' applies no range or numeric check to them.
-                .InputControlType = TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -50,7 +50,7 @@ Module WINS_Server_Set_AutoPartnerConfig
             With .Item(2)
                 .Index = 2
                 .NameText = "TimeToLive" : .Switch = "ttl="
-                .InputControlType = TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -19,9 +19,9 @@ Module WINS_Server_Set_BackupPath
             With .Item(0)
                 .Index = 0
                 .NameText = "Directory" : .Switch = "dir="
-                .InputControlType = TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' A folder browse dialog is used because dir= takes a directory.
-                .BrowseDialogType = browsefolder
+                .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
                 .QuoteIfSpace = True : .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -33,7 +33,7 @@ Module WINS_Server_Set_BackupPath
             With .Item(1)
                 .Index = 1
                 .NameText = "Shutdown" : .Switch = "shutdown="
-                .InputControlType = ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
 
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True

@@ -19,7 +19,7 @@ Module WINS_Server_Set_BurstParameters
             With .Item(0)
                 .Index = 0
                 .NameText = "State" : .Switch = "state="
-                .InputControlType = ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .QuoteIfSpace = True : .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -39,7 +39,7 @@ Module WINS_Server_Set_BurstParameters
                 .Index = 1
                 .NameText = "Value" : .Switch = "value="
                 ' This list applies no numeric check, so the value is taken as typed.
-                .InputControlType = TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -18,7 +18,7 @@ Module WINS_Server_Set_LogParameters
             With .Item(0)
                 .Index = 0
                 .NameText = "DBChange" : .Switch = "dbchange="
-                .InputControlType = ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -38,7 +38,7 @@ Module WINS_Server_Set_LogParameters
             With .Item(1)
                 .Index = 1
                 .NameText = "Event" : .Switch = "event="
-                .InputControlType = ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -18,7 +18,7 @@ Module WINS_Server_Set_MigrateFlag
             With .Item(0)
                 .Index = 0
                 .NameText = "State" : .Switch = "state="
-                .InputControlType = ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .QuoteIfSpace = True : .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

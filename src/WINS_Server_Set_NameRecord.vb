@@ -20,7 +20,7 @@ Module WINS_Server_Set_NameRecord
             With .Item(0)
                 .Index = 0
                 .NameText = "Renew" : .Switch = "renew="
-                .InputControlType = TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -31,7 +31,7 @@ Module WINS_Server_Set_NameRecord
             With .Item(1)
                 .Index = 1
                 .NameText = "Extinction" : .Switch = "extinction="
-                .InputControlType = TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -44,7 +44,7 @@ Module WINS_Server_Set_NameRecord
                 ' The switch "extimeout=" does not follow the NameText spelling. The two are
                 ' independent strings, so never build one from the other.
                 .NameText = "ExtictionTimeout" : .Switch = "extimeout="
-                .InputControlType = TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -55,7 +55,7 @@ Module WINS_Server_Set_NameRecord
             With .Item(3)
                 .Index = 3
                 .NameText = "Verification" : .Switch = "verification="
-                .InputControlType = TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

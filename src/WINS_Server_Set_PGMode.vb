@@ -18,7 +18,7 @@ Module WINS_Server_Set_PGMode
             .Index = 0
             .NameText = "Mode"
             .Switch = "mode="
-            .InputControlType = structures.InputControlTypeEnum.TypeCombobox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .QuoteIfSpace = True
             .IsRequired = True
             ' Non Grata writes "0" and Grata writes "1" after "mode=". Neither choice is labelled

@@ -22,7 +22,7 @@ Module WINS_Server_Set_PeriodicDBChecking
             .Index = 0
             .NameText = "State"
             .Switch = "state="
-            .InputControlType = structures.InputControlTypeEnum.TypeCombobox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .QuoteIfSpace = True
             .IsRequired = True
             ' Each choice shows its NameText, but only its Switch, "0" or "1", follows "state=".
@@ -45,7 +45,7 @@ Module WINS_Server_Set_PeriodicDBChecking
             .Index = 1
             .NameText = "MaximumRecords"
             .Switch = "maxrec="
-            .InputControlType = structures.InputControlTypeEnum.TypeTextbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -56,7 +56,7 @@ Module WINS_Server_Set_PeriodicDBChecking
             .Index = 2
             .NameText = "CheckAgainst"
             .Switch = "checkagainst="
-            .InputControlType = structures.InputControlTypeEnum.TypeCombobox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .QuoteIfSpace = True
             With .ComboBoxItems
                 .Count = 2
@@ -78,7 +78,7 @@ Module WINS_Server_Set_PeriodicDBChecking
             .Switch = "checkevery="
             ' CheckEvery, like MaximumRecords and Start, is free text. Nothing here checks that it
             ' is a number.
-            .InputControlType = structures.InputControlTypeEnum.TypeTextbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -89,7 +89,7 @@ Module WINS_Server_Set_PeriodicDBChecking
             .Index = 4
             .NameText = "Start"
             .Switch = "start="
-            .InputControlType = structures.InputControlTypeEnum.TypeTextbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_

@@ -19,7 +19,7 @@ Module WINS_Server_Set_PullParameters
             .Index = 0
             .NameText = "State"
             .Switch = "state="
-            .InputControlType = structures.InputControlTypeEnum.TypeCombobox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .QuoteIfSpace = True
             ' Only State is marked required here. StartUp, Start, Interval and Retry are optional.
             .IsRequired = True
@@ -45,7 +45,7 @@ Module WINS_Server_Set_PullParameters
             ' The switch text "strtup=" is written out as it stands. "StartUp" is only the name
             ' shown in the list.
             .Switch = "strtup="
-            .InputControlType = structures.InputControlTypeEnum.TypeCombobox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .QuoteIfSpace = True
             With .ComboBoxItems
                 .Count = 2
@@ -66,7 +66,7 @@ Module WINS_Server_Set_PullParameters
             .NameText = "Start"
             .Switch = "start="
             ' Start, Interval and Retry are free text. Nothing here checks their form.
-            .InputControlType = structures.InputControlTypeEnum.TypeTextbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -77,7 +77,7 @@ Module WINS_Server_Set_PullParameters
             .Index = 3
             .NameText = "Interval"
             .Switch = "interval="
-            .InputControlType = structures.InputControlTypeEnum.TypeTextbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -88,7 +88,7 @@ Module WINS_Server_Set_PullParameters
             .Index = 4
             .NameText = "Retry"
             .Switch = "retry="
-            .InputControlType = structures.InputControlTypeEnum.TypeTextbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_

@@ -18,7 +18,7 @@ Module WINS_Server_Set_PullPartnerConfig
             .Index = 0
             .NameText = "State"
             .Switch = "state="
-            .InputControlType = structures.InputControlTypeEnum.TypeCombobox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .QuoteIfSpace = True
             ' State is not marked required here, unlike the server entry. Its choices write "0" or
             ' "1".
@@ -40,7 +40,7 @@ Module WINS_Server_Set_PullPartnerConfig
             .Index = 1
             .NameText = "ServerName/IP"
             .Switch = "server="
-            .InputControlType = structures.InputControlTypeEnum.TypeTextbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             ' The server entry is the only one marked required. It takes a name or an address as
             ' typed text.
@@ -55,7 +55,7 @@ Module WINS_Server_Set_PullPartnerConfig
             .NameText = "Start"
             .Switch = "start="
             ' Start and Interval are free text. Nothing here checks their form.
-            .InputControlType = structures.InputControlTypeEnum.TypeTextbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -66,7 +66,7 @@ Module WINS_Server_Set_PullPartnerConfig
             .Index = 3
             .NameText = "Interval"
             .Switch = "interval="
-            .InputControlType = structures.InputControlTypeEnum.TypeTextbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_

@@ -18,7 +18,7 @@ Module WINS_Server_Set_PushParameters
             .Index = 0
             .NameText = "State"
             .Switch = "state="
-            .InputControlType = structures.InputControlTypeEnum.TypeCombobox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .QuoteIfSpace = True
             ' State is the only entry marked required in this list.
             .IsRequired = True
@@ -41,7 +41,7 @@ Module WINS_Server_Set_PushParameters
             .NameText = "StartUp"
             ' "strtup=" is written out as it stands, the same as in the pull parameters list.
             .Switch = "strtup="
-            .InputControlType = structures.InputControlTypeEnum.TypeCombobox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .QuoteIfSpace = True
             With .ComboBoxItems
                 .Count = 2
@@ -61,7 +61,7 @@ Module WINS_Server_Set_PushParameters
             .Index = 2
             .NameText = "AddChange"
             .Switch = "addchange="
-            .InputControlType = structures.InputControlTypeEnum.TypeCombobox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .QuoteIfSpace = True
             With .ComboBoxItems
                 .Count = 2
@@ -84,7 +84,7 @@ Module WINS_Server_Set_PushParameters
             .NameText = "Update"
             .Switch = "update="
             ' Update is free text. Nothing here checks its form.
-            .InputControlType = structures.InputControlTypeEnum.TypeTextbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_

@@ -18,7 +18,7 @@ Module WINS_Server_Set_PushPartnerConfig
             .Index = 0
             .NameText = "State"
             .Switch = "state="
-            .InputControlType = structures.InputControlTypeEnum.TypeCombobox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .QuoteIfSpace = True
             ' State is optional here. Its choices write "0" or "1" after "state=".
             With .ComboBoxItems
@@ -39,7 +39,7 @@ Module WINS_Server_Set_PushPartnerConfig
             .Index = 1
             .NameText = "ServerName/IP"
             .Switch = "server="
-            .InputControlType = structures.InputControlTypeEnum.TypeTextbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             ' The server entry is the only one marked required. It takes a name or an address as
             ' text.
@@ -53,7 +53,7 @@ Module WINS_Server_Set_PushPartnerConfig
             .Index = 2
             .NameText = "Update"
             .Switch = "update="
-            .InputControlType = structures.InputControlTypeEnum.TypeTextbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_

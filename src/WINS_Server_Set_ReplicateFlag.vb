@@ -18,7 +18,7 @@ Module WINS_Server_Set_ReplicateFlag
             .Index = 0
             .NameText = "State"
             .Switch = "state="
-            .InputControlType = structures.InputControlTypeEnum.TypeCombobox
+            .InputControlType = InputControlTypeEnum.ComboBox
             .QuoteIfSpace = True
             .IsRequired = True
             ' "0" turns replication off and "1" turns it on. Neither choice is labelled default.

@@ -19,7 +19,7 @@ Module WINS_Server_Set_StartVersion
             .NameText = "Version"
             .Switch = "version="
             ' The version is typed as free text. Nothing here checks its form.
-            .InputControlType = structures.InputControlTypeEnum.TypeTextbox
+            .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True

@@ -17,7 +17,7 @@ Module _Bootcfg_System_Shared_Switch
 
       Form1.MyListviewItemStruct.SharedItems.Item(10).SharedItemIndex = 10
 
-      Form1.MyListviewItemStruct.SharedItems.Item(10).InputControlType = Form1.EnumInputControlTypes.TextBox
+      Form1.MyListviewItemStruct.SharedItems.Item(10).InputControlType = InputControlTypeEnum.TextBox
 
       Form1.MyListviewItemStruct.SharedItems.Item(10).PermanentBgColor = structures.GlobalItemGroup_3_BackgroundColoR_
 

@@ -16,7 +16,7 @@ Module _Bootcfg_User_Shared_Switch
 
       Form1.MyListviewItemStruct.SharedItems.Item(11).SharedItemIndex = 11
 
-      Form1.MyListviewItemStruct.SharedItems.Item(11).InputControlType = Form1.EnumInputControlTypes.TextBox
+      Form1.MyListviewItemStruct.SharedItems.Item(11).InputControlType = InputControlTypeEnum.TextBox
 
       Form1.MyListviewItemStruct.SharedItems.Item(11).PermanentBgColor = structures.GlobalItemGroup_3_BackgroundColoR_
 

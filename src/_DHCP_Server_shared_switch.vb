@@ -3,6 +3,10 @@ Option Strict Off
 Option Explicit On
 Module _DHCP_Server_shared_switch
 
+    Private Enum SharedItemIndexes
+        shared_switch_server = 1
+    End Enum
+
 #Region "Shared switches"
 
     ''' <summary>
@@ -25,7 +29,7 @@ Module _DHCP_Server_shared_switch
 
                 .SharedItemIndex = SharedItemIndexes.shared_switch_server
 
-                .InputControlType = structures.MyControlType.Textbox
+                .InputControlType = InputControlTypeEnum.TextBox
                 ' A server name containing a space is marked to be quoted.
                 .QuoteIfSpace = True
                 .PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_

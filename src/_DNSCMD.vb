@@ -42,7 +42,7 @@ Module DNSCMDZoneReSetMasters
             With ItemsData.Item(1)
                 .Index = 1
                 .NameText = "ZoneName"
-                .InputControlType = structures.TextInputType
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -56,7 +56,7 @@ Module DNSCMDZoneReSetMasters
             With .Item(2)
                 .Index = 2
                 .NameText = "Local"
-                .InputControlType = structures.CheckBoxInputType
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .Switch = "/local"
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 7
@@ -68,7 +68,7 @@ Module DNSCMDZoneReSetMasters
                 ' No Switch is set, so this field has no switch text of its own. One field
                 ' takes one or more server addresses.
                 .NameText = "ServerIP(s)"
-                .InputControlType = structures.TextInputType
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 8
             End With
@@ -135,7 +135,7 @@ Module DNSCMDZoneResetScavengeServers
             With .Item(1)
                 .Index = 1
                 .NameText = "ZoneName"
-                .InputControlType = structures.TextInputType
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -147,7 +147,7 @@ Module DNSCMDZoneResetScavengeServers
             With .Item(2)
                 .Index = 2
                 .NameText = "ServerIP(s)"
-                .InputControlType = structures.TextInputType
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 7
             End With
@@ -210,7 +210,7 @@ Module DNSCMDZoneResetSecondaries
             With .Item(1)
                 .Index = 1
                 .NameText = "ZoneName"
-                .InputControlType = structures.TextInputType
+                .InputControlType = InputControlTypeEnum.TextBox
                 .IsRequired = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 6
@@ -220,7 +220,7 @@ Module DNSCMDZoneResetSecondaries
             With .Item(2)
                 .Index = 2
                 .NameText = "Security"
-                .InputControlType = structures.ComboBoxType
+                .InputControlType = InputControlTypeEnum.ComboBox
 
                 With .ComboBoxItems
                     .Count = 4
@@ -254,7 +254,7 @@ Module DNSCMDZoneResetSecondaries
             With .Item(3)
                 .Index = 3
                 .NameText = "SecondaryIPAddress(es)"
-                .InputControlType = structures.TextInputType
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 8
             End With
@@ -264,7 +264,7 @@ Module DNSCMDZoneResetSecondaries
             With .Item(4)
                 .Index = 4
                 .NameText = "Notify"
-                .InputControlType = structures.ComboBoxType
+                .InputControlType = InputControlTypeEnum.ComboBox
 
                 With .ComboBoxItems
                     .Count = 3
@@ -291,7 +291,7 @@ Module DNSCMDZoneResetSecondaries
             With .Item(5)
                 .Index = 5
                 .NameText = "NotifyIPAddress(es)"
-                .InputControlType = structures.TextInputType
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 10
             End With
@@ -352,7 +352,7 @@ Module DNSCMDZoneResetType
             With .Item(1)
                 .Index = 1
                 .NameText = "ZoneName"
-                .InputControlType = structures.TextInputType
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -364,7 +364,7 @@ Module DNSCMDZoneResetType
 
                 .Index = 2
                 .NameText = "ZoneType"
-                .InputControlType = structures.ComboBoxType
+                .InputControlType = InputControlTypeEnum.ComboBox
 
                 'attach the items of the combobox
                 With .ComboBoxItems
@@ -412,7 +412,7 @@ Module DNSCMDZoneResetType
 
                 .Index = 3
                 .NameText = "MasterIPAddress(es)"
-                .InputControlType = structures.TextInputType
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 8
             End With
@@ -424,9 +424,9 @@ Module DNSCMDZoneResetType
                 ' This text item has its own switch, /file. It offers a save-file dialog so
                 ' the path can be picked rather than typed.
                 .Switch = "/file"
-                .InputControlType = structures.TextInputType
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
-                .BrowseDialogType = structures.SaveFile
+                .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 9
             End With
@@ -436,7 +436,7 @@ Module DNSCMDZoneResetType
             With .Item(5)
                 .Index = 5
                 .NameText = "OverwriteOptions"
-                .InputControlType = structures.ComboBoxType
+                .InputControlType = InputControlTypeEnum.ComboBox
 
                 'attach the ComboBoxItems to the Item
                 With .ComboBoxItems
@@ -555,7 +555,7 @@ Module DNSCMDZoneResume
             With .Item(1)
                 .Index = 1
                 .NameText = "ZoneName"
-                .InputControlType = structures.TextInputType
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -620,7 +620,7 @@ Module DNSCMDZoneUpdateFromDS
             With .Item(1)
                 .Index = 1
                 .NameText = "ZoneName"
-                .InputControlType = structures.TextInputType
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -683,7 +683,7 @@ Module DNSCMDZoneWriteBack
             With .Item(1)
                 .Index = 1
                 .NameText = "ZoneName"
-                .InputControlType = structures.TextInputType
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_

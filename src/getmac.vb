@@ -33,7 +33,7 @@ Module GetMAC
                 ' /S, /U and /P share background group 1 as connection options. The output
                 ' options below use group 2 and the file target uses group 3.
                 .Switch = "/S"
-                .InputControlType = structures.TextInputType
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 2
             End With
@@ -43,7 +43,7 @@ Module GetMAC
                 .Index = 1
                 .NameText = "User"
                 .Switch = "/U"
-                .InputControlType = structures.TextInputType
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 3
             End With
@@ -53,7 +53,7 @@ Module GetMAC
                 .Index = 2
                 .NameText = "Password"
                 .Switch = "/P"
-                .InputControlType = structures.TextInputType
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 4
             End With
@@ -63,7 +63,7 @@ Module GetMAC
                 .Index = 3
                 .NameText = "OutputFormat"
                 .Switch = "/FO"
-                .InputControlType = structures.ComboBoxType
+                .InputControlType = InputControlTypeEnum.ComboBox
 
                 'attach the ComboBoxItems to the Item
                 With .ComboBoxItems
@@ -96,7 +96,7 @@ Module GetMAC
                 .Index = 4
                 .NameText = "NoColumnHeader"
                 .Switch = "/NH"
-                .InputControlType = structures.CheckBoxInputType
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
                 .SyntaxID = 6
             End With
@@ -106,7 +106,7 @@ Module GetMAC
                 .Index = 5
                 .NameText = "VerboseOutput"
                 .Switch = "/V"
-                .InputControlType = structures.CheckBoxInputType
+                .InputControlType = InputControlTypeEnum.CheckBox
                 .PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
                 .SyntaxID = 7
             End With
@@ -118,8 +118,8 @@ Module GetMAC
                 ' ">" is the command shell redirection operator, not a getmac switch.
                 ' QuoteIfSpace keeps a path with spaces as one target.
                 .Switch = ">"
-                .InputControlType = structures.TextInputType
-                .BrowseDialogType = structures.SaveFile
+                .InputControlType = InputControlTypeEnum.TextBox
+                .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
                 .QuoteIfSpace = True
                 .PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_
                 .SyntaxID = 8

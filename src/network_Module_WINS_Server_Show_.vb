@@ -38,7 +38,7 @@ Module WINS_Server_Show_Database
                 ' entered value onto it, so typing a server list gives servers= followed by
                 ' that text.
                 .Switch = "servers="
-                .InputControlType = MyInputControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
                 ' A value that contains spaces is wrapped in quotes so it stays a single
@@ -56,7 +56,7 @@ Module WINS_Server_Show_Database
                 .Index = 1
                 .NameText = "RecordType"
                 .Switch = "rectype="
-                .InputControlType = MyInputControlTypeEnum.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .QuoteIfSpace = True
                 ' Count 3 pairs with ReDim .ComboBoxItems.Item(2). NameText is the label the
                 ' user sees and Switch is the value written, so choosing Static gives
@@ -78,7 +78,7 @@ Module WINS_Server_Show_Database
                 .Index = 2
                 .NameText = "RecordCount"
                 .Switch = "count="
-                .InputControlType = MyInputControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -89,7 +89,7 @@ Module WINS_Server_Show_Database
                 .Index = 3
                 .NameText = "Start"
                 .Switch = "start="
-                .InputControlType = MyInputControlTypeEnum.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .QuoteIfSpace = True
                 .ComboBoxItems.Count = 2
                 ReDim .ComboBoxItems.Item(1)
@@ -108,7 +108,7 @@ Module WINS_Server_Show_Database
                 .Index = 4
                 .NameText = "EndChar"
                 .Switch = "endchar="
-                .InputControlType = MyInputControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -119,11 +119,11 @@ Module WINS_Server_Show_Database
                 .Index = 5
                 .NameText = "File"
                 .Switch = "file="
-                .InputControlType = MyInputControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 ' A save dialog is used because this names a file to be written rather than
                 ' one that is read.
-                .BrowseDialogType = MyBrowseDialogTypeEnum.SaveFileDialog
+                .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 11
@@ -170,7 +170,7 @@ Module WINS_Server_Show_Name
                 .Index = 0
                 .NameText = "RecordName"
                 .Switch = "name="
-                .InputControlType = MyInputControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
                 .QuoteIfSpace = True
@@ -183,7 +183,7 @@ Module WINS_Server_Show_Name
                 .Index = 1
                 .NameText = "EndChar"
                 .Switch = "endchar="
-                .InputControlType = MyInputControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -194,7 +194,7 @@ Module WINS_Server_Show_Name
                 .Index = 2
                 .NameText = "ScopeName"
                 .Switch = "scope="
-                .InputControlType = MyInputControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
                 .QuoteIfSpace = True
@@ -238,7 +238,7 @@ Module WINS_Server_Show_Partner
                 .Index = 0
                 .NameText = "PartnerType"
                 .Switch = "type="
-                .InputControlType = MyInputControlTypeEnum.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .QuoteIfSpace = True
                 ' Count 4 pairs with ReDim .ComboBoxItems.Item(3). The values 0 to 3 follow
                 ' list order, so an entry's position equals its value; choosing Push/Pull
@@ -299,7 +299,7 @@ Module WINS_Server_Show_PullPartnerConfig
                 .Index = 0
                 .NameText = "ServerName/IP"
                 .Switch = "server="
-                .InputControlType = MyInputControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 ' The command is built around this server, so it is marked required.
                 .IsRequired = True
@@ -348,7 +348,7 @@ Module WINS_Server_Show_PushPartnerConfig
                 .Index = 0
                 .NameText = "ServerName/IP"
                 .Switch = "server="
-                .InputControlType = MyInputControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
@@ -395,7 +395,7 @@ Module WINS_Server_Show_RecByVersion
                 .Index = 0
                 .NameText = "ServerIP"
                 .Switch = "server="
-                .InputControlType = MyInputControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 ' The server IP is the only required value in this list.
                 .IsRequired = True
@@ -410,7 +410,7 @@ Module WINS_Server_Show_RecByVersion
                 ' The version bounds are free text boxes. Nothing here checks that they are
                 ' numbers or that the maximum is at least the minimum.
                 .Switch = "maxver="
-                .InputControlType = MyInputControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
                 .QuoteIfSpace = True
@@ -421,7 +421,7 @@ Module WINS_Server_Show_RecByVersion
                 .Index = 2
                 .NameText = "MinVersions"
                 .Switch = "minver="
-                .InputControlType = MyInputControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
                 .QuoteIfSpace = True
@@ -432,7 +432,7 @@ Module WINS_Server_Show_RecByVersion
                 .Index = 3
                 .NameText = "RecordName"
                 .Switch = "name="
-                .InputControlType = MyInputControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -443,7 +443,7 @@ Module WINS_Server_Show_RecByVersion
                 .Index = 4
                 .NameText = "EndChar"
                 .Switch = "endchar="
-                .InputControlType = MyInputControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -454,7 +454,7 @@ Module WINS_Server_Show_RecByVersion
                 .Index = 5
                 .NameText = "Case"
                 .Switch = "case="
-                .InputControlType = MyInputControlTypeEnum.ComboBox
+                .InputControlType = InputControlTypeEnum.ComboBox
                 .QuoteIfSpace = True
                 ' Count 2 pairs with ReDim .ComboBoxItems.Item(1). Choosing the case-sensitive
                 ' entry gives case=1.
@@ -508,7 +508,7 @@ Module WINS_Server_Show_RecordCount
                 .Index = 0
                 .NameText = "ServerIP"
                 .Switch = "server="
-                .InputControlType = MyInputControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .QuoteIfSpace = True
                 ' The server IP is the only required value in this list.
                 .IsRequired = True
@@ -521,7 +521,7 @@ Module WINS_Server_Show_RecordCount
                 .Index = 1
                 .NameText = "MaxVersions"
                 .Switch = "maxver="
-                .InputControlType = MyInputControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
                 .QuoteIfSpace = True
@@ -532,7 +532,7 @@ Module WINS_Server_Show_RecordCount
                 .Index = 2
                 .NameText = "MinVersions"
                 .Switch = "minver="
-                .InputControlType = MyInputControlTypeEnum.TextBox
+                .InputControlType = InputControlTypeEnum.TextBox
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .ConcatenateTextValueToPrevText = True
                 .QuoteIfSpace = True
