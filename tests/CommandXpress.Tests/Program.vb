@@ -23,4 +23,49 @@ Module Program
         Return form_
     End Function
 
+    ' Opens a command as a user does: the category from the Commands menu, then each named item
+    ' of lists 1 to 6 in turn, down to the options list.
+    Sub OpenCommand(ByVal form_ As Form1, ByVal category_ As String, ByVal ParamArray path_() As String)
+        Dim lists_ As ListView() = {form_.CommandsListView1, form_.CommandsListView2, form_.CommandsListView3, _
+            form_.CommandsListView4, form_.CommandsListView5, form_.CommandsListView6}
+        For Each menu_ As MenuItem In form_.MenuItem2.MenuItems
+            If menu_.Text = category_ Then menu_.PerformClick()
+        Next
+        For i As Integer = 0 To path_.Length - 1
+            OptionItem(lists_(i), path_(i)).Selected = True
+        Next
+    End Sub
+
+    ' The item of a list shown under the given name (check-box items carry a "<--" mark).
+    Function OptionItem(ByVal list_ As ListView, ByVal name_ As String) As ListViewItem
+        For Each item_ As ListViewItem In list_.Items
+            If item_.Text = name_ OrElse item_.Text = "<--" & name_ Then Return item_
+        Next
+        Throw New ArgumentException(name_ & " is not in the list")
+    End Function
+
+    ' Gives an option its value as a user does: selects it, then types the text, chooses the
+    ' drop-down entry, or ticks its check box.
+    Sub SetText(ByVal form_ As Form1, ByVal name_ As String, ByVal text_ As String)
+        OptionItem(form_.LastCommandsListView, name_).Selected = True
+        TypeText(form_.MultiInputText, text_)
+    End Sub
+
+    ' Types into a text box as a key does: its KeyDown, the new text, then its KeyUp.
+    Sub TypeText(ByVal box_ As Control, ByVal text_ As String)
+        Dim flags_ As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        GetType(Control).GetMethod("OnKeyDown", flags_).Invoke(box_, {New KeyEventArgs(Keys.A)})
+        box_.Text = text_
+        GetType(Control).GetMethod("OnKeyUp", flags_).Invoke(box_, {New KeyEventArgs(Keys.A)})
+    End Sub
+
+    Sub Choose(ByVal form_ As Form1, ByVal name_ As String, ByVal entry_ As String)
+        OptionItem(form_.LastCommandsListView, name_).Selected = True
+        form_.DataGridComboBox1.SelectedIndex = form_.DataGridComboBox1.Items.IndexOf(entry_)
+    End Sub
+
+    Sub Tick(ByVal form_ As Form1, ByVal name_ As String)
+        OptionItem(form_.LastCommandsListView, name_).Checked = True
+    End Sub
+
 End Module
