@@ -431,9 +431,8 @@ Partial Public Class Form1
                         If pos_ > 0 And Strings.Left(currentMyListviewItemTreE_(P_).Item(I_).SubListviewItems.Item(J_).Switch, scmd.Length) = scmd Then
                             ' The resume point is both a branch and a sub-item offset. For
                             ' example, a match at branch 3, sub-item 5 makes the next search start
-                            ' at branch 4, with that first branch's sub-items scanned from index
-                            ' 6.
-                            LastBranchNo_ = I_ + 1
+                            ' at branch 3, with its sub-items scanned from index 6.
+                            LastBranchNo_ = I_
                             LastComIndex_ = J_ + 1
                             LastTreeIndex_ = P_
                             LastSearchString_ = scmd
