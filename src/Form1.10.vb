@@ -296,10 +296,10 @@ Partial Public Class Form1
     End Sub
     'Procedure: Called in the event of a NORMAL double-click, keyup, or other selection that will execute the command in the history listview.
     Public Function ExecuteCMDForHistoryListview() As Integer
-        'Cancel the history capture, otherwise everything in the listview will be added to it.
-        globalCaptureHistorY_ = False
         'If only one item is selected then it's OK to execute the command selected
         If HistoryListView.SelectedIndices.Count = 1 Then
+            'Cancel the history capture, otherwise everything in the listview will be added to it.
+            globalCaptureHistorY_ = False
             globalFalseReturnPresS_ = False
             ' Only a single selected history entry is executed, and its text is trimmed first.
             ExecuteCMD(Trim(HistoryListView.SelectedItems(0).Text), False)

@@ -470,6 +470,8 @@ Partial Public Class Form1
         globalFalseReturnPresS_ = False
         globalCaptureHistorY_ = False
         ExecuteCMD(OpenFileDialog1.FileName, False)
+        ' With no file chosen ExecuteCMD captures nothing, so capture is switched back on here.
+        globalCaptureHistorY_ = True
         ' Reset clears FileName and the other dialog settings, so the next open starts empty.
         OpenFileDialog1.Reset()
     End Sub

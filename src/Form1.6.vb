@@ -694,6 +694,9 @@ Partial Public Class Form1
             ' The command is built in a separate box and its RTF is copied over once. The returned
             ' plain text starts with a space unless the first part is concatenated text.
             .Rtf = temporaryrtbox_.Rtf
+            ' Mono raises no TextChanged when Rtf is set, so the Execute, Paste and Copy states are
+            ' set here as well.
+            CommandBox_TextChanged(commandTextBoX_, EventArgs.Empty)
 
         End With
         ColourFormatToCommandTextBox = temporaryrtbox_.Text
