@@ -4,11 +4,6 @@ Imports CommandXpress
 ' and prompt buttons (12), then the rules they rest on: the history capture and the SendKeys text.
 Public Class ExecuteTests
 
-    ' Raises a control's event as the mouse or a key does, through its On... method.
-    Private Sub Raise(ByVal control_ As Control, ByVal name_ As String, ByVal e_ As EventArgs)
-        GetType(Control).GetMethod(name_, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control_, {e_})
-    End Sub
-
     Private Function Runs(ByVal form_ As Form1) As Integer
         Return CInt(form_.TotalExecutionsStatus.Text)
     End Function

@@ -53,10 +53,14 @@ Module Program
 
     ' Types into a text box as a key does: its KeyDown, the new text, then its KeyUp.
     Sub TypeText(ByVal box_ As Control, ByVal text_ As String)
-        Dim flags_ As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-        GetType(Control).GetMethod("OnKeyDown", flags_).Invoke(box_, {New KeyEventArgs(Keys.A)})
+        Raise(box_, "OnKeyDown", New KeyEventArgs(Keys.A))
         box_.Text = text_
-        GetType(Control).GetMethod("OnKeyUp", flags_).Invoke(box_, {New KeyEventArgs(Keys.A)})
+        Raise(box_, "OnKeyUp", New KeyEventArgs(Keys.A))
+    End Sub
+
+    ' Raises a control's event as the mouse, a key or the window manager does, through its On... method.
+    Sub Raise(ByVal control_ As Control, ByVal name_ As String, ByVal e_ As EventArgs)
+        control_.GetType().GetMethod(name_, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control_, {e_})
     End Sub
 
     Sub Choose(ByVal form_ As Form1, ByVal name_ As String, ByVal entry_ As String)

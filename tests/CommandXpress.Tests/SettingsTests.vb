@@ -20,10 +20,6 @@ Public Class SettingsTests
         Raise(form_, "OnActivated", EventArgs.Empty)
     End Sub
 
-    Private Sub Raise(ByVal control_ As Control, ByVal event_ As String, ByVal e As EventArgs)
-        control_.GetType().GetMethod(event_, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control_, {e})
-    End Sub
-
     ' Clicks a menu item and acts as the user on the windows it opens: a message box shown is read
     ' and closed, else the next step is taken, one a tick.
     Private Function Click(ByVal menu_ As MenuItem, ByVal ParamArray steps_() As Action) As String
