@@ -8,6 +8,13 @@ Public Class ExecuteTests
         Return CInt(form_.TotalExecutionsStatus.Text)
     End Function
 
+    ' The last line that the prompt Form1 started was given (the stand-in prompt's file, named by
+    ' its process id).
+    Private Function PromptLine(ByVal form_ As Form1) As String
+        Dim prompt_ As Process = CType(GetType(Form1).GetField("procesS_", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(form_), Process)
+        Return IO.File.ReadAllLines(IO.Path.Combine(IO.Path.GetTempPath(), "cmd-" & prompt_.Id)).Last()
+    End Function
+
     ' Answers the file dialog that File > Execute script/batchfile opens: Open on a script in a
     ' folder of its own, or Cancel with no file named.
     Private Sub RunScript(ByVal form_ As Form1, ByVal button_ As String)
@@ -35,6 +42,7 @@ Public Class ExecuteTests
         Tick(form_, "VerboseOutput")
         form_.ExecuteCommandButton.PerformClick()
         Assert.Equal("Getmac /V", form_.HistoryListView.Items(0).Text.Trim())
+        Assert.Equal("Getmac /V", PromptLine(form_))
         Assert.Equal(runs_ + 1, Runs(form_))
         Assert.Equal(runs_ + 1, Global.CommandXpress.My.MySettings.Default.TotalExecutions)
         Raise(form_.CommandBox, "OnKeyUp", New KeyEventArgs(Keys.Enter))
