@@ -231,6 +231,8 @@ Partial Public Class Form1
         Me.CommandSearchTextBox.Margin = New System.Windows.Forms.Padding(1, 0, 20, 0)
         Me.CommandSearchTextBox.Name = "CommandSearchTextBox"
         Me.CommandSearchTextBox.Size = New System.Drawing.Size(125, 25)
+        'Mono lays a ToolStripTextBox out at its TextBox's preferred width, which it gives as 0
+        Me.CommandSearchTextBox.TextBox.MinimumSize = New System.Drawing.Size(125, 0)
         Me.CommandSearchTextBox.ToolTipText = "Provide root of command to find"
         '
         'ExecuteCommandButton
@@ -521,6 +523,8 @@ Partial Public Class Form1
         Me.MultiInputText.AutoCompleteMode = System.Windows.Forms.AutoCompleteMode.Suggest
         Me.MultiInputText.AutoCompleteSource = System.Windows.Forms.AutoCompleteSource.CustomSource
         Me.MultiInputText.ContextMenuStrip = Me.MultiInputTextContextMenuStrip
+        'Mono's TextBox shows its own menu instead of the ContextMenuStrip while it has a ContextMenu
+        Me.MultiInputText.ContextMenu = Nothing
         Me.MultiInputText.Location = New System.Drawing.Point(4, 9)
         Me.MultiInputText.Name = "MultiInputText"
         Me.MultiInputText.Size = New System.Drawing.Size(214, 20)
