@@ -11,8 +11,7 @@ Public Class ExecuteTests
     ' The last line that the prompt Form1 started was given (the stand-in prompt's file, named by
     ' its process id).
     Private Function PromptLine(ByVal form_ As Form1) As String
-        Dim prompt_ As Process = CType(GetType(Form1).GetField("procesS_", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(form_), Process)
-        Return IO.File.ReadAllLines(IO.Path.Combine(IO.Path.GetTempPath(), "cmd-" & prompt_.Id)).Last()
+        Return IO.File.ReadAllLines(IO.Path.Combine(IO.Path.GetTempPath(), "cmd-" & Prompt(form_).Id)).Last()
     End Function
 
     ' Answers the file dialog that File > Execute script/batchfile opens: Open on a script in a

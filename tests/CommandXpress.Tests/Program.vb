@@ -58,6 +58,11 @@ Module Program
         Raise(box_, "OnKeyUp", New KeyEventArgs(Keys.A))
     End Sub
 
+    ' The prompt the main window started.
+    Function Prompt(ByVal form_ As Form1) As Process
+        Return CType(GetType(Form1).GetField("procesS_", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(form_), Process)
+    End Function
+
     ' Raises a control's event as the mouse, a key or the window manager does, through its On... method.
     Sub Raise(ByVal control_ As Control, ByVal name_ As String, ByVal e_ As EventArgs)
         control_.GetType().GetMethod(name_, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control_, {e_})

@@ -53,11 +53,6 @@ Public Class SettingsTests
         Next
     End Sub
 
-    ' The prompt the main window started.
-    Private Function Prompt() As Process
-        Return CType(GetType(Form1).GetField("procesS_", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form_), Process)
-    End Function
-
     Private Function Preferences() As PreferencesWindow
         Return Application.OpenForms.OfType(Of PreferencesWindow)().Single()
     End Function
@@ -104,7 +99,7 @@ Public Class SettingsTests
     <Fact>
     Public Sub RunAsAsksForBothRestartsThePromptAndFallsBackWhenTheStartFails()
         Start()
-        Dim login_ As LoginForm1 = Nothing, open_ As New List(Of Boolean), first_ As Integer = Prompt().Id
+        Dim login_ As LoginForm1 = Nothing, open_ As New List(Of Boolean), first_ As Integer = Prompt(form_).Id
         Assert.Equal("Please provide a user name|Please provide a password", Click(form_.MenuItem10,
             Sub() login_ = Application.OpenForms.OfType(Of LoginForm1)().Single(),
             Sub() login_.OK.PerformClick(),
@@ -116,8 +111,8 @@ Public Class SettingsTests
             Sub() login_.OK.PerformClick()))
         Assert.Equal({True, True}, open_)
         Assert.Equal("nobody", form_.CurrentUserStatusBox.Text)
-        Assert.Equal("nobody", Prompt().StartInfo.UserName)
-        Assert.NotEqual(first_, Prompt().Id)
+        Assert.Equal("nobody", Prompt(form_).StartInfo.UserName)
+        Assert.NotEqual(first_, Prompt(form_).Id)
         ' A start that fails (here: no prompt where windir points) gives its message, and the
         ' prompt starts again under the earlier user.
         Dim windir_ As String = Environment.GetEnvironmentVariable("windir")
@@ -128,8 +123,8 @@ Public Class SettingsTests
             Sub() login_.PasswordTextBox.Text = "x",
             Sub() login_.OK.PerformClick()))
         Assert.Equal("nobody", form_.CurrentUserStatusBox.Text)
-        Assert.Equal("nobody", Prompt().StartInfo.UserName)
-        Assert.False(Prompt().HasExited)
+        Assert.Equal("nobody", Prompt(form_).StartInfo.UserName)
+        Assert.False(Prompt(form_).HasExited)
     End Sub
 
     <Fact>
@@ -194,7 +189,7 @@ Public Class SettingsTests
         form_.MenuItem6.PerformClick()
         Assert.True(form_.IsDisposed)
         Assert.Equal(480, Settings.Default.FormHeight)
-        Assert.True(Prompt().WaitForExit(5000))
+        Assert.True(Prompt(form_).WaitForExit(5000))
     End Sub
 
 End Class
