@@ -67,7 +67,7 @@ Module ChkNTFS
 
             'ExcludeDrive
             Dim ExcludeDrive As New Form1.MyListviewItemStruct
-            With InitiationCountdownTime
+            With ExcludeDrive
                 .Index = 3
                 .NameText = "ExcludeDrive"
                 .Switch = "/x"
@@ -76,7 +76,7 @@ Module ChkNTFS
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 2
             End With
-            .Item(3) = InitiationCountdownTime
+            .Item(3) = ExcludeDrive
 
             'CheckAtBoot
             Dim CheckAtBoot As New Form1.MyListviewItemStruct
