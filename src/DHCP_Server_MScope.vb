@@ -37,7 +37,7 @@ Module DHCP_Server_MScope
       Item(6).SubListviewItems.Item(0).Switch = "add"
  NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
-      Item(6).SubListviewItems.Item(0).SyntaxID = CType(7, Short)
+      Item(6).SubListviewItems.Item(0).SyntaxID = CType(6, Short)
  ' Index repeats the slot number. Keep the two equal when inserting or reordering commands.
  NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
