@@ -49,7 +49,7 @@ Module DHCP_Server_Scope_Delete
 			.ITEm(5).NameText = "ResOptValue"
 			.ITEm(5).Switch = "reservedoptionvalue"
 			.ITEm(5).SyntaxID = 7
-			.ITEm(5).Index = 1
+			.ITEm(5).Index = 5
 			DHCP_Server_Scope_Delete_ReservedOptionValue.InitializeNetshDHCPServerScopeDeleteReservedOptionValueData()
 		End With
 
