@@ -14,12 +14,12 @@ With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListvie
     ' Upper bound 9 gives ten slots, 0 to 9. A new command needs a higher bound and the next free
     ' Index.
     .SubListviewItems.Item = New Form1.MyListviewItemStruct(9){}
-
-With .SubListviewItems.Item(0) 'add
     .SubListviewItems.Count = 10
     .SubListviewItems.ExtractDataOfSelectedItemOnly = True
     .SubListviewItems.CurrentlySelectedItem = -1
     .SubListviewItems.ParentName = "Netsh DHCP Server"
+
+With .SubListviewItems.Item(0) 'add
     .NameText = "Add"
     .Switch = "add"
     .SyntaxID = 4
