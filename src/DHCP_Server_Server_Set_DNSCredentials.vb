@@ -46,7 +46,7 @@ Module DHCP_Server_Server_Set_DNSCredentials
             .Item(2).Index = 2
             .Item(2).NameText = "Password"
             .Item(2).InputControlType = InputControlTypeEnum.TextBox
-            .Item(2).IsRequired = True
+            .Item(2).IsRequired = False
             .Item(2).QuoteIfSpace = True
             .Item(2).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .Item(2).SyntaxID = 8
