@@ -430,8 +430,8 @@ Module DNSCMDConfigServer
         tempItem.ComboBoxItems.Item(0).Switch = "0x0"
 
 
-        tempItem.ComboBoxItems.Item(1).NameText = "0x10-Log queries."
-        tempItem.ComboBoxItems.Item(1).Switch = "0x10"
+        tempItem.ComboBoxItems.Item(1).NameText = "0x1-Log queries."
+        tempItem.ComboBoxItems.Item(1).Switch = "0x1"
 
         tempItem.ComboBoxItems.Item(2).NameText = "0x10-Log notifications."
         tempItem.ComboBoxItems.Item(2).Switch = "0x10"
