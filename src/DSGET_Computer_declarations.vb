@@ -18,7 +18,7 @@ Module DSGET_Computer_Declarations
             ' flags the other way round.
             .Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.IsEndOfBranch = False
             .Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.CurrentlySelectedItem = -1
-            .Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.ParentName = "DGET Computer"
+            .Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.ParentName = "DSGET Computer"
             ' ReDim without Preserve throws away any entries already in the array, so it has to
             ' run before the two Initialize calls. InitializeDSGETComputerMultiple writes into
             ' Item(1) of this same array, and that slot only exists after this line.
