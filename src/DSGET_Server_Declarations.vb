@@ -40,7 +40,7 @@ Module DSGET_Server_Declarations
         'Initialize Server DirPartitions Branch
         With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2)
             .NameText = "DirPartitions"
-            .Index = 1
+            .Index = 2
             'Store the Syntax ID for later retrieval of sytnax
             .SyntaxID = 3
         End With
