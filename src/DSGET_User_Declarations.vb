@@ -11,7 +11,7 @@ Module DSGET_User_Declarations
             .ExtractDataOfSelectedItemOnly = True
             .IsEndOfBranch = False
             .CurrentlySelectedItem = -1
-            .ParentName = "DGET User"
+            .ParentName = "DSGET User"
             ' Count = 2 matches the bound 1. The entries are filled in place rather than copied
             ' from a local, and both use SyntaxID 3.
             ReDim .Item(1)
