@@ -20,7 +20,7 @@ Module DSRM_Declarations
             .ExtractDataOfSelectedItemOnly = False
             .IsEndOfBranch = True
             .CurrentlySelectedItem = -1
-            .ParentName = "DSMOD computer"
+            .ParentName = "DSRM"
             ReDim .Item(11)
 
             ' Pos_DSRM is the next free slot. Every block sets Index from it and then advances it,
