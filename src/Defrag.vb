@@ -13,7 +13,7 @@ Module Defrag
             .ExtractDataOfSelectedItemOnly = False
             .IsEndOfBranch = True
             .CurrentlySelectedItem = -1
-            .ParentName = "Chkdsk"
+            .ParentName = "Defrag"
 
             Dim Volume As New Form1.MyListviewItemStruct
             With Volume
