@@ -308,6 +308,7 @@ Partial Public Class Form1
     Private Sub CopyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToolStripMenuItem.Click
         ' With no selection the whole command is copied, and the selection is dropped again so the
         ' box looks unchanged.
+        If MultiInputText.Focused = True Then Exit Sub
         If CommandBox.SelectionLength = 0 Then
             CommandBox.SelectAll()
             CommandBox.Copy()
@@ -464,14 +465,12 @@ Partial Public Class Form1
     End Sub
 
     Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         ' Both flags are set to False before each run from this menu, whatever earlier commands
         ' left in them.
         globalFalseReturnPresS_ = False
         globalCaptureHistorY_ = False
         ExecuteCMD(OpenFileDialog1.FileName, False)
-        ' With no file chosen ExecuteCMD captures nothing, so capture is switched back on here.
-        globalCaptureHistorY_ = True
         ' Reset clears FileName and the other dialog settings, so the next open starts empty.
         OpenFileDialog1.Reset()
     End Sub
