@@ -32,8 +32,8 @@ Partial Public Class Form1
         If firstCalL = True Then
             firstCalL = False
             Try
-                MultiInputText.AutoCompleteCustomSource = globalAutocompleteStorE_
                 globalAutocompleteStorE_ = My.Settings("AutoComplete")
+                MultiInputText.AutoCompleteCustomSource = globalAutocompleteStorE_
             Catch ex As Exception
             End Try
 
@@ -394,7 +394,11 @@ Partial Public Class Form1
 
         My.Settings.AutoCompleteEnabled = globalEnableAutocompletE_
         My.Settings.AutoQuotePadding = globalEnableAutoQuotePaddinG_
-        My.Settings.FormHeight = Me.Height
+        If WindowState = FormWindowState.Normal Then
+            My.Settings.FormHeight = Me.Height
+        Else
+            My.Settings.FormHeight = Me.RestoreBounds.Height
+        End If
 
     End Function
 
@@ -437,7 +441,7 @@ Partial Public Class Form1
                 End If
 
             Else
-                If Len(globalCurrentMyListviewItemsBrancH_.Item(x).PermanentBgColor.ToString()) > 0 Then
+                If Not globalCurrentMyListviewItemsBrancH_.Item(x).PermanentBgColor.IsEmpty Then
                     lastcommandslistview.Items(x).BackColor = globalCurrentMyListviewItemsBrancH_.Item(x).PermanentBgColor
 
                     lastcommandslistview.Items(x).ForeColor = Color.Black
@@ -469,13 +473,13 @@ Partial Public Class Form1
         If globalEnableAutocompletE_ Then
             ' New text is stored only if it is longer than one character, the box is visible, and
             ' it is not already in the list.
-            If Len(MultiInputText.Text) > 1 And MultiInputText.Visible = True And globalAutocompleteStorE_.Contains(MultiInputText.Text) = False Then
+            If Len(MultiInputText.Text) > 1 And MultiInputText.Visible = True And globalAutocompleteStorE_.Contains(Trim(MultiInputText.Text)) = False Then
 
 
                 globalAutocompleteStorE_.Insert(0, Trim(MultiInputText.Text))
 
-            ElseIf globalAutocompleteStorE_.Contains(MultiInputText.Text) = True And globalAutocompleteStorE_.IndexOf(MultiInputText.Text) <> 0 Then
-                globalAutocompleteStorE_.Remove(MultiInputText.Text)
+            ElseIf globalAutocompleteStorE_.Contains(Trim(MultiInputText.Text)) = True And globalAutocompleteStorE_.IndexOf(Trim(MultiInputText.Text)) <> 0 Then
+                globalAutocompleteStorE_.Remove(Trim(MultiInputText.Text))
 
                 globalAutocompleteStorE_.Insert(0, Trim(MultiInputText.Text))
 
