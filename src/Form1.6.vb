@@ -272,6 +272,9 @@ Partial Public Class Form1
                         AppActivate(procesS_.Id)
                     Catch errorE_ As Exception
                         MsgBox("CX could not create the command prompt window due to system error. Please try restarting CX and if that does not work, try restarting your system.", MsgBoxStyle.Critical)
+                        globalLoginFormEnterKeyDown_ = False
+                        globalFalseReturnPresS_ = True
+                        Exit Function
                     End Try
 
                     ' This test runs on the escaped text, so under Caps Lock it sees the
@@ -700,6 +703,7 @@ Partial Public Class Form1
 
         End With
         ColourFormatToCommandTextBox = temporaryrtbox_.Text
+        temporaryrtbox_.Dispose()
 
     End Function
     ''' <summary>
