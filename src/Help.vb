@@ -249,6 +249,8 @@ Module Help
             SyntaxID += 1
         End With
 
+        Attributes.Count = N + 1
+
         Return Attributes
 
     End Function
