@@ -59,6 +59,7 @@ Module IPConfig
         TempListviewItem.SyntaxID = 4
         InitializeIPConfigData.Item(2) = TempListviewItem
 
+        TempListviewItem = Nothing
         TempListviewItem.Index = 3
         TempListviewItem.NameText = "FlushDNS"
         TempListviewItem.Switch = "/flushdns"
