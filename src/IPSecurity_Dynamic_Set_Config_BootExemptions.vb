@@ -25,8 +25,8 @@ Module IPSecurity_Dynamic_Set_Config_BootExemptions
         Value.Index = 0
         Value.NameText = "Value"
         Value.Switch = "value="
-        ' This is free text. Unlike the boot mode and IKE logging values, QuoteIfSpace is left at
-        ' its default here.
+        ' This is free text. Like the boot mode and IKE logging values, QuoteIfSpace is set here.
+        Value.QuoteIfSpace = True
         Value.InputControlType = Form1.InputControlTypeEnum.TextBox
         Value.IsRequired = True
         Value.ConcatenateTextValueToPrevText = True
