@@ -11,7 +11,7 @@ Module IPSecurity_Dynamic_Show_MMPolicy
         MainListViewItemsEvent.ExtractDataOfSelectedItemOnly = False
         MainListViewItemsEvent.IsEndOfBranch = True
         MainListViewItemsEvent.CurrentlySelectedItem = -1
-        MainListViewItemsEvent.ParentName = "Netsh IPSecurity Dynamic Show MMFilter"
+        MainListViewItemsEvent.ParentName = "Netsh IPSecurity Dynamic Show MMPolicy"
 
         Dim aItem As New Form1.MyListviewItemStruct
         aItem.Index = 0
