@@ -48,7 +48,6 @@ Module IPSecurity_Static_Set_FilterAction
                 .Switch = "newname="
                 .InputControlType = 1
                 .QuoteIfSpace = True
-                .IsRequired = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 9
