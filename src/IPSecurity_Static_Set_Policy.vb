@@ -201,6 +201,7 @@ Public Function InitializeNetshIPSecurityStaticSetPolicyData() As Form1.MyListvi
     tmpListviewItem.Index = 11
     tmpListviewItem.NameText = "MMSecMethods"
     tmpListviewItem.Switch = "mmsecmethods="
+    tmpListviewItem.QuoteIfSpace = True
     tmpListviewItem.InputControlType = 1 'textbox 
     tmpListviewItem.ConcatenateTextValueToPrevText = True
     tmpListviewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
