@@ -14,7 +14,7 @@ Module IPv6_6to4_Dump
         InitializeNetshInterfaceIPv66to4DumpData.ExtractDataOfSelectedItemOnly = False
         InitializeNetshInterfaceIPv66to4DumpData.IsEndOfBranch = True
         InitializeNetshInterfaceIPv66to4DumpData.CurrentlySelectedItem = -1
-        InitializeNetshInterfaceIPv66to4DumpData.ParentName = "Netsh interface portproxy Dump"
+        InitializeNetshInterfaceIPv66to4DumpData.ParentName = "Netsh interface IPv6 6to4 Dump"
 
 
         With InitializeNetshInterfaceIPv66to4DumpData.Item(0)
