@@ -35,8 +35,8 @@ Module IPv6_IPv6_Add_Address
 
         With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(1)
             .Index = 1
-            .NameText = "LocalIPv4Addr"
-            ' The shown name is LocalIPv4Addr, but the value is written after "address=".
+            .NameText = "LocalIPv6Addr"
+            ' The shown name is LocalIPv6Addr, but the value is written after "address=".
             .Switch = "address="
             .InputControlType = Form1.InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
