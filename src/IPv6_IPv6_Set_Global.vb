@@ -45,7 +45,7 @@ Module IPv6_IPv6_Set_Global
                 .InputControlType = 1
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
-                .IsRequired = True
+                .IsRequired = False
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 8
             End With
