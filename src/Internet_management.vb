@@ -23,6 +23,7 @@ Module Internet_management
         InternetMgmtToolsVirtualListviewTrEE_.Item(0).SyntaxID = 1
         InternetMgmtToolsVirtualListviewTrEE_.Item(0).Index = 0
         InternetMgmtToolsVirtualListviewTrEE_.Item(0).SubListviewItems = InitializeIISData()
+        Return InternetMgmtToolsVirtualListviewTrEE_
 
     End Function
 
