@@ -22,7 +22,7 @@ Module LDIFDE
             .ExtractDataOfSelectedItemOnly = False
             .IsEndOfBranch = True
             .CurrentlySelectedItem = -1
-            .ParentName = "Net user"
+            .ParentName = "LDIFDE"
 
             ' Items 0 to 9 share colour group 1, items 10 to 17 group 3, items 18 to 20 group 2,
             ' and items 21 to 22 group 4. A new item takes the colour of the group it joins.
