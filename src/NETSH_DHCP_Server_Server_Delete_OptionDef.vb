@@ -35,6 +35,7 @@ With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListvie
     .NameText = "VendorClassName"
     .Switch = "vendor="
     .InputControlType = 1
+    .QuoteIfSpace = True
     .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
     .ConcatenateTextValueToPrevText = True
     .SyntaxID = 7
