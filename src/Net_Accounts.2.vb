@@ -32,7 +32,7 @@ Module Net_Accounts
             Dim lForcePeriod, lMaxPwAge, lMinPwAge, lMinPwlen, lUniquePw As New _
               Form1.MyListviewItemStruct
 
-            ' Caps each text box at five characters. The "none" keyword (4 characters) and a
+            ' Caps each text box but MaxPwAge at five characters. The "none" keyword (4 characters) and a
             ' length of 127 (3 digits) both fit.
             Const INPUTLENGTH_ = 5
 
@@ -59,7 +59,7 @@ Module Net_Accounts
             lMaxPwAge.NameText = kNetAccountsData_.TEXT_MAXPWAGE
             lMaxPwAge.Switch = kNetAccountsData_.SWItCH_MAXPWAGE
             lMaxPwAge.InputControlType = Form1.InputControlType_.TextBox_
-            lMaxPwAge.TextBoxInputValueMaxLength = INPUTLENGTH_
+            lMaxPwAge.TextBoxInputValueMaxLength = Len("unlimited")
             lMaxPwAge.InputValueRequired = True
             lMaxPwAge.QuoteIfSpace = True
             lMaxPwAge.DefaultText = "10"
