@@ -20,7 +20,7 @@ Module Net_View
             .IsEndOfBranch = True
             .CurrentlySelectedItem = -1
 
-            .ParentName = "Net user"
+            .ParentName = "Net view"
 
 
             Dim lNetworkNetware, lComputerName, lDomain_, lCache_, lHelp As Form1.MyListviewItemStruct
