@@ -11,7 +11,7 @@ Module IPv6_ISATAP_Set_State
             .ExtractDataOfSelectedItemOnly = False
             .IsEndOfBranch = True
             .CurrentlySelectedItem = -1
-            .ParentName = "Netsh Interface IPv6 ISATAP Set Router"
+            .ParentName = "Netsh Interface IPv6 ISATAP Set State"
 
             With .Item(0)
                 .Index = 0
