@@ -1007,7 +1007,7 @@ Module Netsh_Interface_ip_Declarations
                 .Item(0).Switch = "name="
                 .Item(0).SyntaxID = 6
                 .Item(1) = helpIteM1_
-                .Item(1).SyntaxID = 8
+                .Item(1).SyntaxID = 7
                 .Item(1).Index = 1
             End With
         End With
