@@ -210,7 +210,7 @@ Module RPC
             .Item(2).Index = 2
             .Item(2).ExecuteOnDBLClick = True
 
-            .Item(2).IsLeaf = True
+            .Item(2).IsLeaf = False
 
             .Item(2).SubListviewItems = InitializeNetshRPCDumpData()
 
