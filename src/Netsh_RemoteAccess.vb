@@ -372,7 +372,7 @@ Module RemoteAccess_IPX_Set_NodeRequest
             .ExtractDataOfSelectedItemOnly = False
             .IsEndOfBranch = True
             .CurrentlySelectedItem = -1
-            .ParentName = "Netsh RemoteAccess ipx Set negotiation"
+            .ParentName = "Netsh RemoteAccess ipx Set nodereq"
 
             With .Item(0)
                 .Index = 0
