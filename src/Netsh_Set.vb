@@ -9,8 +9,8 @@ Module Netsh_Set
 		Dim netSHStaticData_ As Form1.MyListviewItemsStruct
 
 		With netSHStaticData_
-			.Item = New Form1.MyListviewItemStruct(13) {}
-			.Count = 14
+			.Item = New Form1.MyListviewItemStruct(2) {}
+			.Count = 3
 			.ExtractDataOfSelectedItemOnly = True
 			.CurrentlySelectedItem = -1
 			.ParentName = "Netsh Set"
