@@ -311,7 +311,7 @@ Module RemoteAccess_Diagnostics_Set_RASTracing
             .ExecuteOnDBLClick = True
             .permanentBgColor = globalHelpItemBackgroundColoR_
             .IsHelpItem = True
-            .SyntaxID = 7
+            .SyntaxID = 9
         End With
         InitializeNetshRemoteAccessDiagnosticsSetRASTracingData.Item(2) = mitm
     End Function
