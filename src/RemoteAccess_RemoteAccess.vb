@@ -14,8 +14,8 @@ Module RemoteAccess_RemoteAccess
         Dim Index As Integer
 
         With NetshRemoteAccessRemoteAccessCommands
-            ReDim .Item(6)
-            .Count = 7
+            ReDim .Item(4)
+            .Count = 5
             .ExtractDataOfSelectedItemOnly = True
             .CurrentlySelectedItem = -1
             .ParentName = "Netsh RemoteAccess"
