@@ -19,7 +19,7 @@ Module RemoteAccess_AAAA
         ItemsSetup.ExtractDataOfSelectedItemOnly = True
 
         ItemsSetup.CurrentlySelectedItem = -1
-        ItemsSetup.ParentName = "Netsh RemoteAccess" 
+        ItemsSetup.ParentName = "Netsh RemoteAccess AAAA"
 
 
 	    with itemssetup.item(0)
