@@ -13,7 +13,7 @@ Module Routing_IPX_Add_Interface
         InitializeNetshRoutingIPXAddInterfaceData.ExtractDataOfSelectedItemOnly = False
         InitializeNetshRoutingIPXAddInterfaceData.IsEndOfBranch = True
         InitializeNetshRoutingIPXAddInterfaceData.CurrentlySelectedItem = -1  'Reset
-        InitializeNetshRoutingIPXAddInterfaceData.ParentName = "Netsh routing ipx Add filter"
+        InitializeNetshRoutingIPXAddInterfaceData.ParentName = "Netsh routing ipx Add interface"
         Dim UnSpecifiedGroupItem0, HelpItem As New MyListviewItemStruct
 
         ' No Switch is set, so only the typed name is given, quoted if it has spaces.
