@@ -17,7 +17,7 @@ Module Routing_IPX_Delete
         ' the opposite.
         my_listviewitems.ExtractDataOfSelectedItemOnly = True
         my_listviewitems.CurrentlySelectedItem = -1
-        my_listviewitems.ParentName = "Netsh Routing ipx add"
+        my_listviewitems.ParentName = "Netsh Routing ipx delete"
 
         'this item is [Filter]
         my_listviewitems.Item(0).NameText = "Filter"
