@@ -13,7 +13,7 @@ Module Routing_IPX_Delete_Interface
         InitializeNetshRoutingIPXDeleteInterfaceData.ExtractDataOfSelectedItemOnly = False
         InitializeNetshRoutingIPXDeleteInterfaceData.IsEndOfBranch = True
         InitializeNetshRoutingIPXDeleteInterfaceData.CurrentlySelectedItem = -1  'Reset
-        InitializeNetshRoutingIPXDeleteInterfaceData.ParentName = "Netsh routing ipx Add filter"
+        InitializeNetshRoutingIPXDeleteInterfaceData.ParentName = "Netsh routing ipx Delete interface"
         Dim UnSpecifiedGroupItem0, HelpItem As New MyListviewItemStruct
 
         ' No Switch is set, so only the typed name is given, quoted if it has spaces.
