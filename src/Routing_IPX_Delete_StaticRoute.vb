@@ -21,7 +21,7 @@ Module Routing_IPX_Delete_StaticRoute
         my_listviewitems.IsEndOfBranch = True
         ' -1 matches no slot, so the list starts with nothing selected.
         my_listviewitems.CurrentlySelectedItem = -1
-        my_listviewitems.ParentName = "Netsh routing ipx Add staticroute"
+        my_listviewitems.ParentName = "Netsh routing ipx Delete staticroute"
 
 
         'this item is [InterfaceName]
