@@ -21,7 +21,7 @@ Module Routing_IPX_Delete_StaticService
         my_listviewitems.IsEndOfBranch = True
         ' -1 matches no slot, so nothing starts selected.
         my_listviewitems.CurrentlySelectedItem = -1
-        my_listviewitems.ParentName = "Netsh routing ipx Add staticservice"
+        my_listviewitems.ParentName = "Netsh routing ipx Delete staticservice"
 
         'this item is [InterfaceName]
         an_item = New MyListviewItemStruct
