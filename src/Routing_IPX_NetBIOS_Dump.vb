@@ -16,7 +16,7 @@ Module Routing_IPX_NetBIOS_Dump
         my_listviewitems.ExtractDataOfSelectedItemOnly = False
         my_listviewitems.IsEndOfBranch = True
         my_listviewitems.CurrentlySelectedItem = -1
-        my_listviewitems.ParentName = "Netsh interface portproxy Dump"
+        my_listviewitems.ParentName = "Netsh routing ipx netbios Dump"
 
         '[OutputToFile] item
         an_item = New MyListviewItemStruct
