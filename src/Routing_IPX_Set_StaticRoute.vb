@@ -81,7 +81,7 @@ Public Function InitializeNetshRoutingIPXSetStaticRouteData() As Form1.MyListvie
             .ExecuteOnDBLClick = True
             .PermanentBgColor = globalHelpItemBackgroundColoR_
             .IsHelpItem = True
-            .SyntaxID = 18
+            .SyntaxID = 12
         End With
 
     End With
