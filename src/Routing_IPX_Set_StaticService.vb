@@ -16,7 +16,7 @@ Public Function InitializeNetshRoutingIPXSetStaticServiceData() As Form1.MyListv
         .ExtractDataOfSelectedItemOnly = False
         .IsEndOfBranch = True
         .CurrentlySelectedItem = -1
-        .ParentName = "Netsh routing ipx Add staticservice"
+        .ParentName = "Netsh routing ipx Set staticservice"
 
         With .Item(0)
             .Index = 0
