@@ -57,7 +57,7 @@ Module Routing_IP_Add_Interface
                 .ExecuteOnDBLClick = True
                 .PermanentBgColor = globalHelpItemBackgroundColoR_
                 .IsHelpItem = True
-                .SyntaxID = 17
+                .SyntaxID = 8
             End With
 
         End With
