@@ -18,7 +18,7 @@ Module Routing_IP_DNSProxy_Set
         lvItems.Count = 2
         lvItems.ExtractDataOfSelectedItemOnly = True
         lvItems.CurrentlySelectedItem = -1
-        lvItems.ParentName = "Netsh Routing IP Relay Set"
+        lvItems.ParentName = "Netsh Routing IP DNSProxy Set"
 
         lvItems.Item(0).NameText = "Global"
         lvItems.Item(0).Switch = "global"
