@@ -18,7 +18,7 @@ Module Routing_IP_DNSProxy_Show
         lvItems.Count = 2
         lvItems.ExtractDataOfSelectedItemOnly = True
         lvItems.CurrentlySelectedItem = -1
-        lvItems.ParentName = "Netsh Routing IP Relay Show"
+        lvItems.ParentName = "Netsh Routing IP DNSProxy Show"
         lvItems.Item(0).NameText = "Global"
         lvItems.Item(0).Switch = "global"
         lvItems.Item(0).SyntaxID = 6
