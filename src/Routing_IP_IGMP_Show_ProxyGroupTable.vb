@@ -26,7 +26,7 @@ Module Routing_IP_IGMP_Show_ProxyGroupTable
         myListviewItemsStructure.ExtractDataOfSelectedItemOnly = False
         myListviewItemsStructure.IsEndOfBranch = True
         myListviewItemsStructure.CurrentlySelectedItem = -1
-        myListviewItemsStructure.ParentName = "Netsh routing IP IGMP Show IFStats"                   'also sets the parent name
+        myListviewItemsStructure.ParentName = "Netsh routing IP IGMP Show ProxyGroupTable"                   'also sets the parent name
         '-------------------------------------
         Dim myItem1, myHelpItem As Form1.MyListviewItemStruct
         ' '' Name of Switch
