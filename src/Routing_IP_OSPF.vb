@@ -17,7 +17,7 @@ Module Routing_IP_OSPF
         CurrentListviewItems.Count = 7
         CurrentListviewItems.ExtractDataOfSelectedItemOnly = True
         CurrentListviewItems.CurrentlySelectedItem = -1
-        CurrentListviewItems.ParentName = "Netsh Routing IP"
+        CurrentListviewItems.ParentName = "Netsh Routing IP OSPF"
 
         CurrentListviewItems.Item(0).NameText = "Add"
         CurrentListviewItems.Item(0).Switch = "add"
