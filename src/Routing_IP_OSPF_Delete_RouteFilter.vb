@@ -27,7 +27,7 @@ Module Routing_IP_OSPF_Delete_RouteFilter
             .CurrentlySelectedItem = -1
 
             .ParentName = _
-                                            "Netsh routing IP OSPF Add RouteFilter"
+                                            "Netsh routing IP OSPF Delete RouteFilter"
 
             With .Item(0)
 
