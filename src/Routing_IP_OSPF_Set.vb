@@ -53,7 +53,7 @@ Module Routing_IP_OSPF_Set
             .NameText = "ProtocolFilter"
             .Switch = "protofilter"
             .SyntaxID = 6
-            .Index = 2
+            .Index = 3
             .SubListviewItems = Routing_IP_OSPF_Set_ProtoFilter.InitializeNetshRoutingIPOSPFSetProtoFilterData
         End With
 
