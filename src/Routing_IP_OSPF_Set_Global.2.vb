@@ -38,7 +38,7 @@ Friend Module Routing_IP_OSPF_Set_Global
             .ComboBoxItems.Item(1).NameText = "Errors"
             .ComboBoxItems.Item(1).Switch = "error"
             .ComboBoxItems.Item(2).NameText = "Errors and Warnings"
-            .ComboBoxItems.Item(2).Switch = "warning"
+            .ComboBoxItems.Item(2).Switch = "warn"
             .ComboBoxItems.Item(3).NameText = "Errors, Warnings, and Information"
             .ComboBoxItems.Item(3).Switch = "info"
             .ComboBoxItems.Item(4).NameText = "Transient events"
