@@ -16,7 +16,7 @@ Friend Module Routing_IP_OSPF_Show_Neighbor
             .ExtractDataOfSelectedItemOnly = False
             .IsEndOfBranch = True
             .CurrentlySelectedItem = -1
-            .ParentName = "Netsh routing IP OSPF Show virtif"
+            .ParentName = "Netsh routing IP OSPF Show Neighbor"
         End With
 
 
