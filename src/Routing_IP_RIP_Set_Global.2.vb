@@ -119,8 +119,8 @@ Module Routing_IP_RIP_Set_Global
             temp6.ComboBoxItems.Item(1).Switch = "knownrouter"
             temp6.ComboBoxItems.Item(2).NameText = "Known Router and Acceptable Route"
             ' Combined choices go out as one comma-joined value with no spaces, for example
-            ' saflag=acceptrouter,acceptroute.
-            temp6.ComboBoxItems.Item(2).Switch = "acceptrouter,acceptroute"
+            ' saflag=knownrouter,acceptroute.
+            temp6.ComboBoxItems.Item(2).Switch = "knownrouter,acceptroute"
             temp6.ComboBoxItems.Item(3).NameText = "Known Router and Acceptable Neighbor"
             temp6.ComboBoxItems.Item(3).Switch = "knownrouter,acceptneighbor"
             temp6.ComboBoxItems.Item(4).NameText = "Known Router, Acceptable Neighbor and Publish Route"
