@@ -25,7 +25,7 @@ Module Routing_IP_Set_Filter
             .ExtractDataOfSelectedItemOnly = False
             .IsEndOfBranch = True
             .CurrentlySelectedItem = -1
-            .ParentName = "DNSCMD /ZoneAdd"
+            .ParentName = "NETSH ROUTING IP SET FILTER"
             With .Item(0)
                 .Index = 0
                 .NameText = "InterfaceName"
