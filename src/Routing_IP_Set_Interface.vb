@@ -26,7 +26,7 @@ Module Routing_IP_Set_Interface
             .IsEndOfBranch = True
             ' -1 lies outside the indices 0 to 2, so nothing starts selected.
             .CurrentlySelectedItem = -1
-            .ParentName = "DNSCMD /ZoneAdd"
+            .ParentName = "netsh routing ip set interface"
             With .Item(0)
                 .Index = 0
                 .NameText = "InterfaceName"
@@ -55,7 +55,7 @@ Module Routing_IP_Set_Interface
                 .ExecuteOnDBLClick = True
                 .PermanentBgColor = globalHelpItemBackgroundColoR_
                 .IsHelpItem = True
-                .SyntaxID = 17
+                .SyntaxID = 8
             End With
 
         End With
