@@ -50,9 +50,10 @@ Module Routing_IP_Set_NonPersitentRoute
         tListviewItem = New Form1.MyListviewItemStruct
         tListviewItem.Index = 2
         tListviewItem.NameText = "InterfaceName/Index"
-        ' This one entry takes either an interface name or its index through nameorindex=. Unlike
-        ' the destination and mask, it is not marked required.
+        ' This one entry takes either an interface name or its index through nameorindex=. Like
+        ' the destination and mask, it is marked required.
         tListviewItem.Switch = "nameorindex="
+        tListviewItem.IsRequired = True
         tListviewItem.ConcatenateTextValueToPrevText = True '<- Critical for every guy you will have only one of them and he accepts a text value
         tListviewItem.InputControlType = InputControlTypeEnum.TextBox
         tListviewItem.QuoteIfSpace = True
