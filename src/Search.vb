@@ -87,7 +87,7 @@ Module Search
         '----------------------------------------------------------------------------------------
         '----------------------------------------------------------------------------------------------------------------
         Dim Properties As New Form1.MyListviewItemStruct
-        With Scope
+        With Properties
             .Index = 3
             .NameText = "Properties"
             .Switch = "/P:"
@@ -100,7 +100,7 @@ Module Search
             .SyntaxID = 5
         End With
 
-        Attributes.Item(3) = Scope
+        Attributes.Item(3) = Properties
         '-----------------------------------------------------------------------------------------------------------
         '-----------------------------------------------------------------------------------------------------------
         Dim OutputFile As New Form1.MyListviewItemStruct
