@@ -29,7 +29,7 @@ Module SystemInfo
                 .ExtractDataOfSelectedItemOnly = False  'Meaning True = Suppress extraction of data of items with blank ParentName/GroupName if not selected in Listview. ParentName, if applicable is mandatory
                 .IsEndOfBranch = True
                 .CurrentlySelectedItem = -1
-                .ParentName = "Shutdown"
+                .ParentName = "SystemInfo"
 
                 tempitem = New Form1.MyListviewItemStruct
                 With tempitem
