@@ -12,9 +12,9 @@ Module WINS_Server_Initiate_Pull
         '\Windows Server 2003 Resource Kit\Files\bin\commands-locale name.ini)
 
         With InitializeNetshWINSServerInitiatePullData
-            .Count = 4
-            ' ReDim takes an upper bound, so .Count - 1 gives exactly .Count slots, here 4,
-            ' indices 0 to 3.
+            .Count = 3
+            ' ReDim takes an upper bound, so .Count - 1 gives exactly .Count slots, here 3,
+            ' indices 0 to 2.
             ReDim .Item(.Count - 1)
             .ExtractDataOfSelectedItemOnly = False ' this subtree is not selective
             .IsEcho = False
