@@ -45,9 +45,9 @@ Module WINS_Server_Set_LogParameters
                 ReDim .ComboBoxItems.Item(1)
                 .ComboBoxItems.Count = 2
                 .ComboBoxItems.Item(0).NameText = "Log detailed events to system event log"
-                .ComboBoxItems.Item(0).Switch = "0"
+                .ComboBoxItems.Item(0).Switch = "1"
                 .ComboBoxItems.Item(1).NameText = "Reset (Default)"
-                .ComboBoxItems.Item(1).Switch = "1"
+                .ComboBoxItems.Item(1).Switch = "0"
                 .SyntaxID = 7
             End With
 
