@@ -23,7 +23,7 @@ Module GetMAC
 
             .CurrentlySelectedItem = -1
 
-            .ParentName = "Shutdown"
+            .ParentName = "GetMAC"
 
             'initialize the items
             'Remote System
