@@ -4,7 +4,7 @@ Module Routing_IP_NAT_Add_AddressRange
 
     ''' <summary>
     ''' Builds the parameters for adding an address range. The interface name, start, end and
-    ''' private= are all required.
+    ''' mask= are all required.
     ''' </summary>
     Public Function InitializeNetshRoutingIPNATAddAddressRangeData() As Form1.MyListviewItemsStruct
         Dim Routing_IP_NAT_Add_AddressRangeData As New Form1.MyListviewItemsStruct
@@ -54,8 +54,8 @@ Module Routing_IP_NAT_Add_AddressRange
 
         With Routing_IP_NAT_Add_AddressRangeData.Item(3)
             .Index = 3
-            .NameText = "PrivateIP"
-            .Switch = "private="
+            .NameText = "SubnetMask"
+            .Switch = "mask="
             .InputControlType = 1
             .QuoteIfSpace = True
             .IsRequired = True
