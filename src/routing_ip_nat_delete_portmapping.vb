@@ -4,9 +4,8 @@ Option Explicit On
 Module Routing_IP_NAT_Delete_PortMapping
 
     ''' <summary>
-    ''' Builds the parameters for deleting a port mapping. Only the interface name is marked
-    ''' required; protocol, public address and port are optional here, though the add form requires
-    ''' all of them.
+    ''' Builds the parameters for deleting a port mapping. The interface name, protocol, public
+    ''' address and port are all marked required, as in the add form.
     ''' </summary>
     Public Function InitializeNetshRoutingIPNATDeletePortMappingData() As Form1.MyListviewItemsStruct
         Dim Routing_IP_NAT_Delete_PortMappingData As New Form1.MyListviewItemsStruct
@@ -35,6 +34,7 @@ Module Routing_IP_NAT_Delete_PortMapping
             .Switch = "proto="
             .InputControlType = 4
             .QuoteIfSpace = True
+            .IsRequired = True
             ' Upper bound 1 gives the two choices tcp and udp. Count stays 2.
             ReDim .ComboBoxItems.Item(1)
             .ComboBoxItems.Count = 2
@@ -50,8 +50,9 @@ Module Routing_IP_NAT_Delete_PortMapping
         With Routing_IP_NAT_Delete_PortMappingData.Item(2)
             .Index = 2
             .NameText = "PublicIP"
-            ' This is not required here, unlike publicip= in the add form.
+            ' This is required here, as publicip= is in the add form.
             .Switch = "publicip="
+            .IsRequired = True
             .InputControlType = 1
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
@@ -63,6 +64,7 @@ Module Routing_IP_NAT_Delete_PortMapping
             .Index = 3
             .NameText = "PublicPort"
             .Switch = "publicport="
+            .IsRequired = True
             .InputControlType = 1
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
