@@ -1,7 +1,7 @@
 ''' <summary>
 ''' The option declarations read their background colours through this module's name.
 ''' </summary>
-Module structures
+Partial Module structures
 
 
 End Module
