@@ -251,6 +251,8 @@ Module Connect
             SyntaxID += 1
         End With
 
+        Attributes.Count = N + 1
+
         Return Attributes
 
     End Function
