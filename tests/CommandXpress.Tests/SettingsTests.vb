@@ -175,6 +175,7 @@ Public Class SettingsTests
             Assert.Equal(executions_, form_.TotalExecutionsStatus.Text)
             Assert.False(globalEnableAutoQuotePaddinG_)
             Assert.Contains("admin02", form_.globalAutocompleteStorE_.Cast(Of String)())
+            Assert.Contains("admin02", form_.MultiInputText.AutoCompleteCustomSource.Cast(Of String)())
             Assert.False(Settings.Default.FirstLaunch)
         Finally
             globalEnableAutoQuotePaddinG_ = True
