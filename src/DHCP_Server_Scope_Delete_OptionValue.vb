@@ -43,6 +43,7 @@ Module DHCP_Server_Scope_Delete_OptionValue
 			.Item(2).NameText = "VendorName"
 			.Item(2).Switch = "vendor="
 			.Item(2).InputControlType = 1
+			.Item(2).QuoteIfSpace = True
 			' The group 2 colour sets VendorName apart from the group 1 parameters above it.
 			.Item(2).PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 			.Item(2).ConcatenateTextValueToPrevText = True

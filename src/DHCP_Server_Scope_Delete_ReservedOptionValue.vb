@@ -57,6 +57,7 @@ Module DHCP_Server_Scope_Delete_ReservedOptionValue
 			.Item(3).NameText = "VendorName"
 			.Item(3).Switch = "vendor="
 			.Item(3).InputControlType = 1
+			.Item(3).QuoteIfSpace = True
 			.Item(3).PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 			.Item(3).ConcatenateTextValueToPrevText = True
 			.Item(3).SyntaxID = 11

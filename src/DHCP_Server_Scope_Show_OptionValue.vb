@@ -49,8 +49,8 @@ Module DHCP_Server_Scope_Show_OptionValue
             .Item(1).NameText = "VendorName"
             .Item(1).Switch = "vendor="
             .Item(1).InputControlType = InputControlTypeEnum.TextBox
-            ' VendorName uses the group 2 colour while UserName uses group 1. QuoteIfSpace is not
-            ' set for this item.
+            .Item(1).QuoteIfSpace = True
+            ' VendorName uses the group 2 colour while UserName uses group 1.
             .Item(1).PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .Item(1).ConcatenateTextValueToPrevText = True          'for commands bec we are about to put the InputCtrl textbox value into the prev item textbox
             .Item(1).SyntaxID = 10

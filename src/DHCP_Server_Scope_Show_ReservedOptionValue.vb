@@ -49,6 +49,7 @@ Module DHCP_Server_Scope_Show_ReservedOptionValue
             MyListviewItemStruct.NameText = "VendorName"
             MyListviewItemStruct.Switch = "vendor="
             MyListviewItemStruct.InputControlType = InputControlTypeEnum.TextBox
+            MyListviewItemStruct.QuoteIfSpace = True
             MyListviewItemStruct.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             MyListviewItemStruct.ConcatenateTextValueToPrevText = True
             MyListviewItemStruct.SyntaxID = SyntaxId.Group2Parameter

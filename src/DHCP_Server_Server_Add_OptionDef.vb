@@ -102,6 +102,7 @@ Module DHCP_Server_Server_Add_OptionDef
             ' and OptionComment both set ConcatenateTextValueToPrevText.
             .Switch = "vendor="
             .InputControlType = InputControlTypeEnum.TextBox
+            .QuoteIfSpace = True
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             .ConcatenateTextValueToPrevText = True
             .SyntaxID = 10
@@ -110,7 +111,7 @@ Module DHCP_Server_Server_Add_OptionDef
         With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(5)
             .Index = 5
             .NameText = "OptionComment"
-            ' Unlike VendorClass, this value is quoted when it holds a space.
+            ' Like VendorClass, this value is quoted when it holds a space.
             .Switch = "comment="
             .InputControlType = InputControlTypeEnum.TextBox
             .QuoteIfSpace = True
