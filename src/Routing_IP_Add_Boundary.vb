@@ -19,7 +19,7 @@ Module Routing_IP_Add_Boundary
             .ExtractDataOfSelectedItemOnly = False
             .IsEndOfBranch = True
             .CurrentlySelectedItem = -1
-            .ParentName = "DNSCMD /ZoneAdd"
+            .ParentName = "Netsh routing IP Add Boundary"
 
             Index = 0
             With Data.Item(Index)

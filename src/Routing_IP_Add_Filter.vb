@@ -18,7 +18,7 @@ Module Routing_IP_Add_Filter
             .ExtractDataOfSelectedItemOnly = False
             .IsEndOfBranch = True
             .CurrentlySelectedItem = -1
-            .ParentName = "DNSCMD /ZoneAdd"
+            .ParentName = "Netsh routing IP Add Filter"
 
             Index = 0
             With Data.Item(Index)

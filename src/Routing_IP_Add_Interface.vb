@@ -18,7 +18,7 @@ Module Routing_IP_Add_Interface
             .ExtractDataOfSelectedItemOnly = False
             .IsEndOfBranch = True
             .CurrentlySelectedItem = -1
-            .ParentName = "DNSCMD /ZoneAdd"
+            .ParentName = "Netsh routing IP Add Interface"
 
             Index = 0
             With Data.Item(Index)

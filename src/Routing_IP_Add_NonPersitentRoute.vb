@@ -56,9 +56,10 @@ Module Routing_IP_Add_NonPersitentRoute
         item.NameText = "InterfaceName/Index"
         item.InputControlType = InputControlTypeEnum.TextBox
 
-        ' This interface field takes a name or an index and is not required. The persistent route
-        ' list asks for a name and requires it.
+        ' This interface field takes a name or an index and, like the destination and mask, is
+        ' required.
         item.Switch = "nameorindex="
+        item.IsRequired = True
         item.Index = 2
         item.SyntaxID = 8
         item.QuoteIfSpace = True

@@ -66,7 +66,8 @@ Module Routing_IP_Delete_NonPersitentRoute
             .Index = 2
             .NameText = "InterfaceName/Index"
             .Switch = "nameorindex="
-            ' Unlike the persistent-route list, this field is optional and takes either a name or
+            .IsRequired = True
+            ' As in the persistent-route list, this field is required; it takes either a name or
             ' an index.
             .ConcatenateTextValueToPrevText = True
             .InputControlType = 1 'Textbox
