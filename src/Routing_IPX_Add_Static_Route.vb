@@ -89,8 +89,8 @@ Module Routing_IPX_Add_Static_Route
             .ExecuteOnDBLClick = True
             .PermanentBgColor = CommandXpress.structures.globalHelpItemBackgroundColoR_
             .IsHelpItem = True
-            ' Help uses SyntaxID 18, as in the filter lists, not the next number, 12.
-            .SyntaxID = 18
+            ' Help takes the next SyntaxID, 12.
+            .SyntaxID = 12
         End With
         InitializeNetshRoutingIPXAddStaticRouteData.Item(5) = HelpItem
     End Function

@@ -19,7 +19,7 @@ Module Routing_IPX_RIP_Add_Filter
             .IsEndOfBranch = True
             ' -1 lies outside the valid indexes 0 to Count - 1, so it matches no entry.
             .CurrentlySelectedItem = -1
-            .ParentName = "Netsh routing ipx Add filter"
+            .ParentName = "Netsh routing ipx rip Add filter"
 
             With .Item(0)
                 .Index = 0
