@@ -68,6 +68,7 @@ Module IPSecurity_Dynamic_Add_MMPolicy
         subChildItem.Index = 4
         subChildItem.NameText = "MMSecurityMethods"
         subChildItem.Switch = "mmsecmethods="
+        subChildItem.QuoteIfSpace = True
         subChildItem.InputControlType = 1
         subChildItem.ConcatenateTextValueToPrevText = True
         subChildItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -76,6 +76,7 @@ Module IPSecurity_Dynamic_Add_QMPolicy
         NetshIPSecurityAddQMPolicyItem3.NameText = "QMSecMethods"
         NetshIPSecurityAddQMPolicyItem3.Switch = "qmsecmethods="
         ' QMSecMethods is free text in a textbox, not a fixed list like Soft and PFSGroup.
+        NetshIPSecurityAddQMPolicyItem3.QuoteIfSpace = True
         NetshIPSecurityAddQMPolicyItem3.InputControlType = 1
         NetshIPSecurityAddQMPolicyItem3.ConcatenateTextValueToPrevText = True
         NetshIPSecurityAddQMPolicyItem3.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -74,6 +74,7 @@ Module IPSecurity_Dynamic_Set_MMPolicy 'to view netsh ipsecurity dynamic set mmp
                 .Index = 4
                 .NameText = "MMSecMethods"
                 .Switch = "mmsecmethods="
+                .QuoteIfSpace = True
                 .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -105,8 +105,8 @@ Module IPSecurity_Static_Add_FilterAction
                 .Index = 6
                 .NameText = "QMSecMethods"
                 .Switch = "qmsecmethods="
-                ' Free text with no list of choices, and unlike the other text entries it has no
-                ' QuoteIfSpace.
+                ' Free text with no list of choices.
+                .QuoteIfSpace = True
                 .InputControlType = InputControlTypeEnum.TextBox
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

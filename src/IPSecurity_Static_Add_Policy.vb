@@ -143,8 +143,7 @@ Module IPSecurity_Static_Add_Policy
             .Index = 8
             .NameText = "MMSecMethods"
             .Switch = "mmsecmethods="
-
-            ' This is the only text item in this list without QuoteIfSpace.
+            .QuoteIfSpace = True
             .InputControlType = 1
             .ConcatenateTextValueToPrevText = True
 

@@ -44,7 +44,7 @@ Module IPSecurity_Static_Set_FilterList
                 .SyntaxID = 8
             End With
 
-            ' NewName is optional here, unlike the NewName item in the filter action list.
+            ' NewName is optional here, as in the filter action list.
             With .Item(2)
                 .Index = 2
                 .NameText = "NewName"
