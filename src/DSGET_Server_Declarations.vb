@@ -15,7 +15,7 @@ Module DSGET_Server_Declarations
         ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.CurrentlySelectedItem = -1
         ' The ReDim below must come before the three initializer calls. Those calls write into
         ' Item(0) to Item(2) of this list, and a later ReDim would discard what they filled in.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.ParentName = "DGET Server"
+        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.ParentName = "DSGET Server"
 
         'Redim the array (Listitems;(MyListviewItemsStruct)[i].Item[i]
         ReDim ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2)

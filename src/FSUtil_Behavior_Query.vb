@@ -15,7 +15,7 @@ Module FSUtil_Behavior_Query
             .ExtractDataOfSelectedItemOnly = False
             .IsEndOfBranch = True
             .CurrentlySelectedItem = -1
-            .ParentName = "Chkdsk"
+            .ParentName = "FSUtil Behavior Query"
 
             With .Item(0)
                 .Index = 0

@@ -17,7 +17,7 @@ Module FSUtil_Behavior_Set
             .ExtractDataOfSelectedItemOnly = False
             .IsEndOfBranch = True
             .CurrentlySelectedItem = -1
-            .ParentName = "Chkdsk"
+            .ParentName = "FSUtil Behavior Set"
             With .Item(0)
                 .Index = 0
                 .NameText = "Disable8dot3"
