@@ -23,6 +23,9 @@ Public Class PartCommandTests
         Choose(form_, "PartnerType", "Push")
         Tick(form_, "Confirm")
         Assert.Equal("Netsh wins server delete partner server=10.0.0.2 type=1 confirm=y", form_.CommandBox.Text.Trim())
+        OpenCommand(form_, "Network", "Netsh", "WINS", "Server", "Set", "LogParam")
+        Choose(form_, "Event", "Log detailed events to system event log")
+        Assert.Equal("Netsh wins server set logparam event=1", form_.CommandBox.Text.Trim())
     End Sub
 
     ' Part Network.
@@ -47,6 +50,10 @@ Public Class PartCommandTests
         SetText(form_, "Policy", "Office Policy")
         Choose(form_, "Level", "Verbose")
         Assert.Equal("Netsh ipsec static show rule all policy=""Office Policy"" level=verbose", form_.CommandBox.Text.Trim())
+        OpenCommand(form_, "Network", "Netsh", "IPSecurity", "Static", "Set", "Policy")
+        SetText(form_, "Name", "Office")
+        SetText(form_, "MMSecMethods", "3DES-SHA1-2 DES-MD5-1")
+        Assert.Equal("Netsh ipsec static set policy name=Office mmsecmethods=""3DES-SHA1-2 DES-MD5-1""", form_.CommandBox.Text.Trim())
     End Sub
 
     ' Part Directory services and system tools.
@@ -58,6 +65,9 @@ Public Class PartCommandTests
         Tick(form_, "ReapplyAllPolicySettings")
         SetText(form_, "WaitForPolicyProcessing(seconds)", "30")
         Assert.Equal("Gpupdate /Target:computer /force /wait:30", form_.CommandBox.Text.Trim())
+        OpenCommand(form_, "Network", "DNSCommand", "Config", "Server")
+        Choose(form_, "LogLevel", "0x1-Log queries.")
+        Assert.Equal("Dnscmd /config /loglevel 0x1", form_.CommandBox.Text.Trim())
     End Sub
 
 End Class
