@@ -9,7 +9,7 @@ Partial Module ADCommandsDeclarationsModule
     ''' Shared root of the command tree; the DSQUERY initializers write their nodes into it through
     ''' fixed Item indexes.
     ''' </summary>
-    Public ADCommandsVirtualListviewTrEE_ As New Form1.MyListviewItemsStruct         'STUPID PUBLIC VARIABLE!!!!!!!!!!
+    Public ADCommandsVirtualListviewTree_ As New Form1.MyListviewItemsStruct         'STUPID PUBLIC VARIABLE!!!!!!!!!!
     'DAMMIT NOW IT IS NEEDED IN THE OTHER DECLARATION FILES
     'COMMANDSTABLE tblADComands
 

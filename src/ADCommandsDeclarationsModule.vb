@@ -13,7 +13,7 @@ Module ADCommandsDeclarationsModule
     Function InitializeADCommandsListvieTreE_Items() As MyListviewItemsStruct
 
     ' The module field is filled directly, entry by entry.
-    With ADCommandsVirtualListviewTrEE_ 
+    With ADCommandsVirtualListviewTree_ 
       ' ReDim without Preserve replaces the whole array, so each call starts from 11 fresh entries
       ' (indexes 0 to 10). Count must stay equal to the upper bound plus one.
       Redim .Item(10)

@@ -283,7 +283,7 @@ Module IIS_WebSite_Create
                 .NameText = "Help"
                 .Switch = "/create /?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 12
             End With
@@ -329,7 +329,7 @@ Module IIS_WebSite_Delete
                 .NameText = "Help"
                 .Switch = "/delete /?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 7
             End With
@@ -370,7 +370,7 @@ Module IIS_WebSite_Pause
                 .NameText = "Help"
                 .Switch = "/pause /?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 7
             End With
@@ -413,7 +413,7 @@ Module IIS_WebSite_Query
                 .NameText = "Help"
                 .Switch = "/query /?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 7
             End With
@@ -455,7 +455,7 @@ Module IIS_WebSite_Start
                 .NameText = "Help"
                 .Switch = "/start /?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 7
             End With
@@ -497,7 +497,7 @@ Module IIS_WebSite_Stop
                 .NameText = "Help"
                 .Switch = "/stop /?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 7
             End With
@@ -624,7 +624,7 @@ Module IIS_VirtualDirectory_Create
                 .NameText = "Help"
                 .Switch = "/create /?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 10
             End With
@@ -690,7 +690,7 @@ Module IIS_VirtualDirectory_Delete
                 .NameText = "Help"
                 .Switch = "/delete /?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 9
             End With
@@ -745,7 +745,7 @@ Module IIS_VirtualDirectory_Query
                 .NameText = "Help"
                 .Switch = "/query /?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 8
             End With

@@ -96,7 +96,7 @@ Module At_Add
         helpItem.NameText = "Help"
         helpItem.Switch = "/?"
         helpItem.ExecuteOnDBLClick = True
-        helpItem.PermanentBgColor = globalHelpItemBackgroundColoR_
+        helpItem.PermanentBgColor = globalHelpItemBackgroundColor_
         helpItem.IsHelpItem = True
         helpItem.SyntaxID = syntaxID
         atAdd.Item(itemIndex) = helpItem

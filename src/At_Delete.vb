@@ -69,7 +69,7 @@ Module At_Delete
         helpItem.NameText = "Help"
         helpItem.Switch = "/?"
         helpItem.ExecuteOnDBLClick = True
-        helpItem.PermanentBgColor = globalHelpItemBackgroundColoR_
+        helpItem.PermanentBgColor = globalHelpItemBackgroundColor_
         helpItem.IsHelpItem = True
         helpItem.SyntaxID = syntaxID
         atDelete.Item(itemIndex) = helpItem

@@ -35,7 +35,7 @@ Module At_Show
         helpItem.NameText = "Help"
         helpItem.Switch = "/?"
         helpItem.ExecuteOnDBLClick = True
-        helpItem.PermanentBgColor = globalHelpItemBackgroundColoR_
+        helpItem.PermanentBgColor = globalHelpItemBackgroundColor_
         helpItem.IsHelpItem = True
         helpItem.SyntaxID = syntaxID
         atShow.Item(itemIndex) = helpItem

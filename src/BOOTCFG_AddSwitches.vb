@@ -166,7 +166,7 @@ Module BOOTCFG_AddSwitches
 
     helpItemFormat.ExecuteOnDBLClick = True
 
-    helpItemFormat.PermanentBgColor = structures.GlobalHelpItemBackgroundColoR_
+    helpItemFormat.PermanentBgColor = structures.globalHelpItemBackgroundColor_
 
     helpItemFormat.IsHelpItem = True
 

@@ -94,7 +94,7 @@ Module BOOTCFG_Copy
 
     helpItemFormat.ExecuteOnDBLClick = True
 
-    helpItemFormat.PermanentBgColor = structures.GlobalHelpItemBackgroundColoR_
+    helpItemFormat.PermanentBgColor = structures.globalHelpItemBackgroundColor_
 
     helpItemFormat.IsHelpItem = True
 

@@ -194,7 +194,7 @@ Module BOOTCFG_Debug
 
     helpItemFormat.ExecuteOnDBLClick = True
 
-    helpItemFormat.PermanentBgColor = structures.GlobalHelpItemBackgroundColoR_
+    helpItemFormat.PermanentBgColor = structures.globalHelpItemBackgroundColor_
 
     helpItemFormat.IsHelpItem = True
 

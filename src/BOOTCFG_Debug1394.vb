@@ -121,7 +121,7 @@ Module BOOTCFG_Debug1394
 
     helpItemFormat.ExecuteOnDBLClick = True
 
-    helpItemFormat.PermanentBgColor = structures.GlobalHelpItemBackgroundColoR_
+    helpItemFormat.PermanentBgColor = structures.globalHelpItemBackgroundColor_
 
     helpItemFormat.IsHelpItem = True
 

@@ -71,7 +71,7 @@ Module BOOTCFG_Default
 
     helpItemFormat.ExecuteOnDBLClick = True
 
-    helpItemFormat.PermanentBgColor = structures.GlobalHelpItemBackgroundColoR_
+    helpItemFormat.PermanentBgColor = structures.globalHelpItemBackgroundColor_
 
     helpItemFormat.IsHelpItem = True
 

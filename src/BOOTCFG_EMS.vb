@@ -115,7 +115,7 @@ Module BOOTCFG_EMS
         EmsValue.NameText = "Help"
         EmsValue.Switch = "/?"
         EmsValue.ExecuteOnDBLClick = True
-        EmsValue.PermanentBgColor = globalHelpItemBackgroundColoR_
+        EmsValue.PermanentBgColor = globalHelpItemBackgroundColor_
         EmsValue.IsHelpItem = True
         EmsValue.SyntaxID = iSyntaxID
         ListviewItems.Item(iItem) = EmsValue

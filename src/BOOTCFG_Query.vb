@@ -32,7 +32,7 @@ Module BOOTCFG_Query
         Helpvalue.NameText = "Help"
         Helpvalue.Switch = "/?"
         Helpvalue.ExecuteOnDBLClick = True
-        Helpvalue.PermanentBgColor = globalHelpItemBackgroundColoR_
+        Helpvalue.PermanentBgColor = globalHelpItemBackgroundColor_
         Helpvalue.IsHelpItem = True
         Helpvalue.SyntaxID = iSyntaxID
         ListviewItems.Item(iItem) = Helpvalue

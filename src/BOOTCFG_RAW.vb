@@ -64,7 +64,7 @@ Module BOOTCFG_RAW
         RawValue.NameText = "Help"
         RawValue.Switch = "/?"
         RawValue.ExecuteOnDBLClick = True
-        RawValue.PermanentBgColor = globalHelpItemBackgroundColoR_
+        RawValue.PermanentBgColor = globalHelpItemBackgroundColor_
         RawValue.IsHelpItem = True
         RawValue.SyntaxID = iSyntaxID
         ListviewItems.Item(iItem) = RawValue

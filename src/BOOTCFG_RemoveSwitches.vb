@@ -87,7 +87,7 @@ Module BOOTCFG_RemoveSwitches
         RemoveswitchesValue.NameText = "Help"
         RemoveswitchesValue.Switch = "/?"
         RemoveswitchesValue.ExecuteOnDBLClick = True
-        RemoveswitchesValue.PermanentBgColor = globalHelpItemBackgroundColoR_
+        RemoveswitchesValue.PermanentBgColor = globalHelpItemBackgroundColor_
         RemoveswitchesValue.IsHelpItem = True
         RemoveswitchesValue.SyntaxID = iSyntaxID
         ListviewItems.Item(iItem) = RemoveswitchesValue

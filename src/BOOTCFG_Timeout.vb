@@ -44,7 +44,7 @@ Module BOOTCFG_Timeout
         TimeoutValue.NameText = "Help"
         TimeoutValue.Switch = "/?"
         TimeoutValue.ExecuteOnDBLClick = True
-        TimeoutValue.PermanentBgColor = globalHelpItemBackgroundColoR_
+        TimeoutValue.PermanentBgColor = globalHelpItemBackgroundColor_
         TimeoutValue.IsHelpItem = True
         TimeoutValue.SyntaxID = iSyntaxID
         ListviewItems.Item(iItem) = TimeoutValue

@@ -113,7 +113,7 @@ Module CACLS
         mItem7.NameText = "Help"
         mItem7.Switch = "/?"
         mItem7.ExecuteOnDBLClick = True
-        mItem7.PermanentBgColor = globalHelpItemBackgroundColoR_
+        mItem7.PermanentBgColor = globalHelpItemBackgroundColor_
         mItem7.IsHelpItem = True
         mItem7.SyntaxID = 10
         InitializeCACLS.Item(8) = mItem7

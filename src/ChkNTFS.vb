@@ -98,7 +98,7 @@ Module ChkNTFS
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 ' Help runs on double-click by itself and takes the shared help colour rather than
                 ' a group colour.
                 .IsHelpItem = True

@@ -152,7 +152,7 @@ Module Chkdsk
             .Switch = "/?"
             .ExecuteOnDBLClick = True
 
-            .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            .PermanentBgColor = structures.globalHelpItemBackgroundColor_
             .IsHelpItem = True
 
             .SyntaxID = 10

@@ -247,7 +247,7 @@ Module Cipher
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = syntaxIDCtr
         End With

@@ -9,21 +9,21 @@ Module DSMOD_Contact_Declarations
     ''' </summary>
     Public Function InitializeDSMODContact() As Form1.MyListviewItemsStruct
         ' Count must match the array below. Upper bound 24 gives 25 slots, 0 through 24.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Count = 25
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Count = 25
         ' False here, where the parent kind list uses True. IsEndOfBranch is True because this
         ' list has no deeper level.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.IsEndOfBranch = True
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.IsEndOfBranch = True
         ' -1 lies outside 0..24, so no field starts out selected.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.CurrentlySelectedItem = -1
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.ParentName = "DSMOD Contact"
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item = New Form1.MyListviewItemStruct(24) {}
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.CurrentlySelectedItem = -1
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.ParentName = "DSMOD Contact"
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item = New Form1.MyListviewItemStruct(24) {}
 
         ' Each slot is given a fresh New before its With block, so any member not set there keeps
         ' its default. ContactDN(s) therefore has no Switch, the only text field without one. It
         ' is also the only field marked IsRequired.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(0) = New Form1.MyListviewItemStruct
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(0)
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(0) = New Form1.MyListviewItemStruct
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(0)
             .NameText = "ContactDN(s)"
             .Index = 0
             .InputControlType = 1%
@@ -36,8 +36,8 @@ Module DSMOD_Contact_Declarations
             .IsRequired = True
         End With
 
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(1) = New Form1.MyListviewItemStruct
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(1)
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(1) = New Form1.MyListviewItemStruct
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(1)
             .NameText = "FirstName"
             ' From here through slot 20, every field is a text input (type 1) with its own Switch
             ' and QuoteIfSpace True.
@@ -49,8 +49,8 @@ Module DSMOD_Contact_Declarations
             .SyntaxID = 4%
         End With
 
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(2) = New Form1.MyListviewItemStruct
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(2)
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(2) = New Form1.MyListviewItemStruct
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(2)
             .NameText = "MiddleInitial"
             .Switch = "-mi"
             .Index = 2
@@ -60,8 +60,8 @@ Module DSMOD_Contact_Declarations
             .SyntaxID = 5%
         End With
 
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(3) = New Form1.MyListviewItemStruct
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(3)
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(3) = New Form1.MyListviewItemStruct
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(3)
             .NameText = "LastName"
             .Switch = "-ln"
             .Index = 3
@@ -71,8 +71,8 @@ Module DSMOD_Contact_Declarations
             .SyntaxID = 6%
         End With
 
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4) = New Form1.MyListviewItemStruct
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4)
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4) = New Form1.MyListviewItemStruct
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4)
             .NameText = "DisplayName"
             .Switch = "-display"
             .Index = 4
@@ -82,8 +82,8 @@ Module DSMOD_Contact_Declarations
             .SyntaxID = 7%
         End With
 
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(5) = New Form1.MyListviewItemStruct
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(5)
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(5) = New Form1.MyListviewItemStruct
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(5)
             .NameText = "Description"
             .Switch = "-desc"
             .Index = 5
@@ -93,8 +93,8 @@ Module DSMOD_Contact_Declarations
             .SyntaxID = 8%
         End With
 
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(6) = New Form1.MyListviewItemStruct
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(6)
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(6) = New Form1.MyListviewItemStruct
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(6)
             .NameText = "Office"
             .Switch = "-office"
             .Index = 6
@@ -104,8 +104,8 @@ Module DSMOD_Contact_Declarations
             .SyntaxID = 9%
         End With
 
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(7) = New Form1.MyListviewItemStruct
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(7)
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(7) = New Form1.MyListviewItemStruct
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(7)
             .NameText = "PhoneNumber"
             .Switch = "-tel"
             .Index = 7
@@ -115,8 +115,8 @@ Module DSMOD_Contact_Declarations
             .SyntaxID = 10%
         End With
 
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(8) = New Form1.MyListviewItemStruct
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(8)
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(8) = New Form1.MyListviewItemStruct
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(8)
             .NameText = "Email"
             .Switch = "-email"
             .Index = 8
@@ -126,8 +126,8 @@ Module DSMOD_Contact_Declarations
             .SyntaxID = 11%
         End With
 
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(9) = New Form1.MyListviewItemStruct
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(9)
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(9) = New Form1.MyListviewItemStruct
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(9)
             .NameText = "HomePhone"
             .Switch = "-hometel"
             .Index = 9
@@ -137,8 +137,8 @@ Module DSMOD_Contact_Declarations
             .SyntaxID = 12%
         End With
 
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(10) = New Form1.MyListviewItemStruct
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(10)
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(10) = New Form1.MyListviewItemStruct
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(10)
             .NameText = "PagerNumber"
             .Switch = "-pager"
             .Index = 10
@@ -148,8 +148,8 @@ Module DSMOD_Contact_Declarations
             .SyntaxID = 13%
         End With
 
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(11) = New Form1.MyListviewItemStruct
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(11)
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(11) = New Form1.MyListviewItemStruct
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(11)
             .NameText = "CellPhoneNumber"
             .Switch = "-mobile"
             .Index = 11
@@ -159,8 +159,8 @@ Module DSMOD_Contact_Declarations
             .SyntaxID = 14%
         End With
 
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(12) = New Form1.MyListviewItemStruct
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(12)
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(12) = New Form1.MyListviewItemStruct
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(12)
             .NameText = "FaxNumber"
             .Switch = "-fax"
             .Index = 12
@@ -170,8 +170,8 @@ Module DSMOD_Contact_Declarations
             .SyntaxID = 15%
         End With
 
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(13) = New Form1.MyListviewItemStruct
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(13)
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(13) = New Form1.MyListviewItemStruct
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(13)
             .NameText = "IPPhoneNumber"
             .Switch = "-iptel"
             .Index = 13
@@ -181,8 +181,8 @@ Module DSMOD_Contact_Declarations
             .SyntaxID = 16%
         End With
 
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(14) = New Form1.MyListviewItemStruct
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(14)
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(14) = New Form1.MyListviewItemStruct
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(14)
             .NameText = "Title"
             .Switch = "-title"
             .Index = 14
@@ -192,8 +192,8 @@ Module DSMOD_Contact_Declarations
             .SyntaxID = 17%
         End With
 
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(15) = New Form1.MyListviewItemStruct
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(15)
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(15) = New Form1.MyListviewItemStruct
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(15)
             .NameText = "Department"
             .Switch = "-dept"
             .Index = 15
@@ -203,8 +203,8 @@ Module DSMOD_Contact_Declarations
             .SyntaxID = 18%
         End With
 
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(16) = New Form1.MyListviewItemStruct
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(16)
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(16) = New Form1.MyListviewItemStruct
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(16)
             .NameText = "Company"
             .Switch = "-company"
             .Index = 16
@@ -214,8 +214,8 @@ Module DSMOD_Contact_Declarations
             .SyntaxID = 19%
         End With
 
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(17) = New Form1.MyListviewItemStruct
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(17)
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(17) = New Form1.MyListviewItemStruct
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(17)
             .NameText = "Server"
             .Switch = "-s"
             .Index = 17
@@ -229,8 +229,8 @@ Module DSMOD_Contact_Declarations
             .SyntaxID = 20%
         End With
 
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(18) = New Form1.MyListviewItemStruct
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(18)
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(18) = New Form1.MyListviewItemStruct
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(18)
             .NameText = "Domain"
             .Switch = "-d"
             .Index = 18
@@ -242,8 +242,8 @@ Module DSMOD_Contact_Declarations
             .SyntaxID = 21%
         End With
 
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(19) = New Form1.MyListviewItemStruct
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(19)
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(19) = New Form1.MyListviewItemStruct
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(19)
             .NameText = "RemoteUserName"
             .Switch = "-u"
             .Index = 19
@@ -253,8 +253,8 @@ Module DSMOD_Contact_Declarations
             .SyntaxID = 22%
         End With
 
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(20) = New Form1.MyListviewItemStruct
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(20)
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(20) = New Form1.MyListviewItemStruct
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(20)
             .NameText = "RemotePassword"
             .Switch = "-p"
             .Index = 20
@@ -264,8 +264,8 @@ Module DSMOD_Contact_Declarations
             .SyntaxID = 23%
         End With
 
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(21) = New Form1.MyListviewItemStruct
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(21)
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(21) = New Form1.MyListviewItemStruct
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(21)
             .NameText = "ContinuousMode"
             .Switch = "-c"
             .Index = 21
@@ -276,8 +276,8 @@ Module DSMOD_Contact_Declarations
             .SyntaxID = 24%
         End With
 
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(22) = New Form1.MyListviewItemStruct
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(22)
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(22) = New Form1.MyListviewItemStruct
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(22)
             .NameText = "QuietMode"
             .Switch = "-q"
             .Index = 22
@@ -286,8 +286,8 @@ Module DSMOD_Contact_Declarations
             .SyntaxID = 25%
         End With
 
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(23) = New Form1.MyListviewItemStruct
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(23)
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(23) = New Form1.MyListviewItemStruct
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(23)
             .NameText = "Input/OutputFormat"
             .Index = 23
             ' This slot sets no Switch of its own and is the only one with ForceTextValueAsSwitch.
@@ -308,8 +308,8 @@ Module DSMOD_Contact_Declarations
             .ComboBoxItems.Item(2).Switch = "-uci"
         End With
 
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(24) = New Form1.MyListviewItemStruct
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(24)
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(24) = New Form1.MyListviewItemStruct
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(24)
             ' Help stays in the last slot with SyntaxID 27. It sets no InputControlType, so that
             ' keeps its default from New. It is the only field flagged both as help and for
             ' execution on double-click.
@@ -318,7 +318,7 @@ Module DSMOD_Contact_Declarations
             .Index = 24
             .ExecuteOnDBLClick = True
             .IsHelpItem = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .SyntaxID = 27%
         End With
 

@@ -110,7 +110,7 @@ Module Convert
                 .Switch = "/?"
                 ' Help executes immediately on double-click.
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 8
             End With

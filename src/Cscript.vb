@@ -190,7 +190,7 @@ Module Cscript
         ' Help uses the single-slash /? while all the host switches above use the double slash.
         the_Help_value.Switch = "/?"
         the_Help_value.ExecuteOnDBLClick = True
-        the_Help_value.PermanentBgColor = globalHelpItemBackgroundColoR_
+        the_Help_value.PermanentBgColor = globalHelpItemBackgroundColor_
         the_Help_value.IsHelpItem = True
         the_Help_value.SyntaxID = 16
         ListviewItems.Item(14) = the_Help_value

@@ -28,7 +28,7 @@ Module DCHP_Server
         '****************************************************************************
         '****FILL IT WITH THE DATA****************************************************************************************
         '****************************************************************************************************************
-        With Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems
+        With Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems
 
 
             'TO AVOID AN ARRAY INDEX OUT OF BOUNDS ERROR, TAKE THE TOTAL COUNT OF THE 

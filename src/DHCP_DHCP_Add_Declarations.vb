@@ -42,7 +42,7 @@ Module DHCP_DHCP_Add_Declarations
         '****************************************************************************
         '****FILL IT WITH THE DATA****************************************************************************************
         '****************************************************************************************************************
-        With Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems
+        With Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems
 
 
             'TO AVOID AN ARRAY INDEX OUT OF BOUNDS ERROR, TAKE THE TOTAL COUNT OF THE 

@@ -9,14 +9,14 @@ Module DHCP_DHCP_Add_Server
     ''' </summary>
     Function InitializeNetshDHCPDHCPAddServerData() As Form1.MyListviewItemsStruct
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Count = 3
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.IsEndOfBranch = True
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.CurrentlySelectedItem = -1
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.ParentName = "Netsh DHCP Add Server"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Count = 3
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.IsEndOfBranch = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.CurrentlySelectedItem = -1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.ParentName = "Netsh DHCP Add Server"
         ' Upper bound 2 gives three slots, matching Count = 3. A fresh array drops anything a
         ' previous call stored.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item = New Form1.MyListviewItemStruct(2) {}
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item = New Form1.MyListviewItemStruct(2) {}
 
         ' The As clause covers all three names, so each is typed as the structure rather than
         ' Object.
@@ -33,7 +33,7 @@ Module DHCP_DHCP_Add_Server
         ' This list uses the same SyntaxIDs 6, 7 and 8 as the delete server list.
         Ai0.SyntaxID = 6
         'Assign Parameters:
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(0) = Ai0
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(0) = Ai0
 
         Ai1 = New Form1.MyListviewItemStruct
         'Fill Parameters:
@@ -45,7 +45,7 @@ Module DHCP_DHCP_Add_Server
         Ai1.PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
         Ai1.SyntaxID = 7
         'Assign Parameters:
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(1) = Ai1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(1) = Ai1
 
         Ai2 = New Form1.MyListviewItemStruct
         'Fill Parameters:
@@ -55,11 +55,11 @@ Module DHCP_DHCP_Add_Server
         Ai2.ExecuteOnDBLClick = True
         ' Help carries IsHelpItem and the help colour instead of IsRequired.
         Ai2.IsHelpItem = True
-        Ai2.PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+        Ai2.PermanentBgColor = structures.globalHelpItemBackgroundColor_
         Ai2.SyntaxID = 8
 
         'Assign Parameters:
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(2) = Ai2
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(2) = Ai2
 
 
     End Function

@@ -11,13 +11,13 @@ Module DHCP_DHCP_Delete_Server
 
         ' Count is a separate field, so it can be set before the array is allocated. It must still
         ' equal the three slots made below.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Count = 3
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.IsEndOfBranch = True
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.CurrentlySelectedItem = -1
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.ParentName = "Netsh DHCP Delete Server"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Count = 3
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.IsEndOfBranch = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.CurrentlySelectedItem = -1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.ParentName = "Netsh DHCP Delete Server"
         ' Upper bound 2 gives the three slots for ServerDNS, ServerIP and help.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item = New Form1.MyListviewItemStruct(2) {}
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item = New Form1.MyListviewItemStruct(2) {}
 
         Dim Ai1 As Form1.MyListviewItemStruct
         Dim Ai2 As Form1.MyListviewItemStruct
@@ -34,7 +34,7 @@ Module DHCP_DHCP_Delete_Server
         ' ServerDNS and ServerIP take 6 and 7 after the Server keyword's 5, and help follows at 8.
         Ai1.SyntaxID = 6
         'Assign Parameters:
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0) = Ai1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0) = Ai1
 
         Ai2 = New Form1.MyListviewItemStruct
         'Fill Parameters:
@@ -47,7 +47,7 @@ Module DHCP_DHCP_Delete_Server
         Ai2.SyntaxID = 7
         'Assign Parameters:
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(1) = Ai2
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(1) = Ai2
 
         Ai3 = New Form1.MyListviewItemStruct
         'Fill Parameters:
@@ -57,10 +57,10 @@ Module DHCP_DHCP_Delete_Server
         Ai3.ExecuteOnDBLClick = True
         ' Help is the only item here not marked IsRequired.
         Ai3.IsHelpItem = True
-        Ai3.PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+        Ai3.PermanentBgColor = structures.globalHelpItemBackgroundColor_
         Ai3.SyntaxID = 8
         'Assign Parameters:
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2) = Ai3
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2) = Ai3
 
     End Function
 

@@ -8,15 +8,15 @@ Module DHCP_DHCP_Server
     ''' </summary>
     Function InitializeNetshDHCPDHCPServerData() As Form1.MyListviewItemsStruct
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Count = 2
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Count = 2
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.ExtractDataOfSelectedItemOnly = False
         ' Unlike Add and Delete, Server has no keyword level in between, so its parameters sit
         ' directly under it.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.IsEndOfBranch = True
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.CurrentlySelectedItem = -1
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.ParentName = "Netsh DHCP Server"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.IsEndOfBranch = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.CurrentlySelectedItem = -1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.ParentName = "Netsh DHCP Server"
         ' Upper bound 1 gives the two slots counted above.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item = New Form1.MyListviewItemStruct(1) {}
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item = New Form1.MyListviewItemStruct(1) {}
 
 
         Dim Ai1 As Form1.MyListviewItemStruct
@@ -35,7 +35,7 @@ Module DHCP_DHCP_Server
         ' This list starts at 5, directly below the Server keyword's 4, so help gets 6.
         Ai1.SyntaxID = 5
         'Assign Parameters:
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0) = Ai1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0) = Ai1
 
         Ai2 = New Form1.MyListviewItemStruct
         'Fill Parameters:
@@ -44,10 +44,10 @@ Module DHCP_DHCP_Server
         Ai2.Switch = "/?"
         Ai2.ExecuteOnDBLClick = True
         Ai2.IsHelpItem = True
-        Ai2.PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+        Ai2.PermanentBgColor = structures.globalHelpItemBackgroundColor_
         Ai2.SyntaxID = 6
         'Assign Parameters:
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1) = Ai2
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1) = Ai2
 
     End Function
 

@@ -14,7 +14,7 @@ Module DHCP_Declarations
     Public Function InitializeNetshDHCPData() As Form1.MyListviewItemsStruct
         '****FILL IT WITH THE DATA****************************************************************************************
         '****************************************************************************************************************
-        With Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems
+        With Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems
 
 
             'TO AVOID AN ARRAY INDEX OUT OF BOUNDS ERROR, TAKE THE TOTAL COUNT OF THE 

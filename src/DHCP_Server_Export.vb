@@ -8,14 +8,14 @@ Module DHCP_Server_Export
     Public Function InitializeNetshDHCPServerServerExportData() As Form1.MyListviewItemsStruct
 
         ' Count 3 matches the slots 0 to 2 that the ReDim below creates.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems.Count = 3
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems.IsEndOfBranch = True
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems.CurrentlySelectedItem = -1
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems.ParentName = "Netsh DHCP Server Export"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems.Count = 3
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems.IsEndOfBranch = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems.CurrentlySelectedItem = -1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems.ParentName = "Netsh DHCP Server Export"
         ' The ReDim comes after the list settings here. It must still come before the items,
         ' because it drops whatever the array held.
-        ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems.Item(0 To 2)
+        ReDim NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems.Item(0 To 2)
 
         'FileName
         Dim FileNameSetting As New Form1.MyListviewItemStruct
@@ -30,7 +30,7 @@ Module DHCP_Server_Export
             .BrowseDialogType = 2
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 5
-            NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems.Item(0) = FileNameSetting
+            NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems.Item(0) = FileNameSetting
         End With
 
         'ScopeList
@@ -43,7 +43,7 @@ Module DHCP_Server_Export
             .InputControlType = 1
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 6
-            NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems.Item(1) = ScopeListSetting
+            NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems.Item(1) = ScopeListSetting
         End With
 
         'Help
@@ -55,9 +55,9 @@ Module DHCP_Server_Export
             .Switch = "/?"
             .ExecuteOnDBLClick = True
             .IsHelpItem = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .SyntaxID = 7
-            NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems.Item(2) = HelpSetting
+            NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems.Item(2) = HelpSetting
         End With
 
     End Function

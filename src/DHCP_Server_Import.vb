@@ -8,13 +8,13 @@ Module DHCP_Server_Import
     Public Function InitializeNetshDHCPServerServerImportData() As Form1.MyListviewItemsStruct
 
         ' Count 3 matches slots 0 to 2 from the ReDim below.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Count = 3
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.IsEndOfBranch = True
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.CurrentlySelectedItem = -1
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.ParentName = "Netsh DHCP Server Import"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Count = 3
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.IsEndOfBranch = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.CurrentlySelectedItem = -1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.ParentName = "Netsh DHCP Server Import"
         ' ReDim without Preserve clears the array, so the items are only stored after it.
-        ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(0 To 2)
+        ReDim NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(0 To 2)
 
         'FileName
         Dim FileNameSetting As New Form1.MyListviewItemStruct
@@ -28,7 +28,7 @@ Module DHCP_Server_Import
             .BrowseDialogType = 1
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 5
-            NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(0) = FileNameSetting
+            NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(0) = FileNameSetting
         End With
 
         'ScopeList
@@ -41,7 +41,7 @@ Module DHCP_Server_Import
             .InputControlType = 1
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 6
-            NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(1) = ScopeListSetting
+            NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(1) = ScopeListSetting
         End With
 
         'Help
@@ -53,9 +53,9 @@ Module DHCP_Server_Import
             .Switch = "/?"
             .ExecuteOnDBLClick = True
             .IsHelpItem = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .SyntaxID = 7
-            NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(2) = HelpSetting
+            NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(2) = HelpSetting
         End With
 
     End Function

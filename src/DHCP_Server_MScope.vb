@@ -2,7 +2,7 @@ Option Compare Text
 
 ''' <summary>
 ''' Fills the MScope command list at tree path 7 &gt; 1 &gt; 2 &gt; 6 under
-''' NetCommandsVirtualListviewTrEE_. Each command's own sub-list is then built by its initializer.
+''' NetCommandsVirtualListviewTree_. Each command's own sub-list is then built by its initializer.
 ''' </summary>
 Module DHCP_Server_MScope
 
@@ -15,31 +15,31 @@ Module DHCP_Server_MScope
  ' (5) is the upper bound, so the array has six slots, 0 to 5, and the Count on the next line must
  ' match it. Any earlier array is replaced here, so every initializer call below has to come after
  ' this line.
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Item = New Form1.MyListviewItemStruct(5) {}
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Count = 6
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.ExtractDataOfSelectedItemOnly = True
  ' -1 lies outside 0 to 5, so no command starts out selected.
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.CurrentlySelectedItem = -1
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.ParentName = "Netsh DHCP Server MScope"
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(0).NameText = "Add"
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(0).Switch = "add"
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(0).SyntaxID = CType(6, Short)
  ' Index repeats the slot number. Keep the two equal when inserting or reordering commands.
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(0).Index = CType(0, Short)
 
@@ -47,79 +47,79 @@ Module DHCP_Server_MScope
  ' created.
  Call InitializeNetshDHCPServerMScopeAddData()
 
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(1).NameText = "Delete"
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(1).Switch = "delete"
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(1).SyntaxID = CType(6, Short)
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(1).Index = CType(1, Short)
 
  Call InitializeNetshDHCPServerMScopedeleteData()
 
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(2).NameText = "Dump"
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(2).Switch = "dump"
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(2).SyntaxID = CType(7, Short)
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(2).Index = CType(2, Short)
  ' Dump is the only command in this list that sets ExecuteOnDBLClick.
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(2).ExecuteOnDBLClick = True
 
  Call InitializeNetshDHCPServerMScopeDumpData()
 
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(3).NameText = "Initiate"
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(3).Switch = "initiate"
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(3).SyntaxID = CType(6, Short)
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(3).Index = CType(3, Short)
   Call InitializeNetshDHCPServerMScopeInitiateData()
 
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(4).NameText = "Set"
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(4).Switch = "set"
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(4).SyntaxID = CType(6, Short)
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(4).Index = CType(4, Short)
 
  Call InitializeNetshDHCPServerMScopeSetData()
 
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).NameText = "Show"
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).Switch = "show"
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SyntaxID = CType(6, Short)
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).Index = CType(5, Short)
 

@@ -9,15 +9,15 @@ Module DHCP_Server_MScope_Dump
     Public Function InitializeNetshDHCPServerMScopeDumpData() As Form1.MyListviewItemsStruct
 
         '// DEFINE NUMBER OF SubListview_Items_ ...
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(2).SubListViewItems.Count = 3
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(2).SubListViewItems.Count = 3
         '// DEFINE EACH SubListview_Item BY INDEX #...
-        ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(2).SubListviewItems.Item(2)
+        ReDim NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(2).SubListviewItems.Item(2)
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(2).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(2).SubListviewItems.IsEndOfBranch = True
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(2).SubListviewItems.CurrentlySelectedItem = -1 '// no default item for this NetCommandsVirtualListviewTrEE_.Item(#).SubListview_()
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(2).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(2).SubListviewItems.IsEndOfBranch = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(2).SubListviewItems.CurrentlySelectedItem = -1 '// no default item for this NetCommandsVirtualListviewTree_.Item(#).SubListview_()
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(2).SubListviewItems.ParentName = "Netsh DHCP Server Mscope Dump"
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(2).SubListviewItems.ParentName = "Netsh DHCP Server Mscope Dump"
 
         Dim namevaluepair As Form1.MyListviewItemStruct
 
@@ -33,7 +33,7 @@ Module DHCP_Server_MScope_Dump
 
 
         namevaluepair.SyntaxID = 4
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(2).SubListViewItems.Item(0) = namevaluepair
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(2).SubListViewItems.Item(0) = namevaluepair
         namevaluepair = Nothing
         namevaluepair.Index = 1
         namevaluepair.NameText = "OutputToFile"
@@ -49,7 +49,7 @@ Module DHCP_Server_MScope_Dump
         namevaluepair.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
         namevaluepair.SyntaxID = 8
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(2).SubListViewItems.Item(1) = namevaluepair
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(2).SubListViewItems.Item(1) = namevaluepair
         ' Cleared so OutputToFile's Switch, InputControlType and BrowseDialogType do not carry
         ' into Help.
         namevaluepair = Nothing
@@ -59,12 +59,12 @@ Module DHCP_Server_MScope_Dump
         namevaluepair.ExecuteOnDBLClick = True
 
         '// -- setting the background color --
-        namevaluepair.PermanentBgColor = globalHelpItemBackgroundColoR_
+        namevaluepair.PermanentBgColor = globalHelpItemBackgroundColor_
 
         namevaluepair.IsHelpItem = True
         ' Help is the last of the three entries, at index 2.
         namevaluepair.SyntaxID = 9
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(2).SubListViewItems.Item(2) = namevaluepair
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(2).SubListViewItems.Item(2) = namevaluepair
 
     End Function
 End Module

@@ -9,17 +9,17 @@ Module DHCP_Server_MScope_Initiate
     Public Function InitializeNetshDHCPServerMScopeInitiateData() As Form1.MyListviewItemsStruct
 
         '// DEFINE NUMBER OF SubListview_Items_ ...
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(3).SubListViewItems.Count = 1
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(3).SubListViewItems.Count = 1
         '// DEFINE EACH SubListview_Item BY INDEX #...
-        ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(3).SubListviewItems.Item(0)
+        ReDim NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(3).SubListviewItems.Item(0)
 
         ' Unlike the other lists here, this one is not marked as end of branch and extracts only
         ' the selected item, since Reconcile is a keyword rather than a value.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(3).SubListviewItems.ExtractDataOfSelectedItemOnly = True
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(3).SubListviewItems.IsEndOfBranch = False
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(3).SubListviewItems.CurrentlySelectedItem = -1 '// no default item for this NetCommandsVirtualListviewTrEE_.Item(#).SubListview_() 
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(3).SubListviewItems.ExtractDataOfSelectedItemOnly = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(3).SubListviewItems.IsEndOfBranch = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(3).SubListviewItems.CurrentlySelectedItem = -1 '// no default item for this NetCommandsVirtualListviewTree_.Item(#).SubListview_() 
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(3).SubListviewItems.ParentName = "Netsh DHCP Server MScope Initiate"
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(3).SubListviewItems.ParentName = "Netsh DHCP Server MScope Initiate"
 
         Dim namevaluepair As Form1.MyListviewItemStruct
 
@@ -31,7 +31,7 @@ Module DHCP_Server_MScope_Initiate
         namevaluepair.ExecuteOnDBLClick = True
 
         namevaluepair.SyntaxID = 7
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(3).SubListviewItems.Item(0) = namevaluepair
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(3).SubListviewItems.Item(0) = namevaluepair
 
     End Function
 End Module

@@ -10,15 +10,15 @@ Module DHCP_Server_MScope_Set_Comment
 
 
         '// DEFINE NUMBER OF SubListview_Items_ ...
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(4).SubListViewItems.Item(0).SubListViewItems.Count = 2
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(4).SubListViewItems.Item(0).SubListViewItems.Count = 2
         '// DEFINE EACH SubListview_Item BY INDEX #...
-        ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(1)
+        ReDim NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(1)
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.IsEndOfBranch = True
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.CurrentlySelectedItem = -1 '// no default item for this NetCommandsVirtualListviewTrEE_.Item(#).SubListview_()
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.IsEndOfBranch = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.CurrentlySelectedItem = -1 '// no default item for this NetCommandsVirtualListviewTree_.Item(#).SubListview_()
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.ParentName = "Netsh DHCP Server MScope Set Comment"
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.ParentName = "Netsh DHCP Server MScope Set Comment"
 
 
         Dim namevaluepair As Form1.MyListviewItemStruct
@@ -34,7 +34,7 @@ Module DHCP_Server_MScope_Set_Comment
         namevaluepair.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
         namevaluepair.SyntaxID = 8
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(0) = namevaluepair
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(0) = namevaluepair
         ' Resets the variable so Help starts with no InputControlType or QuoteIfSpace from
         ' NewComment.
         namevaluepair = Nothing
@@ -44,11 +44,11 @@ Module DHCP_Server_MScope_Set_Comment
 
         '// -- setting the background color --
         namevaluepair.ExecuteOnDBLClick = True
-        namevaluepair.PermanentBgColor = globalHelpItemBackgroundColoR_
+        namevaluepair.PermanentBgColor = globalHelpItemBackgroundColor_
         namevaluepair.IsHelpItem = True
         ' Help is always the last index of the list.
         namevaluepair.SyntaxID = 9
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListViewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(1) = namevaluepair
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListViewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(1) = namevaluepair
 
 
     End Function

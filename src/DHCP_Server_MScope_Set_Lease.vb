@@ -10,18 +10,18 @@ Module DHCP_Server_MScope_Set_Lease
     Public Function InitializeNetshDHCPServerMScopeSetLeaseData() As Form1.MyListviewItemsStruct
 
         '// DEFINE NUMBER OF SubListview_Items_ ...
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(4).SubListViewItems.Item(1).SubListviewItems.Count = 2
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(4).SubListViewItems.Item(1).SubListviewItems.Count = 2
 
         '// DEFINE EACH SubListview_Item BY INDEX #...
-        ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(4).SubListViewItems.Item(1).SubListviewItems.Item(1)
+        ReDim NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(4).SubListViewItems.Item(1).SubListviewItems.Item(1)
 
         ' False because both entries are parameters given together, not alternatives of which one
         ' is picked.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.IsEndOfBranch = True
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.CurrentlySelectedItem = -1 '// no default item for this NetCommandsVirtualListviewTrEE_.Item(#).SubListview_() 
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.IsEndOfBranch = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.CurrentlySelectedItem = -1 '// no default item for this NetCommandsVirtualListviewTree_.Item(#).SubListview_() 
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.ParentName = "Netsh DHCP Server MScope Set Lease"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.ParentName = "Netsh DHCP Server MScope Set Lease"
 
 
         Dim namevaluepair As Form1.MyListviewItemStruct
@@ -38,7 +38,7 @@ Module DHCP_Server_MScope_Set_Lease
 
 
         namevaluepair.SyntaxID = 8
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0) = namevaluepair
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0) = namevaluepair
 
         ' Clearing the variable first keeps Time's InputControlType, IsRequired and QuoteIfSpace
         ' from carrying over into the Help entry.
@@ -49,9 +49,9 @@ Module DHCP_Server_MScope_Set_Lease
 
         '// -- setting the background color --
         namevaluepair.ExecuteOnDBLClick = True
-        namevaluepair.PermanentBgColor = globalHelpItemBackgroundColoR_
+        namevaluepair.PermanentBgColor = globalHelpItemBackgroundColor_
         namevaluepair.IsHelpItem = True
         namevaluepair.SyntaxID = 9
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1) = namevaluepair
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1) = namevaluepair
     End Function
 End Module

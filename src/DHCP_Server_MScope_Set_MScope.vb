@@ -10,16 +10,16 @@ Module DHCP_Server_MScope_Set_MScope
     Public Function InitializeNetshDHCPServerMScopeSetMScopeData() As Form1.MyListviewItemsStruct
 
         '// DEFINE NUMBER OF SubListview_Items_ ...
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(4).SubListViewItems.Item(2).SubListviewItems.Count = 2
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(4).SubListViewItems.Item(2).SubListviewItems.Count = 2
 
         '// DEFINE EACH SubListview_Item BY INDEX #...
-        ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(4).SubListViewItems.Item(2).SubListviewItems.Item(1)
+        ReDim NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(4).SubListViewItems.Item(2).SubListviewItems.Item(1)
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.IsEndOfBranch = True
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.CurrentlySelectedItem = -1 '// no default item for this NetCommandsVirtualListviewTrEE_.Item(#).SubListview_() 
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.IsEndOfBranch = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.CurrentlySelectedItem = -1 '// no default item for this NetCommandsVirtualListviewTree_.Item(#).SubListview_() 
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListViewItems.ParentName = "Netsh DHCP Server MScope Set MScope"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListViewItems.ParentName = "Netsh DHCP Server MScope Set MScope"
         Dim namevaluepair As Form1.MyListviewItemStruct
 
         ' Index repeats the array position the entry is stored at: 0 here and 1 for Help.
@@ -35,7 +35,7 @@ Module DHCP_Server_MScope_Set_MScope
         namevaluepair.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
         namevaluepair.SyntaxID = 0
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListViewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(0) = namevaluepair
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListViewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(0) = namevaluepair
 
         ' Without this reset, NewName's Flag1, IsRequired and InputControlType would also apply to
         ' Help.
@@ -46,9 +46,9 @@ Module DHCP_Server_MScope_Set_MScope
 
         '// -- setting the background color --
         namevaluepair.ExecuteOnDBLClick = True
-        namevaluepair.PermanentBgColor = globalHelpItemBackgroundColoR_
+        namevaluepair.PermanentBgColor = globalHelpItemBackgroundColor_
         namevaluepair.IsHelpItem = True
         namevaluepair.SyntaxID = 9
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListviewItems.Item(4).SubListViewItems.Item(2).SubListviewItems.Item(1) = namevaluepair
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListviewItems.Item(4).SubListViewItems.Item(2).SubListviewItems.Item(1) = namevaluepair
     End Function
 End Module

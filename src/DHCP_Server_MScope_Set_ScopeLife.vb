@@ -25,7 +25,7 @@ Module DHCP_Server_MScope_Set_ScopeLife
         ' ==================================================
         TmpControlTypeDataTyPeStrct.Item(0) = New MyListviewItemStruct() With {.Index = 0, .NameText = "Time", .InputControlType = 1, .IsRequired = True, .PermanentBgColor = globalItemGroup_1_BackgroundColoR_, .SyntaxID = 8}
 
-        TmpControlTypeDataTyPeStrct.Item(1) = New MyListviewItemStruct() With {.Index = 1, .NameText = "Help", .Switch = "/?", .ExecuteOnDBLClick = True, .PermanentBgColor = globalHelpItemBackgroundColoR_, .IsHelpItem = True, .SyntaxID = 9}
+        TmpControlTypeDataTyPeStrct.Item(1) = New MyListviewItemStruct() With {.Index = 1, .NameText = "Help", .Switch = "/?", .ExecuteOnDBLClick = True, .PermanentBgColor = globalHelpItemBackgroundColor_, .IsHelpItem = True, .SyntaxID = 9}
 
         Return TmpControlTypeDataTyPeStrct
 

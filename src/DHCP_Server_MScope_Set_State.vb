@@ -41,7 +41,7 @@ Module DHCP_Server_MScope_Set_State
         TmpControlTypeDataTyPeStrct.Item(0).ComboBoxItems.Item(1).Switch = "1"
 
         ' ====================================
-        TmpControlTypeDataTyPeStrct.Item(1) = New MyListviewItemStruct() With {.Index = 1, .NameText = "Help", .Switch = "/?", .ExecuteOnDBLClick = True, .PermanentBgColor = globalHelpItemBackgroundColoR_, .IsHelpItem = True, .SyntaxID = 9}
+        TmpControlTypeDataTyPeStrct.Item(1) = New MyListviewItemStruct() With {.Index = 1, .NameText = "Help", .Switch = "/?", .ExecuteOnDBLClick = True, .PermanentBgColor = globalHelpItemBackgroundColor_, .IsHelpItem = True, .SyntaxID = 9}
 
         Return TmpControlTypeDataTyPeStrct
 

@@ -14,22 +14,22 @@ Module DHCP_Server_MScope_Show
  Public Function InitializeNetshDHCPServerMScopeShowData() As Form1.MyListviewItemsStruct
  ' (8) is the upper bound, giving slots 0 to 8, and Count = 9 must match it. Adding a sub-command
  ' means raising both numbers and giving the new entry the next Index.
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems.Item = New Form1.MyListviewItemStruct(8) {}
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems.Count = 9
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           ExtractDataOfSelectedItemOnly = True
  ' -1 lies outside 0 to 8, so no entry starts out selected.
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           CurrentlySelectedItem = -1
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           ParentName = "Netsh DHCP Server MScope Show"
@@ -37,238 +37,238 @@ Module DHCP_Server_MScope_Show
  ' calls an initializer for a sub-list, so nothing opens below this level. A new entry should set
  ' the same three fields unless it is meant to open another level, in which case it also needs its
  ' own initializer.
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(0).NameText = "Clients"
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(0).Switch = "clients"
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(0).SyntaxID = CType(7, Short)
  ' Index must equal the slot number, here 0. The same holds for every entry below.
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(0).Index = CType(0, Short)
  ' Item(0) sets ExecuteOnDBLClick before IsLeaf, while the later entries do it the other way
  ' round. These are independent assignments, so the order carries no meaning.
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(0).ExecuteOnDBLClick = True
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(0).IsLeaf = True
 
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(1).NameText = "ExcludeRange"
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(1).Switch = "excluderange"
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(1).SyntaxID = CType(7, Short)
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(1).Index = CType(1, Short)
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(1).IsLeaf = True
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(1).ExecuteOnDBLClick = True
 
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(2).NameText = "IPRange"
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(2).Switch = "iprange"
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(2).SyntaxID = CType(7, Short)
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(2).Index = CType(2, Short)
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(2).IsLeaf = True
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(2).ExecuteOnDBLClick = True
 
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(3).NameText = "Lease"
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(3).Switch = "lease"
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(3).SyntaxID = CType(7, Short)
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(3).Index = CType(3, Short)
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(3).IsLeaf = True
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(3).ExecuteOnDBLClick = True
 
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(4).NameText = "MIBInfo"
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(4).Switch = "mibinfo"
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(4).SyntaxID = CType(7, Short)
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(4).Index = CType(4, Short)
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(4).IsLeaf = True
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(4).ExecuteOnDBLClick = True
 
  ' This entry's Switch repeats the parent's own word, mscope. NameText and Switch are separate
  ' fields and must each be edited on their own.
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(5).NameText = "MScope"
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(5).Switch = "mscope"
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(5).SyntaxID = CType(7, Short)
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(5).Index = CType(5, Short)
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(5).IsLeaf = True
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(5).ExecuteOnDBLClick = True
 
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(6).NameText = "ScopeLife"
  ' Option Compare Text at the top of the file only makes string comparisons in this file
  ' case-insensitive. It does not change the text stored in the field.
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(6).Switch = "scopeLife"
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(6).SyntaxID = CType(7, Short)
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(6).Index = CType(6, Short)
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(6).IsLeaf = True
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(6).ExecuteOnDBLClick = True
 
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(7).NameText = "State"
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(7).Switch = "state"
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(7).SyntaxID = CType(7, Short)
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(7).Index = CType(7, Short)
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(7).IsLeaf = True
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(7).ExecuteOnDBLClick = True
 
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(8).NameText = "TimeToLive"
  ' NameText and Switch differ here, TimeToLive against ttl. Editing one does not carry over to the
  ' other.
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(8).Switch = "ttl"
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(8).SyntaxID = CType(7, Short)
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(8).Index = CType(8, Short)
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(8).IsLeaf = True
  ' Item(8) is the last slot the (8) array allows. A tenth entry needs the array bound and Count
  ' raised first, or it lands outside the array.
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
           Item(8).ExecuteOnDBLClick = True

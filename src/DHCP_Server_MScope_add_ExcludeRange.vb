@@ -9,17 +9,17 @@ Module DHCP_Server_MScope_add_ExcludeRange
     ''' </summary>
     Function InitializeNetshDHCPServerMScopeAddExcludeRangeData() As Form1.MyListviewItemsStruct
 
-        Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Count = 3
+        Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Count = 3
         ' Upper bound 2 means three slots, matching Count = 3 above. A new array replaces any
         ' items stored earlier, so after a repeat call the list holds only what is assigned below.
-        Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item = New Form1.MyListviewItemStruct(2) {}
-        Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item = New Form1.MyListviewItemStruct(2) {}
+        Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.ExtractDataOfSelectedItemOnly = False
         ' This list is a branch end with ExtractDataOfSelectedItemOnly False, the same setting
         ' every parameter list here uses.
-        Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.IsEndOfBranch = True
-        Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.CurrentlySelectedItem = -1 '-1 = no item is selected
+        Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.IsEndOfBranch = True
+        Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.CurrentlySelectedItem = -1 '-1 = no item is selected
 
-        Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.ParentName = "Netsh DHCP Server Mscope Add ExcludeRange"
+        Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.ParentName = "Netsh DHCP Server Mscope Add ExcludeRange"
 
         Dim Ai1 As Form1.MyListviewItemStruct
         Dim Ai2 As Form1.MyListviewItemStruct
@@ -36,7 +36,7 @@ Module DHCP_Server_MScope_add_ExcludeRange
         ' The two addresses take 9 and 10 and help takes 11, one past the parent keyword's 8.
         Ai1.SyntaxID = 9
         'Assign Parameters:
-        Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(0) = Ai1
+        Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(0) = Ai1
 
         Ai2 = New Form1.MyListviewItemStruct
         'Fill Parameters:
@@ -49,7 +49,7 @@ Module DHCP_Server_MScope_add_ExcludeRange
         Ai2.SyntaxID = 10
         'Assign Parameters:
 
-        Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(1) = Ai2
+        Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(1) = Ai2
 
         Ai3 = New Form1.MyListviewItemStruct
         'Fill Parameters:
@@ -59,11 +59,11 @@ Module DHCP_Server_MScope_add_ExcludeRange
         ' the two addresses.
         Ai3.Switch = "/?"
         Ai3.ExecuteOnDBLClick = True
-        Ai3.PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+        Ai3.PermanentBgColor = structures.globalHelpItemBackgroundColor_
         Ai3.IsHelpItem = True
         Ai3.SyntaxID = 11
         'Assign Parameters:
-        Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(2) = Ai3
+        Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(2) = Ai3
 
     End Function
 

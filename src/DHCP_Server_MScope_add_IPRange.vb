@@ -9,17 +9,17 @@ Module DHCP_Server_MScope_add_IPRange
     ''' </summary>
     Function InitializeNetshDHCPServerMScopeAddIPRangeData() As Form1.MyListviewItemsStruct
 
-        Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Count = 3
+        Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Count = 3
         ' Upper bound 2 gives three slots for Count = 3. Assigning a new array discards anything a
         ' previous call stored.
-        Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item = New Form1.MyListviewItemStruct(2) {}
-        Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item = New Form1.MyListviewItemStruct(2) {}
+        Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.ExtractDataOfSelectedItemOnly = False
         ' These are the same settings as the ExcludeRange list: a branch end with
         ' ExtractDataOfSelectedItemOnly False, as on the other parameter lists.
-        Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.IsEndOfBranch = True
-        Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.CurrentlySelectedItem = -1 '-1 = no item is selected
+        Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.IsEndOfBranch = True
+        Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.CurrentlySelectedItem = -1 '-1 = no item is selected
 
-        Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.ParentName = "Netsh DHCP Server Mscope Add IPRange"
+        Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.ParentName = "Netsh DHCP Server Mscope Add IPRange"
 
         Dim Ai1 As Form1.MyListviewItemStruct
         Dim Ai2 As Form1.MyListviewItemStruct
@@ -37,7 +37,7 @@ Module DHCP_Server_MScope_add_IPRange
         Ai1.PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
         Ai1.SyntaxID = 9
         'Assign Parameters:
-        Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(0) = Ai1
+        Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(0) = Ai1
 
         Ai2 = New Form1.MyListviewItemStruct
         'Fill Parameters:
@@ -51,7 +51,7 @@ Module DHCP_Server_MScope_add_IPRange
         Ai2.SyntaxID = 10
         'Assign Parameters:
 
-        Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(1) = Ai2
+        Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(1) = Ai2
 
         Ai3 = New Form1.MyListviewItemStruct
         'Fill Parameters:
@@ -59,11 +59,11 @@ Module DHCP_Server_MScope_add_IPRange
         Ai3.NameText = "Help"
         Ai3.Switch = "/?"
         Ai3.ExecuteOnDBLClick = True
-        Ai3.PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+        Ai3.PermanentBgColor = structures.globalHelpItemBackgroundColor_
         Ai3.IsHelpItem = True
         Ai3.SyntaxID = 11
         'Assign Parameters:
-        Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(2) = Ai3
+        Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(6).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(2) = Ai3
 
 
     End Function

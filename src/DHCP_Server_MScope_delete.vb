@@ -11,26 +11,26 @@ Module DHCP_Server_MScope_delete
 
 
         '// DEFINE NUMBER OF SubListview_Items_ ...
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item = New Form1.MyListviewItemStruct(1) {}
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item = New Form1.MyListviewItemStruct(1) {}
         ' Count must equal the length of the array just allocated: an upper bound of 1 gives two
         ' entries.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Count = 2
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Count = 2
         ' True because the two entries are alternatives of which one is picked.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.ExtractDataOfSelectedItemOnly = True
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.CurrentlySelectedItem = -1 '// no default item for this NetCommandsVirtualListviewTrEE_.Item(#).SubListview_()
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.ExtractDataOfSelectedItemOnly = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.CurrentlySelectedItem = -1 '// no default item for this NetCommandsVirtualListviewTree_.Item(#).SubListview_()
         '// DEFINE EACH SubListview_Item BY INDEX #...
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(0).NameText = "ExcludeRange"
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(0).Switch = "excluderange"
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(0).SyntaxID = 7
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(0).Index = 0
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(0).NameText = "ExcludeRange"
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(0).Switch = "excluderange"
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(0).SyntaxID = 7
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(0).Index = 0
         ' The child list is filled only after this slot's array exists and its fields are set.
         ' Allocating the array again afterwards would drop the children.
         DHCP_Server_MScope_delete_ExcludeRange.InitializeNetshDHCPServerMScopeDeleteExcludeRangeData()
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(1).NameText = "IPRange"
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(1).Switch = "iprange"
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(1).SyntaxID = 7
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(1).Index = 1
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(1).NameText = "IPRange"
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(1).Switch = "iprange"
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(1).SyntaxID = 7
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(1).Index = 1
         ' Same order for IPRange: slot 1's fields first, then its child list.
         DHCP_Server_MScope_delete_IPRange.InitializeNetshDHCPServerMScopeDeleteIPRangeData()
 

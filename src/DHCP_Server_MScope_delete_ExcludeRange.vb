@@ -12,17 +12,17 @@ Module DHCP_Server_MScope_delete_ExcludeRange
     Public Function InitializeNetshDHCPServerMScopeDeleteExcludeRangeData() As Form1.MyListviewItemsStruct
 
         '// DEFINE NUMBER OF SubListview_Items_ ...
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(0).SubListviewItems.Count = 3
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(0).SubListviewItems.Count = 3
         '// DEFINE EACH SubListview_Item BY INDEX #...
-        ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2)
+        ReDim NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2)
 
         ' False because the start and end addresses are both parameters of one command, not
         ' alternatives.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(0).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(0).SubListviewItems.IsEndOfBranch = True
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(0).SubListviewItems.CurrentlySelectedItem = -1 '// no default item for this NetCommandsVirtualListviewTrEE_.Item(#).SubListview_() 
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(0).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(0).SubListviewItems.IsEndOfBranch = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(0).SubListviewItems.CurrentlySelectedItem = -1 '// no default item for this NetCommandsVirtualListviewTree_.Item(#).SubListview_() 
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(0).SubListviewItems.ParentName = "Netsh DHCP Server Mscope delete ExcludeRange"
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(0).SubListviewItems.ParentName = "Netsh DHCP Server Mscope delete ExcludeRange"
 
         Dim namevaluepair As Form1.MyListviewItemStruct
 
@@ -36,7 +36,7 @@ Module DHCP_Server_MScope_delete_ExcludeRange
         '// -- setting the background color --
         namevaluepair.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         namevaluepair.SyntaxID = 8
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(0).SubListviewItems.Item(0) = namevaluepair
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(0).SubListviewItems.Item(0) = namevaluepair
         namevaluepair = Nothing
         namevaluepair.Index = 1
         namevaluepair.NameText = "EndIPAddress"
@@ -47,7 +47,7 @@ Module DHCP_Server_MScope_delete_ExcludeRange
         '// -- setting the background color --
         namevaluepair.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         namevaluepair.SyntaxID = 9
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(0).SubListviewItems.Item(1) = namevaluepair
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(0).SubListviewItems.Item(1) = namevaluepair
         ' Clears the start address's fields before the end address is built, and again before
         ' Help, so nothing carries between entries.
         namevaluepair = Nothing
@@ -56,11 +56,11 @@ Module DHCP_Server_MScope_delete_ExcludeRange
         namevaluepair.Switch = "/?"
         namevaluepair.ExecuteOnDBLClick = True
         '// -- setting the background color --
-        namevaluepair.PermanentBgColor = globalHelpItemBackgroundColoR_
+        namevaluepair.PermanentBgColor = globalHelpItemBackgroundColor_
         namevaluepair.IsHelpItem = True
         ' Help takes the last slot, index 2, after the two address entries.
         namevaluepair.SyntaxID = 10
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(0).SubListviewItems.Item(2) = namevaluepair
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(0).SubListviewItems.Item(2) = namevaluepair
 
     End Function
 End Module

@@ -12,17 +12,17 @@ Module DHCP_Server_MScope_delete_IPRange
     Public Function InitializeNetshDHCPServerMScopeDeleteIPRangeData() As Form1.MyListviewItemsStruct
 
         '// DEFINE NUMBER OF SubListview_Items_ ...
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(1).SubListviewItems.Count = 3
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(1).SubListviewItems.Count = 3
         '// DEFINE EACH SubListview_Item BY INDEX #...
-        ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(1).SubListviewItems.Item(2)
+        ReDim NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(1).SubListviewItems.Item(2)
 
         ' False because StartIPAddress and EndIPAddress are parameters entered together, not a
         ' choice of one.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(1).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(1).SubListviewItems.IsEndOfBranch = True
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(1).SubListviewItems.CurrentlySelectedItem = -1 '// no default item for this NetCommandsVirtualListviewTrEE_.Item(#).SubListview_() 
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(1).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(1).SubListviewItems.IsEndOfBranch = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(1).SubListviewItems.CurrentlySelectedItem = -1 '// no default item for this NetCommandsVirtualListviewTree_.Item(#).SubListview_() 
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(1).SubListViewItems.ParentName = "Netsh DHCP Server Mscope delete IPRange"
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(1).SubListViewItems.ParentName = "Netsh DHCP Server Mscope delete IPRange"
         Dim namevaluepair As Form1.MyListviewItemStruct
 
         namevaluepair.Index = 0
@@ -34,7 +34,7 @@ Module DHCP_Server_MScope_delete_IPRange
         '// -- setting the background color --
         namevaluepair.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         namevaluepair.SyntaxID = 8
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(1).SubListViewItems.Item(0) = namevaluepair
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(1).SubListViewItems.Item(0) = namevaluepair
         ' Resetting here keeps the start entry's settings from leaking into the end entry.
         namevaluepair = Nothing
         namevaluepair.Index = 1
@@ -45,7 +45,7 @@ Module DHCP_Server_MScope_delete_IPRange
         '// -- setting the background color --
         namevaluepair.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         namevaluepair.SyntaxID = 9
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(1).SubListviewItems.Item(1) = namevaluepair
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(1).SubListviewItems.Item(1) = namevaluepair
         ' Reset again so Help does not inherit InputControlType, IsRequired or QuoteIfSpace.
         namevaluepair = Nothing
         namevaluepair.Index = 2
@@ -53,10 +53,10 @@ Module DHCP_Server_MScope_delete_IPRange
         namevaluepair.Switch = "/?"
         namevaluepair.ExecuteOnDBLClick = True
         '// -- setting the background color --
-        namevaluepair.PermanentBgColor = globalHelpItemBackgroundColoR_
+        namevaluepair.PermanentBgColor = globalHelpItemBackgroundColor_
         namevaluepair.IsHelpItem = True
         ' Help sits at index 2, the upper bound fixed by the ReDim above.
         namevaluepair.SyntaxID = 10
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(1).SubListviewItems.Item(2) = namevaluepair
+        NetCommandsVirtualListviewTree_.Item(7).SubListViewItems.Item(1).SubListViewItems.Item(2).SubListViewItems.Item(6).SubListViewItems.Item(1).SubListViewItems.Item(1).SubListviewItems.Item(2) = namevaluepair
     End Function
 End Module

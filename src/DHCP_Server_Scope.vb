@@ -5,7 +5,7 @@ Module DHCP_Server_Scope
     Public Function InitializeNetshDHCPDHCPServerScopeData() As Form1.MyListviewItemsStruct
         ' Show and its children hard-code this same path prefix, so moving Scope out of slot 7
         ' breaks them.
-        With Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems
+        With Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems
             ' Six slots (0-5). ReDim clears them, so it must precede the child initializers.
             ReDim .Item(5)
             .Count = 6

@@ -10,15 +10,15 @@ Module DHCP_Server_Scope_Add
 Friend Function InitializeNetshDHCPServerScopeAddData() As Form1.MyListviewItemsStruct
 
     '//Level 3
-    ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(2)
+    ReDim NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(2)
     ' Count 3 matches the ReDim above, which makes slots Item(0) to Item(2).
-    NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Count = 3
+    NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Count = 3
     ' True here, while every parameter page under it sets False; this level holds three sibling
     ' subcommands rather than parameters.
-    NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.ExtractDataOfSelectedItemOnly = True
-    NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.CurrentlySelectedItem = -1
+    NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.ExtractDataOfSelectedItemOnly = True
+    NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.CurrentlySelectedItem = -1
 
-    With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(0) 'add excludeRange
+    With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(0) 'add excludeRange
         .NameText = "ExcludeRange"
         .Switch = "excluderange"
         .SyntaxID = 7
@@ -29,7 +29,7 @@ Friend Function InitializeNetshDHCPServerScopeAddData() As Form1.MyListviewItems
     ' above are kept.
     Call InitializeNetshDHCPServerScopeAddExcludeRangeData()
 
-    With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1) 'add iprange
+    With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1) 'add iprange
         .NameText = "IPRange"
         .Switch = "iprange"
         .SyntaxID = 7
@@ -37,7 +37,7 @@ Friend Function InitializeNetshDHCPServerScopeAddData() As Form1.MyListviewItems
     End With
     Call InitializeNetshDHCPServerScopeAddIPRangeData()
 
-    With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(2) 'add ReservedIP
+    With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(2) 'add ReservedIP
         .NameText = "ReservedIP"
         .Switch = "reservedip"
         .SyntaxID = 7

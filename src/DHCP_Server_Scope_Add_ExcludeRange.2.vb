@@ -9,16 +9,16 @@ Friend Function InitializeNetshDHCPServerScopeAddExcludeRangeData() As Form1.MyL
     ' This path has to reach the node that InitializeNetshDHCPServerScopeAddData sizes as its slot
     ' 0, which that function reaches with a first index of 7. Count 5 pairs with ReDim Item(4)
     ' below: slots 0 to 4.
-    NetCommandsVirtualListviewTrEE_.Item(NetCommandsDHCPServerTreeViewIndex_).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Count = 5
+    NetCommandsVirtualListviewTree_.Item(NetCommandsDHCPServerTreeViewIndex_).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Count = 5
     ' ReDim without Preserve clears this node's entries. The parent level must be sized before
     ' this runs, since the parent's own ReDim would wipe everything set here.
-    ReDim NetCommandsVirtualListviewTrEE_.Item(NetCommandsDHCPServerTreeViewIndex_).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(4)
-    NetCommandsVirtualListviewTrEE_.Item(NetCommandsDHCPServerTreeViewIndex_).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-    NetCommandsVirtualListviewTrEE_.Item(NetCommandsDHCPServerTreeViewIndex_).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.IsEndOfBranch = True
-    NetCommandsVirtualListviewTrEE_.Item(NetCommandsDHCPServerTreeViewIndex_).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.CurrentlySelectedItem = -1
-    NetCommandsVirtualListviewTrEE_.Item(NetCommandsDHCPServerTreeViewIndex_).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.ParentName = GlobalDHCPServerScopeAddExcludeRangeString_
+    ReDim NetCommandsVirtualListviewTree_.Item(NetCommandsDHCPServerTreeViewIndex_).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(4)
+    NetCommandsVirtualListviewTree_.Item(NetCommandsDHCPServerTreeViewIndex_).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+    NetCommandsVirtualListviewTree_.Item(NetCommandsDHCPServerTreeViewIndex_).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.IsEndOfBranch = True
+    NetCommandsVirtualListviewTree_.Item(NetCommandsDHCPServerTreeViewIndex_).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.CurrentlySelectedItem = -1
+    NetCommandsVirtualListviewTree_.Item(NetCommandsDHCPServerTreeViewIndex_).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.ParentName = GlobalDHCPServerScopeAddExcludeRangeString_
 
-    With NetCommandsVirtualListviewTrEE_.Item(NetCommandsDHCPServerTreeViewIndex_).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(0)
+    With NetCommandsVirtualListviewTree_.Item(NetCommandsDHCPServerTreeViewIndex_).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(0)
         .Index = 0
         .NameText = "StartIPAddress"
         .InputControlType = InputControlType_e_.TextBox_e
@@ -28,7 +28,7 @@ Friend Function InitializeNetshDHCPServerScopeAddExcludeRangeData() As Form1.MyL
         .SyntaxID = 8
     End With
 
-    With NetCommandsVirtualListviewTrEE_.Item(NetCommandsDHCPServerTreeViewIndex_).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(1)
+    With NetCommandsVirtualListviewTree_.Item(NetCommandsDHCPServerTreeViewIndex_).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(1)
         .Index = 1
         .NameText = "EndIPAddress"
         .InputControlType = InputControlType_e_.TextBox_e
@@ -39,7 +39,7 @@ Friend Function InitializeNetshDHCPServerScopeAddExcludeRangeData() As Form1.MyL
     End With
 
     ' Optional: IsRequired is not set, so it keeps the False default from the ReDim above.
-    With NetCommandsVirtualListviewTrEE_.Item(NetCommandsDHCPServerTreeViewIndex_).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(2) 'TypeOfClients
+    With NetCommandsVirtualListviewTree_.Item(NetCommandsDHCPServerTreeViewIndex_).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(2) 'TypeOfClients
         .Index = 2
         .NameText = "TypeOfClients"
         .InputControlType = InputControlType_e_.ComboBoxWithSwData_e
@@ -60,7 +60,7 @@ Friend Function InitializeNetshDHCPServerScopeAddExcludeRangeData() As Form1.MyL
     End With
 
     ' Also optional; only the two addresses set IsRequired.
-    With NetCommandsVirtualListviewTrEE_.Item(NetCommandsDHCPServerTreeViewIndex_).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(3)
+    With NetCommandsVirtualListviewTree_.Item(NetCommandsDHCPServerTreeViewIndex_).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(3)
         .Index = 3
         .NameText = "MaxBootPClients"
         .InputControlType = InputControlType_e_.TextBox_e
@@ -70,12 +70,12 @@ Friend Function InitializeNetshDHCPServerScopeAddExcludeRangeData() As Form1.MyL
     End With
 
     ' Help takes the last slot, 4 = Count - 1, and the SyntaxID after the parameters' 8 to 11.
-    With NetCommandsVirtualListviewTrEE_.Item(NetCommandsDHCPServerTreeViewIndex_).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(4)
+    With NetCommandsVirtualListviewTree_.Item(NetCommandsDHCPServerTreeViewIndex_).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(4)
         .Index = 4
         .NameText = "Help"
         .Switch = "/?"
         .ExecuteOnDBLClick = True
-        .PermanentBgColor = globalHelpItemBackgroundColoR_
+        .PermanentBgColor = globalHelpItemBackgroundColor_
         .IsHelpItem = True
         .SyntaxID = 12
     End With

@@ -15,29 +15,29 @@ Module DHCP_Server_Scope_Add_ExcludeRange
 
  ' Count is set before the array is created. They are separate fields, so this order does no harm,
  ' but Count = 3 must match the (2) upper bound below.
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(7).SubListviewItems.Item(0). _
           SubListviewItems.Item(0).SubListviewItems.Count = 3
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(7).SubListviewItems.Item(0). _
           SubListviewItems.Item(0).SubListviewItems.Item = New Form1.MyListviewItemStruct(2) {}
  ' The MScope lists set this to True; this list sets it to False. It is also the only list here
  ' marked IsEndOfBranch.
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(7).SubListviewItems.Item(0). _
           SubListviewItems.Item(0).SubListviewItems.ExtractDataOfSelectedItemOnly = False
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(7).SubListviewItems.Item(0). _
           SubListviewItems.Item(0).SubListviewItems.IsEndOfBranch = True
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(7).SubListviewItems.Item(0). _
           SubListviewItems.Item(0).SubListviewItems.CurrentlySelectedItem = -1
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(7).SubListviewItems.Item(0). _
           SubListviewItems.Item(0).SubListviewItems.ParentName = _
@@ -46,97 +46,97 @@ Module DHCP_Server_Scope_Add_ExcludeRange
  ' StartIPAddress and EndIPAddress share InputControlType 1, IsRequired, QuoteIfSpace and the
  ' group 1 background. They differ only in Index, NameText and SyntaxID. Neither sets a Switch, so
  ' each keeps the default the fresh array gave it.
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(7).SubListviewItems.Item(0). _
           SubListviewItems.Item(0).SubListviewItems.Item(0).Index = CType(0, Short)
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(7).SubListviewItems.Item(0). _
           SubListviewItems.Item(0).SubListviewItems.Item(0).NameText = "StartIPAddress"
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(7).SubListviewItems.Item(0). _
           SubListviewItems.Item(0).SubListviewItems.Item(0).InputControlType = CType(1, Short)
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(7).SubListviewItems.Item(0). _
           SubListviewItems.Item(0).SubListviewItems.Item(0).IsRequired = True
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(7).SubListviewItems.Item(0). _
           SubListviewItems.Item(0).SubListviewItems.Item(0).QuoteIfSpace = True
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(7).SubListviewItems.Item(0). _
           SubListviewItems.Item(0).SubListviewItems.Item(0).PermanentBgColor = _
   globalItemGroup_1_BackgroundColoR_
  ' SyntaxID rises with the slot number in this list: 8, then 9, then 10 for Help.
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(7).SubListviewItems.Item(0). _
           SubListviewItems.Item(0).SubListviewItems.Item(0).SyntaxID = CType(8, Short)
 
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(7).SubListviewItems.Item(0). _
           SubListviewItems.Item(0).SubListviewItems.Item(1).Index = CType(1, Short)
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(7).SubListviewItems.Item(0). _
           SubListviewItems.Item(0).SubListviewItems.Item(1).NameText = "EndIPAddress"
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(7).SubListviewItems.Item(0). _
           SubListviewItems.Item(0).SubListviewItems.Item(1).InputControlType = CType(1, Short)
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(7).SubListviewItems.Item(0). _
           SubListviewItems.Item(0).SubListviewItems.Item(1).IsRequired = True
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(7).SubListviewItems.Item(0). _
           SubListviewItems.Item(0).SubListviewItems.Item(1).QuoteIfSpace = True
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(7).SubListviewItems.Item(0). _
           SubListviewItems.Item(0).SubListviewItems.Item(1).PermanentBgColor = _
   globalItemGroup_1_BackgroundColoR_
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(7).SubListviewItems.Item(0). _
           SubListviewItems.Item(0).SubListviewItems.Item(1).SyntaxID = CType(9, Short)
 
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(7).SubListviewItems.Item(0). _
           SubListviewItems.Item(0).SubListviewItems.Item(2).Index = CType(2, Short)
  ' Help is the only entry here with a Switch and with ExecuteOnDBLClick. It does not set
  ' IsRequired and uses the help background instead of group 1.
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(7).SubListviewItems.Item(0). _
           SubListviewItems.Item(0).SubListviewItems.Item(2).NameText = "Help"
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(7).SubListviewItems.Item(0). _
           SubListviewItems.Item(0).SubListviewItems.Item(2).Switch = "/?"
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(7).SubListviewItems.Item(0). _
           SubListviewItems.Item(0).SubListviewItems.Item(2).ExecuteOnDBLClick = True
 
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(7).SubListviewItems.Item(0). _
           SubListviewItems.Item(0).SubListviewItems.Item(2).PermanentBgColor = _
-  globalHelpItemBackgroundColoR_
+  globalHelpItemBackgroundColor_
  ' IsHelpItem is set only on this entry.
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(7).SubListviewItems.Item(0). _
           SubListviewItems.Item(0).SubListviewItems.Item(2).IsHelpItem = True
- NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems. _
+ NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(7).SubListviewItems.Item(0). _
           SubListviewItems.Item(0).SubListviewItems.Item(2).SyntaxID = CType(10, Short)

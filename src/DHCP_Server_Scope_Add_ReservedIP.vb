@@ -6,17 +6,17 @@ Friend Function InitializeNetshDHCPServerScopeAddReservedIPData() As Form1.MyLis
 
     ' Six entries: ReservedIP, MACAddress, ClientName, ClientComment, TypeOfClients and Help. The
     ' ReDim of Item(5) below makes slots 0 to 5 to match.
-    NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Count = 6
+    NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Count = 6
     ' ReDim without Preserve resets all six entries to defaults, so fields not set below stay at
     ' those defaults.
-    ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(5)
-    NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-    NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.IsEndOfBranch = True
+    ReDim NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(5)
+    NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+    NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.IsEndOfBranch = True
     ' -1 falls outside 0 to 5, so no entry starts selected.
-    NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.CurrentlySelectedItem = -1
-    NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.ParentName = "Netsh DHCP Server Scope Add ReservedIP"
+    NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.CurrentlySelectedItem = -1
+    NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.ParentName = "Netsh DHCP Server Scope Add ReservedIP"
 
-    With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(0)
+    With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(0)
         .Index = 0
         .NameText = "ReservedIP"
         .InputControlType = InputControlTypeEnum.TextBox
@@ -26,7 +26,7 @@ Friend Function InitializeNetshDHCPServerScopeAddReservedIPData() As Form1.MyLis
         .SyntaxID = 8
     End With
 
-    With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(1)
+    With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(1)
         .Index = 1
         .NameText = "MACAddress"
         .InputControlType = InputControlTypeEnum.TextBox
@@ -38,7 +38,7 @@ Friend Function InitializeNetshDHCPServerScopeAddReservedIPData() As Form1.MyLis
 
     ' ClientName, ClientComment and TypeOfClients leave IsRequired at its default False; only
     ' ReservedIP and MACAddress are required.
-    With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(2)
+    With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(2)
         .Index = 2
         .NameText = "ClientName"
         .InputControlType = InputControlTypeEnum.TextBox
@@ -47,7 +47,7 @@ Friend Function InitializeNetshDHCPServerScopeAddReservedIPData() As Form1.MyLis
         .SyntaxID = 10
     End With
 
-    With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(3)
+    With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(3)
         .Index = 3
         .NameText = "ClientComment"
         .InputControlType = InputControlTypeEnum.TextBox
@@ -56,7 +56,7 @@ Friend Function InitializeNetshDHCPServerScopeAddReservedIPData() As Form1.MyLis
         .SyntaxID = 11
     End With
 
-    With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(4) 'TypeOfClients
+    With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(4) 'TypeOfClients
         .Index = 4
         .NameText = "TypeOfClients"
         .InputControlType = InputControlTypeEnum.ComboBox
@@ -77,12 +77,12 @@ Friend Function InitializeNetshDHCPServerScopeAddReservedIPData() As Form1.MyLis
     End With
 
     ' Help stays last, 5 = Count - 1; SyntaxID 13 follows the parameters' 8 to 12.
-    With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(5)
+    With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(5)
         .Index = 5
         .NameText = "Help"
         .Switch = "/?"
         .ExecuteOnDBLClick = True
-        .PermanentBgColor = globalHelpItemBackgroundColoR_
+        .PermanentBgColor = globalHelpItemBackgroundColor_
         .IsHelpItem = True
         .SyntaxID = 13
     End With

@@ -7,16 +7,16 @@ Friend Function InitializeNetshDHCPServerScopeAddIPRangeData() As Form1.MyListvi
 
     ' Count 5 goes with the ReDim of Item(4) on the next line: slots 0 to 4. Changing one without
     ' the other leaves Count out of step with the array length.
-    NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Count = 5
+    NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Count = 5
     ' Without Preserve, this ReDim resets all five entries to defaults. The parent level must
     ' already be sized, or its own ReDim would wipe these entries.
-    ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(4)
-    NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-    NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.IsEndOfBranch = True
-    NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.CurrentlySelectedItem = -1
-    NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.ParentName = "Netsh DHCP Server Scope Add IPRange"
+    ReDim NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(4)
+    NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+    NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.IsEndOfBranch = True
+    NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.CurrentlySelectedItem = -1
+    NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.ParentName = "Netsh DHCP Server Scope Add IPRange"
 
-    With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(0)
+    With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(0)
         .Index = 0
         .NameText = "StartIPAddress"
         .InputControlType = InputControlTypeEnum.TextBox
@@ -26,7 +26,7 @@ Friend Function InitializeNetshDHCPServerScopeAddIPRangeData() As Form1.MyListvi
         .SyntaxID = 8
     End With
 
-    With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(1)
+    With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(1)
         .Index = 1
         .NameText = "EndIPAddress"
         .InputControlType = InputControlTypeEnum.TextBox
@@ -37,7 +37,7 @@ Friend Function InitializeNetshDHCPServerScopeAddIPRangeData() As Form1.MyListvi
     End With
 
     ' Optional: IsRequired stays at the False default the ReDim gave it.
-    With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(2) 'TypeOfClients
+    With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(2) 'TypeOfClients
         .Index = 2
         .NameText = "TypeOfClients"
         .InputControlType = InputControlTypeEnum.ComboBox
@@ -57,7 +57,7 @@ Friend Function InitializeNetshDHCPServerScopeAddIPRangeData() As Form1.MyListvi
     End With
 
     ' Optional like TypeOfClients; only StartIPAddress and EndIPAddress are required.
-    With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(3)
+    With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(3)
         .Index = 3
         .NameText = "MaxBootPClients"
         .InputControlType = InputControlTypeEnum.TextBox
@@ -67,12 +67,12 @@ Friend Function InitializeNetshDHCPServerScopeAddIPRangeData() As Form1.MyListvi
     End With
 
     ' Help is last, 4 = Count - 1, and its SyntaxID follows the parameters' 8 to 11.
-    With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(4)
+    With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(4)
         .Index = 4
         .NameText = "Help"
         .Switch = "/?"
         .ExecuteOnDBLClick = True
-        .PermanentBgColor = globalHelpItemBackgroundColoR_
+        .PermanentBgColor = globalHelpItemBackgroundColor_
         .IsHelpItem = True
         .SyntaxID = 12
     End With

@@ -3,53 +3,53 @@ Module DHCP_Server_Scope_Delete
 	Public Function InitializeNetshDHCPServerScopedeleteData() As Form1.MyListviewItemsStruct
 
 		' Parent list of the six delete subcommands; each child module writes into
-		' .ITEm(n).SubListviewItems of this list.
-		With NetCommandsVirtualListviewTrEE_.ItEM(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(2).SubListviewItems.ITEm(7).SubListviewItems.ITEm(1).SubListviewItems
+		' .Item(n).SubListviewItems of this list.
+		With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(1).SubListviewItems
 
 			' Must come before the child initializer calls, or ReDim without Preserve would
 			' discard the parameter lists they fill.
-			ReDim .ITEm(5)
+			ReDim .Item(5)
 			.COunt = 6
 			' True here, where the six entries are alternative subcommands, while every leaf list
 			' sets it False.
 			.ExtractDataOfSelectedItemOnly = True
 			.CurrentlySelectedItem = -1
 			'Start Exclude Range
-			.ITEm(0).NameText = "ExcludeRange"
-			.ITEm(0).Switch = "excluderange"
-			.ITEm(0).SyntaxID = 7
-			.ITEm(0).Index = 0
+			.Item(0).NameText = "ExcludeRange"
+			.Item(0).Switch = "excluderange"
+			.Item(0).SyntaxID = 7
+			.Item(0).Index = 0
 			' Called after slot 0 is set up; the callee fills slot 0's SubListviewItems.
 			DHCP_Server_Scope_Delete_ExcludeRange.InitializeNetshDHCPServerScopeDeleteExcludeRangeData()
 			'Start IPRange
-			.ITEm(1).NameText = "IPRange"
-			.ITEm(1).Switch = "iprange"
-			.ITEm(1).SyntaxID = 7
-			.ITEm(1).Index = 1
+			.Item(1).NameText = "IPRange"
+			.Item(1).Switch = "iprange"
+			.Item(1).SyntaxID = 7
+			.Item(1).Index = 1
 			DHCP_Server_Scope_Delete_IPRange.InitializeNetshDHCPServerScopeDeleteIPRangeData()
 			'Start Lease
-			.ITEm(2).NameText = "Lease"
-			.ITEm(2).Switch = "lease"
-			.ITEm(2).SyntaxID = 7
-			.ITEm(2).Index = 2
+			.Item(2).NameText = "Lease"
+			.Item(2).Switch = "lease"
+			.Item(2).SyntaxID = 7
+			.Item(2).Index = 2
 			DHCP_Server_Scope_Delete_Lease.InitializeNetshDHCPServerScopeDeleteLeaseData()
 			'Start OptionValue
-			.ITEm(3).NameText = "OptionValue"
-			.ITEm(3).Switch = "optionvalue"
-			.ITEm(3).SyntaxID = 7
-			.ITEm(3).Index = 3
+			.Item(3).NameText = "OptionValue"
+			.Item(3).Switch = "optionvalue"
+			.Item(3).SyntaxID = 7
+			.Item(3).Index = 3
 			DHCP_Server_Scope_Delete_OptionValue.InitializeNetshDHCPServerScopeDeleteOptionValueData()
 			'Start ReservedIP
-			.ITEm(4).NameText = "ReservedIP"
-			.ITEm(4).Switch = "reservedip"
-			.ITEm(4).SyntaxID = 7
-			.ITEm(4).Index = 4
+			.Item(4).NameText = "ReservedIP"
+			.Item(4).Switch = "reservedip"
+			.Item(4).SyntaxID = 7
+			.Item(4).Index = 4
 			DHCP_Server_Scope_Delete_ReservedIP.InitializeNetshDHCPServerScopeDeleteReservedIPData()
 			'Start ResOptValue
-			.ITEm(5).NameText = "ResOptValue"
-			.ITEm(5).Switch = "reservedoptionvalue"
-			.ITEm(5).SyntaxID = 7
-			.ITEm(5).Index = 5
+			.Item(5).NameText = "ResOptValue"
+			.Item(5).Switch = "reservedoptionvalue"
+			.Item(5).SyntaxID = 7
+			.Item(5).Index = 5
 			DHCP_Server_Scope_Delete_ReservedOptionValue.InitializeNetshDHCPServerScopeDeleteReservedOptionValueData()
 		End With
 

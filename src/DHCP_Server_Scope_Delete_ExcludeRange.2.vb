@@ -4,7 +4,7 @@ Module DHCP_Server_Scope_Delete_ExcludeRange
 
 		' Fills the parameter list under slot 0 of the Delete list, which is ExcludeRange; this
 		' path index must match that slot.
-		With NetCommandsVirtualListviewTrEE_.ItEM(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(2).SubListviewItems.ITEm(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(0).SubListviewItems
+		With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems
 			' Count must equal the ReDim bound plus one: bound 2 gives slots 0 to 2, so 3.
 			.COunt = 3
 			.ExtractDataOfSelectedItemOnly = False
@@ -14,10 +14,10 @@ Module DHCP_Server_Scope_Delete_ExcludeRange
 			.ParentName = "Netsh DHCP Server Scope Delete ExcludeRange"
 			' ReDim without Preserve clears the array, so it must run before the Item fields below
 			' are set.
-			ReDim .ITEm(2)
+			ReDim .Item(2)
 		End With
 
-		With NetCommandsVirtualListviewTrEE_.ItEM(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(2).SubListviewItems.ITEm(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(0).SubListviewItems
+		With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems
 
 			'Start ExcludeStartIPAddress
 			.Item(0).Index = 0
@@ -28,7 +28,7 @@ Module DHCP_Server_Scope_Delete_ExcludeRange
 			.Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 			.Item(0).SyntaxID = 8
 		End With
-		With NetCommandsVirtualListviewTrEE_.ItEM(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(2).SubListviewItems.ITEm(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(0).SubListviewItems
+		With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems
 			'Start ExcludeEndIPAddress
 			.Item(1).Index = 1
 			.Item(1).NameText = "ExcludeEndIPAddress"
@@ -38,14 +38,14 @@ Module DHCP_Server_Scope_Delete_ExcludeRange
 			.Item(1).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 			.Item(1).SyntaxID = 9
 		End With
-		With NetCommandsVirtualListviewTrEE_.ItEM(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(2).SubListviewItems.ITEm(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(0).SubListviewItems
+		With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems
 			'Start Help Menu Item
 			.Item(2).Index = 2
 			.Item(2).NameText = "Help"
 			.Item(2).Switch = "/?"
 			.Item(2).ExecuteOnDBLClick = True
 			.Item(2).IsHelpItem = True
-			.Item(2).PermanentBgColor = globalHelpItemBackgroundColoR_
+			.Item(2).PermanentBgColor = globalHelpItemBackgroundColor_
 			.Item(2).SyntaxID = 10
 		End With
 		'End of Netsh DHCP Server Scope Delete ExcludeRange Data

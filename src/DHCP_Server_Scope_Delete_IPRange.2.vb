@@ -4,8 +4,8 @@ Module DHCP_Server_Scope_Delete_IPRange
 
 		' Slot 1 of the Delete list is IPRange; a wrong index here would overwrite a sibling's
 		' parameters.
-		With NetCommandsVirtualListviewTrEE_.ItEM(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(2).SubListviewItems.ITEm(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(1).SubListviewItems
-			' 3 entries, matching ReDim .ITEm(2): start address, end address, Help.
+		With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems
+			' 3 entries, matching ReDim .Item(2): start address, end address, Help.
 			.COunt = 3
 			.ExtractDataOfSelectedItemOnly = False
 			.IsEndOfBranch = True
@@ -13,10 +13,10 @@ Module DHCP_Server_Scope_Delete_IPRange
 			.ParentName = "Netsh DHCP Server Scope Delete IPRange"
 			' Must come before the Item assignments below, because ReDim drops any values already
 			' stored.
-			ReDim .ITEm(2)
+			ReDim .Item(2)
 		End With
 
-		With NetCommandsVirtualListviewTrEE_.ItEM(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(2).SubListviewItems.ITEm(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(1).SubListviewItems
+		With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems
 
 			'Start StartIPAddress
 			.Item(0).Index = 0
@@ -28,7 +28,7 @@ Module DHCP_Server_Scope_Delete_IPRange
 			.Item(0).SyntaxID = 8
 
 		End With
-		With NetCommandsVirtualListviewTrEE_.ItEM(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(2).SubListviewItems.ITEm(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(1).SubListviewItems
+		With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems
 
 			'Start EndIPAddress
 			.Item(1).Index = 1
@@ -40,14 +40,14 @@ Module DHCP_Server_Scope_Delete_IPRange
 			.Item(1).SyntaxID = 9
 
 		End With
-		With NetCommandsVirtualListviewTrEE_.ItEM(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(2).SubListviewItems.ITEm(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(1).SubListviewItems
+		With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems
 			'Start Help Menu Item
 			.Item(2).Index = 2
 			.Item(2).NameText = "Help"
 			.Item(2).Switch = "/?"
 			.Item(2).ExecuteOnDBLClick = True
 			.Item(2).IsHelpItem = True
-			.Item(2).PermanentBgColor = globalHelpItemBackgroundColoR_
+			.Item(2).PermanentBgColor = globalHelpItemBackgroundColor_
 			.Item(2).SyntaxID = 10
 		End With
 		'End of Netsh DHCP Server Scope Delete IPRange Data

@@ -3,17 +3,17 @@ Module DHCP_Server_Scope_Delete_Lease
 	Public Function InitializeNetshDHCPServerScopeDeleteLeaseData() As Form1.MyListviewItemsStruct
 
 		' Slot 2 of the Delete list; Lease has one required parameter plus Help.
-		With NetCommandsVirtualListviewTrEE_.ItEM(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(2).SubListviewItems.ITEm(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(2).SubListviewItems
-			' 2 entries for ReDim .ITEm(1), slots 0 and 1.
+		With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems
+			' 2 entries for ReDim .Item(1), slots 0 and 1.
 			.COunt = 2
 			.ExtractDataOfSelectedItemOnly = False
 			.IsEndOfBranch = True
 			.CurrentlySelectedItem = -1
 			.ParentName = "Netsh DHCP Server Scope Delete Lease"
-			ReDim .ITEm(1)
+			ReDim .Item(1)
 		End With
 
-		With NetCommandsVirtualListviewTrEE_.ItEM(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(2).SubListviewItems.ITEm(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(2).SubListviewItems
+		With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems
 
 			'Start IPAddress
 			.Item(0).Index = 0
@@ -24,14 +24,14 @@ Module DHCP_Server_Scope_Delete_Lease
 			.Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 			.Item(0).SyntaxID = 8
 		End With
-		With NetCommandsVirtualListviewTrEE_.ItEM(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(2).SubListviewItems.ITEm(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(2).SubListviewItems
+		With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems
 			'Start Help Menu Item
 			.Item(1).Index = 1
 			.Item(1).NameText = "Help"
 			.Item(1).Switch = "/?"
 			.Item(1).ExecuteOnDBLClick = True
 			.Item(1).IsHelpItem = True
-			.Item(1).PermanentBgColor = globalHelpItemBackgroundColoR_
+			.Item(1).PermanentBgColor = globalHelpItemBackgroundColor_
 			.Item(1).SyntaxID = 9
 		End With
 		'End of Netsh DHCP Server Scope Delete Lease Data

@@ -3,17 +3,17 @@ Module DHCP_Server_Scope_Delete_OptionValue
 	Public Function InitializeNetshDHCPServerScopeDeleteOptionValueData() As Form1.MyListviewItemsStruct
 
 		' Slot 3 of the Delete list.
-		With NetCommandsVirtualListviewTrEE_.ItEM(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(2).SubListviewItems.ITEm(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(3).SubListviewItems
-			' 4 entries for ReDim .ITEm(3): OptionCode, UserName, VendorName, Help.
+		With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems
+			' 4 entries for ReDim .Item(3): OptionCode, UserName, VendorName, Help.
 			.COunt = 4
 			.ExtractDataOfSelectedItemOnly = False
 			.IsEndOfBranch = True
 			.CurrentlySelectedItem = -1
 			.ParentName = "Netsh DHCP Server Scope Delete OptionValue"
-			ReDim .ITEm(3)
+			ReDim .Item(3)
 		End With
 
-		With NetCommandsVirtualListviewTrEE_.ItEM(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(2).SubListviewItems.ITEm(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(3).SubListviewItems
+		With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems
 
 			'Start OptionCode
 			.Item(0).Index = 0
@@ -24,7 +24,7 @@ Module DHCP_Server_Scope_Delete_OptionValue
 			.Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 			.Item(0).SyntaxID = 8
 		End With
-		With NetCommandsVirtualListviewTrEE_.ItEM(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(2).SubListviewItems.ITEm(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(3).SubListviewItems
+		With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems
 			'Start UserName
 			.Item(1).Index = 1
 			.Item(1).NameText = "UserName"
@@ -37,7 +37,7 @@ Module DHCP_Server_Scope_Delete_OptionValue
 			.Item(1).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 			.Item(1).SyntaxID = 9
 		End With
-		With NetCommandsVirtualListviewTrEE_.ItEM(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(2).SubListviewItems.ITEm(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(3).SubListviewItems
+		With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems
 			'Start VendorName
 			.Item(2).Index = 2
 			.Item(2).NameText = "VendorName"
@@ -49,14 +49,14 @@ Module DHCP_Server_Scope_Delete_OptionValue
 			.Item(2).ConcatenateTextValueToPrevText = True
 			.Item(2).SyntaxID = 10
 		End With
-		With NetCommandsVirtualListviewTrEE_.ItEM(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(2).SubListviewItems.ITEm(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(3).SubListviewItems
+		With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems
 			'Start Help Menu Item
 			.Item(3).Index = 3
 			.Item(3).NameText = "Help"
 			.Item(3).Switch = "/?"
 			.Item(3).ExecuteOnDBLClick = True
 			.Item(3).IsHelpItem = True
-			.Item(3).PermanentBgColor = globalHelpItemBackgroundColoR_
+			.Item(3).PermanentBgColor = globalHelpItemBackgroundColor_
 			.Item(3).SyntaxID = 11
 		End With
 		'End of Netsh DHCP Server Scope Delete OptionValue Data

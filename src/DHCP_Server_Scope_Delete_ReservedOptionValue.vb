@@ -4,8 +4,8 @@ Module DHCP_Server_Scope_Delete_ReservedOptionValue
 	Public Function InitializeNetshDHCPServerScopeDeleteReservedOptionValueData() As Form1.MyListviewItemsStruct
 		' Slot 5 of the Delete list, listed there as ResOptValue with the switch
 		' reservedoptionvalue.
-		With NetCommandsVirtualListviewTrEE_.ItEM(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(2).SubListviewItems.ITEm(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(5).SubListviewItems
-			' 5 entries for ReDim .ITEm(4). The list is the OptionValue list with ReservedIP put
+		With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems
+			' 5 entries for ReDim .Item(4). The list is the OptionValue list with ReservedIP put
 			' first, so every later Index and SyntaxID is one higher: OptionCode goes from 8 to 9
 			' and Help from 11 to 12.
 			.COunt = 5
@@ -14,10 +14,10 @@ Module DHCP_Server_Scope_Delete_ReservedOptionValue
 			.CurrentlySelectedItem = -1
 			.ParentName = "Netsh DHCP Server Scope Delete ReservedOptionValue"
 			' Must precede the Item writes below, since ReDim without Preserve discards them.
-			ReDim .ITEm(4)
+			ReDim .Item(4)
 		End With
 
-		With NetCommandsVirtualListviewTrEE_.ItEM(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(2).SubListviewItems.ITEm(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(5).SubListviewItems
+		With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems
 			'ReservedIP
 			.Item(0).Index = 0
 			.Item(0).NameText = "ReservedIP"
@@ -27,7 +27,7 @@ Module DHCP_Server_Scope_Delete_ReservedOptionValue
 			.Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 			.Item(0).SyntaxID = 8
 		End With
-		With NetCommandsVirtualListviewTrEE_.ItEM(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(2).SubListviewItems.ITEm(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(5).SubListviewItems
+		With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems
 			'Start OptionCode
 			.Item(1).Index = 1
 			.Item(1).NameText = "OptionCode"
@@ -38,7 +38,7 @@ Module DHCP_Server_Scope_Delete_ReservedOptionValue
 			.Item(1).SyntaxID = 9
 		End With
 
-		With NetCommandsVirtualListviewTrEE_.ItEM(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(2).SubListviewItems.ITEm(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(5).SubListviewItems
+		With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems
 			'Start UserName
 			.Item(2).Index = 2
 			.Item(2).NameText = "UserName"
@@ -51,7 +51,7 @@ Module DHCP_Server_Scope_Delete_ReservedOptionValue
 			.Item(2).SyntaxID = 10
 		End With
 
-		With NetCommandsVirtualListviewTrEE_.ItEM(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(2).SubListviewItems.ITEm(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(5).SubListviewItems
+		With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems
 			'Start VendorName
 			.Item(3).Index = 3
 			.Item(3).NameText = "VendorName"
@@ -62,14 +62,14 @@ Module DHCP_Server_Scope_Delete_ReservedOptionValue
 			.Item(3).ConcatenateTextValueToPrevText = True
 			.Item(3).SyntaxID = 11
 		End With
-		With NetCommandsVirtualListviewTrEE_.ItEM(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(2).SubListviewItems.ITEm(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(5).SubListviewItems
+		With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems
 			'Start Help Menu Item
 			.Item(4).Index = 4
 			.Item(4).NameText = "Help"
 			.Item(4).Switch = "/?"
 			.Item(4).ExecuteOnDBLClick = True
 			.Item(4).IsHelpItem = True
-			.Item(4).PermanentBgColor = globalHelpItemBackgroundColoR_
+			.Item(4).PermanentBgColor = globalHelpItemBackgroundColor_
 			.Item(4).SyntaxID = 12
 		End With
 		'End of Netsh DHCP Server Scope Delete ReservedOptionValue Data

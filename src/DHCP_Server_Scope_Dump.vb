@@ -3,17 +3,17 @@ Module DHCP_Server_Scope_Dump
 	Public Function InitializeNetshDHCPServerScopeDumpData() As Form1.MyListviewItemsStruct
 
 		' Slot 2 under the Scope node, beside Delete at slot 1.
-		With NetCommandsVirtualListviewTrEE_.ItEM(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(2).SubListviewItems.ITEm(7).SubListviewItems.ITEm(2).SubListviewItems
-			' 3 entries for ReDim .ITEm(2): server, output file, Help.
+		With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(2).SubListviewItems
+			' 3 entries for ReDim .Item(2): server, output file, Help.
 			.COunt = 3
-			ReDim .ITEm(2)
+			ReDim .Item(2)
 			.ExtractDataOfSelectedItemOnly = False
 			.IsEndOfBranch = True
 			.CurrentlySelectedItem = -1
 			.ParentName = "Netsh DHCP Server Scope Dump"
 		End With
 
-		With NetCommandsVirtualListviewTrEE_.ItEM(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(2).SubListviewItems.ITEm(7).SubListviewItems.ITEm(2).SubListviewItems
+		With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(2).SubListviewItems
 
 			'Start ServerName/IPAddr
 			.Item(0).Index = 0
@@ -25,7 +25,7 @@ Module DHCP_Server_Scope_Dump
 			.Item(0).SyntaxID = 4
 
 		End With
-		With NetCommandsVirtualListviewTrEE_.ItEM(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(2).SubListviewItems.ITEm(7).SubListviewItems.ITEm(2).SubListviewItems
+		With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(2).SubListviewItems
 			'Start OutputToFile
 			.Item(1).Index = 1
 			.Item(1).NameText = "OutputToFile"
@@ -38,13 +38,13 @@ Module DHCP_Server_Scope_Dump
 			.Item(1).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 			.Item(1).SyntaxID = 8
 		End With
-		With NetCommandsVirtualListviewTrEE_.ItEM(7).SubListviewItems.ITEm(1).SubListviewItems.ITEm(2).SubListviewItems.ITEm(7).SubListviewItems.ITEm(2).SubListviewItems
+		With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(2).SubListviewItems
 			'Start Help Menu Item
 			.Item(2).Index = 2
 			.Item(2).NameText = "Help"
 			.Item(2).Switch = "/?"
 			.Item(2).ExecuteOnDBLClick = True
-			.Item(2).PermanentBgColor = globalHelpItemBackgroundColoR_
+			.Item(2).PermanentBgColor = globalHelpItemBackgroundColor_
 			.Item(2).IsHelpItem = True
 			.Item(2).SyntaxID = 10
 		End With

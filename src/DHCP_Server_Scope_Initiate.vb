@@ -10,20 +10,20 @@ Module DHCP_Server_Scope_Initiate
 
         ' Count must equal the number of slots the ReDim below creates. Here that is one slot,
         ' index 0.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(3).SubListviewItems.Count = 1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(3).SubListviewItems.Count = 1
 
-        ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(1 - 1)
+        ReDim NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(1 - 1)
 
         ' Set True here, with IsEndOfBranch False, because the only entry, Reconcile, opens a
         ' further list instead of ending the branch.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(3).SubListviewItems.ExtractDataOfSelectedItemOnly = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(3).SubListviewItems.ExtractDataOfSelectedItemOnly = True
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(3).SubListviewItems.IsEndOfBranch = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(3).SubListviewItems.IsEndOfBranch = False
 
         ' -1 means nothing is selected yet, since valid slots start at 0.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(3).SubListviewItems.CurrentlySelectedItem = -1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(3).SubListviewItems.CurrentlySelectedItem = -1
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(3).SubListviewItems.ParentName = "Netsh DHCP Server Scope Initiate"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(3).SubListviewItems.ParentName = "Netsh DHCP Server Scope Initiate"
 
         Dim dhcp_server__scope__initiate As New Form1.MyListviewItemStruct
         With dhcp_server__scope__initiate
@@ -59,14 +59,14 @@ Module DHCP_Server_Scope_Initiate
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 10
             End With
             .SubListviewItems.Item(2 - 1) = help8
         End With
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(1 - 1) = dhcp_server__scope__initiate
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(1 - 1) = dhcp_server__scope__initiate
 
 
     End Function

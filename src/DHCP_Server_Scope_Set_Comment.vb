@@ -8,19 +8,19 @@ Module DHCP_Server_Scope_Set_Comment
     ''' </summary>
     Function InitializeNetshDHCPServerScopeSetCommentData() As Form1.MyListviewItemsStruct
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1 - 1).SubListviewItems.Count = 2
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1 - 1).SubListviewItems.Count = 2
 
         ' ReDim without Preserve drops any earlier entries at this node, so it has to run before
         ' the slots are filled below.
-        ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1 - 1).SubListviewItems.Item(2 - 1)
+        ReDim NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1 - 1).SubListviewItems.Item(2 - 1)
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1 - 1).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1 - 1).SubListviewItems.ExtractDataOfSelectedItemOnly = False
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1 - 1).SubListviewItems.IsEndOfBranch = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1 - 1).SubListviewItems.IsEndOfBranch = True
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1 - 1).SubListviewItems.CurrentlySelectedItem = -1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1 - 1).SubListviewItems.CurrentlySelectedItem = -1
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1 - 1).SubListviewItems.ParentName = "Netsh DHCP Server Scope Set Comment"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1 - 1).SubListviewItems.ParentName = "Netsh DHCP Server Scope Set Comment"
 
 
         Dim newcomment4 As New Form1.MyListviewItemStruct
@@ -34,7 +34,7 @@ Module DHCP_Server_Scope_Set_Comment
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 8
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1 - 1).SubListviewItems.Item(1 - 1) = newcomment4
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1 - 1).SubListviewItems.Item(1 - 1) = newcomment4
 
 
 
@@ -46,11 +46,11 @@ Module DHCP_Server_Scope_Set_Comment
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 9
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1 - 1).SubListviewItems.Item(2 - 1) = help9
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1 - 1).SubListviewItems.Item(2 - 1) = help9
 
     End Function
 

@@ -9,17 +9,17 @@ Module DHCP_Server_Scope_Set_Name
 
         ' Count 2 and ReDim Item(2 - 1) describe the same two slots, 0 and 1. Change both
         ' together.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(2 - 1).SubListviewItems.Count = 2
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(2 - 1).SubListviewItems.Count = 2
 
-        ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(2 - 1).SubListviewItems.Item(2 - 1)
+        ReDim NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(2 - 1).SubListviewItems.Item(2 - 1)
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(2 - 1).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(2 - 1).SubListviewItems.ExtractDataOfSelectedItemOnly = False
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(2 - 1).SubListviewItems.IsEndOfBranch = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(2 - 1).SubListviewItems.IsEndOfBranch = True
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(2 - 1).SubListviewItems.CurrentlySelectedItem = -1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(2 - 1).SubListviewItems.CurrentlySelectedItem = -1
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(2 - 1).SubListviewItems.ParentName = "Netsh DHCP Server Scope Set Name"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(2 - 1).SubListviewItems.ParentName = "Netsh DHCP Server Scope Set Name"
 
 
         ' Each entry's Index equals the slot it is stored in. For example, Index 1 - 1 = 0 goes to
@@ -34,7 +34,7 @@ Module DHCP_Server_Scope_Set_Name
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 8
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(2 - 1).SubListviewItems.Item(1 - 1) = newname3
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(2 - 1).SubListviewItems.Item(1 - 1) = newname3
 
 
         ' Help takes the last slot, index 1, the highest bound allowed by the ReDim above.
@@ -44,11 +44,11 @@ Module DHCP_Server_Scope_Set_Name
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 9
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(2 - 1).SubListviewItems.Item(2 - 1) = help2
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(2 - 1).SubListviewItems.Item(2 - 1) = help2
 
     End Function
 

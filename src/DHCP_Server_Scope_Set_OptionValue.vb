@@ -9,17 +9,17 @@ Module DHCP_Server_Scope_Set_OptionValue
     Function InitializeNetshDHCPServerScopeSetOptionValueData() As Form1.MyListviewItemsStruct
 
         ' Count 6 pairs with ReDim Item(6 - 1): upper bound 5, indices 0 to 5.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(3 - 1).SubListviewItems.Count = 6
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(3 - 1).SubListviewItems.Count = 6
 
-        ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(3 - 1).SubListviewItems.Item(6 - 1)
+        ReDim NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(3 - 1).SubListviewItems.Item(6 - 1)
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(3 - 1).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(3 - 1).SubListviewItems.ExtractDataOfSelectedItemOnly = False
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(3 - 1).SubListviewItems.IsEndOfBranch = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(3 - 1).SubListviewItems.IsEndOfBranch = True
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(3 - 1).SubListviewItems.CurrentlySelectedItem = -1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(3 - 1).SubListviewItems.CurrentlySelectedItem = -1
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(3 - 1).SubListviewItems.ParentName = "Netsh DHCP Server Scope Set OptionValue"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(3 - 1).SubListviewItems.ParentName = "Netsh DHCP Server Scope Set OptionValue"
 
 
         Dim optioncode4 As New Form1.MyListviewItemStruct
@@ -32,7 +32,7 @@ Module DHCP_Server_Scope_Set_OptionValue
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 8
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(3 - 1).SubListviewItems.Item(1 - 1) = optioncode4
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(3 - 1).SubListviewItems.Item(1 - 1) = optioncode4
 
 
         Dim optiondatatype4 As New Form1.MyListviewItemStruct
@@ -60,7 +60,7 @@ Module DHCP_Server_Scope_Set_OptionValue
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 9
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(3 - 1).SubListviewItems.Item(2 - 1) = optiondatatype4
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(3 - 1).SubListviewItems.Item(2 - 1) = optiondatatype4
 
 
         ' Both class-name fields are optional, with no IsRequired. They carry switches ending in
@@ -79,7 +79,7 @@ Module DHCP_Server_Scope_Set_OptionValue
             ' not follow IsRequired: OptionValue is required but is group 2.
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(3 - 1).SubListviewItems.Item(3 - 1) = userclassname4
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(3 - 1).SubListviewItems.Item(3 - 1) = userclassname4
 
 
         Dim vendorclassname4 As New Form1.MyListviewItemStruct
@@ -93,7 +93,7 @@ Module DHCP_Server_Scope_Set_OptionValue
             .QuoteIfSpace = True
             .SyntaxID = 11
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(3 - 1).SubListviewItems.Item(4 - 1) = vendorclassname4
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(3 - 1).SubListviewItems.Item(4 - 1) = vendorclassname4
 
 
         ' Required, and placed after the two optional class names, so it is the last input before
@@ -108,7 +108,7 @@ Module DHCP_Server_Scope_Set_OptionValue
             .SyntaxID = 12
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(3 - 1).SubListviewItems.Item(5 - 1) = optionvalue4
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(3 - 1).SubListviewItems.Item(5 - 1) = optionvalue4
 
 
         ' Help uses its own colour and sits in the final slot, index 5.
@@ -119,10 +119,10 @@ Module DHCP_Server_Scope_Set_OptionValue
             .Switch = "/?"
             .ExecuteOnDBLClick = True
             .IsHelpItem = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .SyntaxID = 13
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(3 - 1).SubListviewItems.Item(6 - 1) = help10
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(3 - 1).SubListviewItems.Item(6 - 1) = help10
 
     End Function
 

@@ -9,17 +9,17 @@ Module DHCP_Server_Scope_Set_ReservedOptionValue
     Function InitializeNetshDHCPServerScopeSetReservedOptionValueData() As Form1.MyListviewItemsStruct
 
         ' Count 7 pairs with ReDim Item(7 - 1): indices 0 to 6.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(4 - 1).SubListviewItems.Count = 7
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(4 - 1).SubListviewItems.Count = 7
 
-        ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(4 - 1).SubListviewItems.Item(7 - 1)
+        ReDim NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(4 - 1).SubListviewItems.Item(7 - 1)
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(4 - 1).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(4 - 1).SubListviewItems.ExtractDataOfSelectedItemOnly = False
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(4 - 1).SubListviewItems.IsEndOfBranch = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(4 - 1).SubListviewItems.IsEndOfBranch = True
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(4 - 1).SubListviewItems.CurrentlySelectedItem = -1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(4 - 1).SubListviewItems.CurrentlySelectedItem = -1
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(4 - 1).SubListviewItems.ParentName = "Netsh DHCP Server Scope Set ReservedOptionValue"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(4 - 1).SubListviewItems.ParentName = "Netsh DHCP Server Scope Set ReservedOptionValue"
 
 
         ' ReservedIP, OptionCode and OptionDataType are the required group 1 fields, in slots 0 to
@@ -34,7 +34,7 @@ Module DHCP_Server_Scope_Set_ReservedOptionValue
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 8
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(4 - 1).SubListviewItems.Item(1 - 1) = reservedip
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(4 - 1).SubListviewItems.Item(1 - 1) = reservedip
 
 
         Dim optioncode5 As New Form1.MyListviewItemStruct
@@ -47,7 +47,7 @@ Module DHCP_Server_Scope_Set_ReservedOptionValue
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 9
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(4 - 1).SubListviewItems.Item(2 - 1) = optioncode5
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(4 - 1).SubListviewItems.Item(2 - 1) = optioncode5
 
 
         Dim optiondatatype5 As New Form1.MyListviewItemStruct
@@ -74,7 +74,7 @@ Module DHCP_Server_Scope_Set_ReservedOptionValue
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 10
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(4 - 1).SubListviewItems.Item(3 - 1) = optiondatatype5
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(4 - 1).SubListviewItems.Item(3 - 1) = optiondatatype5
 
 
         ' Optional class-name fields, like those in Set OptionValue. Same "=" switches and
@@ -90,7 +90,7 @@ Module DHCP_Server_Scope_Set_ReservedOptionValue
             .SyntaxID = 11
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(4 - 1).SubListviewItems.Item(4 - 1) = userclassname5
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(4 - 1).SubListviewItems.Item(4 - 1) = userclassname5
 
 
         Dim vendorclassname5 As New Form1.MyListviewItemStruct
@@ -104,7 +104,7 @@ Module DHCP_Server_Scope_Set_ReservedOptionValue
             .QuoteIfSpace = True
             .SyntaxID = 12
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(4 - 1).SubListviewItems.Item(5 - 1) = vendorclassname5
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(4 - 1).SubListviewItems.Item(5 - 1) = vendorclassname5
 
 
         ' Required even though it carries the group 2 colour of the optional class names before
@@ -119,7 +119,7 @@ Module DHCP_Server_Scope_Set_ReservedOptionValue
             .SyntaxID = 13
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(4 - 1).SubListviewItems.Item(6 - 1) = reservedoptionvalue
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(4 - 1).SubListviewItems.Item(6 - 1) = reservedoptionvalue
 
 
         ' Help takes slot 6, the highest index the ReDim above allows.
@@ -130,10 +130,10 @@ Module DHCP_Server_Scope_Set_ReservedOptionValue
             .Switch = "/?"
             .ExecuteOnDBLClick = True
             .IsHelpItem = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .SyntaxID = 14
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(4 - 1).SubListviewItems.Item(7 - 1) = help11
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(4 - 1).SubListviewItems.Item(7 - 1) = help11
 
     End Function
 

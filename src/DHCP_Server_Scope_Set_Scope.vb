@@ -7,20 +7,20 @@ Module DHCP_Server_Scope_Set_Scope
     ''' </summary>
     Function InitializeNetshDHCPServerScopeSetScopeData() As Form1.MyListviewItemsStruct
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(5 - 1).SubListviewItems.Count = 2
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(5 - 1).SubListviewItems.Count = 2
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(5 - 1).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(5 - 1).SubListviewItems.ExtractDataOfSelectedItemOnly = False
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(5 - 1).SubListviewItems.IsEndOfBranch = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(5 - 1).SubListviewItems.IsEndOfBranch = True
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(5 - 1).SubListviewItems.CurrentlySelectedItem = -1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(5 - 1).SubListviewItems.CurrentlySelectedItem = -1
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(5 - 1).SubListviewItems.ParentName = "Netsh DHCP Server Scope Set Scope"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(5 - 1).SubListviewItems.ParentName = "Netsh DHCP Server Scope Set Scope"
 
 
         ' Here ReDim comes after Count and the flags. It only reallocates the Item array, so those
         ' settings are kept, but it must still run before the slots are filled.
-        ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(5 - 1).SubListviewItems.Item(2 - 1)
+        ReDim NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(5 - 1).SubListviewItems.Item(2 - 1)
 
 
         Dim scopeaddress As New Form1.MyListviewItemStruct
@@ -36,7 +36,7 @@ Module DHCP_Server_Scope_Set_Scope
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 0
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(5 - 1).SubListviewItems.Item(1 - 1) = scopeaddress
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(5 - 1).SubListviewItems.Item(1 - 1) = scopeaddress
 
 
         ' Help sits in slot 1, the last index allowed by ReDim Item(2 - 1).
@@ -47,10 +47,10 @@ Module DHCP_Server_Scope_Set_Scope
             .Switch = "/?"
             .ExecuteOnDBLClick = True
             .IsHelpItem = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .SyntaxID = 9
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(5 - 1).SubListviewItems.Item(2 - 1) = help12
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(5 - 1).SubListviewItems.Item(2 - 1) = help12
 
     End Function
 

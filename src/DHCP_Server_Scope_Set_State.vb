@@ -5,7 +5,7 @@ Module DHCP_Server_Scope_Set_State
 
     ''' <summary>
     ''' Fills the State submenu under Scope Set in place, at path 7/1/2/7/4/5 of
-    ''' NetCommandsVirtualListviewTrEE_. The Scope Set routine must have sized its level to at least
+    ''' NetCommandsVirtualListviewTree_. The Scope Set routine must have sized its level to at least
     ''' six items first, or Item(5) does not exist here.
     ''' </summary>
     Function InitializeNetshDHCPServerScopeSetStateData() As Form1.MyListviewItemsStruct
@@ -13,17 +13,17 @@ Module DHCP_Server_Scope_Set_State
 
         '--------------- [ Netsh DHCP Server Scope Set State ] SUBMENU --------------
         'We're currently at this Level. Initialize the submenu of this dropdown item
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Count = 2
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Count = 2
         'Redim the array
-        ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item(1)
+        ReDim NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item(1)
         'whether to extract the whole branch or just the selected item
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.ExtractDataOfSelectedItemOnly = False
         'determine if this dropdown submenu is the end of the branch
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.IsEndOfBranch = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.IsEndOfBranch = True
         'Init the selected item so that we can backtrack later
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.CurrentlySelectedItem = -1 'not yet selected in the App
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.ParentName = "Netsh DHCP Server Scope Set State"
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.CurrentlySelectedItem = -1 'not yet selected in the App
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.ParentName = "Netsh DHCP Server Scope Set State"
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems
 
 
             ' Assigning a new struct replaces everything set on this slot before, so it has to
@@ -60,7 +60,7 @@ Module DHCP_Server_Scope_Set_State
             .Item(1).NameText = "Help"                      'command
             .Item(1).Switch = "/?"                          'switch of /? only
             .Item(1).ExecuteOnDBLClick = True               'when the user double clicks on this item=> run this item immediately
-            .Item(1).PermanentBgColor = globalHelpItemBackgroundColoR_
+            .Item(1).PermanentBgColor = globalHelpItemBackgroundColor_
             .Item(1).IsHelpItem = True
             .Item(1).SyntaxID = 9
 

@@ -12,19 +12,19 @@ Module DHCP_Server_Scope_Set_Superscope
 
         '--------------- [ Netsh DHCP Server Scope Set Superscope ] SUBMENU --------------
         'We're currently at this Level. Initialize the submenu of this dropdown item
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.Count = 3
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.Count = 3
         'Redim the array
-        ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.Item(2)
+        ReDim NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.Item(2)
         'whether to extract the whole branch or just the selected item
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.ExtractDataOfSelectedItemOnly = False
         'determine if this dropdown submenu is the end of the branch
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.IsEndOfBranch = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.IsEndOfBranch = True
         'Init the selected item so that we can backtrack later
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.CurrentlySelectedItem = -1 'not yet selected in the App
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.ParentName = "Netsh DHCP Server Scope Set Superscope"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.CurrentlySelectedItem = -1 'not yet selected in the App
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.ParentName = "Netsh DHCP Server Scope Set Superscope"
         ' Count = 3 above matches the ReDim upper bound of 2. The block below fills exactly
         ' indices 0 to 2.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems
 
 
             ' The new struct replaces the whole slot, so every field of this item is set after
@@ -65,7 +65,7 @@ Module DHCP_Server_Scope_Set_Superscope
             .Item(2).NameText = "Help"                      'command
             .Item(2).Switch = "/?"                          'switch of /? only
             .Item(2).ExecuteOnDBLClick = True               'when the user double clicks on this item=> run this item immediately
-            .Item(2).PermanentBgColor = globalHelpItemBackgroundColoR_
+            .Item(2).PermanentBgColor = globalHelpItemBackgroundColor_
             .Item(2).IsHelpItem = True
             .Item(2).SyntaxID = 10
 

@@ -4,7 +4,7 @@ Module DHCP_Server_Scope_Show
 
     Public Function InitializeNetshDHCPServerScopeShowData() As Form1.MyListviewItemsStruct
 
-        With Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(5).SubListviewItems
+        With Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(5).SubListviewItems
             ' ReDim without Preserve replaces the whole array, so it must run before the
             ' initializers below fill nested lists in these slots, or their data is lost. An upper
             ' bound of 8 gives nine entries, matching Count.

@@ -12,17 +12,17 @@ Module DHCP_Server_Scope_Show_Clients
 
         '--------------- [ Netsh DHCP Server Scope Show Clients ] SUBMENU --------------
         'We're currently at this Level. Initialize the submenu of this dropdown item
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.Count = 2
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.Count = 2
         'Redim the array
-        ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.Item(1)
+        ReDim NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.Item(1)
         'whether to extract the whole branch or just the selected item
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.ExtractDataOfSelectedItemOnly = False
         'determine if this dropdown submenu is the end of the branch
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.IsEndOfBranch = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.IsEndOfBranch = True
         'Init the selected item so that we can backtrack later
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.CurrentlySelectedItem = -1 'not yet selected in the App
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.ParentName = "Netsh DHCP Server Scope Show Clients"
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.CurrentlySelectedItem = -1 'not yet selected in the App
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.ParentName = "Netsh DHCP Server Scope Show Clients"
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems
 
 
             ' Replacing the slot with a new struct clears its earlier fields, so this line comes
@@ -54,7 +54,7 @@ Module DHCP_Server_Scope_Show_Clients
             .Item(1).NameText = "Help"                      'command
             .Item(1).Switch = "/?"                          'switch of /? only
             .Item(1).ExecuteOnDBLClick = True               'when the user double clicks on this item=> run this item immediately
-            .Item(1).PermanentBgColor = globalHelpItemBackgroundColoR_
+            .Item(1).PermanentBgColor = globalHelpItemBackgroundColor_
             .Item(1).IsHelpItem = True
             .Item(1).SyntaxID = 10
 

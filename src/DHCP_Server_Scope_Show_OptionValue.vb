@@ -12,22 +12,22 @@ Module DHCP_Server_Scope_Show_OptionValue
 
         '--------------- [ Netsh DHCP Server Scope Show OptionValue ] SUBMENU --------------
         'We're currently at this Level. Initialize the submenu of this dropdown item
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(5).SubListviewItems.Item(4).SubListviewItems.Count = 3
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(5).SubListviewItems.Item(4).SubListviewItems.Count = 3
         'whether to extract the whole branch or just the selected item
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(5).SubListviewItems.Item(4).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(5).SubListviewItems.Item(4).SubListviewItems.ExtractDataOfSelectedItemOnly = False
         'determine if this dropdown submenu is the end of the branch
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(5).SubListviewItems.Item(4).SubListviewItems.IsEndOfBranch = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(5).SubListviewItems.Item(4).SubListviewItems.IsEndOfBranch = True
         'Init the selected item so that we can backtrack later
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(5).SubListviewItems.Item(4).SubListviewItems.CurrentlySelectedItem = -1 'not yet selected in the App
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(5).SubListviewItems.Item(4).SubListviewItems.ParentName = "Netsh DHCP Server Scope Show OptionValue"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(5).SubListviewItems.Item(4).SubListviewItems.CurrentlySelectedItem = -1 'not yet selected in the App
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(5).SubListviewItems.Item(4).SubListviewItems.ParentName = "Netsh DHCP Server Scope Show OptionValue"
 
         'Redim the array
-        ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(5).SubListviewItems.Item(4).SubListviewItems.Item(2)
+        ReDim NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(5).SubListviewItems.Item(4).SubListviewItems.Item(2)
 
         ' The ReDim just above touches only the Item array, not Count or the flags. That is why it
         ' can follow them here, but it must still come before this block writes .Item(0) to
         ' .Item(2).
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(5).SubListviewItems.Item(4).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(5).SubListviewItems.Item(4).SubListviewItems
 
 
             ' A new struct clears this slot, so it comes before the field assignments.
@@ -62,7 +62,7 @@ Module DHCP_Server_Scope_Show_OptionValue
             .Item(2).Switch = "/?"                          'switch of /? only
             .Item(2).ExecuteOnDBLClick = True               'when the user double clicks on this item=> run this item immediately
             .Item(2).IsHelpItem = True
-            .Item(2).PermanentBgColor = globalHelpItemBackgroundColoR_
+            .Item(2).PermanentBgColor = globalHelpItemBackgroundColor_
             ' SyntaxIDs run 9, 10, 11 in item order, and Help stays last.
             .Item(2).SyntaxID = 11
 

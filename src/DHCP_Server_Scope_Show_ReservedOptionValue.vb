@@ -8,7 +8,7 @@ Module DHCP_Server_Scope_Show_ReservedOptionValue
     ''' </summary>
     Public Function InitializeNetshDHCPServerScopeShowReservedOptionValueData() As Form1.MyListviewItemsStruct
         Dim MyListviewItemStruct As Form1.MyListviewItemStruct
-        With Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(5).SubListviewItems.Item(6).SubListviewItems
+        With Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(5).SubListviewItems.Item(6).SubListviewItems
             ' An upper bound of 3 gives four slots, so Count is 4. Change both together when a
             ' parameter is added.
             ReDim .Item(3)
@@ -61,7 +61,7 @@ Module DHCP_Server_Scope_Show_ReservedOptionValue
             MyListviewItemStruct.Switch = "/?"
             MyListviewItemStruct.ExecuteOnDBLClick = True
             MyListviewItemStruct.IsHelpItem = True
-            MyListviewItemStruct.PermanentBgColor = globalHelpItemBackgroundColoR_
+            MyListviewItemStruct.PermanentBgColor = globalHelpItemBackgroundColor_
             MyListviewItemStruct.SyntaxID = SyntaxId.SpecialSwitch
             .Item(3) = MyListviewItemStruct
         End With

@@ -10,7 +10,7 @@ Module DHCP_Server_Server
 Public Function InitializeNetshDHCPServerServerData() As Form1.MyListviewItemsStruct
 'DHCP server/server subcontext
 '---------------------------------------
-With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2) 'DHCP server
+With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2) 'DHCP server
     ' Upper bound 9 gives ten slots, 0 to 9. A new command needs a higher bound and the next free
     ' Index.
     .SubListviewItems.Item = New Form1.MyListviewItemStruct(9){}

@@ -16,10 +16,10 @@ Module DHCP_Server_Server_Add_Class
 
 
         'Set the index.
-        'NetCommandsVirtualListviewTrEE_(7).SubListviewItems.Item(1) = netsh
-        'NetCommandsVirtualListviewTrEE_(7).SubListviewItems.Item(1).SubListviewItems.Item(2) = dhcp node
-        'NetCommandsVirtualListviewTrEE_(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0) = Server
-        'NetCommandsVirtualListviewTrEE_(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(0) = Class
+        'NetCommandsVirtualListviewTree_(7).SubListviewItems.Item(1) = netsh
+        'NetCommandsVirtualListviewTree_(7).SubListviewItems.Item(1).SubListviewItems.Item(2) = dhcp node
+        'NetCommandsVirtualListviewTree_(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0) = Server
+        'NetCommandsVirtualListviewTree_(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(0) = Class
 
         'netsh
         '     dhcp
@@ -28,17 +28,17 @@ Module DHCP_Server_Server_Add_Class
         '                             class <ClassName> <ClassComment> <Data> IsVendor=<0orIsBinary> B
         '               <Help>
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Count = 6
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Count = 6
         ' Count above must match the ReDim bounds below: 6 entries, 0 To 5.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.IsEndOfBranch = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.IsEndOfBranch = True
         ' -1 leaves no argument selected at start. Valid selections run from 0 to Count - 1.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.CurrentlySelectedItem = -1
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.ParentName = "Netsh DHCP Server Add Class"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.CurrentlySelectedItem = -1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.ParentName = "Netsh DHCP Server Add Class"
         ' A ReDim without Preserve drops any entries filled by an earlier call.
-        ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(0 To 5)
+        ReDim NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(0 To 5)
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(0)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(0)
             ' Index always equals the array position.
             .Index = 0
             .NameText = "ClassName"
@@ -51,7 +51,7 @@ Module DHCP_Server_Server_Add_Class
             .SyntaxID = 6
         End With
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(1)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(1)
             .Index = 1
             .NameText = "ClassComment"
             .InputControlType = InputControlTypeEnum.TextBox
@@ -61,7 +61,7 @@ Module DHCP_Server_Server_Add_Class
             .SyntaxID = 7
         End With
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(2)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(2)
             .Index = 2
             .NameText = "Data"
             .InputControlType = InputControlTypeEnum.TextBox
@@ -72,7 +72,7 @@ Module DHCP_Server_Server_Add_Class
         End With
 
         ' The combo supplies the IsVendor value: "Vendor Class" gives 1 and "User Class" gives 0.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(3)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(3)
             .Index = 3
             .NameText = "ClassType"
             .Switch = "IsVendor"
@@ -88,7 +88,7 @@ Module DHCP_Server_Server_Add_Class
             .SyntaxID = 9
         End With
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(4)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(4)
             .Index = 4
             .NameText = "BinaryDataFormat"
             ' A checkbox takes no text, so this entry adds only its switch, space included.
@@ -100,13 +100,13 @@ Module DHCP_Server_Server_Add_Class
 
         ' Help stays the last entry and uses its own background colour. Double-click runs it with
         ' "/?".
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(5)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(5)
             .Index = 5
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
             .IsHelpItem = True
-            .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            .PermanentBgColor = structures.globalHelpItemBackgroundColor_
             .SyntaxID = 11
         End With
 

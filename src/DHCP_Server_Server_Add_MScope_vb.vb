@@ -23,10 +23,10 @@ Module DHCP_Server_Server_Add_MScope_vb
     Public Function InitializeNetshDHCPServerServerAddMScopeData() As Form1.MyListviewItemsStruct
 
         'Set the index.
-        'NetCommandsVirtualListviewTrEE_(7).SubListviewItems.Item(1) = netsh
-        'NetCommandsVirtualListviewTrEE_(7).SubListviewItems.Item(1).SubListviewItems.Item(2) = dhcp node
-        'NetCommandsVirtualListviewTrEE_(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0) = Server
-        'NetCommandsVirtualListviewTrEE_(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(1) = Mscope
+        'NetCommandsVirtualListviewTree_(7).SubListviewItems.Item(1) = netsh
+        'NetCommandsVirtualListviewTree_(7).SubListviewItems.Item(1).SubListviewItems.Item(2) = dhcp node
+        'NetCommandsVirtualListviewTree_(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0) = Server
+        'NetCommandsVirtualListviewTree_(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(1) = Mscope
 
         'netsh
         '     dhcp
@@ -35,17 +35,17 @@ Module DHCP_Server_Server_Add_MScope_vb
         '                     Mscope <MscopeName> <MscopeComment> <TimeToLive>
         '               <Help>
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Count = 4
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Count = 4
         ' Count above and the ReDim below must agree: 4 entries, 0 To 3.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.IsEndOfBranch = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.IsEndOfBranch = True
         ' -1 leaves nothing selected at start.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.CurrentlySelectedItem = -1
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.ParentName = "Netsh DHCP Server Add MScope"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.CurrentlySelectedItem = -1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.ParentName = "Netsh DHCP Server Add MScope"
         ' There is no Preserve, so rerunning this discards earlier entries.
-        ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(0 To 3)
+        ReDim NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(0 To 3)
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(0)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(0)
             .Index = 0
             .NameText = "MscopeName"
             .InputControlType = InputControlTypeEnum.TextBox
@@ -56,7 +56,7 @@ Module DHCP_Server_Server_Add_MScope_vb
             .SyntaxID = 6
         End With
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(1)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(1)
             .Index = 1
             .NameText = "MscopeComment"
             .InputControlType = InputControlTypeEnum.TextBox
@@ -65,7 +65,7 @@ Module DHCP_Server_Server_Add_MScope_vb
             .SyntaxID = 7
         End With
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(2)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(2)
             .Index = 2
             .NameText = "TimeToLive"
             .InputControlType = InputControlTypeEnum.TextBox
@@ -75,13 +75,13 @@ Module DHCP_Server_Server_Add_MScope_vb
         End With
 
         ' Help stays last, with the help colour, and runs on double-click.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(3)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(3)
             .Index = 3
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
             .IsHelpItem = True
-            .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            .PermanentBgColor = structures.globalHelpItemBackgroundColor_
             .SyntaxID = 9
         End With
 

@@ -16,10 +16,10 @@ Module DHCP_Server_Server_Add_OptionDef
 
 
         'Set the index.
-        'NetCommandsVirtualListviewTrEE_(7).SubListviewItems.Item(1) = netsh
-        'NetCommandsVirtualListviewTrEE_(7).SubListviewItems.Item(1).SubListviewItems.Item(2) = dhcp node
-        'NetCommandsVirtualListviewTrEE_(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0) = Server
-        'NetCommandsVirtualListviewTrEE_(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(2) = OptionDefinition
+        'NetCommandsVirtualListviewTree_(7).SubListviewItems.Item(1) = netsh
+        'NetCommandsVirtualListviewTree_(7).SubListviewItems.Item(1).SubListviewItems.Item(2) = dhcp node
+        'NetCommandsVirtualListviewTree_(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0) = Server
+        'NetCommandsVirtualListviewTree_(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(2) = OptionDefinition
 
         'netsh
         '     dhcp
@@ -28,16 +28,16 @@ Module DHCP_Server_Server_Add_OptionDef
         '                            Optiondef <OptionCode> <OptionName> <OptionDataType> IsArray=<ArrayCheckBoxItem> vendor=<VendorClass> comment=<OptionComment> <OptionTypeDefaultValue>
         '               <Help>
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Count = 8
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Count = 8
         ' Count above and the ReDim below must agree: 8 entries, 0 To 7.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.IsEndOfBranch = True
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.CurrentlySelectedItem = -1
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.ParentName = "Netsh DHCP Server Add OptionDef"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.IsEndOfBranch = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.CurrentlySelectedItem = -1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.ParentName = "Netsh DHCP Server Add OptionDef"
         ' There is no Preserve, so a second call drops all earlier entries.
-        ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(0 To 7)
+        ReDim NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(0 To 7)
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(0)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(0)
             .Index = 0
             .NameText = "OptionCode"
             .InputControlType = InputControlTypeEnum.TextBox
@@ -46,7 +46,7 @@ Module DHCP_Server_Server_Add_OptionDef
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 6
         End With
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(1)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(1)
             .Index = 1
             .NameText = "OptionName"
             .InputControlType = InputControlTypeEnum.TextBox
@@ -55,7 +55,7 @@ Module DHCP_Server_Server_Add_OptionDef
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 7
         End With
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(2)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(2)
             .Index = 2
             .NameText = "OptionDataType"
             .InputControlType = InputControlTypeEnum.ComboBox
@@ -80,7 +80,7 @@ Module DHCP_Server_Server_Add_OptionDef
 
 
         ' The chosen item gives IsArray 0 for a single value or 1 for an array.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(3)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(3)
             .Index = 3
             .NameText = "IsArray"
             .Switch = "IsArray"
@@ -95,7 +95,7 @@ Module DHCP_Server_Server_Add_OptionDef
             .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         End With
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(4)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(4)
             .Index = 4
             .NameText = "VendorClass"
             ' The header form vendor=<VendorClass> puts the value right after the "=". This entry
@@ -108,7 +108,7 @@ Module DHCP_Server_Server_Add_OptionDef
             .SyntaxID = 10
         End With
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(5)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(5)
             .Index = 5
             .NameText = "OptionComment"
             ' Like VendorClass, this value is quoted when it holds a space.
@@ -120,7 +120,7 @@ Module DHCP_Server_Server_Add_OptionDef
             .SyntaxID = 11
         End With
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(6)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(6)
             .Index = 6
             ' This value has no switch and is optional. It is the last argument before Help.
             .NameText = "OptionTypeDefaultValue"
@@ -131,13 +131,13 @@ Module DHCP_Server_Server_Add_OptionDef
         End With
 
         ' Help stays last, with the help colour, and runs on double-click.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(7)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(7)
             .Index = 7
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
             .IsHelpItem = True
-            .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            .PermanentBgColor = structures.globalHelpItemBackgroundColor_
             ' SyntaxID runs from 6 to 13 across the eight entries.
             .SyntaxID = 13
         End With

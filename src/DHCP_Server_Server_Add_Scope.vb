@@ -15,10 +15,10 @@ Module DHCP_Server_Server_Add_Scope
     Public Function InitializeNetshDHCPServerServerAddScopeData() As Form1.MyListviewItemsStruct
 
         'Set the index.
-        'NetCommandsVirtualListviewTrEE_(7).SubListviewItems.Item(1) = netsh
-        'NetCommandsVirtualListviewTrEE_(7).SubListviewItems.Item(1).SubListviewItems.Item(2) = dhcp node
-        'NetCommandsVirtualListviewTrEE_(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0) = Server
-        'NetCommandsVirtualListviewTrEE_(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(3) = Scope
+        'NetCommandsVirtualListviewTree_(7).SubListviewItems.Item(1) = netsh
+        'NetCommandsVirtualListviewTree_(7).SubListviewItems.Item(1).SubListviewItems.Item(2) = dhcp node
+        'NetCommandsVirtualListviewTree_(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0) = Server
+        'NetCommandsVirtualListviewTree_(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(3) = Scope
 
         'netsh
         '     dhcp
@@ -28,19 +28,19 @@ Module DHCP_Server_Server_Add_Scope
         '                             <ScopeAddress> <SubnetMask> <ScopeName> <ScopeComment>
         '               <Help>
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(3).SubListviewItems.Count = 5
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(3).SubListviewItems.Count = 5
         ' Count above and the ReDim below must agree: 5 entries, 0 To 4.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(3).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(3).SubListviewItems.IsEndOfBranch = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(3).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(3).SubListviewItems.IsEndOfBranch = True
         ' -1 leaves nothing selected at start.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(3).SubListviewItems.CurrentlySelectedItem = -1
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(3).SubListviewItems.ParentName = "Netsh DHCP Server Add Scope"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(3).SubListviewItems.CurrentlySelectedItem = -1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(3).SubListviewItems.ParentName = "Netsh DHCP Server Add Scope"
         ' There is no Preserve, so rerunning this replaces all entries.
-        ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(3).SubListviewItems.Item(0 To 4)
+        ReDim NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(3).SubListviewItems.Item(0 To 4)
 
         ' These four arguments carry no switch, so only their position tells them apart. Keep
         ' Index and array order unchanged.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(3).SubListviewItems.Item(0)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(3).SubListviewItems.Item(0)
             .Index = 0
             .NameText = "ScopeAddress"
             .InputControlType = InputControlTypeEnum.TextBox
@@ -50,7 +50,7 @@ Module DHCP_Server_Server_Add_Scope
             .SyntaxID = 6
         End With
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(3).SubListviewItems.Item(1)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(3).SubListviewItems.Item(1)
             .Index = 1
             .NameText = "SubnetMask"
             .InputControlType = InputControlTypeEnum.TextBox
@@ -60,7 +60,7 @@ Module DHCP_Server_Server_Add_Scope
             .SyntaxID = 7
         End With
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(3).SubListviewItems.Item(2)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(3).SubListviewItems.Item(2)
             .Index = 2
             .NameText = "ScopeName"
             .InputControlType = InputControlTypeEnum.TextBox
@@ -70,7 +70,7 @@ Module DHCP_Server_Server_Add_Scope
             .SyntaxID = 8
         End With
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(3).SubListviewItems.Item(3)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(3).SubListviewItems.Item(3)
             .Index = 3
             .NameText = "ScopeComment"
             .QuoteIfSpace = True
@@ -80,13 +80,13 @@ Module DHCP_Server_Server_Add_Scope
         End With
 
         ' Help stays last and uses SyntaxID 10, after the 6 to 9 of the arguments.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(3).SubListviewItems.Item(4)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(3).SubListviewItems.Item(4)
             .Index = 4
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
             .IsHelpItem = True
-            .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            .PermanentBgColor = structures.globalHelpItemBackgroundColor_
             .SyntaxID = 10
         End With
 

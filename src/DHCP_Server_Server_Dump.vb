@@ -9,15 +9,15 @@ Module DHCP_Server_Server_Dump
     Public Function InitializeNetshDHCPServerServerDumpData() As Form1.MyListviewItemsStruct
 
         ' Count has to match the array length made below. Here 3 gives slots 0 to 2.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(2).SubListviewItems.Count = 3
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(2).SubListviewItems.Count = 3
         ' ReDim without Preserve throws away the old array, so it has to run before any item is
         ' stored.
-        ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(2).SubListviewItems.Item(0 To 2)
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(2).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(2).SubListviewItems.IsEndOfBranch = True
+        ReDim NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(2).SubListviewItems.Item(0 To 2)
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(2).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(2).SubListviewItems.IsEndOfBranch = True
         ' -1 is outside 0 to Count-1, so no entry starts out selected.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(2).SubListviewItems.CurrentlySelectedItem = -1
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(2).SubListviewItems.ParentName = "Netsh DHCP Server Dump"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(2).SubListviewItems.CurrentlySelectedItem = -1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(2).SubListviewItems.ParentName = "Netsh DHCP Server Dump"
 
         'name/IPaddresss
         Dim ServerNameSetting As New Form1.MyListviewItemStruct
@@ -30,7 +30,7 @@ Module DHCP_Server_Server_Dump
             .QuoteIfSpace = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 4
-            NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(2).SubListviewItems.Item(0) = ServerNameSetting
+            NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(2).SubListviewItems.Item(0) = ServerNameSetting
         End With
 
 
@@ -47,7 +47,7 @@ Module DHCP_Server_Server_Dump
             .QuoteIfSpace = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 6
-            NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(2).SubListviewItems.Item(1) = outputToFileSetting
+            NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(2).SubListviewItems.Item(1) = outputToFileSetting
         End With
 
 
@@ -60,10 +60,10 @@ Module DHCP_Server_Server_Dump
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 7
-            NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(2).SubListviewItems.Item(2) = HelpSetting
+            NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(2).SubListviewItems.Item(2) = HelpSetting
         End With
 
     End Function

@@ -9,14 +9,14 @@ Module DHCP_Server_Server_Initiate
     Public Function InitializeNetshDHCPServerServerInitiateData() As Form1.MyListviewItemsStruct
 
         ' Count 2 matches slots 0 and 1 from the ReDim.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(5).SubListviewItems.Count = 2
-        ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(5).SubListviewItems.Item(0 To 1)
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(5).SubListviewItems.Count = 2
+        ReDim NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(5).SubListviewItems.Item(0 To 1)
         ' This is True, and IsEndOfBranch is False, the reverse of every other list in these
         ' modules.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(5).SubListviewItems.ExtractDataOfSelectedItemOnly = True
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(5).SubListviewItems.IsEndOfBranch = False
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(5).SubListviewItems.CurrentlySelectedItem = -1
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(5).SubListviewItems.ParentName = "Netsh DHCP Server Initiate"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(5).SubListviewItems.ExtractDataOfSelectedItemOnly = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(5).SubListviewItems.IsEndOfBranch = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(5).SubListviewItems.CurrentlySelectedItem = -1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(5).SubListviewItems.ParentName = "Netsh DHCP Server Initiate"
 
         'Authorization
         Dim AuthorizationSetting As New Form1.MyListviewItemStruct
@@ -28,7 +28,7 @@ Module DHCP_Server_Server_Initiate
             ' No InputControlType is set, so the entry has only its switch text.
             .IsLeaf = True
             .SyntaxID = 5
-            NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(5).SubListviewItems.Item(0) = AuthorizationSetting
+            NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(5).SubListviewItems.Item(0) = AuthorizationSetting
         End With
 
         'Reconcile
@@ -40,7 +40,7 @@ Module DHCP_Server_Server_Initiate
             .IsLeaf = True
             .ExecuteOnDBLClick = True
             .SyntaxID = 6
-            NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(5).SubListviewItems.Item(1) = ReconcileSetting
+            NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(5).SubListviewItems.Item(1) = ReconcileSetting
         End With
 
     End Function

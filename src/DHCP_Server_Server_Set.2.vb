@@ -7,7 +7,7 @@ Module DHCP_Server_Server_Set
     ''' call that follows it.
     ''' </summary>
     Function InitializeNetshDHCPServerServerSetData() As Form1.MyListviewItemsStruct
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(8)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(8)
             ' ReDim without Preserve clears the array, so it must run before any entry or nested
             ' Initialize call is filled. Upper bound 14 gives slots 0 to 14.
             ReDim .SubListviewItems.Item(14)

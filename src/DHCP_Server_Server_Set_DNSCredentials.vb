@@ -6,7 +6,7 @@ Module DHCP_Server_Server_Set_DNSCredentials
         ' This path is the tree slot for the DNSCredentials command. The sibling set commands use
         ' slots 11 to 14 under the same parent, so changing an index here points at another
         ' command.
-        With Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(8).SubListviewItems.Item(10).SubListviewItems
+        With Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(8).SubListviewItems.Item(10).SubListviewItems
             .Count = 4
             ' ReDim without Preserve drops any earlier entries, so this block has to run before
             ' the items are filled. Upper bound 3 gives four slots, matching Count.
@@ -21,7 +21,7 @@ Module DHCP_Server_Server_Set_DNSCredentials
         End With
 
         'NETSH DHCP Server server Set DNSCredentials  outstring <credentials username domain [password]>
-        With Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(8).SubListviewItems.Item(10).SubListviewItems
+        With Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(8).SubListviewItems.Item(10).SubListviewItems
 
             'the username for which the DNS server credentials are to be set. If you are using domain credentials, specify the username in the form domain\username. 
             'Otherwise, specify .\username for local credentials
@@ -56,7 +56,7 @@ Module DHCP_Server_Server_Set_DNSCredentials
             .Item(3).NameText = "Help"
             .Item(3).Switch = "/?"
             .Item(3).ExecuteOnDBLClick = True
-            .Item(3).PermanentBgColor = globalHelpItemBackgroundColoR_
+            .Item(3).PermanentBgColor = globalHelpItemBackgroundColor_
             .Item(3).IsHelpItem = True
             .Item(3).SyntaxID = 9
 

@@ -5,7 +5,7 @@ Module DHCP_Server_Server_Set_OptionValue
     Public Function InitializeNetshDHCPServerServerSetOptionValueData() As Form1.MyListviewItemsStruct
         '"Netsh DHCP Server Set OptionValue OptionId = <dword> OptionDataType = < BYTE|WORD|DWORD|STRING|IPADDRESS> [[ClassName=] < user | vendor >] OptionValue = array of OptionDataType 
 
-        With Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(8).SubListviewItems.Item(11).SubListviewItems
+        With Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(8).SubListviewItems.Item(11).SubListviewItems
             ' Count must stay one above the ReDim upper bound: six entries, indices 0 to 5, with
             ' help last.
             .Count = 6
@@ -20,7 +20,7 @@ Module DHCP_Server_Server_Set_OptionValue
         '###################################################################################################
         'netsh dhcp server set OptionValue
         '###################################################################################################
-        With Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(8).SubListviewItems.Item(11).SubListviewItems
+        With Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(8).SubListviewItems.Item(11).SubListviewItems
 
             .Item(0).Index = 0
             .Item(0).NameText = "OptionCode"
@@ -93,7 +93,7 @@ Module DHCP_Server_Server_Set_OptionValue
             .Item(5).Switch = "/?"
             .Item(5).ExecuteOnDBLClick = True
             .Item(5).IsHelpItem = True
-            .Item(5).PermanentBgColor = globalHelpItemBackgroundColoR_
+            .Item(5).PermanentBgColor = globalHelpItemBackgroundColor_
             .Item(5).SyntaxID = 11
 
         End With

@@ -6,7 +6,7 @@ Module DHCP_Server_Server_Set_Server
 
         ' This is slot 12 under the same parent as the other set commands. The branch holds one
         ' input plus help, so Count is 2 and the ReDim upper bound is 1.
-        With Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(8).SubListviewItems.Item(12).SubListviewItems
+        With Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(8).SubListviewItems.Item(12).SubListviewItems
 
             .Count = 2
             ReDim .Item(1)
@@ -20,7 +20,7 @@ Module DHCP_Server_Server_Set_Server
         '###################################################################################################
         'netsh dhcp server Set server <ServerName/IPAddress>
         '###################################################################################################
-        With Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(8).SubListviewItems.Item(12).SubListviewItems
+        With Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(8).SubListviewItems.Item(12).SubListviewItems
 
             ' Inside this block the members refer to Item(0) of the outer list, not to the list
             ' itself.
@@ -40,7 +40,7 @@ Module DHCP_Server_Server_Set_Server
             .Item(1).NameText = "Help"
             .Item(1).Switch = "/?"
             .Item(1).ExecuteOnDBLClick = True
-            .Item(1).PermanentBgColor = globalHelpItemBackgroundColoR_
+            .Item(1).PermanentBgColor = globalHelpItemBackgroundColor_
             .Item(1).IsHelpItem = True
             .Item(1).SyntaxID = 7
         End With

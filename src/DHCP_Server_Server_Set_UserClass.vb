@@ -7,7 +7,7 @@ Module DHCP_Server_Server_Set_UserClass
         '"Netsh DHCP Server Set UserClass Name = <string>
         '#####################################################################################################
 
-        With Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(8).SubListviewItems.Item(13).SubListviewItems
+        With Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(8).SubListviewItems.Item(13).SubListviewItems
             ' This is slot 13 of the set-command parent. There are two entries, indices 0 and 1,
             ' so Count and the ReDim bound must change together.
             .Count = 2
@@ -23,7 +23,7 @@ Module DHCP_Server_Server_Set_UserClass
         '###################################################################################################
         'netsh dhcp server Set UserClass
         '###################################################################################################
-        With Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(8).SubListviewItems.Item(13).SubListviewItems
+        With Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(8).SubListviewItems.Item(13).SubListviewItems
 
             '1
             .Item(0).Index = 0
@@ -41,7 +41,7 @@ Module DHCP_Server_Server_Set_UserClass
             .Item(1).NameText = "Help"
             .Item(1).Switch = "/?"
             .Item(1).ExecuteOnDBLClick = True
-            .Item(1).PermanentBgColor = globalHelpItemBackgroundColoR_
+            .Item(1).PermanentBgColor = globalHelpItemBackgroundColor_
             .Item(1).IsHelpItem = True
             .Item(1).SyntaxID = 7
 

@@ -5,7 +5,7 @@ Module DHCP_Server_Server_Set_VendorClass
     Public Function InitializeNetshDHCPServerServerSetVendorClassData() As Form1.MyListviewItemsStruct
 
         '"Netsh DHCP Server Set vendorClass Name = <string>
-        With Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(8).SubListviewItems.Item(14).SubListviewItems
+        With Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(8).SubListviewItems.Item(14).SubListviewItems
             ' This is slot 14, the last set command under this parent. It has the same two-entry
             ' shape as the UserClass branch, so the two can be kept in step.
             .Count = 2
@@ -21,7 +21,7 @@ Module DHCP_Server_Server_Set_VendorClass
         '###################################################################################################
         'netsh dhcp server Set VendorClass
         '###################################################################################################
-        With Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(8).SubListviewItems.Item(14).SubListviewItems
+        With Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(8).SubListviewItems.Item(14).SubListviewItems
 
             '1
             .Item(0).Index = 0
@@ -36,7 +36,7 @@ Module DHCP_Server_Server_Set_VendorClass
             .Item(1).NameText = "Help"
             .Item(1).Switch = "/?"
             .Item(1).ExecuteOnDBLClick = True
-            .Item(1).PermanentBgColor = globalHelpItemBackgroundColoR_
+            .Item(1).PermanentBgColor = globalHelpItemBackgroundColor_
             .Item(1).IsHelpItem = True
             .Item(1).SyntaxID = 7
         End With

@@ -3,7 +3,7 @@ Option Strict Off
 Option Explicit On
 Module DHCP_Server_Server_show_optiondef
     Function InitializeNetshDHCPServerServerShowOptionDefData() As Form1.MyListviewItemsStruct
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(9).SubListviewItems.Item(9)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(9).SubListviewItems.Item(9)
             ' Upper bound 2 gives three slots, matching Count = 3 below.
             ReDim .SubListviewItems.Item(2)
             .SubListviewItems.Count = 3
@@ -40,7 +40,7 @@ Module DHCP_Server_Server_show_optiondef
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 8
                 .Index = 2

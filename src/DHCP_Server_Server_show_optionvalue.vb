@@ -3,7 +3,7 @@ Option Strict Off
 Option Explicit On
 Module DHCP_Server_Server_show_optionvalue
     Function InitializeNetshDHCPServerServerShowOptionValueData() As Form1.MyListviewItemsStruct
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(9).SubListviewItems.Item(10)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(9).SubListviewItems.Item(10)
             ' Upper bound 3 gives four slots, matching Count = 4 below.
             ReDim .SubListviewItems.Item(3)
             .SubListviewItems.Count = 4
@@ -51,7 +51,7 @@ Module DHCP_Server_Server_show_optionvalue
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 ' Help takes the next SyntaxID after the three choices and stays last.
                 .SyntaxID = 9

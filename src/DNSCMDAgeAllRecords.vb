@@ -92,7 +92,7 @@ Module DNSCMDAgeAllRecords
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 8
             End With

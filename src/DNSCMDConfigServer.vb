@@ -806,7 +806,7 @@ Module DNSCMDConfigServer
         ' double-click instead.
         tempItem.ExecuteOnDBLClick = True
         ' Help uses its own background colour, not the group colour given to every setting entry.
-        tempItem.PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+        tempItem.PermanentBgColor = structures.globalHelpItemBackgroundColor_
         tempItem.IsHelpItem = True
         tempItem.SyntaxID = 43
 

@@ -191,7 +191,7 @@ Module DNSCMDConfigZone
             .Switch = "/?"
             ' Help stays last with the highest SyntaxID and is flagged to execute on double-click.
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 14
         End With

@@ -240,7 +240,7 @@ Module DNSCMDEnumRecords
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             ' Help stays last. SyntaxID runs as Index + 4 through this list (item 1 is 5, item 12
             ' is 16), so an inserted entry shifts every later ID.

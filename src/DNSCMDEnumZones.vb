@@ -176,7 +176,7 @@ Public Function InitializeDNSCMDEnumZonesData() As Form1.MyListviewItemsStruct
         .NameText = "Help"
         .Switch = "/?"
         .ExecuteOnDBLClick = True
-        .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+        .PermanentBgColor = structures.globalHelpItemBackgroundColor_
         .IsHelpItem = True
         .SyntaxID = 20
     End With

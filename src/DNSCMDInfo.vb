@@ -86,7 +86,7 @@ Public Function InitializeDNSCMDInfoData() As Form1.MyListviewItemsStruct
         .NameText = "Help"
         .Switch = "/?"
         .ExecuteOnDBLClick = True
-        .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+        .PermanentBgColor = structures.globalHelpItemBackgroundColor_
         .IsHelpItem = True
         .SyntaxID = 5
     End With

@@ -143,7 +143,7 @@ Public Function InitializeDNSCMDRecordAddData() As Form1.MyListviewItemsStruct
         .NameText = "Help"
         .Switch = "/?"
         .ExecuteOnDBLClick = True
-        .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+        .PermanentBgColor = structures.globalHelpItemBackgroundColor_
         .IsHelpItem = True
         .SyntaxID = 12
     End With

@@ -146,7 +146,7 @@ Module DNSCMDRecordDeleteData
             .Item(6).ExecuteOnDBLClick = True
             ' Help stays last and uses the help colour rather than the group colour shared by
             ' every other option here.
-            .Item(6).PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            .Item(6).PermanentBgColor = structures.globalHelpItemBackgroundColor_
             .Item(6).IsHelpItem = True
             .Item(6).SyntaxID = 10
         End With

@@ -55,7 +55,7 @@ Module DNSCMDResetForwarders
             .Item(4).NameText = "Help"
             .Item(4).Switch = "/?"
             .Item(4).ExecuteOnDBLClick = True
-            .Item(4).PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            .Item(4).PermanentBgColor = structures.globalHelpItemBackgroundColor_
             .Item(4).IsHelpItem = True
             .Item(4).SyntaxID = 8
         End With

@@ -31,7 +31,7 @@ Module DNSCMDResetListenAddresses
             .Item(2).NameText = "Help"
             .Item(2).Switch = "/?"
             .Item(2).ExecuteOnDBLClick = True
-            .Item(2).PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            .Item(2).PermanentBgColor = structures.globalHelpItemBackgroundColor_
             .Item(2).IsHelpItem = True
             .Item(2).SyntaxID = 6
         End With

@@ -30,7 +30,7 @@ Module DNSCMDWriteBackFiles
             .Item(2).NameText = "Help"
             .Item(2).Switch = "/?"
             .Item(2).ExecuteOnDBLClick = True
-            .Item(2).PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            .Item(2).PermanentBgColor = structures.globalHelpItemBackgroundColor_
             .Item(2).IsHelpItem = True
             .Item(2).SyntaxID = 5
         End With

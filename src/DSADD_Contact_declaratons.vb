@@ -29,17 +29,17 @@ Module DSADD_Contact_declaratons
 
         ' Count must match the array allocated below. New MyListviewItemStruct(23) gives upper
         ' bound 23, so 24 elements. Adding an option means raising both.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Count = 24
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.ExtractDataOfSelectedItemOnly = False
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Count = 24
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.ExtractDataOfSelectedItemOnly = False
         ' This is the leaf level, so it is True here. The parent list of object types sets it
         ' False.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.IsEndOfBranch = True
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.IsEndOfBranch = True
         ' -1 means no option starts out selected.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.CurrentlySelectedItem = -1
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.ParentName = "DSADD Contact"
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.CurrentlySelectedItem = -1
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.ParentName = "DSADD Contact"
         ' Replaces any array already on this branch, so calling this again drops earlier entries
         ' and their values.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item = New MyListviewItemStruct(23) {}
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item = New MyListviewItemStruct(23) {}
 
 
         'tempItem_0 Type:SimpleItem 
@@ -55,7 +55,7 @@ Module DSADD_Contact_declaratons
         tempItem_0.SyntaxID = 3
         tempItem_0.IsRequired = True
 
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(0) = tempItem_0
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(0) = tempItem_0
 
         'tempItem_1 Type:TextBox 
         Dim tempItem_1 As New MyListviewItemStruct
@@ -66,7 +66,7 @@ Module DSADD_Contact_declaratons
         tempItem_1.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tempItem_1.QuoteIfSpace = True
         tempItem_1.SyntaxID = 4
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(1) = tempItem_1
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(1) = tempItem_1
 
         'tempItem_2 Type:TextBox 
         Dim tempItem_2 As New MyListviewItemStruct
@@ -77,7 +77,7 @@ Module DSADD_Contact_declaratons
         tempItem_2.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tempItem_2.QuoteIfSpace = True
         tempItem_2.SyntaxID = 5
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(2) = tempItem_2
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(2) = tempItem_2
 
         'tempItem_3 Type:TextBox 
         Dim tempItem_3 As New MyListviewItemStruct
@@ -88,7 +88,7 @@ Module DSADD_Contact_declaratons
         tempItem_3.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tempItem_3.QuoteIfSpace = True
         tempItem_3.SyntaxID = 6
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(3) = tempItem_3
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(3) = tempItem_3
 
         'tempItem_24 Type:TextBox 
         tempItem_24 = New MyListviewItemStruct
@@ -99,7 +99,7 @@ Module DSADD_Contact_declaratons
         tempItem_24.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tempItem_24.QuoteIfSpace = True
         tempItem_24.SyntaxID = 7
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(4) = tempItem_24
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(4) = tempItem_24
 
         'tempItem_34 Type:TextBox 
         tempItem_34 = New MyListviewItemStruct
@@ -110,7 +110,7 @@ Module DSADD_Contact_declaratons
         tempItem_34.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         tempItem_34.QuoteIfSpace = True
         tempItem_34.SyntaxID = 8
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(5) = tempItem_34
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(5) = tempItem_34
 
         'tempItem_22 Type:TextBox 
         tempItem_22 = New MyListviewItemStruct
@@ -124,7 +124,7 @@ Module DSADD_Contact_declaratons
         tempItem_22.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         tempItem_22.QuoteIfSpace = True
         tempItem_22.SyntaxID = 9
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(6) = tempItem_22
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(6) = tempItem_22
 
         'tempItem_7 Type:TextBox 
         Dim tempItem_7 As New MyListviewItemStruct
@@ -135,7 +135,7 @@ Module DSADD_Contact_declaratons
         tempItem_7.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         tempItem_7.QuoteIfSpace = True
         tempItem_7.SyntaxID = 10
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(7) = tempItem_7
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(7) = tempItem_7
 
         'tempItem_8 Type:TextBox 
         Dim tempItem_8 As New MyListviewItemStruct
@@ -146,7 +146,7 @@ Module DSADD_Contact_declaratons
         tempItem_8.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         tempItem_8.QuoteIfSpace = True
         tempItem_8.SyntaxID = 11
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(8) = tempItem_8
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(8) = tempItem_8
 
         'tempItem_15 Type:TextBox 
         tempItem_15 = New MyListviewItemStruct
@@ -157,7 +157,7 @@ Module DSADD_Contact_declaratons
         tempItem_15.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         tempItem_15.QuoteIfSpace = True
         tempItem_15.SyntaxID = 12
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(9) = tempItem_15
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(9) = tempItem_15
 
         'tempItem_10 Type:TextBox 
         Dim tempItem_10 As New MyListviewItemStruct
@@ -168,7 +168,7 @@ Module DSADD_Contact_declaratons
         tempItem_10.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         tempItem_10.QuoteIfSpace = True
         tempItem_10.SyntaxID = 13
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(10) = tempItem_10
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(10) = tempItem_10
 
         'tempItem_11 Type:TextBox 
         Dim tempItem_11 As New MyListviewItemStruct
@@ -179,7 +179,7 @@ Module DSADD_Contact_declaratons
         tempItem_11.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         tempItem_11.QuoteIfSpace = True
         tempItem_11.SyntaxID = 14
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(11) = tempItem_11
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(11) = tempItem_11
 
         'tempItem_26 Type:TextBox 
         tempItem_26 = New MyListviewItemStruct
@@ -190,7 +190,7 @@ Module DSADD_Contact_declaratons
         tempItem_26.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         tempItem_26.QuoteIfSpace = True
         tempItem_26.SyntaxID = 15
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(12) = tempItem_26
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(12) = tempItem_26
 
         'tempItem_35 Type:TextBox 
         tempItem_35 = New MyListviewItemStruct
@@ -201,7 +201,7 @@ Module DSADD_Contact_declaratons
         tempItem_35.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         tempItem_35.QuoteIfSpace = True
         tempItem_35.SyntaxID = 16
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(13) = tempItem_35
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(13) = tempItem_35
 
         'tempItem_12 Type:TextBox 
         Dim tempItem_12 As New MyListviewItemStruct
@@ -212,7 +212,7 @@ Module DSADD_Contact_declaratons
         tempItem_12.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         tempItem_12.QuoteIfSpace = True
         tempItem_12.SyntaxID = 17
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(14) = tempItem_12
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(14) = tempItem_12
 
         'tempItem_4 Type:TextBox 
         Dim tempItem_4 As New MyListviewItemStruct
@@ -223,7 +223,7 @@ Module DSADD_Contact_declaratons
         tempItem_4.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         tempItem_4.QuoteIfSpace = True
         tempItem_4.SyntaxID = 18
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(15) = tempItem_4
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(15) = tempItem_4
 
         'tempItem_13 Type:TextBox 
         Dim tempItem_13 As New MyListviewItemStruct
@@ -234,7 +234,7 @@ Module DSADD_Contact_declaratons
         tempItem_13.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
         tempItem_13.QuoteIfSpace = True
         tempItem_13.SyntaxID = 19
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(16) = tempItem_13
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(16) = tempItem_13
 
         'tempItem_9 Type:TextBox 
         Dim tempItem_9 As New MyListviewItemStruct
@@ -248,7 +248,7 @@ Module DSADD_Contact_declaratons
         tempItem_9.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         tempItem_9.QuoteIfSpace = True
         tempItem_9.SyntaxID = 20
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(17) = tempItem_9
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(17) = tempItem_9
 
         'tempItem_32 Type:TextBox 
         tempItem_32 = New MyListviewItemStruct
@@ -261,7 +261,7 @@ Module DSADD_Contact_declaratons
         tempItem_32.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         tempItem_32.QuoteIfSpace = True
         tempItem_32.SyntaxID = 21
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(18) = tempItem_32
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(18) = tempItem_32
 
         'tempItem_20 Type:TextBox 
         Dim tempItem_20 As New MyListviewItemStruct
@@ -272,7 +272,7 @@ Module DSADD_Contact_declaratons
         tempItem_20.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         tempItem_20.QuoteIfSpace = True
         tempItem_20.SyntaxID = 22
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(19) = tempItem_20
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(19) = tempItem_20
 
         'tempItem_16 Type:TextBox 
         tempItem_16 = New MyListviewItemStruct
@@ -283,7 +283,7 @@ Module DSADD_Contact_declaratons
         tempItem_16.PermanentBgColor = globalItemGroup_3_BackgroundColoR_
         tempItem_16.QuoteIfSpace = True
         tempItem_16.SyntaxID = 23
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(20) = tempItem_16
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(20) = tempItem_16
 
         'tempItem_21 Type:Checkbox.item 
         Dim tempItem_21 As New MyListviewItemStruct
@@ -295,7 +295,7 @@ Module DSADD_Contact_declaratons
 
         tempItem_21.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         tempItem_21.SyntaxID = 24
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(21) = tempItem_21
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(21) = tempItem_21
 
         'tempItem_23 Type:Combobox.item 
         Dim tempItem_23 As New MyListviewItemStruct
@@ -318,7 +318,7 @@ Module DSADD_Contact_declaratons
         tempItem_23.ComboBoxItems.Item(1).Switch = "-uco"
         tempItem_23.ComboBoxItems.Item(2).NameText = "UCI"
         tempItem_23.ComboBoxItems.Item(2).Switch = "-uci"
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(22) = tempItem_23
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(22) = tempItem_23
 
         'tempItem_5 Type:Help
         Dim tempItem_5 As New MyListviewItemStruct
@@ -329,9 +329,9 @@ Module DSADD_Contact_declaratons
         tempItem_5.Index = 23
         tempItem_5.ExecuteOnDBLClick = True
         tempItem_5.IsHelpItem = True
-        tempItem_5.PermanentBgColor = globalHelpItemBackgroundColoR_
+        tempItem_5.PermanentBgColor = globalHelpItemBackgroundColor_
         tempItem_5.SyntaxID = 26
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(23) = tempItem_5
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SubListViewitems.Item(23) = tempItem_5
 
         Return temp
     End Function

@@ -18,53 +18,53 @@ Module DSADD_Declarations
         Dim temp As New MyListviewItemsStruct
 
         ' Must match the array upper bound of 5 below, which gives six entries.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Count = 6
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Count = 6
         ' True at this level, but each leaf list, such as Contact, sets it False.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.ExtractDataOfSelectedItemOnly = True
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.ExtractDataOfSelectedItemOnly = True
         ' Not a leaf, since each object type carries its own list of options.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.IsEndOfBranch = False
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.CurrentlySelectedItem = -1
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.IsEndOfBranch = False
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.CurrentlySelectedItem = -1
 
         ' Any earlier set of object types and their option lists is dropped when this array is
         ' replaced.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item = New MyListviewItemStruct(5) {}
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item = New MyListviewItemStruct(5) {}
 
         ' Switch repeats NameText, and every object type uses SyntaxID 2, one level above the leaf
         ' options that start at 3.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(0).NameText = "Computer"
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(0).Switch = "Computer"
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(0).SyntaxID = 2
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(0).Index = 0
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(0).NameText = "Computer"
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(0).Switch = "Computer"
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(0).SyntaxID = 2
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(0).Index = 0
         InitializeDSADDComputer()
 
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).NameText = "Contact"
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).Switch = "Contact"
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SyntaxID = 2
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).Index = 1
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).NameText = "Contact"
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).Switch = "Contact"
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).SyntaxID = 2
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(1).Index = 1
         InitializeDSADDContact()
 
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(2).NameText = "Group"
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(2).Switch = "Group"
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2).SyntaxID = 2
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(2).Index = 2
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(2).NameText = "Group"
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(2).Switch = "Group"
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2).SyntaxID = 2
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(2).Index = 2
         InitializeDSADDGroup()
 
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(3).NameText = "OU"
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(3).Switch = "OU"
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(3).SyntaxID = 2
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(3).Index = 3
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(3).NameText = "OU"
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(3).Switch = "OU"
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(3).SyntaxID = 2
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(3).Index = 3
         InitializeDSADDOU()
 
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(4).NameText = "Quota"
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(4).Switch = "Quota"
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(4).SyntaxID = 2
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(4).Index = 4
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(4).NameText = "Quota"
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(4).Switch = "Quota"
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(4).SyntaxID = 2
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(4).Index = 4
         InitializeDSADDQuota()
 
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(5).NameText = "User"
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(5).Switch = "User"
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(5).SyntaxID = 2
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(5).Index = 5
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(5).NameText = "User"
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(5).Switch = "User"
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(5).SyntaxID = 2
+        ADCommandsVirtualListviewTree_.Item(1).SubListViewitems.Item(0).SubListviewItems.Item(5).Index = 5
         InitializeDSADDUser()
 
     End Function

@@ -3,14 +3,14 @@ Option Compare Text
 Module DSADD_Group_declarations
     ''' <summary>
     ''' Fills the DSADD Group branch of the shared command tree in place. It writes slot 2 under
-    ''' ADCommandsVirtualListviewTrEE_(1).SubListviewItems(0); the OU list uses slot 3 and the Quota
+    ''' ADCommandsVirtualListviewTree_(1).SubListviewItems(0); the OU list uses slot 3 and the Quota
     ''' list uses slot 4.
     ''' </summary>
     Public Function InitializeDSADDGroup() As Form1.MyListviewItemsStruct
         '/////////
         '/DSADD GROUP
         '/////////
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems
             ' Count must be set before the ReDim below, because ReDim takes an upper bound: Count
             ' 14 gives Item(0) to Item(13). A new option needs a higher Count and the next Index.
             .Count = 14
@@ -40,7 +40,7 @@ Module DSADD_Group_declarations
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .QuoteIfSpace = True
                 .SyntaxID = 4
-                .ComboBoxItems = yesNoCombO_
+                .ComboBoxItems = yesNoCombo_
             End With
             With .Item(2)
                 .NameText = "Scope"
@@ -181,7 +181,7 @@ Module DSADD_Group_declarations
                 .Index = 13
                 .ExecuteOnDBLClick = True
                 .IsHelpItem = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .SyntaxID = 16
             End With
         End With

@@ -8,7 +8,7 @@ Module DSADD_OU_Declarations
         '/////////
         '/DSADD OU
         '/////////
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(3).SubListviewItems
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(3).SubListviewItems
             ' Count must be set before the ReDim. Upper bound Count - 1 gives nine slots, Item(0)
             ' to Item(8), and each has a matching Index.
             .Count = 9
@@ -116,7 +116,7 @@ Module DSADD_OU_Declarations
                 .Index = 8
                 .ExecuteOnDBLClick = True
                 .IsHelpItem = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .SyntaxID = 11
             End With
         End With

@@ -7,7 +7,7 @@ Module DSADD_Quota_declarations
         '/////////
         '/DSADD QUOTA
         '/////////
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(4).SubListviewItems
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(4).SubListviewItems
 
             ' Count comes first so that ReDim .Item(.Count - 1) yields twelve slots, 0 to 11.
             ' Index and SyntaxID (3 to 14) follow array order.
@@ -154,7 +154,7 @@ Module DSADD_Quota_declarations
                 .Index = 11
                 .ExecuteOnDBLClick = True
                 .IsHelpItem = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .SyntaxID = 14
             End With
         End With

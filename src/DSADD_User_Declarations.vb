@@ -21,7 +21,7 @@ Module DSADD_User_Declarations
 Public Function InitializeDSADDUser() As CommandXpress.Form1.MyListviewItemsStruct
 
 'Need To Init Collection
-   With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(5)
+   With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(5)
       ' The count has to match the ReDim below, where an upper bound of 40 gives slots 0 to 40,
       ' which is 41 items. Adding an option means raising both numbers together.
       .SubListviewItems.Count = 41
@@ -39,7 +39,7 @@ Public Function InitializeDSADDUser() As CommandXpress.Form1.MyListviewItemsStru
      
    ' This is the only item with no Switch and the only one marked IsRequired, so its value goes in
    ' without a switch name in front.
-   With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(5).SubListviewItems.Item(0)
+   With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(5).SubListviewItems.Item(0)
       .NameText = "UserDN"
       ' Every item's Index equals its slot number. Inserting an option in the middle means
       ' renumbering the Index of every later item.
@@ -54,7 +54,7 @@ Public Function InitializeDSADDUser() As CommandXpress.Form1.MyListviewItemsStru
       .IsRequired = True
    End With
 
-   With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
+   With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0). _
         SubListviewItems.Item(5).SubListviewItems.Item(1)
       .NameText = "SamName"  'The meaningful name of the command switch
       .Switch = "-samid"
@@ -65,7 +65,7 @@ Public Function InitializeDSADDUser() As CommandXpress.Form1.MyListviewItemsStru
       .SyntaxID = 4
    End With
 
-   With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
+   With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0). _
         SubListviewItems.Item(5).SubListviewItems.Item(2)
       .NameText = "UserPrincipalName"     'The meaningful name of the command switch
       .Switch = "-upn"
@@ -76,7 +76,7 @@ Public Function InitializeDSADDUser() As CommandXpress.Form1.MyListviewItemsStru
       .SyntaxID = 5
    End With
 
-   With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
+   With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0). _
         SubListviewItems.Item(5).SubListviewItems.Item(3)
       .NameText = "FirstName"  'The meaningful name of the command switch
       .Switch = "-fn"
@@ -87,7 +87,7 @@ Public Function InitializeDSADDUser() As CommandXpress.Form1.MyListviewItemsStru
       .SyntaxID = 6
    End With
 
-   With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
+   With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0). _
         SubListviewItems.Item(5).SubListviewItems.Item(4)
       .NameText = "MiddleInitial"  'The meaningful name of the command switch
       .Switch = "-mi"
@@ -98,7 +98,7 @@ Public Function InitializeDSADDUser() As CommandXpress.Form1.MyListviewItemsStru
       .SyntaxID = 7
    End With
 
-   With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
+   With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0). _
         SubListviewItems.Item(5).SubListviewItems.Item(5)
       .NameText = "LastName"  'The meaningful name of the command switch
       .Switch = "-ln"
@@ -109,7 +109,7 @@ Public Function InitializeDSADDUser() As CommandXpress.Form1.MyListviewItemsStru
       .SyntaxID = 8
    End With
 
-   With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
+   With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0). _
         SubListviewItems.Item(5).SubListviewItems.Item(6)
       .NameText = "DisplayName"   'The meaningful name of the command switch
       .Switch = "-display"
@@ -120,7 +120,7 @@ Public Function InitializeDSADDUser() As CommandXpress.Form1.MyListviewItemsStru
       .SyntaxID = 9
    End With
 
-   With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
+   With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0). _
         SubListviewItems.Item(5).SubListviewItems.Item(7)
       .NameText = "EmployeeID"   'The meaningful name of the command switch
       .Switch = "-empid"
@@ -131,7 +131,7 @@ Public Function InitializeDSADDUser() As CommandXpress.Form1.MyListviewItemsStru
       .SyntaxID = 10
    End With
 
-   With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
+   With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0). _
         SubListviewItems.Item(5).SubListviewItems.Item(8)
       .NameText = "Password"    'The meaningful name of the command switch
       .Switch = "-pwd"
@@ -142,7 +142,7 @@ Public Function InitializeDSADDUser() As CommandXpress.Form1.MyListviewItemsStru
       .SyntaxID = 11
    End With
 
-   With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
+   With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0). _
        SubListviewItems.Item(5).SubListviewItems.Item(9)
       .NameText = "Description"    'The meaningful name of the command switch
       .Switch = "-desc"
@@ -153,7 +153,7 @@ Public Function InitializeDSADDUser() As CommandXpress.Form1.MyListviewItemsStru
       .SyntaxID = 12
    End With
 
-   With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
+   With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0). _
         SubListviewItems.Item(5).SubListviewItems.Item(10)
       .NameText = "GroupMembership"   'The meaningful name of the command switch
       .Switch = "-memberof"
@@ -164,7 +164,7 @@ Public Function InitializeDSADDUser() As CommandXpress.Form1.MyListviewItemsStru
       .SyntaxID = 13
    End With
 
-   With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
+   With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0). _
         SubListviewItems.Item(5).SubListviewItems.Item(11)
       .NameText = "Office"    'The meaningful name of the command switch
       .Switch = "-office"
@@ -176,7 +176,7 @@ Public Function InitializeDSADDUser() As CommandXpress.Form1.MyListviewItemsStru
       .SyntaxID = 14
    End With
 
-   With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
+   With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0). _
         SubListviewItems.Item(5).SubListviewItems.Item(12)
       .NameText = "PhoneNumber"    'The meaningful name of the command switch
       .Switch = "-tel"
@@ -187,7 +187,7 @@ Public Function InitializeDSADDUser() As CommandXpress.Form1.MyListviewItemsStru
       .SyntaxID = 15
    End With
 
-   With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
+   With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0). _
         SubListviewItems.Item(5).SubListviewItems.Item(13)
       .NameText = "Email"    'The meaningful name of the command switch
       .Switch = "-email"
@@ -198,7 +198,7 @@ Public Function InitializeDSADDUser() As CommandXpress.Form1.MyListviewItemsStru
       .SyntaxID = 16
    End With
 
-   With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
+   With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0). _
         SubListviewItems.Item(5).SubListviewItems.Item(14)
       .NameText = "HomePhone"    'The meaningful name of the command switch
       .Switch = "-hometel"
@@ -209,7 +209,7 @@ Public Function InitializeDSADDUser() As CommandXpress.Form1.MyListviewItemsStru
       .SyntaxID = 17
    End With
 
-   With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
+   With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0). _
         SubListviewItems.Item(5).SubListviewItems.Item(15)
       .NameText = "PagerNumber"    'The meaningful name of the command switch
       .Switch = "-pager"
@@ -220,7 +220,7 @@ Public Function InitializeDSADDUser() As CommandXpress.Form1.MyListviewItemsStru
       .SyntaxID = 18
    End With
 
-   With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
+   With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0). _
         SubListviewItems.Item(5).SubListviewItems.Item(16)
       .NameText = "CellPhoneNumber"     'The meaningful name of the command switch
       .Switch = "-mobile"
@@ -231,7 +231,7 @@ Public Function InitializeDSADDUser() As CommandXpress.Form1.MyListviewItemsStru
       .SyntaxID = 19
    End With
 
-   With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
+   With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0). _
         SubListviewItems.Item(5).SubListviewItems.Item(17)
       .NameText = "FaxNumber"    'The meaningful name of the command switch
       .Switch = "-fax"
@@ -242,7 +242,7 @@ Public Function InitializeDSADDUser() As CommandXpress.Form1.MyListviewItemsStru
       .SyntaxID = 20
    End With
 
-   With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
+   With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0). _
         SubListviewItems.Item(5).SubListviewItems.Item(18)
        .NameText = "IPPhoneNumber"    'The meaningful name of the command switch
       .Switch = "-iptel"
@@ -254,7 +254,7 @@ Public Function InitializeDSADDUser() As CommandXpress.Form1.MyListviewItemsStru
    End With
 
 
-   With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
+   With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0). _
        SubListviewItems.Item(5).SubListviewItems.Item(19)
       '-webpg    String   User's website
       .NameText = "WebPage"   'The meaningful name of the command switch
@@ -266,7 +266,7 @@ Public Function InitializeDSADDUser() As CommandXpress.Form1.MyListviewItemsStru
       .SyntaxID = 22
    End With
 
-   With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
+   With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0). _
         SubListviewItems.Item(5).SubListviewItems.Item(20)
       .NameText = "Title"   'The meaningful name of the command switch
       .Switch = "-title"
@@ -277,7 +277,7 @@ Public Function InitializeDSADDUser() As CommandXpress.Form1.MyListviewItemsStru
       .SyntaxID = 23
    End With
 
-   With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
+   With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0). _
         SubListviewItems.Item(5).SubListviewItems.Item(21)
       .NameText = "Department"    'The meaningful name of the command switch
       .Switch = "-dept"
@@ -288,7 +288,7 @@ Public Function InitializeDSADDUser() As CommandXpress.Form1.MyListviewItemsStru
       .SyntaxID = 24
    End With
    
-   With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
+   With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0). _
         SubListviewItems.Item(5).SubListviewItems.Item(22)
       .NameText = "Company"   'The meaningful name of the command switch
       .Switch = "-company"
@@ -300,7 +300,7 @@ Public Function InitializeDSADDUser() As CommandXpress.Form1.MyListviewItemsStru
    End With
 
 
-   With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
+   With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0). _
         SubListviewItems.Item(5).SubListviewItems.Item(23)
       .NameText = "Manager" 'The meaningful name of the command switch
       .Switch = "-mgr"
@@ -313,7 +313,7 @@ Public Function InitializeDSADDUser() As CommandXpress.Form1.MyListviewItemsStru
 
 'Directory Open Cmd
 
-   With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
+   With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0). _
         SubListviewItems.Item(5).SubListviewItems.Item(24)
       .NameText = "HomeDirectory" 'The meaningful name of the command switch
       .Switch = "-hmdir"
@@ -327,7 +327,7 @@ Public Function InitializeDSADDUser() As CommandXpress.Form1.MyListviewItemsStru
       .SyntaxID = 27
    End With
 
-   With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
+   With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0). _
         SubListviewItems.Item(5).SubListviewItems.Item(25)
       .NameText = "HomeDrive" 'The meaningful name of the command switch
       .Switch = "-hmdrv"
@@ -338,7 +338,7 @@ Public Function InitializeDSADDUser() As CommandXpress.Form1.MyListviewItemsStru
       .SyntaxID = 28
    End With
 
-      With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
+      With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0). _
            SubListviewItems.Item(5).SubListviewItems.Item(26)
          .NameText = "ProfilePath" 'The meaningful name of the command switch
          .Switch = "-profile"
@@ -350,7 +350,7 @@ Public Function InitializeDSADDUser() As CommandXpress.Form1.MyListviewItemsStru
          .SyntaxID = 29
       End With
 
-      With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
+      With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0). _
            SubListviewItems.Item(5).SubListviewItems.Item(27)
          .NameText = "ScriptPath" 'The meaningful name of the command switch
          .Switch = "-loscr"
@@ -364,13 +364,13 @@ Public Function InitializeDSADDUser() As CommandXpress.Form1.MyListviewItemsStru
 
 
 
-   With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
+   With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0). _
         SubListviewItems.Item(5).SubListviewItems.Item(28)
       .NameText = "MustChangePWD" 'The meaningful name of the command switch
       .Switch = "-mustchpwd"
-      ' The yes or no flags all take their choices from the shared yesNoCombO_ list and use input
+      ' The yes or no flags all take their choices from the shared yesNoCombo_ list and use input
       ' control type 4, the same type the format item uses for its own list.
-      .ComboBoxItems = yesNoCombO_
+      .ComboBoxItems = yesNoCombo_
       .Index = 28
       .InputControlType = 4
       ' This is the first item of colour group 3, the password and account flags.
@@ -379,11 +379,11 @@ Public Function InitializeDSADDUser() As CommandXpress.Form1.MyListviewItemsStru
       .SyntaxID = 31
    End With
 
-   With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
+   With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0). _
         SubListviewItems.Item(5).SubListviewItems.Item(29)
       .NameText = "CanChangePWD"
       .Switch = "-canchpwd"
-      .ComboBoxItems = yesNoCombO_
+      .ComboBoxItems = yesNoCombo_
       .Index = 29
       .InputControlType = 4
       .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -391,11 +391,11 @@ Public Function InitializeDSADDUser() As CommandXpress.Form1.MyListviewItemsStru
       .SyntaxID = 32
    End With
 
-   With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
+   With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0). _
         SubListviewItems.Item(5).SubListviewItems.Item(30)
       .NameText = "ReversiblePassword" 'The meaningful name of the command switch
       .Switch = "-reversiblepwd"
-      .ComboBoxItems = yesNoCombO_
+      .ComboBoxItems = yesNoCombo_
       .Index = 30
       .InputControlType = 4
       .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -403,11 +403,11 @@ Public Function InitializeDSADDUser() As CommandXpress.Form1.MyListviewItemsStru
       .SyntaxID = 33
    End With
 
-   With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
+   With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0). _
         SubListviewItems.Item(5).SubListviewItems.Item(31)
       .NameText = "PWDNeverExpires" 'The meaningful name of the command switch
       .Switch = "-pwdneverexpires"
-      .ComboBoxItems = yesNoCombO_
+      .ComboBoxItems = yesNoCombo_
       .Index = 31
       .InputControlType = 4
       .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -415,7 +415,7 @@ Public Function InitializeDSADDUser() As CommandXpress.Form1.MyListviewItemsStru
       .SyntaxID = 34
    End With
 
-   With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
+   With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0). _
         SubListviewItems.Item(5).SubListviewItems.Item(32)
       .NameText = "AccountExpires" 'The meaningful name of the command switch
       .Switch = "-acctexpires"
@@ -429,11 +429,11 @@ Public Function InitializeDSADDUser() As CommandXpress.Form1.MyListviewItemsStru
    End With
 
 
-   With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
+   With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0). _
         SubListviewItems.Item(5).SubListviewItems.Item(33)
       .NameText = "AccountDisabled" 'The meaningful name of the command switch
       .Switch = "-disabled"
-      .ComboBoxItems = yesNoCombO_
+      .ComboBoxItems = yesNoCombo_
       .Index = 33
       .InputControlType = 4
       .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -441,7 +441,7 @@ Public Function InitializeDSADDUser() As CommandXpress.Form1.MyListviewItemsStru
       .SyntaxID = 36
    End With
 
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0). _
         SubListviewItems.Item(5).SubListviewItems.Item(34)
       .NameText = "Server" 'The meaningful name of the command switch
       .Switch = "-s"
@@ -455,7 +455,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
       .SyntaxID = 36
    End With
 
-   With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
+   With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0). _
         SubListviewItems.Item(5).SubListviewItems.Item(35)
       .NameText = "Domain" 'The meaningful name of the command switch
       .Switch = "-d"
@@ -469,7 +469,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
    End With
 
   
-   With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
+   With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0). _
         SubListviewItems.Item(5).SubListviewItems.Item(36)
         .NameText = "RemoteUserName" 'The meaningful name of the command switch
       .Switch = "-u"
@@ -480,7 +480,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
       .SyntaxID = 38
    End With
 
-   With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
+   With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0). _
         SubListviewItems.Item(5).SubListviewItems.Item(37)
       .NameText = "RemotePassword" 'The meaningful name of the command switch
       .Switch = "-p"
@@ -492,7 +492,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
    End With
 
   
-   With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
+   With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0). _
         SubListviewItems.Item(5).SubListviewItems.Item(38)
       .NameText = "QuietMode" 'The meaningful name of the command switch
       .Switch = "-q"
@@ -505,7 +505,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
    End With
 
    
-   With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
+   With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0). _
         SubListviewItems.Item(5).SubListviewItems.Item(39)
       .NameText = "Input/OutputFormat" 
       ' The Switch is left empty on purpose. ForceTextValueAsSwitch is set, and each combo entry
@@ -518,7 +518,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
       .SyntaxID = 41
   
 
-      ' This item builds its own list instead of using yesNoCombO_. An upper bound of 2 gives
+      ' This item builds its own list instead of using yesNoCombo_. An upper bound of 2 gives
       ' entries 0 to 2, so Count must be 3. A new format entry needs both numbers raised.
       ReDim .ComboBoxItems.Item(2)
       .ComboBoxItems.Count = 3
@@ -533,7 +533,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
    End With
 
    
-   With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
+   With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0). _
         SubListviewItems.Item(5).SubListviewItems.Item(40)
       .NameText = "Help" 'The meaningful name of the command switch
       .Switch = "/?"
@@ -544,7 +544,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0). _
       .IsHelpItem = True
       ' The help item uses its own colour and stays in the last slot, 40, which sets the upper
       ' bound of the ReDim above.
-      .PermanentBgColor = globalHelpItemBackgroundColoR_
+      .PermanentBgColor = globalHelpItemBackgroundColor_
       .SyntaxID = 42
    End With
 

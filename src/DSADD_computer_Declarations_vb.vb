@@ -25,21 +25,21 @@ Module DSADD_computer_Declarations_vb
         '/?
 
         'Total 12 items
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Count = 12 'Total Number of Rows/Items
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.IsEndOfBranch = True
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Count = 12 'Total Number of Rows/Items
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.IsEndOfBranch = True
         ' -1 lies below every valid slot (0 to 11), so no option starts out selected.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.CurrentlySelectedItem = -1
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.ParentName = "DSADD Computer"
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.CurrentlySelectedItem = -1
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.ParentName = "DSADD Computer"
 
         ' An upper bound of 11 gives 12 slots, 0 to 11, which must match the Count of 12 set
         ' above; adding an option means raising both.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item = New Form1.MyListviewItemStruct(11) {}
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item = New Form1.MyListviewItemStruct(11) {}
 
 
         ' Each option's Index is set to the slot it occupies, so moving an option means changing
         ' its Index as well.
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems
             With .Item(0)
                 ' Unlike the other text options, ComputerDN sets no Switch.
                 .NameText = "ComputerDN"
@@ -190,7 +190,7 @@ Module DSADD_computer_Declarations_vb
         End With
 
         ' The result is always Nothing, so callers read the options from
-        ' ADCommandsVirtualListviewTrEE_ rather than from this return value.
+        ' ADCommandsVirtualListviewTree_ rather than from this return value.
         Return Nothing
 
 

@@ -308,7 +308,7 @@ Module DSAStatistics
                 ' to execute on double-click instead of taking a value.
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 18
 

@@ -9,7 +9,7 @@ Module DSGET_Computer_Multiple_Declarations
     ''' and SyntaxID runs four above it: ComputerDN(s) at slot 0 has 4 and Help at slot 18 has 22.
     ''' </summary>
     Function InitializeDSGETComputerMultiple() As Form1.MyListviewItemsStruct
-        With ADCommandsVirtualListviewTrEE_.Item(1)
+        With ADCommandsVirtualListviewTree_.Item(1)
             With .SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(1)
                 ' Count 19 pairs with ReDim .SubListviewItems.Item(18), which gives slots 0 to 18.
                 ' Change both together and keep Help in the last slot.
@@ -243,7 +243,7 @@ Module DSGET_Computer_Multiple_Declarations
                     .Index = 18
                     .ExecuteOnDBLClick = True
                     .IsHelpItem = True
-                    .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+                    .PermanentBgColor = structures.globalHelpItemBackgroundColor_
                     .SyntaxID = 22
                 End With
 

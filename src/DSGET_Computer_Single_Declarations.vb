@@ -5,7 +5,7 @@ Module DSGET_Computer_Single_Declarations
 
         ' The four parent levels along this path must already be allocated before this runs;
         ' indexing into a level that has not been allocated throws.
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems
             ' Count must match the slots made by the ReDim below. ReDim .Item(11) sets the upper
             ' bound to 11, which gives 12 entries numbered 0 to 11.
             .Count = 12
@@ -153,7 +153,7 @@ Module DSGET_Computer_Single_Declarations
                 ' Help sets no InputControlType and is marked to run on double-click.
                 .IsHelpItem = True
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .SyntaxID = 18
             End With
         End With

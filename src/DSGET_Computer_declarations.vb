@@ -8,7 +8,7 @@ Module DSGET_Computer_Declarations
     ''' Multiple, and each child's list is built by its own routine.
     ''' </summary>
     Function InitializeDSGETcomputer() As Form1.MyListviewItemsStruct
-        With ADCommandsVirtualListviewTrEE_
+        With ADCommandsVirtualListviewTree_
             'Add SubListview Item n°1 :  "DSGET computer"
 
             .Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Count = 2

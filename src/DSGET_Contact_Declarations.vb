@@ -4,7 +4,7 @@ Module DSGET_Contact_Declarations
     Public Function InitializeDSGetContact() As Form1.MyListviewItemsStruct
         ' Every level along this path must already be allocated before this runs, or the indexing
         ' throws. This list hangs one level higher in the tree than the computer list.
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems
             ' Count must equal the slots made by ReDim .Item(26), which is upper bound 26 and
             ' therefore 27 entries. Adding a switch means raising both numbers together.
             .Count = 27
@@ -294,7 +294,7 @@ Module DSGET_Contact_Declarations
                 ' Help sets no InputControlType and is marked to run on double-click.
                 .IsHelpItem = True
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .SyntaxID = 29
             End With
         End With

@@ -4,7 +4,7 @@ Option Explicit On
 
 ''' <summary>
 ''' Builds the option list shown under "DSGET Group". Every entry is written into the shared
-''' ADCommandsVirtualListviewTrEE_ tree, so the function changes shared state rather than building a
+''' ADCommandsVirtualListviewTree_ tree, so the function changes shared state rather than building a
 ''' local value.
 ''' </summary>
 Friend Module DSGET_Group_Single_Declarations
@@ -13,17 +13,17 @@ Friend Module DSGET_Group_Single_Declarations
         ' This list hangs one level deeper than the OU and partition lists: Item(2) has children
         ' of its own, and these options belong to its first child. Count must equal the array
         ' length allocated below, so adding an option means raising both.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Count = 13
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.extractDataOfSelectedItemOnly = False
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.IsEndOfBranch = True
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Count = 13
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.extractDataOfSelectedItemOnly = False
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.IsEndOfBranch = True
         ' -1 means no option starts out selected.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.CurrentlySelectedItem = -1
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.ParentNamE = "DSGET Group"
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.CurrentlySelectedItem = -1
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.ParentNamE = "DSGET Group"
         ' A VB array bound is the upper index, so (12) gives 13 slots, indices 0 to 12, matching
         ' Count.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item = New Form1.MyListviewItemStruct(12) {}
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item = New Form1.MyListviewItemStruct(12) {}
 
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2)
             ' Each entry's Index repeats its array position, and syntaxid runs four ahead of it (0
             ' gives 4, 12 gives 16). Keep both in step when inserting or reordering.
             With .SubListviewItems.Item(0).SubListviewItems.Item(0)
@@ -167,7 +167,7 @@ Friend Module DSGET_Group_Single_Declarations
                 ' instead.
                 .ExecuteOnDBLClick = True
                 .IsHelpItem = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .syntaxid = 16
             End With
         End With

@@ -8,16 +8,16 @@ Option Explicit On
 Module DSGET_OU_Declarations
     Function InitializeDSGETOU() As Form1.MyListviewItemsStruct
         ' Count must match the array allocated below: (11) gives 12 slots, indices 0 to 11.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Count = 12
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.extractDataOfSelectedItemOnly = False
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.IsEndOfBranch = True
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Count = 12
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.extractDataOfSelectedItemOnly = False
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.IsEndOfBranch = True
         ' -1 means nothing is selected when the list first appears.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.currentlySelectedItem = -1
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.parentNamE = "DSGET OU"
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item = New Form1.MyListviewItemStruct(11) {}
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.currentlySelectedItem = -1
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.parentNamE = "DSGET OU"
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item = New Form1.MyListviewItemStruct(11) {}
 
 
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3)
             ' Index equals the array position, and syntaxid runs three ahead (0 gives 3, 11 gives
             ' 14). Keep both aligned when adding or moving entries.
             With .SubListviewItems.Item(0)
@@ -143,7 +143,7 @@ Module DSGET_OU_Declarations
                 ' Help runs on double-click and takes no value.
                 .ExecuteOnDBLClick = True
                 .IsHelpItem = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .syntaxid = 14
             End With
         End With

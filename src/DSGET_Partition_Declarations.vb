@@ -8,15 +8,15 @@ Option Explicit On
 Module DSGET_Partition_Declarations
     Function InitializeDSGETPartition() As Form1.MyListviewItemsStruct
         ' Count must equal the array length set below: (13) gives 14 slots, indices 0 to 13.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(9).SubListviewItems.Count = 14
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(9).SubListviewItems.extractDataOfSelectedItemOnly = False
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(9).SubListviewItems.IsEndOfBranch = True
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(9).SubListviewItems.Count = 14
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(9).SubListviewItems.extractDataOfSelectedItemOnly = False
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(9).SubListviewItems.IsEndOfBranch = True
         ' -1 means no option is selected at first.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(9).SubListviewItems.CurrentlySelectedItem = -1
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(9).SubListviewItems.ParentNamE = "DSGET Partition"
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(9).SubListviewItems.Item = New Form1.MyListviewItemStruct(13) {}
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(9).SubListviewItems.CurrentlySelectedItem = -1
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(9).SubListviewItems.ParentNamE = "DSGET Partition"
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(9).SubListviewItems.Item = New Form1.MyListviewItemStruct(13) {}
 
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(9)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(9)
             ' Index follows the array position, and syntaxid runs three ahead (0 gives 3, 13 gives
             ' 16). Adding an entry shifts every later pair.
             With .SubListviewItems.Item(0)
@@ -166,7 +166,7 @@ Module DSGET_Partition_Declarations
                 ' Help takes no value and runs on double-click.
                 .ExecuteOnDBLClick = True
                 .IsHelpItem = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .syntaxid = 16
             End With
         End With

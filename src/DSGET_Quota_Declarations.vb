@@ -4,7 +4,7 @@ Module DSGET_Quota_Declarations
 
     ''' <summary>
     ''' Fills the DSGET Quota switch list, the ninth child (Item(8)) under
-    ''' ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1). That parent list must
+    ''' ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1). That parent list must
     ''' already hold at least nine items, or this access fails. The ReDim below has no Preserve, so
     ''' calling this again replaces every item in the list.
     ''' </summary>
@@ -13,21 +13,21 @@ Module DSGET_Quota_Declarations
 
         ' Count must equal the ReDim upper bound plus one: 13 items fill slots 0 to 12. Adding a
         ' switch means raising both values together.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(8).SubListviewItems.Count = 13
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(8).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(8).SubListviewItems.Count = 13
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(8).SubListviewItems.ExtractDataOfSelectedItemOnly = False
         ' This list holds switches directly, so it ends the branch. The DSGET Server list is
         ' different, because its items lead to further lists.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(8).SubListviewItems.IsEndOfBranch = True
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(8).SubListviewItems.IsEndOfBranch = True
         ' With -1, nothing is selected when the list is first shown.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(8).SubListviewItems.CurrentlySelectedItem = -1
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(8).SubListviewItems.ParentName = "DSGET Quota"
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(8).SubListviewItems.CurrentlySelectedItem = -1
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(8).SubListviewItems.ParentName = "DSGET Quota"
 
         'Redim the array (Listitems;(MyListviewItemsStruct)[i].Item[i]
-        ReDim ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(8).SubListviewItems.Item(12)
+        ReDim ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(8).SubListviewItems.Item(12)
 
         ' Each item's Index matches its array slot. SyntaxIDs run from 3 to 15 in the same order,
         ' so inserting an item means renumbering every item after it.
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(8).SubListviewItems
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(8).SubListviewItems
 
             Dim NewQuotaDN As New Form1.MyListviewItemStruct
             With NewQuotaDN
@@ -257,7 +257,7 @@ Module DSGET_Quota_Declarations
                 ' every other item in the list.
                 .ExecuteOnDBLClick = True
                 .IsHelpItem = True
-                .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+                .PermanentBgColor = structures.globalHelpItemBackgroundColor_
                 'Store the Syntax ID for later retrieval of sytnax
                 .SyntaxID = 15
 

@@ -11,20 +11,20 @@ Module DSGET_Server_DomainController_Declarations
     Public Function InitializeDSGETServerDomainController() As MyListviewItemsStruct
         ' This is sibling 0 under the "DSGET Server" node; the top object owner list fills sibling
         ' 1 at the same path, so changing the path here needs the same change there.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Count = 15
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Count = 15
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.ExtractDataOfSelectedItemOnly = False
         ' Marked as a branch end, so these entries are options rather than further submenus.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.IsEndOfBranch = True
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.IsEndOfBranch = True
         ' -1 means no item is selected when the list is first shown.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.CurrentlySelectedItem = -1
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.ParentName = "DSGET Server"
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.CurrentlySelectedItem = -1
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.ParentName = "DSGET Server"
         ' The upper bound is 14, so this array holds 15 entries, matching Count above; change both
         ' together when adding or removing an option.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item = New MyListviewItemStruct(14) {}
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item = New MyListviewItemStruct(14) {}
 
         ' The first entry sets no Switch, unlike every later one, and it is the only one marked
         ' IsRequired; it carries the server DN value itself.
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(0)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(0)
             .NameText = "ServerDN(s)"
             ' Each Index equals the entry's position in the array, so reordering entries means
             ' renumbering Index as well.
@@ -38,7 +38,7 @@ Module DSGET_Server_DomainController_Declarations
             .IsRequired = True
         End With
 
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(1)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(1)
             .NameText = "DisplayDNs"
             .Switch = "-dn"
             .Index = 1
@@ -47,7 +47,7 @@ Module DSGET_Server_DomainController_Declarations
             .SyntaxID = 5
         End With
 
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(2)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(2)
             .NameText = "DisplayDescriptions"
             .Switch = "-desc"
             .Index = 2
@@ -56,7 +56,7 @@ Module DSGET_Server_DomainController_Declarations
             .SyntaxID = 6
         End With
 
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(3)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(3)
             .NameText = "DisplayDNSNames"
             .Switch = "-dnsname"
             .Index = 3
@@ -65,7 +65,7 @@ Module DSGET_Server_DomainController_Declarations
             .SyntaxID = 7
         End With
 
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(4)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(4)
             .NameText = "DisplaySiteNames"
             .Switch = "-site"
             .Index = 4
@@ -74,7 +74,7 @@ Module DSGET_Server_DomainController_Declarations
             .SyntaxID = 8
         End With
 
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(5)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(5)
             .NameText = "DisplayGlobalCatalog"
             .Switch = "-isgc"
             .Index = 5
@@ -83,7 +83,7 @@ Module DSGET_Server_DomainController_Declarations
             .SyntaxID = 9
         End With
 
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(6)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(6)
             .NameText = "Server"
             .Switch = "-s"
             .Index = 6
@@ -96,7 +96,7 @@ Module DSGET_Server_DomainController_Declarations
             .SyntaxID = 10
         End With
 
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(7)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(7)
             .NameText = "Domain"
             .Switch = "-d"
             .Index = 7
@@ -107,7 +107,7 @@ Module DSGET_Server_DomainController_Declarations
             .SyntaxID = 11
         End With
 
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(8)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(8)
             .NameText = "RemoteUserName"
             .Switch = "-u"
             .Index = 8
@@ -117,7 +117,7 @@ Module DSGET_Server_DomainController_Declarations
             .SyntaxID = 12
         End With
 
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(9)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(9)
             .NameText = "RemotePassword"
             .Switch = "-p"
             .Index = 9
@@ -127,7 +127,7 @@ Module DSGET_Server_DomainController_Declarations
             .SyntaxID = 13
         End With
 
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(10)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(10)
             .NameText = "ContinuousMode"
             .Switch = "-c"
             .Index = 10
@@ -136,7 +136,7 @@ Module DSGET_Server_DomainController_Declarations
             .SyntaxID = 14
         End With
 
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(11)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(11)
             .NameText = "QuietMode"
             .Switch = "-q"
             .Index = 11
@@ -145,7 +145,7 @@ Module DSGET_Server_DomainController_Declarations
             .SyntaxID = 15
         End With
 
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(12)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(12)
             .NameText = "ListOutput"
             .Switch = "-l"
             .Index = 12
@@ -154,7 +154,7 @@ Module DSGET_Server_DomainController_Declarations
             .SyntaxID = 16
         End With
 
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(13)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(13)
             ' Input type 4 is a drop-down, paired with the ComboBoxItems filled below.
             .NameText = "Input/OutputFormat"
             ' The switch is left empty and ForceTextValueAsSwitch is set, so the chosen combo
@@ -179,13 +179,13 @@ Module DSGET_Server_DomainController_Declarations
 
         ' Help is always the last entry, in its own colour group, and runs on double-click rather
         ' than being added as an option.
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(14)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(14)
             .NameText = "Help"
             .Switch = "/?"
             .Index = 14
             .ExecuteOnDBLClick = True
             .IsHelpItem = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .SyntaxID = 18
         End With
     End Function
@@ -198,15 +198,15 @@ Module DSGET_Server_topobjowner_Declarations
     ''' </summary>
     Public Function InitializeDSGETServerTopObjOwner() As MyListviewItemsStruct
         ' Sibling 1 under the same node as the domain controller list, sharing its ParentName.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Count = 11
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.IsEndOfBranch = True
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.CurrentlySelectedItem = -1
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.ParentName = "DSGET Server"
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Count = 11
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.IsEndOfBranch = True
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.CurrentlySelectedItem = -1
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.ParentName = "DSGET Server"
         ' Upper bound 10 gives 11 entries, matching Count = 11 above; the two must stay in step.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item = New MyListviewItemStruct(10) {}
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item = New MyListviewItemStruct(10) {}
 
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0)
             .NameText = "ServerDN(s)"
             .Index = 0
             .InputControlType = 1
@@ -218,7 +218,7 @@ Module DSGET_Server_topobjowner_Declarations
             .IsRequired = True
         End With
 
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1)
             .NameText = "DisplayTopObjOwners"
             .Switch = "-topobjowner"
             .Index = 1
@@ -230,7 +230,7 @@ Module DSGET_Server_topobjowner_Declarations
             .SyntaxID = 5
         End With
 
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(2)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(2)
             .NameText = "Server"
             .Switch = "-s"
             .Index = 2
@@ -243,7 +243,7 @@ Module DSGET_Server_topobjowner_Declarations
             .SyntaxID = 6
         End With
 
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3)
             .NameText = "Domain"
             .Switch = "-d"
             .Index = 3
@@ -254,7 +254,7 @@ Module DSGET_Server_topobjowner_Declarations
             .SyntaxID = 7
         End With
 
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(4)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(4)
             .NameText = "RemoteUserName"
             .Switch = "-u"
             .Index = 4
@@ -264,7 +264,7 @@ Module DSGET_Server_topobjowner_Declarations
             .SyntaxID = 8
         End With
 
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(5)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(5)
             .NameText = "RemotePassword"
             .Switch = "-p"
             .Index = 5
@@ -274,7 +274,7 @@ Module DSGET_Server_topobjowner_Declarations
             .SyntaxID = 9
         End With
 
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(6)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(6)
             .NameText = "ContinuousMode"
             .Switch = "-c"
             .Index = 6
@@ -283,7 +283,7 @@ Module DSGET_Server_topobjowner_Declarations
             .SyntaxID = 10
         End With
 
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(7)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(7)
             .NameText = "QuietMode"
             .Switch = "-q"
             .Index = 7
@@ -292,7 +292,7 @@ Module DSGET_Server_topobjowner_Declarations
             .SyntaxID = 11
         End With
 
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(8)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(8)
             .NameText = "ListOutput"
             .Switch = "-l"
             .Index = 8
@@ -301,7 +301,7 @@ Module DSGET_Server_topobjowner_Declarations
             .SyntaxID = 12
         End With
 
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(9)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(9)
             .NameText = "Input/OutputFormat"
             .Switch = ""
             .Index = 9
@@ -322,13 +322,13 @@ Module DSGET_Server_topobjowner_Declarations
 
         ' As in the other branch, Help sits last and uses the help colour and double-click
         ' behaviour.
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(10)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(10)
             .NameText = "Help"
             .Switch = "/?"
             .Index = 10
             .ExecuteOnDBLClick = True
             .IsHelpItem = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .SyntaxID = 14
         End With
     End Function

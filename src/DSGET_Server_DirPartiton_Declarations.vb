@@ -8,20 +8,20 @@ Module DSGET_Server_DirPartiton_Declarations
 
         ' The 11 items sit in slots 0 to 10, matching the ReDim upper bound below. Adding a switch
         ' means raising both values together.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Count = 11
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Count = 11
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.ExtractDataOfSelectedItemOnly = False
         ' This list holds switches directly, so it ends the branch under DirPartitions.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.IsEndOfBranch = True
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.IsEndOfBranch = True
         ' With -1, nothing is selected when the list is first shown.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.CurrentlySelectedItem = -1
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.ParentName = "DSGET Server"
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.CurrentlySelectedItem = -1
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.ParentName = "DSGET Server"
 
         'Redim the array (Listitems;(MyListviewItemsStruct)[i].Item[i]
-        ReDim ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(10)
+        ReDim ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(10)
 
         ' Index follows the array slot. SyntaxIDs run from 4 to 14 in the same order, so inserting
         ' an item means renumbering every item after it.
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems
 
             Dim NewServerDN As New Form1.MyListviewItemStruct
             With NewServerDN
@@ -219,7 +219,7 @@ Module DSGET_Server_DirPartiton_Declarations
                 ' every other item in this list.
                 .ExecuteOnDBLClick = True
                 .IsHelpItem = True
-                .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+                .PermanentBgColor = structures.globalHelpItemBackgroundColor_
                 'Store the Syntax ID for later retrieval of sytnax
                 .SyntaxID = 14
 

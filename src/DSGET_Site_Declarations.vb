@@ -10,7 +10,7 @@ Module DSGET_Site_Declarations
         ' The With path puts this list at slot 7 under the same parent that holds the subnet list
         ' at slot 6 and the user list at slot 5. Changing the slot moves where the options appear
         ' in the tree.
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(7).SubListviewItems
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(7).SubListviewItems
             .Count = 15
             .ExtractDataOfSelectedItemOnly = False
             .IsEndOfBranch = True
@@ -164,7 +164,7 @@ Module DSGET_Site_Declarations
             ' double-click.
             _item.ExecuteOnDBLClick = True
             _item.IsHelpItem = True
-            _item.PermanentBgColor = globalHelpItemBackgroundColoR_
+            _item.PermanentBgColor = globalHelpItemBackgroundColor_
             _item.SyntaxID = 17
             .Item(14) = _item
         End With

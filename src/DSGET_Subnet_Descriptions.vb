@@ -7,7 +7,7 @@ Module DSGET_Subnet_Descriptions
     ''' </summary>
     Public Function InitializeDSGETSubnet() As Form1.MyListviewItemsStruct
         Dim _item As Form1.MyListviewItemStruct
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(6).SubListviewItems
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(6).SubListviewItems
             .Count = 14
             .ExtractDataOfSelectedItemOnly = False
             .IsEndOfBranch = True
@@ -150,7 +150,7 @@ Module DSGET_Subnet_Descriptions
             _item.Index = 13
             _item.ExecuteOnDBLClick = True
             _item.IsHelpItem = True
-            _item.PermanentBgColor = globalHelpItemBackgroundColoR_
+            _item.PermanentBgColor = globalHelpItemBackgroundColor_
             _item.SyntaxID = 16
             .Item(13) = _item
         End With

@@ -4,7 +4,7 @@ Module DSGET_User_Declarations
     Public Function InitializeDSGETUser() As Form1.MyListviewItemsStruct
         ' This is a branching node, not a leaf, with two entries whose own option lists are built
         ' by separate initializers.
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems
             .Count = 2
             ' Only the selected entry's data is extracted here, since the two entries are
             ' alternatives.

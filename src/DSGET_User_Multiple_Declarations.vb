@@ -6,7 +6,7 @@ Module DSGET_User_Multiple_Declarations
 Dim itemsResult As New Form1.MyListviewItemsStruct
 ' Writes into the shared tree at path 1/1/5/1, so every array on that path must already be
 ' allocated, or this line throws.
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems
 .Count = 46
 .ExtractDataOfSelectedItemOnly = False
 ' The entries below are options, not sub-lists, so this node ends the branch.
@@ -21,7 +21,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 ReDim .Item(45)
 ' The only entry without a Switch and the only required one. Its value is written as a bare
 ' argument rather than after a switch.
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(0)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(0)
 .NameText = "UserDN(s)"
 ' Each Index equals the entry's slot in the array. Keep them equal when inserting or reordering.
 .Index = 0
@@ -32,7 +32,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .SyntaxID = 4
 .IsRequired = True
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(1)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(1)
 .NameText = "DisplayDNs"
 .Switch = "-dn"
 .Index = 1
@@ -42,7 +42,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 .SyntaxID = 5
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(2)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(2)
 .NameText = "DisplaySamIDs"
 .Switch = "-samid"
 .Index = 2
@@ -50,7 +50,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 .SyntaxID = 6
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(3)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(3)
 .NameText = "DisplaySecurityIDs"
 .Switch = "-sid"
 .Index = 3
@@ -58,7 +58,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 .SyntaxID = 7
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(4)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(4)
 .NameText = "DisplayDescriptions"
 .Switch = "-desc"
 .Index = 4
@@ -66,7 +66,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 .SyntaxID = 8
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(5)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(5)
 .NameText = "DisplayUPNs"
 .Switch = "-upn"
 .Index = 5
@@ -74,7 +74,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 .SyntaxID = 9
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(6)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(6)
 .NameText = "DisplayFirstNames"
 .Switch = "-fn"
 .Index = 6
@@ -82,7 +82,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 .SyntaxID = 10
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(7)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(7)
 .NameText = "DisplayMiddleInitials"
 .Switch = "-mi"
 .Index = 7
@@ -90,7 +90,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 .SyntaxID = 11
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(8)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(8)
 .NameText = "DisplayLastNames"
 .Switch = "-ln"
 .Index = 8
@@ -98,7 +98,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 .SyntaxID = 12
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(9)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(9)
 .NameText = "DisplayDisplayNames"
 .Switch = "-display"
 .Index = 9
@@ -106,7 +106,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 .SyntaxID = 13
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(10)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(10)
 .NameText = "DisplayEmployeeIDs"
 .Switch = "-empid"
 .Index = 10
@@ -114,7 +114,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 .SyntaxID = 14
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(11)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(11)
 .NameText = "DisplayOffices"
 .Switch = "-office"
 .Index = 11
@@ -122,7 +122,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 .SyntaxID = 15
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(12)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(12)
 .NameText = "DisplayPhoneNumbers"
 .Switch = "-tel"
 .Index = 12
@@ -130,7 +130,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 .SyntaxID = 16
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(13)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(13)
 .NameText = "DisplayEmails"
 .Switch = "-email"
 .Index = 13
@@ -138,7 +138,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 .SyntaxID = 17
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(14)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(14)
 .NameText = "DisplayHomePhones"
 .Switch = "-hometel"
 .Index = 14
@@ -146,7 +146,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 .SyntaxID = 18
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(15)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(15)
 .NameText = "DisplayPagerNumbers"
 .Switch = "-pager"
 .Index = 15
@@ -154,7 +154,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 .SyntaxID = 19
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(16)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(16)
 .NameText = "DisplayMobileNumbers"
 .Switch = "-mobile"
 .Index = 16
@@ -162,7 +162,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 .SyntaxID = 20
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(17)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(17)
 .NameText = "DisplayFaxNumbers"
 .Switch = "-fax"
 .Index = 17
@@ -170,7 +170,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 .SyntaxID = 21
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(18)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(18)
 .NameText = "DisplayIPPhones"
 .Switch = "-iptel"
 .Index = 18
@@ -178,7 +178,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 .SyntaxID = 22
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(19)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(19)
 .NameText = "DisplayWebPages"
 .Switch = "-webpg"
 .Index = 19
@@ -186,7 +186,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 .SyntaxID = 23
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(20)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(20)
 .NameText = "DisplayTitles"
 .Switch = "-title"
 .Index = 20
@@ -194,7 +194,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 .SyntaxID = 24
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(21)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(21)
 .NameText = "DisplayDepartments"
 .Switch = "-dept"
 .Index = 21
@@ -202,7 +202,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 .SyntaxID = 25
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(22)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(22)
 .NameText = "DisplayCompany"
 .Switch = "-company"
 .Index = 22
@@ -210,7 +210,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 .SyntaxID = 26
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(23)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(23)
 .NameText = "DisplayManagers"
 .Switch = "-mgr"
 .Index = 23
@@ -218,7 +218,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 .SyntaxID = 27
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(24)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(24)
 .NameText = "DisplayHomeDirectories"
 .Switch = "-hmdir"
 .Index = 24
@@ -226,7 +226,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 .SyntaxID = 28
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(25)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(25)
 .NameText = "DisplayHomeDrives"
 .Switch = "-hmdrv"
 .Index = 25
@@ -234,7 +234,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 .SyntaxID = 29
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(26)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(26)
 .NameText = "DisplayProfiles"
 .Switch = "-profile"
 .Index = 26
@@ -242,7 +242,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 .SyntaxID = 30
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(27)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(27)
 .NameText = "DisplayLogonScripts"
 .Switch = "-loscr"
 .Index = 27
@@ -250,7 +250,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 .SyntaxID = 31
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(28)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(28)
 .NameText = "DisplayMustChPwd"
 .Switch = "-mustchpwd"
 .Index = 28
@@ -258,7 +258,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 .SyntaxID = 32
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(29)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(29)
 .NameText = "DisplayCanChPwd"
 .Switch = "-canchpwd"
 .Index = 29
@@ -266,7 +266,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 .SyntaxID = 33
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(30)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(30)
 .NameText = "DisplayNoPwdExpiry"
 .Switch = "-pwdneverexpires"
 .Index = 30
@@ -274,7 +274,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 .SyntaxID = 34
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(31)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(31)
 .NameText = "DisplayDisabled"
 .Switch = "-disabled"
 .Index = 31
@@ -282,7 +282,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 .SyntaxID = 35
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(32)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(32)
 .NameText = "DisplayAccountExpiry"
 .Switch = "-acctexpires"
 .Index = 32
@@ -290,7 +290,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 .SyntaxID = 36
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(33)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(33)
 .NameText = "DisplayReversiblePwds"
 .Switch = "-reversiblepwd"
 .Index = 33
@@ -298,7 +298,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 .SyntaxID = 37
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(34)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(34)
 .NameText = "PartitionDN"
 .Switch = "-part"
 .Index = 34
@@ -308,7 +308,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .QuoteIfSpace = True
 .SyntaxID = 38
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(35)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(35)
 .NameText = "DisplayQuotaLimits"
 .Switch = "-qlimit"
 .Index = 35
@@ -318,7 +318,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .PermanentBgColor = globalItemGroup_6_BackgroundColoR_
 .SyntaxID = 39
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(36)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(36)
 .NameText = "DisplayQuotaUsed"
 .Switch = "-qused"
 .Index = 36
@@ -326,7 +326,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .PermanentBgColor = globalItemGroup_6_BackgroundColoR_
 .SyntaxID = 40
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(37)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(37)
 .NameText = "Server"
 .Switch = "-s"
 .Index = 37
@@ -340,7 +340,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .QuoteIfSpace = True
 .SyntaxID = 41
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(38)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(38)
 .NameText = "Domain"
 .Switch = "-d"
 .Index = 38
@@ -352,7 +352,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .QuoteIfSpace = True
 .SyntaxID = 42
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(39)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(39)
 .NameText = "RemoteUserName"
 .Switch = "-u"
 .Index = 39
@@ -362,7 +362,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .QuoteIfSpace = True
 .SyntaxID = 43
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(40)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(40)
 .NameText = "RemotePassword"
 .Switch = "-p"
 .Index = 40
@@ -372,7 +372,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .QuoteIfSpace = True
 .SyntaxID = 44
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(41)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(41)
 .NameText = "ContinuousMode"
 .Switch = "-c"
 .Index = 41
@@ -381,7 +381,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .PermanentBgColor = globalItemGroup_5_BackgroundColoR_
 .SyntaxID = 45
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(42)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(42)
 .NameText = "QuietMode"
 .Switch = "-q"
 .Index = 42
@@ -389,7 +389,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .PermanentBgColor = globalItemGroup_5_BackgroundColoR_
 .SyntaxID = 46
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(43)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(43)
 .NameText = "ListOutput"
 .Switch = "-l"
 .Index = 43
@@ -397,7 +397,7 @@ With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListview
 .PermanentBgColor = globalItemGroup_5_BackgroundColoR_
 .SyntaxID = 47
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(44)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(44)
 .NameText = "Input/OutputFormat"
 .Switch = ""
 .Index = 44
@@ -418,14 +418,14 @@ ReDim .ComboBoxItems.Item(2)
 .ComboBoxItems.Item(2).NameText = "UCI"
 .ComboBoxItems.Item(2).Switch = "-uci"
 End With
-With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(45)
+With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(45)
 .NameText = "Help"
 .Switch = "/?"
 .Index = 45
 ' The help entry sets no input control type. It runs on double-click instead of taking a value.
 .ExecuteOnDBLClick = True
 .IsHelpItem = True
-.PermanentBgColor = globalHelpItemBackgroundColoR_
+.PermanentBgColor = globalHelpItemBackgroundColor_
 .SyntaxID = 49
 End With
 End With

@@ -13,15 +13,15 @@ Friend Module DSGET_User_Single_Declarations
 
         ' Count must match the length of the array created below: upper bound 11 gives 12 entries,
         ' 0 through 11.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.Count = 12
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.IsEndOfBranch = True
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.CurrentlySelectedItem = appinfo_.NOSELECTEDINDEX
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.ParentName = "DSGET User"
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.Count = 12
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.IsEndOfBranch = True
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.CurrentlySelectedItem = appinfo_.NOSELECTEDINDEX
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.ParentName = "DSGET User"
         ' A new array replaces any entries this node already held, so each call starts from blank
         ' items.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.Item = New Form1.MyListviewItemStruct(11) {}
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.Item = New Form1.MyListviewItemStruct(11) {}
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems
             ' No Switch is set, so the DN goes on the command line bare. IsRequired makes it the
             ' one mandatory entry.
             .Item(0).NameText = "UserDN"
@@ -122,7 +122,7 @@ Friend Module DSGET_User_Single_Declarations
             .Item(11).Index = 11
             .Item(11).ExecuteOnDBLClick = True
             .Item(11).IsHelpItem = True
-            .Item(11).PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            .Item(11).PermanentBgColor = structures.globalHelpItemBackgroundColor_
             .Item(11).SyntaxID = 18
         End With
     End Function

@@ -21,15 +21,15 @@ Module DSGET_Group_Multiple_Declarations
 
         ' There are nineteen switches. The ReDim upper bound 18 and the Index values 0 to 18 must
         ' stay in step with this Count.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Count = 19
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Count = 19
         ' Every entry set here is read into the command, not just the selected one, and no deeper
         ' level follows.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.IsEndOfBranch = True
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.CurrentlySelectedItem = -1
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.ParentName = "DSGET Group"
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.IsEndOfBranch = True
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.CurrentlySelectedItem = -1
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.ParentName = "DSGET Group"
 
-        ReDim ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(18)
+        ReDim ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(18)
 
         ' The order of these Dims is not the list order. Index and the target slot decide
         ' position, which is why Server comes before Domain.
@@ -65,7 +65,7 @@ Module DSGET_Group_Multiple_Declarations
         ' SyntaxID 22.
         _groupDN.SyntaxID = 4
         _groupDN.IsRequired = True
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(0) = _groupDN
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(0) = _groupDN
 
         ' Entries 1 to 6 are display flags. They share input kind 2 and colour group 2.
         _dn.NameText = "DisplayDNs"
@@ -74,7 +74,7 @@ Module DSGET_Group_Multiple_Declarations
         _dn.InputControlType = 2
         _dn.PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
         _dn.SyntaxID = 5
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(1) = _dn
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(1) = _dn
 
         _samid.NameText = "DisplaySamIDs"
         _samid.Switch = "-samid"
@@ -82,7 +82,7 @@ Module DSGET_Group_Multiple_Declarations
         _samid.InputControlType = 2
         _samid.PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
         _samid.SyntaxID = 6
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(2) = _samid
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(2) = _samid
 
         _sid.NameText = "DisplaySecurityIDs"
         _sid.Switch = "-sid"
@@ -90,7 +90,7 @@ Module DSGET_Group_Multiple_Declarations
         _sid.InputControlType = 2
         _sid.PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
         _sid.SyntaxID = 7
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(3) = _sid
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(3) = _sid
 
         _desc.NameText = "DisplayDescriptions"
         _desc.Switch = "-desc"
@@ -98,7 +98,7 @@ Module DSGET_Group_Multiple_Declarations
         _desc.InputControlType = 2
         _desc.PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
         _desc.SyntaxID = 8
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4) = _desc
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4) = _desc
 
         _secgrp.NameText = "DisplaySecurityGroup"
         _secgrp.Switch = "-secgrp"
@@ -106,7 +106,7 @@ Module DSGET_Group_Multiple_Declarations
         _secgrp.InputControlType = 2
         _secgrp.PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
         _secgrp.SyntaxID = 9
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(5) = _secgrp
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(5) = _secgrp
 
         _scope.NameText = "DisplayScope"
         _scope.Switch = "-scope"
@@ -114,7 +114,7 @@ Module DSGET_Group_Multiple_Declarations
         _scope.InputControlType = 2
         _scope.PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
         _scope.SyntaxID = 10
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(6) = _scope
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(6) = _scope
 
         ' Server and Domain name each other in ExclusiveList, so choosing one rules out the other.
         ' When either switch changes, keep both lists in step.
@@ -126,7 +126,7 @@ Module DSGET_Group_Multiple_Declarations
         _s.PermanentBgColor = structures.globalItemGroup_4_BackgroundColoR_
         _s.QuoteIfSpace = True
         _s.SyntaxID = 11
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(7) = _s
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(7) = _s
 
         _d.NameText = "Domain"
         _d.Switch = "-d"
@@ -136,7 +136,7 @@ Module DSGET_Group_Multiple_Declarations
         _d.PermanentBgColor = structures.globalItemGroup_4_BackgroundColoR_
         _d.QuoteIfSpace = True
         _d.SyntaxID = 12
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(8) = _d
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(8) = _d
 
         ' The user name and password join Server and Domain in colour group 4, the connection
         ' settings.
@@ -147,7 +147,7 @@ Module DSGET_Group_Multiple_Declarations
         _u.PermanentBgColor = structures.globalItemGroup_4_BackgroundColoR_
         _u.QuoteIfSpace = True
         _u.SyntaxID = 13
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(9) = _u
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(9) = _u
 
         _p.NameText = "RemotePassword"
         _p.Switch = "-p"
@@ -156,7 +156,7 @@ Module DSGET_Group_Multiple_Declarations
         _p.PermanentBgColor = structures.globalItemGroup_4_BackgroundColoR_
         _p.QuoteIfSpace = True
         _p.SyntaxID = 14
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(10) = _p
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(10) = _p
 
         ' Entries 11 to 14 control output behaviour and share colour group 5.
         _cc.NameText = "ContinuousMode"
@@ -165,7 +165,7 @@ Module DSGET_Group_Multiple_Declarations
         _cc.InputControlType = 2
         _cc.PermanentBgColor = structures.globalItemGroup_5_BackgroundColoR_
         _cc.SyntaxID = 15
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(11) = _cc
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(11) = _cc
 
         _q.NameText = "QuietMode"
         _q.Switch = "-q"
@@ -173,7 +173,7 @@ Module DSGET_Group_Multiple_Declarations
         _q.InputControlType = 2
         _q.PermanentBgColor = structures.globalItemGroup_5_BackgroundColoR_
         _q.SyntaxID = 16
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(12) = _q
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(12) = _q
 
         _l.NameText = "ListOutput"
         _l.Switch = "-l"
@@ -181,7 +181,7 @@ Module DSGET_Group_Multiple_Declarations
         _l.InputControlType = 2
         _l.PermanentBgColor = structures.globalItemGroup_5_BackgroundColoR_
         _l.SyntaxID = 17
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(13) = _l
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(13) = _l
 
         ' The Switch is empty and ForceTextValueAsSwitch is set. The chosen combo entry's own
         ' switch, -uc, -uco or -uci, is written instead, so only one of the three can appear.
@@ -201,7 +201,7 @@ Module DSGET_Group_Multiple_Declarations
         _uc.ComboBoxItems.Item(1).Switch = "-uco"
         _uc.ComboBoxItems.Item(2).NameText = "UCI"
         _uc.ComboBoxItems.Item(2).Switch = "-uci"
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(14) = _uc
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(14) = _uc
 
         ' PartitionDN has no Switch, like GroupDN, so its value goes in without a flag. It shares
         ' colour group 3 with the quota flags.
@@ -211,7 +211,7 @@ Module DSGET_Group_Multiple_Declarations
         _part.PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_
         _part.QuoteIfSpace = True
         _part.SyntaxID = 19
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(15) = _part
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(15) = _part
 
         _qlimit.NameText = "DisplayQuotaLimit"
         _qlimit.Switch = "-qlimit"
@@ -219,7 +219,7 @@ Module DSGET_Group_Multiple_Declarations
         _qlimit.InputControlType = 2
         _qlimit.PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_
         _qlimit.SyntaxID = 20
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(16) = _qlimit
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(16) = _qlimit
 
         _qused.NameText = "DisplayUsedQuota"
         _qused.Switch = "-qused"
@@ -227,7 +227,7 @@ Module DSGET_Group_Multiple_Declarations
         _qused.InputControlType = 2
         _qused.PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_
         _qused.SyntaxID = 21
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(17) = _qused
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(17) = _qused
 
         ' Help takes the last slot, 18. It has no input kind, is run by double-click and uses its
         ' own colour.
@@ -236,9 +236,9 @@ Module DSGET_Group_Multiple_Declarations
         _in.Index = 18
         _in.ExecuteOnDBLClick = True
         _in.IsHelpItem = True
-        _in.PermanentBgColor = CommandXpress.structures.globalHelpItemBackgroundColoR_
+        _in.PermanentBgColor = CommandXpress.structures.globalHelpItemBackgroundColor_
         _in.SyntaxID = 22
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(18) = _in
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(18) = _in
 
 
     End Function

@@ -13,15 +13,15 @@ Friend Module DSMOD_Computer_Declarations
 
         ' Count must match the length of the array created below: upper bound 12 gives 13 entries,
         ' 0 through 12.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Count = 13
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.IsEndOfBranch = True
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.CurrentlySelectedItem = appinfo_.NOSELECTEDINDEX
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.ParentName = "DSMOD computer"
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Count = 13
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.IsEndOfBranch = True
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.CurrentlySelectedItem = appinfo_.NOSELECTEDINDEX
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.ParentName = "DSMOD computer"
         ' A new array replaces any entries this node already held, so each call starts from blank
         ' items.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item = New Form1.MyListviewItemStruct(12) {}
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item = New Form1.MyListviewItemStruct(12) {}
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems
             ' No Switch is set, so the DN list goes on the command line bare. IsRequired makes it
             ' the one mandatory entry, and QuoteIfSpace wraps a value containing spaces in quotes.
             .Item(0).NameText = "ComputerDN(s)"
@@ -54,7 +54,7 @@ Friend Module DSMOD_Computer_Declarations
             .Item(3).InputControlType = InputControlTypeEnum.ComboBox
             ' Takes the shared yes/no choices. ForceTextValueAsSwitch is not set here, so
             ' "-disabled" stays the switch, unlike the format entry further down.
-            .Item(3).ComboBoxItems = structures.yesNoCombO_
+            .Item(3).ComboBoxItems = structures.yesNoCombo_
             .Item(3).PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
             .Item(3).SyntaxID = 6
 
@@ -143,7 +143,7 @@ Friend Module DSMOD_Computer_Declarations
             .Item(12).Index = 12
             .Item(12).ExecuteOnDBLClick = True
             .Item(12).IsHelpItem = True
-            .Item(12).PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            .Item(12).PermanentBgColor = structures.globalHelpItemBackgroundColor_
             .Item(12).SyntaxID = 15
         End With
     End Function

@@ -17,26 +17,26 @@ Module DSMOD_Group_Declarations
         ' The path Item(1), Item(2), Item(2) selects this command's node. The same path is written
         ' out in full on every line below, so if the node moves in the tree, every copy in this
         ' function must change.
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(2).SubListviewItems
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(2).SubListviewItems
 
             ' Set value for .Count as it is referenced between routines.
-            ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(2).SubListviewItems.Count = 15
+            ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(2).SubListviewItems.Count = 15
 
             ' Preset 'ExtractDataOfSelectedItemOnly' since it may be referenced before being processed.
-            ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(2).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+            ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(2).SubListviewItems.ExtractDataOfSelectedItemOnly = False
 
             ' This item has no child objects, thereby is not explorable also.
-            ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(2).SubListviewItems.IsEndOfBranch = True
+            ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(2).SubListviewItems.IsEndOfBranch = True
             ' -1 lies outside the slot range 0 to 14, so the node starts with no entry selected.
-            ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(2).SubListviewItems.CurrentlySelectedItem = -1
+            ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(2).SubListviewItems.CurrentlySelectedItem = -1
 
             ' This is the parent's 'Text'.
-            ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(2).SubListviewItems.ParentName = "DSMOD Group"
+            ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(2).SubListviewItems.ParentName = "DSMOD Group"
 
             ' An upper bound of 14 gives 15 slots, which matches Count. ReDim without Preserve
             ' drops whatever the node held, so calling this again rebuilds the list instead of
             ' adding to it.
-            ReDim ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(2).SubListviewItems.Item(14)
+            ReDim ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(2).SubListviewItems.Item(14)
 
         End With
 
@@ -104,7 +104,7 @@ Module DSMOD_Group_Declarations
         securityGroupInputStruct.QuoteIfSpace = True
         securityGroupInputStruct.SyntaxID = 6
         ' The yes/no choices come from a shared list in structures instead of being built here.
-        securityGroupInputStruct.ComboBoxItems = structures.yesNoCombO_
+        securityGroupInputStruct.ComboBoxItems = structures.yesNoCombo_
 
         scopeListviewItemStruct.NameText = "Scope"
         scopeListviewItemStruct.Switch = "-scope"
@@ -266,10 +266,10 @@ Module DSMOD_Group_Declarations
         ' to execute on double-click.
         helpListviewItemStruct.ExecuteOnDBLClick = True
         helpListviewItemStruct.IsHelpItem = True
-        helpListviewItemStruct.PermanentBgColor = globalHelpItemBackgroundColoR_
+        helpListviewItemStruct.PermanentBgColor = globalHelpItemBackgroundColor_
         helpListviewItemStruct.SyntaxID = 17
 
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(2).SubListviewItems
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(2).SubListviewItems
 
             ' Each slot number equals the Index set on its entry above. Storing an entry in a
             ' different slot would put the two out of step.

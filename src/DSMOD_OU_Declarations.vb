@@ -12,25 +12,25 @@ Module DSMOD_OU_Declarations
     Function InitializeDSMODOU() As Form1.MyListviewItemsStruct
         ' Item(3) at the last level selects the OU node. At the same level, the Group node is
         ' Item(2) and the Partition node is Item(7).
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems
 
             ' Set value for .Count as it is referenced between routines.
-            ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems.Count = 10
+            ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems.Count = 10
 
             ' Preset 'ExtractDataOfSelectedItemOnly' since it may be referenced before being processed.
-            ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+            ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems.ExtractDataOfSelectedItemOnly = False
 
             ' This item has no child objects, thereby is not explorable also.
-            ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems.IsEndOfBranch = True
+            ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems.IsEndOfBranch = True
             ' -1 lies outside the range 0 to 9, so no entry is selected at the start.
-            ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems.CurrentlySelectedItem = -1
+            ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems.CurrentlySelectedItem = -1
 
             ' This is the parent's 'Text'.
-            ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems.ParentName = "DSMOD OU"
+            ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems.ParentName = "DSMOD OU"
 
             ' An upper bound of 9 gives 10 slots. Without Preserve, a repeat call replaces the
             ' list instead of extending it.
-            ReDim ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems.Item(9)
+            ReDim ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems.Item(9)
         End With
 
         Dim objectDNListviewItemStruct As Form1.MyListviewItemStruct
@@ -172,11 +172,11 @@ Module DSMOD_OU_Declarations
         ' Help has no InputControlType. It is run by double-click instead.
         helpListviewItemStruct.ExecuteOnDBLClick = True
         helpListviewItemStruct.IsHelpItem = True
-        helpListviewItemStruct.PermanentBgColor = globalHelpItemBackgroundColoR_
+        helpListviewItemStruct.PermanentBgColor = globalHelpItemBackgroundColor_
         helpListviewItemStruct.SyntaxID = 12
 
 
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems
             ' Each slot must equal the Index given to its entry above.
             .Item(0) = objectDNListviewItemStruct ' OUDN(s)
             .Item(1) = descriptionListviewItemStruct       ' Description

@@ -13,20 +13,20 @@ Module DSMOD_Partition_Declarations
 
         ' Item(7) at the last level selects the Partition node. The same path is repeated below
         ' and at the end of the function.
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems
             ' Set value for .Count as it is referenced between routines.
-            ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Count = 11
+            ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Count = 11
             ' Preset 'ExtractDataOfSelectedItemOnly' since it may be referenced before being processed.
-            ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+            ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.ExtractDataOfSelectedItemOnly = False
             ' This item has no child objects, thereby is not explorable also.
-            ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.IsEndOfBranch = True
+            ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.IsEndOfBranch = True
             ' -1 lies outside the range 0 to 10, so no entry starts out selected.
-            ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.CurrentlySelectedItem = -1
+            ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.CurrentlySelectedItem = -1
             ' This is the parent's 'Text'.
-            ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.ParentName = "DSMOD Partition"
+            ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.ParentName = "DSMOD Partition"
             ' An upper bound of 10 gives 11 slots. ReDim without Preserve clears any earlier
             ' contents.
-            ReDim ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(10)
+            ReDim ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems.Item(10)
         End With
 
         Dim objectDNListviewItemStruct As Form1.MyListviewItemStruct
@@ -188,10 +188,10 @@ Module DSMOD_Partition_Declarations
         ' Help sets no InputControlType and runs on double-click.
         helpListviewItemStruct.ExecuteOnDBLClick = True
         helpListviewItemStruct.IsHelpItem = True
-        helpListviewItemStruct.PermanentBgColor = globalHelpItemBackgroundColoR_
+        helpListviewItemStruct.PermanentBgColor = globalHelpItemBackgroundColor_
         helpListviewItemStruct.SyntaxID = 13
 
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).SubListviewItems
             ' Each slot must equal the Index set on its entry above, and 11 entries must match
             ' Count.
             .Item(0) = objectDNListviewItemStruct ' PartitionDN

@@ -7,13 +7,13 @@ Module DSMOD_Quota_Declarations
 
     ''' <summary>
     ''' Fills the DSMOD Quota pick list in place at branch Item(1), Item(2), Item(6) of
-    ''' ADCommandsVirtualListviewTrEE_. Each parent level must already hold an item at that index,
+    ''' ADCommandsVirtualListviewTree_. Each parent level must already hold an item at that index,
     ''' or the lookup in the With line throws before anything is set.
     ''' </summary>
     Public Function InitializeDSMODQuota() As Form1.MyListviewItemsStruct
         'Initialize DSMod Autocomplete Values
 
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(6).SubListviewItems
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(6).SubListviewItems
             ' Count sets the size of the ReDim below, so slots run 0 to 10. To add a row, raise
             ' Count first, then give the new row the next Index and Item slot.
             .Count = 11
@@ -175,7 +175,7 @@ Module DSMOD_Quota_Declarations
                 .Index = 10
                 .ExecuteOnDBLClick = True
                 .IsHelpItem = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .SyntaxID = 13
             End With
             .Item(10) = autoCompleteSubListView

@@ -7,14 +7,14 @@ Module DSMOD_Server_Declarations
 
     ''' <summary>
     ''' Fills the DSMOD Server pick list in place at branch Item(1), Item(2), Item(4) of
-    ''' ADCommandsVirtualListviewTrEE_. Each parent level must already have an item at that index
+    ''' ADCommandsVirtualListviewTree_. Each parent level must already have an item at that index
     ''' before this is called.
     ''' </summary>
     Public Function InitializeDSMODServer() As Form1.MyListviewItemsStruct
 
         'Initialize DSMod Autocomplete Values
 
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems
             ' The ReDim below uses Count, so 11 gives slots 0 to 10. Every Index and Item slot
             ' further down has to stay inside that range.
             .Count = 11
@@ -62,8 +62,8 @@ Module DSMOD_Server_Declarations
                 .Switch = "-isgc"
                 .Index = 2
                 .InputControlType = 4
-                ' This row takes its entries from yesNoCombO_ and builds none of its own.
-                .ComboBoxItems = yesNoCombO_
+                ' This row takes its entries from yesNoCombo_ and builds none of its own.
+                .ComboBoxItems = yesNoCombo_
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 5
             End With
@@ -168,7 +168,7 @@ Module DSMOD_Server_Declarations
                 ' ExecuteOnDBLClick.
                 .ExecuteOnDBLClick = True
                 .IsHelpItem = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .SyntaxID = 13
             End With
             .Item(10) = autoCompleteSubListView

@@ -5,9 +5,9 @@ Module DSMOD_User_Declarations
 
 	Public Function InitializeDSMODUser() As Form1.MyListviewItemsStruct
 
-		' Every entry is written into this shared node of ADCommandsVirtualListviewTrEE_ in place;
+		' Every entry is written into this shared node of ADCommandsVirtualListviewTree_ in place;
 		' both With blocks must name the same path.
-		With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(5).SubListviewItems
+		With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(5).SubListviewItems
 			' Count must equal the number of entries filled below (0 to 39). Adding or removing an
 			' option means changing Count, or the ReDim leaves an empty slot or an index out of
 			' range.
@@ -24,7 +24,7 @@ Module DSMOD_User_Declarations
 		' Each entry keeps Index equal to its array position, and SyntaxID equal to position plus
 		' 3 (entry 0 is 3, entry 39 is 42). Inserting an option means renumbering everything after
 		' it.
-		With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(5).SubListviewItems
+		With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(5).SubListviewItems
 			' The only entry with no Switch and the only one marked IsRequired, so its value is
 			' emitted bare.
 			.Item(0).NameText = "UserDN(s)"
@@ -243,9 +243,9 @@ Module DSMOD_User_Declarations
 
 			.Item(26).NameText = "MustChangePWD"
 			.Item(26).Switch = "-mustchpwd"
-			' The yes/no flags all point at the same yesNoCombO_ list, so editing that list
+			' The yes/no flags all point at the same yesNoCombo_ list, so editing that list
 			' changes every one of them.
-			.Item(26).ComboBoxItems = yesNoCombO_
+			.Item(26).ComboBoxItems = yesNoCombo_
 			.Item(26).Index = 26
 			.Item(26).InputControlType = 4
 			.Item(26).PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -254,7 +254,7 @@ Module DSMOD_User_Declarations
 
 			.Item(27).NameText = "CanChangePWD"
 			.Item(27).Switch = "-canchpwd"
-			.Item(27).ComboBoxItems = yesNoCombO_
+			.Item(27).ComboBoxItems = yesNoCombo_
 			.Item(27).Index = 27
 			.Item(27).InputControlType = 4
 			.Item(27).PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -263,7 +263,7 @@ Module DSMOD_User_Declarations
 
 			.Item(28).NameText = "ReversiblePassword"
 			.Item(28).Switch = "-reversiblepwd"
-			.Item(28).ComboBoxItems = yesNoCombO_
+			.Item(28).ComboBoxItems = yesNoCombo_
 			.Item(28).Index = 28
 			.Item(28).InputControlType = 4
 			.Item(28).PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -272,7 +272,7 @@ Module DSMOD_User_Declarations
 
 			.Item(29).NameText = "PWDNeverExpires"
 			.Item(29).Switch = "-pwdneverexpires"
-			.Item(29).ComboBoxItems = yesNoCombO_
+			.Item(29).ComboBoxItems = yesNoCombo_
 			.Item(29).Index = 29
 			.Item(29).InputControlType = 4
 			.Item(29).PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -291,7 +291,7 @@ Module DSMOD_User_Declarations
 
 			.Item(31).NameText = "AccountDisabled"
 			.Item(31).Switch = "-disabled"
-			.Item(31).ComboBoxItems = yesNoCombO_
+			.Item(31).ComboBoxItems = yesNoCombo_
 			.Item(31).Index = 31
 			.Item(31).InputControlType = 4
 			.Item(31).PermanentBgColor = globalItemGroup_3_BackgroundColoR_
@@ -378,7 +378,7 @@ Module DSMOD_User_Declarations
 			.Item(39).Index = 39
 			.Item(39).ExecuteOnDBLClick = True
 			.Item(39).IsHelpItem = True
-			.Item(39).PermanentBgColor = globalHelpItemBackgroundColoR_
+			.Item(39).PermanentBgColor = globalHelpItemBackgroundColor_
 			.Item(39).SyntaxID = 42
 
 		End With

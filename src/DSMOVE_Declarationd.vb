@@ -4,21 +4,21 @@ Friend Module DSMOVE_Declarationd
 
     ''' <summary>
     ''' Fills the DSMOVE branch (node 3 under top-level item 1) in place in
-    ''' ADCommandsVirtualListviewTrEE_. The ten entries below are its switches, in display order.
+    ''' ADCommandsVirtualListviewTree_. The ten entries below are its switches, in display order.
     ''' </summary>
     Public Function InitializeDSMOVEData() As Form1.MyListviewItemsStruct
 
         ' Count must equal the array length set below. Bound 9 gives indices 0 to 9, so 10
         ' entries.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(3).SubListviewItems.Count = 10
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(3).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(3).SubListviewItems.IsEndOfBranch = True
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(3).SubListviewItems.Count = 10
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(3).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(3).SubListviewItems.IsEndOfBranch = True
         ' -1 lies outside the item indices 0 to 9, so it points at no entry.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(3).SubListviewItems.CurrentlySelectedItem = -1
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(3).SubListviewItems.ParentName = "DSMOVE"
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(3).SubListviewItems.Item = New Form1.MyListviewItemStruct(9) {}
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(3).SubListviewItems.CurrentlySelectedItem = -1
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(3).SubListviewItems.ParentName = "DSMOVE"
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(3).SubListviewItems.Item = New Form1.MyListviewItemStruct(9) {}
 
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(3).SubListviewItems
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(3).SubListviewItems
 
             With .Item(0)
                 ' The object DN is the only required entry and the only one with Switch left
@@ -138,7 +138,7 @@ Friend Module DSMOVE_Declarationd
                 .Index = 9
                 .ExecuteOnDBLClick = True
                 .IsHelpItem = True
-                .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+                .PermanentBgColor = structures.globalHelpItemBackgroundColor_
                 .SyntaxID = 12
             End With
 

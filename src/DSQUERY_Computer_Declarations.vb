@@ -11,15 +11,15 @@ Module DSQUERY_Computer_Declarations
 
         ' Count must equal the array length set below. Bound 18 gives indices 0 to 18, so 19
         ' entries, and adding a switch means raising both.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Count = 19
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.IsEndOfBranch = True
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Count = 19
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.IsEndOfBranch = True
         ' -1 lies outside the item indices 0 to 18, so it points at no entry.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.CurrentlySelectedItem = -1
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.ParentName = "DSQUERY computer"
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item = New Form1.MyListviewItemStruct(18) {}
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.CurrentlySelectedItem = -1
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.ParentName = "DSQUERY computer"
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item = New Form1.MyListviewItemStruct(18) {}
 
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems
 
             ' The start node is the only entry without a Switch. It is also the only ComboBoxList
             ' here; the other combos are ComboBoxEdit.
@@ -258,7 +258,7 @@ Module DSQUERY_Computer_Declarations
                 .Index = 18
                 .ExecuteOnDBLClick = True
                 .IsHelpItem = True
-                .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+                .PermanentBgColor = structures.globalHelpItemBackgroundColor_
                 .SyntaxID = 21
             End With
 

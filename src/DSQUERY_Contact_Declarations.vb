@@ -11,18 +11,18 @@ Module DSQUERY_Contact_Declarations
     Public Function InitializeDSQUERYContact() As Form1.MyListviewItemsStruct
 
 
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Count = 15 'fill with actualparams first for perf
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Count = 15 'fill with actualparams first for perf
         ' This option list is a leaf. The type list above it sets True here; this one does not
         ' limit extraction to the selected item.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.IsEndOfBranch = True
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.IsEndOfBranch = True
         ' -1 starts the list with no option selected.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.CurrentlySelectedItem = -1
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.CurrentlySelectedItem = -1
 
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.ParentName = "DSQUERY Contact"
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.ParentName = "DSQUERY Contact"
         ' Upper bound 14 gives 15 slots, matching Count. Adding an option needs both raised and
         ' the new slot's Index set to its position.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item = New MyListviewItemStruct(14) {}
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item = New MyListviewItemStruct(14) {}
 
         '0
         Dim StartNode As New Form1.MyListviewItemStruct
@@ -43,7 +43,7 @@ Module DSQUERY_Contact_Declarations
         ' SyntaxID runs from 3 to 17 through the options in slot order; the object-type entries
         ' all use 2.
         StartNode.SyntaxID = 3
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0) = StartNode
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0) = StartNode
 
         '1
         Dim OutputFormat As New Form1.MyListviewItemStruct
@@ -62,7 +62,7 @@ Module DSQUERY_Contact_Declarations
         OutputFormat.ComboBoxItems.Item(0).Switch = "dn"
         OutputFormat.ComboBoxItems.Item(1).NameText = "Relative Distinguished Name"
         OutputFormat.ComboBoxItems.Item(1).Switch = "rdn"
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1) = OutputFormat
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1) = OutputFormat
 
 
         '2
@@ -83,7 +83,7 @@ Module DSQUERY_Contact_Declarations
         SearchScope.ComboBoxItems.Item(1).Switch = "onelevel"
         SearchScope.ComboBoxItems.Item(2).NameText = "Base"
         SearchScope.ComboBoxItems.Item(2).Switch = "base"
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(2) = SearchScope
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(2) = SearchScope
 
 
         '3
@@ -95,7 +95,7 @@ Module DSQUERY_Contact_Declarations
         Name.PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
         Name.QuoteIfSpace = True
         Name.SyntaxID = 6
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3) = Name
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3) = Name
 
         '4
         Dim Description As New Form1.MyListviewItemStruct
@@ -106,7 +106,7 @@ Module DSQUERY_Contact_Declarations
         Description.QuoteIfSpace = True
         Description.PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
         Description.SyntaxID = 7
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(4) = Description
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(4) = Description
 
         '----------end items without abbreviated syntax-----
 
@@ -124,7 +124,7 @@ Module DSQUERY_Contact_Declarations
         Server.PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
         Server.QuoteIfSpace = True
         Server.SyntaxID = 8
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(5) = Server
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(5) = Server
 
         '6 --------------------
         Dim Domain As New Form1.MyListviewItemStruct
@@ -136,7 +136,7 @@ Module DSQUERY_Contact_Declarations
         Domain.PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
         Domain.QuoteIfSpace = True
         Domain.SyntaxID = 9
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(6) = Domain
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(6) = Domain
 
         '7-------------------
         Dim RemoteUserName As New Form1.MyListviewItemStruct
@@ -147,7 +147,7 @@ Module DSQUERY_Contact_Declarations
         RemoteUserName.PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
         RemoteUserName.QuoteIfSpace = True
         RemoteUserName.SyntaxID = 10
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(7) = RemoteUserName
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(7) = RemoteUserName
 
         '8
         Dim RemotePassword As New Form1.MyListviewItemStruct
@@ -158,7 +158,7 @@ Module DSQUERY_Contact_Declarations
         RemotePassword.PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_
         RemotePassword.QuoteIfSpace = True
         RemotePassword.SyntaxID = 11
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(8) = RemotePassword
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(8) = RemotePassword
 
         '9
         Dim QuietMode As New Form1.MyListviewItemStruct
@@ -169,7 +169,7 @@ Module DSQUERY_Contact_Declarations
         QuietMode.InputControlType = InputControlTypeEnum.CheckBox
         QuietMode.PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_
         QuietMode.SyntaxID = 12
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(9) = QuietMode
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(9) = QuietMode
 
         '10
         Dim Recursion As New Form1.MyListviewItemStruct
@@ -179,7 +179,7 @@ Module DSQUERY_Contact_Declarations
         Recursion.InputControlType = InputControlTypeEnum.CheckBox
         Recursion.PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_
         Recursion.SyntaxID = 13
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(10) = Recursion
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(10) = Recursion
 
         '11
         Dim GlobalCatalog As New Form1.MyListviewItemStruct
@@ -189,7 +189,7 @@ Module DSQUERY_Contact_Declarations
         GlobalCatalog.InputControlType = InputControlTypeEnum.CheckBox
         GlobalCatalog.PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_
         GlobalCatalog.SyntaxID = 14
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(11) = GlobalCatalog
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(11) = GlobalCatalog
 
         '12
         Dim ResultLimit As New Form1.MyListviewItemStruct
@@ -201,7 +201,7 @@ Module DSQUERY_Contact_Declarations
         ResultLimit.PermanentBgColor = structures.globalItemGroup_4_BackgroundColoR_
         ResultLimit.QuoteIfSpace = True
         ResultLimit.SyntaxID = 15
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(12) = ResultLimit
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(12) = ResultLimit
 
 
         '13---
@@ -223,7 +223,7 @@ Module DSQUERY_Contact_Declarations
         listandcsv.ComboBoxItems.Item(1).Switch = "-uco"
         listandcsv.ComboBoxItems.Item(2).NameText = "UCI"
         listandcsv.ComboBoxItems.Item(2).Switch = "-uci"
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(13) = listandcsv
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(13) = listandcsv
 
 
         '14
@@ -234,9 +234,9 @@ Module DSQUERY_Contact_Declarations
         ' Help has no input control and is the only option flagged IsHelpItem; its switch is /?.
         Help.ExecuteOnDBLClick = True
         Help.IsHelpItem = True
-        Help.PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+        Help.PermanentBgColor = structures.globalHelpItemBackgroundColor_
         Help.SyntaxID = 17
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(14) = Help
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(14) = Help
 
     End Function
 

@@ -9,15 +9,15 @@ Module DSQUERY_Group_Declarations
     Public Function InitializeDSQUERYGroup() As Form1.MyListviewItemsStruct
         ' Count must match the array built below. New MyListviewItemStruct(15) gives slots 0
         ' through 15, which is 16 items.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Count = 16
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.IsEndOfBranch = True
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Count = 16
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.IsEndOfBranch = True
         ' -1 lies outside 0..15, so the branch starts with no item selected.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.CurrentlySelectedItem = -1
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.ParentName = "DSQUERY Group"
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.CurrentlySelectedItem = -1
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.ParentName = "DSQUERY Group"
         ' A new array is built on every call, so items from an earlier call are replaced rather
         ' than appended to.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item = New Form1.MyListviewItemStruct(15) {}
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item = New Form1.MyListviewItemStruct(15) {}
 
         Dim comMandParams As New Form1.MyListviewItemsStruct
         Dim StartNode As New Form1.MyListviewItemStruct
@@ -55,7 +55,7 @@ Module DSQUERY_Group_Declarations
         ' description and SAM name.
         StartNode.PermanentBgColor = Structures.GlobalItemGroup_1_BackgroundColoR_
         StartNode.SyntaxID = 3
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(0) = StartNode
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(0) = StartNode
 
         'OutputFormat
         OutputFormat.NameText = "OutputFormat"
@@ -76,7 +76,7 @@ Module DSQUERY_Group_Declarations
         OutputFormat.ComboBoxItems.Item(1).Switch = "rdn"
         OutputFormat.ComboBoxItems.Item(2).NameText = "SAM Account Name"
         OutputFormat.ComboBoxItems.Item(2).Switch = "samid"
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(1) = OutputFormat
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(1) = OutputFormat
 
         'SearchScope
         SearchScope.NameText = "SearchScope"
@@ -95,7 +95,7 @@ Module DSQUERY_Group_Declarations
         SearchScope.ComboBoxItems.Item(1).Switch = "onelevel"
         SearchScope.ComboBoxItems.Item(2).NameText = "Base"
         SearchScope.ComboBoxItems.Item(2).Switch = "base"
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(2) = SearchScope
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(2) = SearchScope
 
         'Name
         Name.NameText = "Name"
@@ -105,7 +105,7 @@ Module DSQUERY_Group_Declarations
         Name.PermanentBgColor = Structures.GlobalItemGroup_1_BackgroundColoR_
         Name.QuoteIfSpace = True
         Name.SyntaxID = 6
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(3) = Name
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(3) = Name
         'Desc_
         Desc_.NameText = "Description"
         Desc_.Switch = "-desc"
@@ -114,7 +114,7 @@ Module DSQUERY_Group_Declarations
         Desc_.QuoteIfSpace = True
         Desc_.PermanentBgColor = Structures.GlobalItemGroup_1_BackgroundColoR_
         Desc_.SyntaxID = 7
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(4) = Desc_
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(4) = Desc_
 
         'SamName
         SamName.NameText = "SamName"
@@ -124,7 +124,7 @@ Module DSQUERY_Group_Declarations
         SamName.PermanentBgColor = Structures.GlobalItemGroup_1_BackgroundColoR_
         SamName.QuoteIfSpace = True
         SamName.SyntaxID = 8
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(5) = SamName
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(5) = SamName
 
         'Server
         Server.NameText = "Server"
@@ -138,7 +138,7 @@ Module DSQUERY_Group_Declarations
         Server.PermanentBgColor = Structures.GlobalItemGroup_2_BackgroundColoR_
         Server.QuoteIfSpace = True
         Server.SyntaxID = 9
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(6) = Server
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(6) = Server
 
         'Domain
         Domain.NameText = "Domain"
@@ -149,7 +149,7 @@ Module DSQUERY_Group_Declarations
         Domain.PermanentBgColor = Structures.GlobalItemGroup_2_BackgroundColoR_
         Domain.QuoteIfSpace = True
         Domain.SyntaxID = 10
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(7) = Domain
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(7) = Domain
 
         'RemoteUserName
         RemoteUserName.NameText = "RemoteUserName"
@@ -159,7 +159,7 @@ Module DSQUERY_Group_Declarations
         RemoteUserName.PermanentBgColor = Structures.GlobalItemGroup_2_BackgroundColoR_
         RemoteUserName.QuoteIfSpace = True
         RemoteUserName.SyntaxID = 11
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(8) = RemoteUserName
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(8) = RemoteUserName
 
         'RemotePassword
         RemotePassword.NameText = "RemotePassword"
@@ -169,7 +169,7 @@ Module DSQUERY_Group_Declarations
         RemotePassword.PermanentBgColor = Structures.GlobalItemGroup_2_BackgroundColoR_
         RemotePassword.QuoteIfSpace = True
         RemotePassword.SyntaxID = 12
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(9) = RemotePassword
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(9) = RemotePassword
 
         'QuietMode
         QuietMode.NameText = "QuietMode"
@@ -180,7 +180,7 @@ Module DSQUERY_Group_Declarations
         ' Colour group 3 holds the three on/off flags.
         QuietMode.PermanentBgColor = Structures.GlobalItemGroup_3_BackgroundColoR_
         QuietMode.SyntaxID = 13
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(10) = QuietMode
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(10) = QuietMode
 
         'UseRecursion
         UseRecursion.NameText = "UseRecursion/Referrals"
@@ -189,7 +189,7 @@ Module DSQUERY_Group_Declarations
         UseRecursion.InputControlType = InputControlTypeEnum.CheckBox
         UseRecursion.PermanentBgColor = Structures.GlobalItemGroup_3_BackgroundColoR_
         UseRecursion.SyntaxID = 14
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(11) = UseRecursion
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(11) = UseRecursion
 
         'UseGlobalCatalog
         UseGC.NameText = "UseGlobalCatalog"
@@ -198,7 +198,7 @@ Module DSQUERY_Group_Declarations
         UseGC.InputControlType = InputControlTypeEnum.CheckBox
         UseGC.PermanentBgColor = Structures.GlobalItemGroup_3_BackgroundColoR_
         UseGC.SyntaxID = 15
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(12) = UseGC
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(12) = UseGC
 
         'ResultLimit
         ResultLimit.NameText = "ResultLimit"
@@ -209,7 +209,7 @@ Module DSQUERY_Group_Declarations
         ResultLimit.PermanentBgColor = Structures.GlobalItemGroup_4_BackgroundColoR_
         ResultLimit.QuoteIfSpace = True
         ResultLimit.SyntaxID = 16
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(13) = ResultLimit
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(13) = ResultLimit
 
         'Input/OutputFormat
         IOFormat.NameText = "Input/OutputFormat"
@@ -231,7 +231,7 @@ Module DSQUERY_Group_Declarations
         IOFormat.ComboBoxItems.Item(1).Switch = "-uco"
         IOFormat.ComboBoxItems.Item(2).NameText = "UCI"
         IOFormat.ComboBoxItems.Item(2).Switch = "-uci"
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(14) = IOFormat
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(14) = IOFormat
 
         'Help
         Help_.NameText = "Help"
@@ -241,9 +241,9 @@ Module DSQUERY_Group_Declarations
         ' on double click.
         Help_.ExecuteOnDBLClick = True
         Help_.IsHelpItem = True
-        Help_.PermanentBgColor = Structures.GlobalHelpItemBackgroundColoR_
+        Help_.PermanentBgColor = Structures.globalHelpItemBackgroundColor_
         Help_.SyntaxID = 18
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(15) = Help_
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(15) = Help_
         Return comMandParams
     End Function
 End Module

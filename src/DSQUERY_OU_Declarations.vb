@@ -9,15 +9,15 @@ Module DSQUERY_OU_Declarations
     Public Function InitializeDSQUERYOU() As Form1.MyListviewItemsStruct
         ' Count must match the array below. New MyListviewItemStruct(14) gives slots 0 through 14,
         ' which is 15 items.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.Count = 15
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.IsEndOfBranch = True
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.Count = 15
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.IsEndOfBranch = True
         ' -1 lies outside 0..14, so the branch starts with no item selected.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.CurrentlySelectedItem = -1
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.ParentName = "DSQUERY OU"
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.CurrentlySelectedItem = -1
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.ParentName = "DSQUERY OU"
         ' A new array is built on every call, so items from an earlier call are replaced rather
         ' than appended to.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.Item = New Form1.MyListviewItemStruct(14) {}
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.Item = New Form1.MyListviewItemStruct(14) {}
 
         Dim comMandParams As New Form1.MyListviewItemsStruct
         Dim StartNode As New Form1.MyListviewItemStruct
@@ -53,7 +53,7 @@ Module DSQUERY_OU_Declarations
         ' description.
         StartNode.PermanentBgColor = Structures.GlobalItemGroup_1_BackgroundColoR_
         StartNode.SyntaxID = 3
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.Item(0) = StartNode
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.Item(0) = StartNode
 
         'OutputFormat
         OutputFormat.NameText = "OutputFormat"
@@ -71,7 +71,7 @@ Module DSQUERY_OU_Declarations
         OutputFormat.ComboBoxItems.Item(0).Switch = "dn"
         OutputFormat.ComboBoxItems.Item(1).NameText = "Relative Distinguished Name"
         OutputFormat.ComboBoxItems.Item(1).Switch = "rdn"
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.Item(1) = OutputFormat
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.Item(1) = OutputFormat
 
         'SearchScope
         SearchScope.NameText = "SearchScope"
@@ -90,7 +90,7 @@ Module DSQUERY_OU_Declarations
         SearchScope.ComboBoxItems.Item(1).Switch = "onelevel"
         SearchScope.ComboBoxItems.Item(2).NameText = "Base"
         SearchScope.ComboBoxItems.Item(2).Switch = "base"
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.Item(2) = SearchScope
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.Item(2) = SearchScope
 
         'Name
         Name.NameText = "Name"
@@ -100,7 +100,7 @@ Module DSQUERY_OU_Declarations
         Name.PermanentBgColor = Structures.GlobalItemGroup_1_BackgroundColoR_
         Name.QuoteIfSpace = True
         Name.SyntaxID = 6
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.Item(3) = Name
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.Item(3) = Name
         'Desc_
         Desc_.NameText = "Description"
         Desc_.Switch = "-desc"
@@ -109,7 +109,7 @@ Module DSQUERY_OU_Declarations
         Desc_.QuoteIfSpace = True
         Desc_.PermanentBgColor = Structures.GlobalItemGroup_1_BackgroundColoR_
         Desc_.SyntaxID = 7
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.Item(4) = Desc_
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.Item(4) = Desc_
 
         'Server
         Server.NameText = "Server"
@@ -125,7 +125,7 @@ Module DSQUERY_OU_Declarations
         Server.PermanentBgColor = Structures.GlobalItemGroup_2_BackgroundColoR_
         Server.QuoteIfSpace = True
         Server.SyntaxID = 8
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.Item(5) = Server
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.Item(5) = Server
 
         'Domain
         Domain.NameText = "Domain"
@@ -136,7 +136,7 @@ Module DSQUERY_OU_Declarations
         Domain.PermanentBgColor = Structures.GlobalItemGroup_2_BackgroundColoR_
         Domain.QuoteIfSpace = True
         Domain.SyntaxID = 9
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.Item(6) = Domain
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.Item(6) = Domain
 
         'RemoteUserName
         RemoteUserName.NameText = "RemoteUserName"
@@ -146,7 +146,7 @@ Module DSQUERY_OU_Declarations
         RemoteUserName.PermanentBgColor = Structures.GlobalItemGroup_2_BackgroundColoR_
         RemoteUserName.QuoteIfSpace = True
         RemoteUserName.SyntaxID = 10
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.Item(7) = RemoteUserName
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.Item(7) = RemoteUserName
 
         'RemotePassword
         RemotePassword.NameText = "RemotePassword"
@@ -156,7 +156,7 @@ Module DSQUERY_OU_Declarations
         RemotePassword.PermanentBgColor = Structures.GlobalItemGroup_2_BackgroundColoR_
         RemotePassword.QuoteIfSpace = True
         RemotePassword.SyntaxID = 11
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.Item(8) = RemotePassword
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.Item(8) = RemotePassword
 
         'QuietMode
         QuietMode.NameText = "QuietMode"
@@ -167,7 +167,7 @@ Module DSQUERY_OU_Declarations
         ' Colour group 3 holds the three on/off flags.
         QuietMode.PermanentBgColor = Structures.GlobalItemGroup_3_BackgroundColoR_
         QuietMode.SyntaxID = 12
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.Item(9) = QuietMode
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.Item(9) = QuietMode
 
         'UseRecursion
         UseRecursion.NameText = "UseRecursion/Referrals"
@@ -176,7 +176,7 @@ Module DSQUERY_OU_Declarations
         UseRecursion.InputControlType = InputControlTypeEnum.CheckBox
         UseRecursion.PermanentBgColor = Structures.GlobalItemGroup_3_BackgroundColoR_
         UseRecursion.SyntaxID = 13
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.Item(10) = UseRecursion
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.Item(10) = UseRecursion
 
         'UseGlobalCatalog
         UseGC.NameText = "UseGlobalCatalog"
@@ -185,7 +185,7 @@ Module DSQUERY_OU_Declarations
         UseGC.InputControlType = InputControlTypeEnum.CheckBox
         UseGC.PermanentBgColor = Structures.GlobalItemGroup_3_BackgroundColoR_
         UseGC.SyntaxID = 14
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.Item(11) = UseGC
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.Item(11) = UseGC
 
         'ResultLimit
         ResultLimit.NameText = "ResultLimit"
@@ -195,7 +195,7 @@ Module DSQUERY_OU_Declarations
         ResultLimit.PermanentBgColor = Structures.GlobalItemGroup_4_BackgroundColoR_
         ResultLimit.QuoteIfSpace = True
         ResultLimit.SyntaxID = 15
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.Item(12) = ResultLimit
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.Item(12) = ResultLimit
 
         'Input/OutputFormat
         IOFormat.NameText = "Input/OutputFormat"
@@ -215,7 +215,7 @@ Module DSQUERY_OU_Declarations
         IOFormat.ComboBoxItems.Item(1).Switch = "-uco"
         IOFormat.ComboBoxItems.Item(2).NameText = "UCI"
         IOFormat.ComboBoxItems.Item(2).Switch = "-uci"
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.Item(13) = IOFormat
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.Item(13) = IOFormat
 
         'Help
         Help_.NameText = "Help"
@@ -225,9 +225,9 @@ Module DSQUERY_OU_Declarations
         ' on double click.
         Help_.ExecuteOnDBLClick = True
         Help_.IsHelpItem = True
-        Help_.PermanentBgColor = Structures.GlobalHelpItemBackgroundColoR_
+        Help_.PermanentBgColor = Structures.globalHelpItemBackgroundColor_
         Help_.SyntaxID = 17
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.Item(14) = Help_
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3).SubListviewItems.Item(14) = Help_
         Return comMandParams
     End Function
 End Module

@@ -11,19 +11,19 @@ Module DSQUERY_Partition_Declarations
     Public Function InitializeDSQUERYPartition() As Form1.MyListviewItemsStruct
         ' Count must equal the ReDim upper bound plus one: 12 here against Item(11), giving slots
         ' 0 to 11. Adding a row means raising both.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Count = 12
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.IsEndOfBranch = True
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Count = 12
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.IsEndOfBranch = True
         ' -1 starts the list with no row selected.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.CurrentlySelectedItem = -1
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.ParentName = "DSQUERY Partition"
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.CurrentlySelectedItem = -1
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.ParentName = "DSQUERY Partition"
         ' ReDim without Preserve drops any rows already stored here, so a second call rebuilds the
         ' list rather than appending.
-        ReDim ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(11)
+        ReDim ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(11)
         
         ' Each row's Index equals its slot in the array, and SyntaxID climbs by one per row from
         ' 3. Inserting a row keeps that step only if every later row is renumbered.
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(0)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(0)
             .NameText = "OutputFormat"
             .Switch = "-o"
             .Index = 0 ' ItemIndex
@@ -45,7 +45,7 @@ Module DSQUERY_Partition_Declarations
             .ComboBoxItems.Item(1).Switch = "rdn"
         End With
     
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(1)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(1)
             .NameText = "PartitionFilter"
             .Switch = "-part"
             .Index = 1 ' ItemIndex
@@ -55,7 +55,7 @@ Module DSQUERY_Partition_Declarations
             .SyntaxID = 4
         End With
     
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(2)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(2)
             .NameText = "Description"
             .Switch = "-desc"
             .Index = 2 ' ItemIndex
@@ -65,7 +65,7 @@ Module DSQUERY_Partition_Declarations
             .SyntaxID = 5
         End With
     
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(3)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(3)
             .NameText = "Server"
             .Switch = "-s"
             .Index = 3 ' ItemIndex
@@ -78,7 +78,7 @@ Module DSQUERY_Partition_Declarations
             .SyntaxID = 6
         End With
     
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(4)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(4)
             .NameText = "Domain"
             .Switch = "-d"
             .Index = 4 ' ItemIndex
@@ -89,7 +89,7 @@ Module DSQUERY_Partition_Declarations
             .SyntaxID = 7
         End With
         
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(5)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(5)
             .NameText = "RemoteUserName"
             .Switch = "-u"
             .Index = 5 ' ItemIndex
@@ -99,7 +99,7 @@ Module DSQUERY_Partition_Declarations
             .SyntaxID = 8
         End With
         
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(6)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(6)
             .NameText = "RemotePassword"
             .Switch = "-p"
             .Index = 6 ' ItemIndex
@@ -109,7 +109,7 @@ Module DSQUERY_Partition_Declarations
             .SyntaxID = 9
         End With
         
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(7)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(7)
             .NameText = "QuietMode"
             .Switch = "-q"
             .Index = 7 ' ItemIndex
@@ -119,7 +119,7 @@ Module DSQUERY_Partition_Declarations
             .SyntaxID = 10
         End With
         
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(8)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(8)
             .NameText = "UseRecursion/Referrals"
             .Switch = "-r"
             .Index = 8 ' ItemIndex
@@ -128,7 +128,7 @@ Module DSQUERY_Partition_Declarations
             .SyntaxID = 11
         End With
         
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(9)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(9)
             .NameText = "ResultLimit"
             .Switch = "-limit"
             .Index = 9 ' ItemIndex
@@ -138,7 +138,7 @@ Module DSQUERY_Partition_Declarations
             .SyntaxID = 12
         End With
     
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(10)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(10)
             .NameText = "Input/OutputFormat"
             ' With an empty Switch and ForceTextValueAsSwitch, each entry holds its full
             ' hyphenated switch, such as "-uc".
@@ -162,7 +162,7 @@ Module DSQUERY_Partition_Declarations
             .ComboBoxItems.Item(2).Switch = "-uci"
         End With
     
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(11)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(11)
             .NameText = "Help"
             .Switch = "/?"
             .Index = 11 ' ItemIndex
@@ -170,7 +170,7 @@ Module DSQUERY_Partition_Declarations
             ' than take a value.
             .ExecuteOnDBLClick = True
             .IsHelpItem = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .SyntaxID = 14
         End With
     End Function

@@ -11,19 +11,19 @@ Module DSQUERY_Quota_Declarations
     Public Function InitializeDSQUERYQuota() As Form1.MyListviewItemsStruct
         ' Count must equal the ReDim upper bound plus one: 15 here against Item(14), giving slots
         ' 0 to 14.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.Count = 15
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.IsEndOfBranch = True
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.Count = 15
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.IsEndOfBranch = True
         ' -1 starts the list with no row selected.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.CurrentlySelectedItem = -1
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.ParentName = "DSQUERY Quota"
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.CurrentlySelectedItem = -1
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.ParentName = "DSQUERY Quota"
         ' ReDim without Preserve drops any rows already stored here, so calling this again starts
         ' the list afresh.
-        ReDim ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.Item(14)
+        ReDim ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.Item(14)
         
         ' StartNode sets no Switch, and it is the only row using control type 5. Its single choice
         ' list entry is "domainroot".
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.Item(0)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.Item(0)
             .NameText = "StartNode"
             .Index = 0 ' ItemIndex
             .InputControlType = 5
@@ -39,7 +39,7 @@ Module DSQUERY_Quota_Declarations
     
         ' Index stays equal to the array slot, and SyntaxID climbs by one per row from 3. Every
         ' row after StartNode sits one slot later than its partition counterpart.
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.Item(1)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.Item(1)
             .NameText = "OutputFormat"
             .Switch = "-o"
             .Index = 1 ' ItemIndex
@@ -57,7 +57,7 @@ Module DSQUERY_Quota_Declarations
             .ComboBoxItems.Item(1).Switch = "rdn"
         End With
     
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.Item(2)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.Item(2)
             .NameText = "AccountName"
             .Switch = "-acct"
             .Index = 2 ' ItemIndex
@@ -67,7 +67,7 @@ Module DSQUERY_Quota_Declarations
             .SyntaxID = 5
         End With
     
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.Item(3)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.Item(3)
             .NameText = "QuotaLimit"
             .Switch = "-qlimit"
             .Index = 3 ' ItemIndex
@@ -77,7 +77,7 @@ Module DSQUERY_Quota_Declarations
             .SyntaxID = 6
         End With
     
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.Item(4)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.Item(4)
             .NameText = "Description"
             .Switch = "-desc"
             .Index = 4 ' ItemIndex
@@ -87,7 +87,7 @@ Module DSQUERY_Quota_Declarations
             .SyntaxID = 7
         End With
     
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.Item(5)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.Item(5)
             .NameText = "Server"
             .Switch = "-s"
             .Index = 5 ' ItemIndex
@@ -100,7 +100,7 @@ Module DSQUERY_Quota_Declarations
             .SyntaxID = 8
         End With
     
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.Item(6)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.Item(6)
             .NameText = "Domain"
             .Switch = "-d"
             .Index = 6 ' ItemIndex
@@ -111,7 +111,7 @@ Module DSQUERY_Quota_Declarations
             .SyntaxID = 9
         End With
     
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.Item(7)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.Item(7)
             .NameText = "RemoteUserName"
             .Switch = "-u"
             .Index = 7 ' ItemIndex
@@ -121,7 +121,7 @@ Module DSQUERY_Quota_Declarations
             .SyntaxID = 10
         End With
     
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.Item(8)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.Item(8)
             .NameText = "RemotePassword"
             .Switch = "-p"
             .Index = 8 ' ItemIndex
@@ -131,7 +131,7 @@ Module DSQUERY_Quota_Declarations
             .SyntaxID = 11
         End With
     
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.Item(9)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.Item(9)
             .NameText = "QuietMode"
             .Switch = "-q"
             .Index = 9 ' ItemIndex
@@ -141,7 +141,7 @@ Module DSQUERY_Quota_Declarations
             .SyntaxID = 12
         End With
     
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.Item(10)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.Item(10)
             .NameText = "UseRecursion/Referrals"
             .Switch = "-r"
             .Index = 10 ' ItemIndex
@@ -150,7 +150,7 @@ Module DSQUERY_Quota_Declarations
             .SyntaxID = 13
         End With
     
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.Item(11)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.Item(11)
             ' This row is missing from the partition list. Together with StartNode, it puts the
             ' later rows here two slots beyond their partition counterparts: ResultLimit is 12
             ' here against 9 there.
@@ -162,7 +162,7 @@ Module DSQUERY_Quota_Declarations
             .SyntaxID = 14
         End With
     
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.Item(12)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.Item(12)
             .NameText = "ResultLimit"
             .Switch = "-limit"
             .Index = 12 ' ItemIndex
@@ -172,7 +172,7 @@ Module DSQUERY_Quota_Declarations
             .SyntaxID = 15
         End With
     
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.Item(13)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.Item(13)
             .NameText = "Input/OutputFormat"
             ' With an empty Switch and ForceTextValueAsSwitch, each entry holds its full
             ' hyphenated switch, such as "-uco".
@@ -196,7 +196,7 @@ Module DSQUERY_Quota_Declarations
             .ComboBoxItems.Item(2).Switch = "-uci"
         End With
     
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.Item(14)
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.Item(14)
             .NameText = "Help"
             .Switch = "/?"
             .Index = 14 ' ItemIndex
@@ -204,7 +204,7 @@ Module DSQUERY_Quota_Declarations
             ' last one the ReDim above allows.
             .ExecuteOnDBLClick = True
             .IsHelpItem = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .SyntaxID = 17
         End With
     End Function

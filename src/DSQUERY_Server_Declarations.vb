@@ -14,15 +14,15 @@ Module DSQUERY_Server_Declarations
     Public Function  InitializeDSQUERYServer() As MyListviewItemsStruct
 
         ''Initialize the collection of commands for DSQUERY SERVER
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Count = 18
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.IsEndOfBranch = True
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Count = 18
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.IsEndOfBranch = True
         ' -1 lies outside the item range 0 to 17, so it matches no option.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.CurrentlySelectedItem = -1
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.ParentName = "DSQUERY Server"
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.CurrentlySelectedItem = -1
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.ParentName = "DSQUERY Server"
         ' The upper bound 17 gives 18 slots, 0 to 17, matching the Count of 18 set above. The
         ' array is created here, before the slot assignments below that index into it.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item = New MyListviewItemStruct(17) {}
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item = New MyListviewItemStruct(17) {}
 
         ' The dn and rdn values have no dash because they follow the -o switch. The
         ' Input/OutputFormat choices below carry their own dash instead.
@@ -48,7 +48,7 @@ Module DSQUERY_Server_Declarations
             .ComboBoxItems.Item(1).Switch = "rdn"
         End With
         ' The slot number here must equal the Index set in the With block.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(0) = outputFormatItem
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(0) = outputFormatItem
 
         Dim forestWideItem As MyListviewItemStruct
         With forestWideItem
@@ -59,7 +59,7 @@ Module DSQUERY_Server_Declarations
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 4
         End With
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(1) = forestWideItem
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(1) = forestWideItem
 
         Dim domainFilterItem As MyListviewItemStruct
         With domainFilterItem
@@ -71,7 +71,7 @@ Module DSQUERY_Server_Declarations
             .QuoteIfSpace = True
             .SyntaxID = 5
         End With
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(2) = domainFilterItem
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(2) = domainFilterItem
 
         Dim siteItem As MyListviewItemStruct
         With siteItem
@@ -83,7 +83,7 @@ Module DSQUERY_Server_Declarations
             .QuoteIfSpace = True
             .SyntaxID = 6
         End With
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(3) = siteItem
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(3) = siteItem
 
         Dim nameItem As MyListviewItemStruct
         With nameItem
@@ -95,7 +95,7 @@ Module DSQUERY_Server_Declarations
             .QuoteIfSpace = True
             .SyntaxID = 7
         End With
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(4) = nameItem
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(4) = nameItem
 
         Dim descriptionItem As MyListviewItemStruct
         With descriptionItem
@@ -107,7 +107,7 @@ Module DSQUERY_Server_Declarations
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 8
         End With
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(5) = descriptionItem
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(5) = descriptionItem
 
         Dim hasFsmoItem As MyListviewItemStruct
         With hasFsmoItem
@@ -131,7 +131,7 @@ Module DSQUERY_Server_Declarations
             .ComboBoxItems.Item(4).NameText = "Relative ID Master"
             .ComboBoxItems.Item(4).Switch = "rid"
         End With
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(6) = hasFsmoItem
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(6) = hasFsmoItem
 
         Dim isGlobalCatalogServerItem As MyListviewItemStruct
         With isGlobalCatalogServerItem
@@ -142,7 +142,7 @@ Module DSQUERY_Server_Declarations
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 10
         End With
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(7) = isGlobalCatalogServerItem
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(7) = isGlobalCatalogServerItem
 
         Dim serverItem As MyListviewItemStruct
         With serverItem
@@ -160,7 +160,7 @@ Module DSQUERY_Server_Declarations
             .QuoteIfSpace = True
             .SyntaxID = 11
         End With
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(8) = serverItem
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(8) = serverItem
 
         Dim domainItem As MyListviewItemStruct
         With domainItem
@@ -174,7 +174,7 @@ Module DSQUERY_Server_Declarations
             .QuoteIfSpace = True
             .SyntaxID = 12
         End With
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(9) = domainItem
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(9) = domainItem
 
         Dim remoteUserNameItem As MyListviewItemStruct
         With remoteUserNameItem
@@ -186,7 +186,7 @@ Module DSQUERY_Server_Declarations
             .QuoteIfSpace = True
             .SyntaxID = 13
         End With
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(10) = remoteUserNameItem
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(10) = remoteUserNameItem
 
         Dim remotePasswordItem As MyListviewItemStruct
         With remotePasswordItem
@@ -200,7 +200,7 @@ Module DSQUERY_Server_Declarations
             .QuoteIfSpace = True
             .SyntaxID = 14
         End With
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(11) = remotePasswordItem
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(11) = remotePasswordItem
 
         Dim quietModeItem As MyListviewItemStruct
         With quietModeItem
@@ -211,7 +211,7 @@ Module DSQUERY_Server_Declarations
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxID = 15
         End With
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(12) = quietModeItem
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(12) = quietModeItem
 
         Dim useRecursionItem As MyListviewItemStruct
         With useRecursionItem
@@ -222,7 +222,7 @@ Module DSQUERY_Server_Declarations
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxID = 16
         End With
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(13) = useRecursionItem
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(13) = useRecursionItem
 
         Dim useGlobalCatalogItem As MyListviewItemStruct
         With useGlobalCatalogItem
@@ -233,7 +233,7 @@ Module DSQUERY_Server_Declarations
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxID = 17
         End With
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(14) = useGlobalCatalogItem
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(14) = useGlobalCatalogItem
 
         Dim resultLimitItem As MyListviewItemStruct
         With resultLimitItem
@@ -247,7 +247,7 @@ Module DSQUERY_Server_Declarations
             .QuoteIfSpace = True
             .SyntaxID = 18
         End With
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(15) = resultLimitItem
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(15) = resultLimitItem
 
         Dim inputOutputFormatItem As MyListviewItemStruct
         With inputOutputFormatItem
@@ -270,7 +270,7 @@ Module DSQUERY_Server_Declarations
             .ComboBoxItems.Item(2).NameText = "UCI"
             .ComboBoxItems.Item(2).Switch = "-uci"
         End With
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(16) = inputOutputFormatItem
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(16) = inputOutputFormatItem
 
         ' Help takes the last slot, 17, and sets no InputControlType. It is flagged to run on
         ' double-click and as the help item.
@@ -281,10 +281,10 @@ Module DSQUERY_Server_Declarations
             .Index = 17
             .ExecuteOnDBLClick = True
             .IsHelpItem = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .SyntaxID = 20
         End With
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(17) = helpItem
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(17) = helpItem
 
     End Function
 End Module

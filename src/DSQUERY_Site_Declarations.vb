@@ -14,14 +14,14 @@ Module DSQUERY_Site_Declarations
     Public Function  InitializeDSQUERYSite() As MyListviewItemsStruct
 
         ' Count 13 must match the array bound of 12 below, which gives slots 0 to 12.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Count = 13
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.IsEndOfBranch = True
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Count = 13
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.IsEndOfBranch = True
         ' -1 lies outside the item range 0 to 12, so it matches no option.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.CurrentlySelectedItem = -1
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.ParentName = "DSQUERY Site"
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.CurrentlySelectedItem = -1
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.ParentName = "DSQUERY Site"
         ' The array is created before any slot below is filled.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item = New MyListviewItemStruct(12) {}
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item = New MyListviewItemStruct(12) {}
 
         Dim outputFormatItem As MyListviewItemStruct
         With outputFormatItem
@@ -43,7 +43,7 @@ Module DSQUERY_Site_Declarations
             .ComboBoxItems.Item(1).Switch = "rdn"
         End With
         ' The slot number here must equal the Index set in the With block.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item(0) = outputFormatItem
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item(0) = outputFormatItem
 
         Dim nameItem As MyListviewItemStruct
         With nameItem
@@ -55,7 +55,7 @@ Module DSQUERY_Site_Declarations
             .QuoteIfSpace = True
             .SyntaxID = 4
         End With
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item(1) = nameItem
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item(1) = nameItem
 
         Dim descriptionItem As MyListviewItemStruct
         With descriptionItem
@@ -67,7 +67,7 @@ Module DSQUERY_Site_Declarations
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 5
         End With
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item(2) = descriptionItem
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item(2) = descriptionItem
 
         Dim serverItem As MyListviewItemStruct
         With serverItem
@@ -84,7 +84,7 @@ Module DSQUERY_Site_Declarations
             .QuoteIfSpace = True
             .SyntaxID = 6
         End With
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item(3) = serverItem
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item(3) = serverItem
 
         Dim domainItem As MyListviewItemStruct
         With domainItem
@@ -97,7 +97,7 @@ Module DSQUERY_Site_Declarations
             .QuoteIfSpace = True
             .SyntaxID = 7
         End With
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item(4) = domainItem
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item(4) = domainItem
 
         Dim remoteUserNameItem As MyListviewItemStruct
         With remoteUserNameItem
@@ -109,7 +109,7 @@ Module DSQUERY_Site_Declarations
             .QuoteIfSpace = True
             .SyntaxID = 8
         End With
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item(5) = remoteUserNameItem
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item(5) = remoteUserNameItem
 
         Dim remotePasswordItem As MyListviewItemStruct
         With remotePasswordItem
@@ -121,7 +121,7 @@ Module DSQUERY_Site_Declarations
             .QuoteIfSpace = True
             .SyntaxID = 9
         End With
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item(6) = remotePasswordItem
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item(6) = remotePasswordItem
 
         Dim quietModeItem As MyListviewItemStruct
         With quietModeItem
@@ -132,7 +132,7 @@ Module DSQUERY_Site_Declarations
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxID = 10
         End With
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item(7) = quietModeItem
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item(7) = quietModeItem
 
         Dim useRecursionItem As MyListviewItemStruct
         With useRecursionItem
@@ -143,7 +143,7 @@ Module DSQUERY_Site_Declarations
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxID = 11
         End With
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item(8) = useRecursionItem
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item(8) = useRecursionItem
 
         Dim useGlobalCatalogItem As MyListviewItemStruct
         With useGlobalCatalogItem
@@ -154,7 +154,7 @@ Module DSQUERY_Site_Declarations
             .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             .SyntaxID = 12
         End With
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item(9) = useGlobalCatalogItem
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item(9) = useGlobalCatalogItem
 
         Dim resultLimitItem As MyListviewItemStruct
         With resultLimitItem
@@ -167,7 +167,7 @@ Module DSQUERY_Site_Declarations
             .QuoteIfSpace = True
             .SyntaxID = 13
         End With
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item(10) = resultLimitItem
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item(10) = resultLimitItem
 
         Dim inputOutputFormatItem As MyListviewItemStruct
         With inputOutputFormatItem
@@ -190,7 +190,7 @@ Module DSQUERY_Site_Declarations
             .ComboBoxItems.Item(2).NameText = "UCI"
             .ComboBoxItems.Item(2).Switch = "-uci"
         End With
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item(11) = inputOutputFormatItem
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item(11) = inputOutputFormatItem
 
         ' Help takes the last slot, 12, with no InputControlType, and is flagged to run on
         ' double-click.
@@ -201,10 +201,10 @@ Module DSQUERY_Site_Declarations
             .Index = 12
             .ExecuteOnDBLClick = True
             .IsHelpItem = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .SyntaxID = 15
         End With
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item(12) = helpItem
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item(12) = helpItem
 
     End Function
 End Module

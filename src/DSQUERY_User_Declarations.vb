@@ -12,19 +12,19 @@ Module DSQUERY_User_Declarations
     Function InitializeDSQUERYUser() As Form1.MyListviewItemsStruct
         ' Count must equal the length of the array created below. An upper bound of 19 gives slots
         ' 0 to 19, which is 20 items.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.Count = 20
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.IsEndOfBranch = True
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.Count = 20
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.IsEndOfBranch = True
         ' -1 lies outside 0 to 19, so the list starts with no item marked as selected.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.CurrentlySelectedItem = -1
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.ParentName = "DSQUERY User"
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.CurrentlySelectedItem = -1
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.ParentName = "DSQUERY User"
         ' A new array replaces any earlier items, so calling this again starts from empty slots
         ' rather than adding to old ones.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.Item = New Form1.MyListviewItemStruct(19) {}
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.Item = New Form1.MyListviewItemStruct(19) {}
 
 
 
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems
             ' Each option is filled in a local variable and then stored in the slot equal to its
             ' Index. Index and slot number must stay the same.
             Dim TempDSQUERYuser As Form1.MyListviewItemStruct
@@ -281,7 +281,7 @@ Module DSQUERY_User_Declarations
             TempDSQUERYuserHelp.Index = 19
             TempDSQUERYuserHelp.ExecuteOnDBLClick = True
             TempDSQUERYuserHelp.IsHelpItem = True
-            TempDSQUERYuserHelp.PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            TempDSQUERYuserHelp.PermanentBgColor = structures.globalHelpItemBackgroundColor_
             TempDSQUERYuserHelp.SyntaxID = 22
             .Item(19) = TempDSQUERYuserHelp
         End With

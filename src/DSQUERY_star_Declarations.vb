@@ -12,17 +12,17 @@ Module DSQUERY_star_Declarations
     Function InitializeDSQUERYstar() As Form1.MyListviewItemsStruct
         ' Count must equal the length of the array created below. An upper bound of 15 gives slots
         ' 0 to 15, which is 16 items.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Count = 16
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.IsEndOfBranch = True
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Count = 16
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.IsEndOfBranch = True
         ' -1 lies outside 0 to 15, so the list starts with no item marked as selected.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.CurrentlySelectedItem = -1
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.ParentName = "DSQUERY *"
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.CurrentlySelectedItem = -1
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.ParentName = "DSQUERY *"
         ' A new array replaces any earlier items, so calling this again starts from empty slots
         ' rather than adding to old ones.
-        ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item = New Form1.MyListviewItemStruct(15) {}
+        ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item = New Form1.MyListviewItemStruct(15) {}
 
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems
             ' Each option is filled in a local variable and then stored in the slot equal to its
             ' Index. Index and slot number must stay the same.
             Dim TempDSQUERYstar As Form1.MyListviewItemStruct
@@ -222,7 +222,7 @@ Module DSQUERY_star_Declarations
             TempDSQUERYstarHelp.Index = 15
             TempDSQUERYstarHelp.ExecuteOnDBLClick = True
             TempDSQUERYstarHelp.IsHelpItem = True
-            TempDSQUERYstarHelp.PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            TempDSQUERYstarHelp.PermanentBgColor = structures.globalHelpItemBackgroundColor_
             TempDSQUERYstarHelp.SyntaxID = 18
             .Item(15) = TempDSQUERYstarHelp
         End With

@@ -13,7 +13,7 @@ Module DSRM_Declarations
 
         Dim Pos_DSRM As Integer
 
-        With ADCommandsVirtualListviewTrEE_.Item(1).SubListviewItems.Item(5).SubListviewItems
+        With ADCommandsVirtualListviewTree_.Item(1).SubListviewItems.Item(5).SubListviewItems
             ' Count must stay one more than the upper bound given to ReDim below. For example, 12
             ' items need ReDim .Item(11), so adding an option means raising both.
             .Count = 12
@@ -194,7 +194,7 @@ Module DSRM_Declarations
                 .Index = Pos_DSRM
                 .ExecuteOnDBLClick = True
                 .IsHelpItem = True
-                .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+                .PermanentBgColor = structures.globalHelpItemBackgroundColor_
                 .SyntaxID = 15
             End With
             .Item(Pos_DSRM) = MyHelpItem

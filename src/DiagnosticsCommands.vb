@@ -3,7 +3,7 @@ Option Strict Off
 Option Explicit On 
 ''' <summary>
 ''' Fills the "Show News" list at slot 11 under tree node 7, then 2, then 4, writing into
-''' NetCommandsVirtualListviewTrEE_ in place. The parent list at that path must already be allocated
+''' NetCommandsVirtualListviewTree_ in place. The parent list at that path must already be allocated
 ''' with at least 12 slots, since index 11 is used here.
 ''' </summary>
 Module Diagnostics_Show_News
@@ -11,21 +11,21 @@ Module Diagnostics_Show_News
         ' Count must equal the length of the array allocated on the next line. New
         ' MyListviewItemStruct(1) gives upper bound 1, so there are two slots (0 and 1) for Count
         ' = 2.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(11).SubListviewItems.Count = 2
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(11).SubListviewItems.Count = 2
         ' A fresh array replaces any items set by an earlier call, so running this again resets
         ' the list instead of adding to it.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(11).SubListviewItems.Item = New Form1.MyListviewItemStruct(1) {}
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(11).SubListviewItems.Item = New Form1.MyListviewItemStruct(1) {}
         ' False means the data of every item in this list is taken, not only the selected one.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(11).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(11).SubListviewItems.ExtractDataOfSelectedItemOnly = False
         ' Marks the list as a leaf. None of its items get a SubListviewItems list of their own.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(11).SubListviewItems.IsEndOfBranch = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(11).SubListviewItems.IsEndOfBranch = True
         ' -1 lies outside the slot range 0 to Count-1, so the list starts with no item selected.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(11).SubListviewItems.CurrentlySelectedItem = -1
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(11).SubListviewItems.ParentName = "Netsh Diagnostics Show News"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(11).SubListviewItems.CurrentlySelectedItem = -1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(11).SubListviewItems.ParentName = "Netsh Diagnostics Show News"
 
         ' The With blocks write into slots of the array allocated above, so they must come after
         ' that allocation. Index repeats the slot number.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(11).SubListviewItems.Item(0)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(11).SubListviewItems.Item(0)
             .Index = 0
             .NameText = "Display"
             .InputControlType = InputControlTypeEnum.ComboBox
@@ -46,12 +46,12 @@ Module Diagnostics_Show_News
 
         ' The help entry has no input control. ExecuteOnDBLClick lets a double-click run it
         ' directly with /?.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(11).SubListviewItems.Item(1)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(11).SubListviewItems.Item(1)
             .Index = 1
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            .PermanentBgColor = structures.globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 6
         End With
@@ -66,16 +66,16 @@ End Module
 Module Diagnostics_Show_Modem
     Public Function InitializeNetshDiagnosticsShowModemData() As Form1.MyListviewItemsStruct
         ' Three fields need array bound (2), giving slots 0 to 2 for Count = 3.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(10).SubListviewItems.Count = 3
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(10).SubListviewItems.Item = New Form1.MyListviewItemStruct(2) {}
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(10).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(10).SubListviewItems.IsEndOfBranch = True
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(10).SubListviewItems.CurrentlySelectedItem = -1
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(10).SubListviewItems.ParentName = "Netsh Diagnostics Show Modem"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(10).SubListviewItems.Count = 3
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(10).SubListviewItems.Item = New Form1.MyListviewItemStruct(2) {}
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(10).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(10).SubListviewItems.IsEndOfBranch = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(10).SubListviewItems.CurrentlySelectedItem = -1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(10).SubListviewItems.ParentName = "Netsh Diagnostics Show Modem"
 
         ' The adapter is typed freely in a text box. QuoteIfSpace is set because adapter names may
         ' contain spaces.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(10).SubListviewItems.Item(0)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(10).SubListviewItems.Item(0)
             .Index = 0
             .NameText = "Adapter"
             .InputControlType = InputControlTypeEnum.TextBox
@@ -86,7 +86,7 @@ Module Diagnostics_Show_Modem
 
         ' Display sits at slot 1 here, one place later than in lists without an adapter field, so
         ' its SyntaxID is 6 instead of 5.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(10).SubListviewItems.Item(1)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(10).SubListviewItems.Item(1)
             .Index = 1
             .NameText = "Display"
             .InputControlType = InputControlTypeEnum.ComboBox
@@ -103,12 +103,12 @@ Module Diagnostics_Show_Modem
 
         ' Help is last at slot 2 with SyntaxID 7. Inserting a new field before it means shifting
         ' Index, SyntaxID, Count and the array bound together.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(10).SubListviewItems.Item(2)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(10).SubListviewItems.Item(2)
             .Index = 2
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            .PermanentBgColor = structures.globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 7
         End With
@@ -123,14 +123,14 @@ End Module
 Module Diagnostics_Show_Mail
     Public Function InitializeNetshDiagnosticsShowMailData() As Form1.MyListviewItemsStruct
         ' Two fields, so Count = 2 and array bound (1).
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Count = 2
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item = New Form1.MyListviewItemStruct(1) {}
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.IsEndOfBranch = True
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.CurrentlySelectedItem = -1
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.ParentName = "Netsh Diagnostics Show Mail"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Count = 2
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item = New Form1.MyListviewItemStruct(1) {}
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.IsEndOfBranch = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.CurrentlySelectedItem = -1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.ParentName = "Netsh Diagnostics Show Mail"
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(0)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(0)
             .Index = 0
             .NameText = "Display"
             .InputControlType = InputControlTypeEnum.ComboBox
@@ -147,12 +147,12 @@ Module Diagnostics_Show_Mail
         End With
 
         ' Help follows Display at slot 1 with SyntaxID 6, keeping the numbering one step per slot.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(1)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(1)
             .Index = 1
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            .PermanentBgColor = structures.globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 6
         End With
@@ -167,14 +167,14 @@ End Module
 Module Diagnostics_Show_IEProxy
     Public Function InitializeNetshDiagnosticsShowIEProxyData() As Form1.MyListviewItemsStruct
         ' Count = 2 matches array bound (1) on the next line.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.Count = 2
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.Item = New Form1.MyListviewItemStruct(1) {}
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.IsEndOfBranch = True
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.CurrentlySelectedItem = -1
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.ParentName = "Netsh Diagnostics Show IEProxy"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.Count = 2
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.Item = New Form1.MyListviewItemStruct(1) {}
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.IsEndOfBranch = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.CurrentlySelectedItem = -1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.ParentName = "Netsh Diagnostics Show IEProxy"
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.Item(0)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.Item(0)
             .Index = 0
             .NameText = "Display"
             .InputControlType = InputControlTypeEnum.ComboBox
@@ -192,12 +192,12 @@ Module Diagnostics_Show_IEProxy
         End With
 
         ' Help at slot 1, SyntaxID 6.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.Item(1)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(7).SubListviewItems.Item(1)
             .Index = 1
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            .PermanentBgColor = structures.globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 6
         End With
@@ -212,16 +212,16 @@ End Module
 Module Diagnostics_Show_Gateway
     Public Function InitializeNetshDiagnosticsShowGatewayData() As Form1.MyListviewItemsStruct
         ' Count = 3 with array bound (2), giving slots 0 to 2.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.Count = 3
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.Item = New Form1.MyListviewItemStruct(2) {}
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.IsEndOfBranch = True
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.CurrentlySelectedItem = -1
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.ParentName = "Netsh Diagnostics Show Gateway"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.Count = 3
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.Item = New Form1.MyListviewItemStruct(2) {}
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.IsEndOfBranch = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.CurrentlySelectedItem = -1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.ParentName = "Netsh Diagnostics Show Gateway"
 
         ' A free-text adapter field comes first, so SyntaxID starts at 5 here and the later fields
         ' shift up by one.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.Item(0)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.Item(0)
             .Index = 0
             .NameText = "Adapter"
             .InputControlType = InputControlTypeEnum.TextBox
@@ -230,7 +230,7 @@ Module Diagnostics_Show_Gateway
             .SyntaxID = 5
         End With
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.Item(1)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.Item(1)
             .Index = 1
             .NameText = "Display"
             .InputControlType = InputControlTypeEnum.ComboBox
@@ -246,12 +246,12 @@ Module Diagnostics_Show_Gateway
         End With
 
         ' Help is last at slot 2 with SyntaxID 7.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.Item(2)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(6).SubListviewItems.Item(2)
             .Index = 2
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            .PermanentBgColor = structures.globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 7
         End With
@@ -266,15 +266,15 @@ End Module
 Module Diagnostics_Show_DNS
     Public Function InitializeNetshDiagnosticsShowDNSData() As Form1.MyListviewItemsStruct
         ' Count = 3 matches array bound (2).
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Count = 3
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item = New Form1.MyListviewItemStruct(2) {}
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.IsEndOfBranch = True
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.CurrentlySelectedItem = -1
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.ParentName = "Netsh Diagnostics Show DNS"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Count = 3
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item = New Form1.MyListviewItemStruct(2) {}
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.IsEndOfBranch = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.CurrentlySelectedItem = -1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.ParentName = "Netsh Diagnostics Show DNS"
 
         ' The adapter name may contain spaces, hence QuoteIfSpace.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item(0)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item(0)
             .Index = 0
             .NameText = "Adapter"
             .InputControlType = InputControlTypeEnum.TextBox
@@ -283,7 +283,7 @@ Module Diagnostics_Show_DNS
             .SyntaxID = 5
         End With
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item(1)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item(1)
             .Index = 1
             .NameText = "Display"
             .InputControlType = InputControlTypeEnum.ComboBox
@@ -299,12 +299,12 @@ Module Diagnostics_Show_DNS
         End With
 
         ' Help at slot 2, SyntaxID 7.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item(2)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item(2)
             .Index = 2
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            .PermanentBgColor = structures.globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 7
         End With
@@ -319,14 +319,14 @@ End Module
 Module Diagnostics_Show_DHCP
     Public Function InitializeNetshDiagnosticsShowDHCPData() As Form1.MyListviewItemsStruct
         ' Count = 3 matches array bound (2).
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Count = 3
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item = New Form1.MyListviewItemStruct(2) {}
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.IsEndOfBranch = True
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.CurrentlySelectedItem = -1
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.ParentName = "Netsh Diagnostics Show DHCP"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Count = 3
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item = New Form1.MyListviewItemStruct(2) {}
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.IsEndOfBranch = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.CurrentlySelectedItem = -1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.ParentName = "Netsh Diagnostics Show DHCP"
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(0)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(0)
             .Index = 0
             .NameText = "Adapter"
             .InputControlType = InputControlTypeEnum.TextBox
@@ -336,7 +336,7 @@ Module Diagnostics_Show_DHCP
         End With
 
         ' Display at slot 1 takes SyntaxID 6 because the adapter field holds 5.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(1)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(1)
             .Index = 1
             .NameText = "Display"
             .InputControlType = InputControlTypeEnum.ComboBox
@@ -352,12 +352,12 @@ Module Diagnostics_Show_DHCP
         End With
 
         ' Help at slot 2, SyntaxID 7.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(2)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(4).SubListviewItems.Item(2)
             .Index = 2
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            .PermanentBgColor = structures.globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 7
         End With
@@ -372,14 +372,14 @@ End Module
 Module Diagnostics_Show_IP
     Public Function InitializeNetshDiagnosticsShowIPData() As Form1.MyListviewItemsStruct
         ' Count = 3 matches array bound (2).
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Count = 3
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item = New Form1.MyListviewItemStruct(2) {}
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.IsEndOfBranch = True
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.CurrentlySelectedItem = -1
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.ParentName = "Netsh Diagnostics Show IP"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Count = 3
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item = New Form1.MyListviewItemStruct(2) {}
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.IsEndOfBranch = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.CurrentlySelectedItem = -1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.ParentName = "Netsh Diagnostics Show IP"
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(0)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(0)
             .Index = 0
             .NameText = "Adapter"
             .InputControlType = InputControlTypeEnum.TextBox
@@ -388,7 +388,7 @@ Module Diagnostics_Show_IP
             .SyntaxID = 5
         End With
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(1)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(1)
             .Index = 1
             .NameText = "Display"
             .InputControlType = InputControlTypeEnum.ComboBox
@@ -405,12 +405,12 @@ Module Diagnostics_Show_IP
 
         ' Help at slot 2, SyntaxID 7. Count, bound, Index and SyntaxID all follow the same
         ' three-slot order.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(2)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(2)
             .Index = 2
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            .PermanentBgColor = structures.globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 7
         End With

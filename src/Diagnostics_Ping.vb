@@ -18,41 +18,41 @@ Module Diagnostics_Ping_DHCP
         ' Count has to match the slots allocated below. New MyListviewItemStruct(1) {} takes
         ' an upper bound, not a length, so it gives slots 0 and 1, which is 2 entries. A third
         ' entry would need Count = 3 and an upper bound of 2.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2). _
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2). _
         SubListviewItems.Item(3). _
         SubListviewItems.Item(2).SubListviewItems.Count = 2
         ' NOTE: Always Add 1 to the Current Number of SubItems. In this Instance 1 + 1 = 2.
 
         '' IMPORTANT ------
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2). _
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2). _
         SubListviewItems.Item(3). _
         SubListviewItems.Item(2). _
         SubListviewItems.Item = New Form1.MyListviewItemStruct(1) {}
         ' NOTE:  Always Add 1 to the number of total sub Items(Including SubLevel Items that Must also be dimed). In this instance 1 + 1 = 2
 
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
         SubListviewItems.Item(2).SubListviewItems.ExtractDataOfSelectedItemOnly = False
         ' Neither entry below is given a SubListviewItems list of its own, so this node is
         ' flagged as the last level of the tree.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
         SubListviewItems.Item(2).SubListviewItems.IsEndOfBranch = True
 
 
         ' -1 lies outside the valid slot range 0 to 1, so the node starts with no entry
         ' selected.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
         SubListviewItems.Item(2).SubListviewItems.CurrentlySelectedItem = -1
         '  First Level SubItems of Command-String
         ' NOTE:  Listview Index Starts with zero(0)
 
-        NetCommandsVirtualListviewTrEE_.Item(7). _
+        NetCommandsVirtualListviewTree_.Item(7). _
         SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems.Item(2). _
         SubListviewItems.ParentName = "Netsh Diagnostics Ping DHCP"
 
 
         '///////////////////////// Level 0 SubItem (Listview Index 0) Data ///////////////////////
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
         SubListviewItems.Item(2).SubListviewItems.Item(0)
             ' Index repeats the array slot the entry sits in. Keep the two equal if entries
             ' are reordered or inserted.
@@ -69,7 +69,7 @@ Module Diagnostics_Ping_DHCP
 
 
         '///////////////////////// Level 0 (SecondLevel) SubItem (Listview Index 1) Data ///////////////////////
-        With NetCommandsVirtualListviewTrEE_.Item(7). _
+        With NetCommandsVirtualListviewTree_.Item(7). _
                     SubListviewItems.Item(2). _
         SubListviewItems.Item(3).SubListviewItems.Item(2). _
         SubListviewItems.Item(1)
@@ -81,7 +81,7 @@ Module Diagnostics_Ping_DHCP
             ' Double-clicking this entry runs it, which shows netsh's own help for the
             ' command.
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             ' Flagged as the help entry, in addition to its separate colour.
             .IsHelpItem = True
             .SyntaxID = SyntaxKeys.Switch_
@@ -103,40 +103,40 @@ Module Diagnostics_Ping_DNS
     ''' </summary>
     Public Function InitializeNetshDiagnosticsPingDNSData() As Form1.MyListviewItemsStruct
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2). _
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2). _
         SubListviewItems.Item(3). _
         SubListviewItems.Item(3).SubListviewItems.Count = 2
         ' NOTE: Always Add 1 to the Current Number of SubItems. In this Instance 1 + 1 = 2.
 
         '' IMPORTANT ------
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2). _
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2). _
         SubListviewItems.Item(3). _
         SubListviewItems.Item(3). _
         SubListviewItems.Item = New Form1.MyListviewItemStruct(1) {}
         ' NOTE:  Always Add 1 to the number of total sub Items(Including SubLevel Items that Must also be dimed). In this instance 1 + 1 = 2
 
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
             SubListviewItems.Item(3).SubListviewItems.ExtractDataOfSelectedItemOnly = False
         ' Neither entry gets a child list, so this is the last level of the branch.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
             SubListviewItems.Item(3).SubListviewItems.IsEndOfBranch = True
 
 
         ' -1 is outside slots 0 to 1, so nothing starts selected.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
         SubListviewItems.Item(3).SubListviewItems.CurrentlySelectedItem = -1
         '  First Level SubItems of Command-String
         ' NOTE:  Listview Index Starts with zero(0)
 
 
-        NetCommandsVirtualListviewTrEE_.Item(7). _
+        NetCommandsVirtualListviewTree_.Item(7). _
         SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems.Item(3). _
         SubListviewItems.ParentName = "Netsh Diagnostics Ping DNS"
 
 
         '///////////////////////// Level 0 SubItem (Listview Index 0) Data ///////////////////////
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
                   SubListviewItems.Item(3). _
         SubListviewItems.Item(0)
             ' Index matches the array slot and must be kept in step with it.
@@ -150,7 +150,7 @@ Module Diagnostics_Ping_DNS
 
 
         '///////////////////////// Level 0 (SecondLevel) SubItem (Listview Index 1) Data ///////////////////////
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
         SubListviewItems.Item(3). _
         SubListviewItems.Item(1)
             ' Help at slot 1, run on double-click with "/?".
@@ -158,7 +158,7 @@ Module Diagnostics_Ping_DNS
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = SyntaxKeys.Switch_
         End With
@@ -177,40 +177,40 @@ Module Diagnostics_Ping_Gateway
     ''' </summary>
     Public Function InitializeNetshDiagnosticsPingGatewayData() As Form1.MyListviewItemsStruct
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2). _
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2). _
         SubListviewItems.Item(3). _
         SubListviewItems.Item(4).SubListviewItems.Count = 2
         ' NOTE: Always Add 1 to the Current Number of SubItems. In this Instance 1 + 1 = 2.
 
         '' IMPORTANT ------
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2). _
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2). _
         SubListviewItems.Item(3). _
         SubListviewItems.Item(4). _
         SubListviewItems.Item = New Form1.MyListviewItemStruct(1) {}
         ' NOTE:  Always Add 1 to the number of total sub Items(Including SubLevel Items that Must also be dimed). In this instance 1 + 1 = 2
 
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
             SubListviewItems.Item(4).SubListviewItems.ExtractDataOfSelectedItemOnly = False
         ' Leaf node: the entries below have no child lists.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
             SubListviewItems.Item(4).SubListviewItems.IsEndOfBranch = True
 
 
         ' -1 is outside slots 0 to 1, so nothing starts selected.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
         SubListviewItems.Item(4).SubListviewItems.CurrentlySelectedItem = -1
         '  First Level SubItems of Command-String
         ' NOTE:  Listview Index Starts with zero(0)
 
 
-        NetCommandsVirtualListviewTrEE_.Item(7). _
+        NetCommandsVirtualListviewTree_.Item(7). _
         SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems.Item(4). _
         SubListviewItems.ParentName = "Netsh Diagnostics Ping Gateway"
 
 
         '///////////////////////// Level 0 SubItem (Listview Index 0) Data ///////////////////////
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
                   SubListviewItems.Item(4). _
         SubListviewItems.Item(0)
             ' Index matches the array slot and must be kept in step with it.
@@ -224,7 +224,7 @@ Module Diagnostics_Ping_Gateway
 
 
         '///////////////////////// Level 0 (SecondLevel) SubItem (Listview Index 1) Data ///////////////////////
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
         SubListviewItems.Item(4). _
         SubListviewItems.Item(1)
             ' Help at slot 1, run on double-click with "/?".
@@ -232,7 +232,7 @@ Module Diagnostics_Ping_Gateway
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = SyntaxKeys.Switch_
         End With
@@ -250,40 +250,40 @@ Module Diagnostics_Ping_Host
     ''' </summary>
     Public Function InitializeNetshDiagnosticsPingHostData() As Form1.MyListviewItemsStruct
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2). _
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2). _
         SubListviewItems.Item(3). _
         SubListviewItems.Item(0).SubListviewItems.Count = 2
         ' NOTE: Always Add 1 to the Current Number of SubItems. In this Instance 1 + 1 = 2.
 
         '' IMPORTANT ------
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2). _
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2). _
         SubListviewItems.Item(3). _
         SubListviewItems.Item(0). _
         SubListviewItems.Item = New Form1.MyListviewItemStruct(1) {}
         ' NOTE:  Always Add 1 to the number of total sub Items(Including SubLevel Items that Must also be dimed). In this instance 1 + 1 = 2
 
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
             SubListviewItems.Item(0).SubListviewItems.ExtractDataOfSelectedItemOnly = False
         ' Leaf node: the entries below have no child lists.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
             SubListviewItems.Item(0).SubListviewItems.IsEndOfBranch = True
 
 
         ' -1 is outside slots 0 to 1, so nothing starts selected.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
         SubListviewItems.Item(0).SubListviewItems.CurrentlySelectedItem = -1
         '  First Level SubItems of Command-String
         ' NOTE:  Listview Index Starts with zero(0)
 
 
-        NetCommandsVirtualListviewTrEE_.Item(7). _
+        NetCommandsVirtualListviewTree_.Item(7). _
         SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems.Item(0). _
         SubListviewItems.ParentName = "Netsh Diagnostics Ping Host"
 
 
         '///////////////////////// Level 0 SubItem (Listview Index 0) Data ///////////////////////
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
                   SubListviewItems.Item(0). _
         SubListviewItems.Item(0)
             ' Index matches the array slot and must be kept in step with it.
@@ -300,7 +300,7 @@ Module Diagnostics_Ping_Host
 
 
         '///////////////////////// Level 0 (SecondLevel) SubItem (Listview Index 1) Data ///////////////////////
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
         SubListviewItems.Item(0). _
         SubListviewItems.Item(1)
             ' Help at slot 1, run on double-click with "/?".
@@ -308,7 +308,7 @@ Module Diagnostics_Ping_Host
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = SyntaxKeys.Switch_
         End With
@@ -327,40 +327,40 @@ Module Diagnostics_Ping_IP
     ''' </summary>
     Public Function InitializeNetshDiagnosticsPingIPData() As Form1.MyListviewItemsStruct
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2). _
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2). _
         SubListviewItems.Item(3). _
         SubListviewItems.Item(6).SubListviewItems.Count = 2
         ' NOTE: Always Add 1 to the Current Number of SubItems. In this Instance 1 + 1 = 2.
 
         '' IMPORTANT ------
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2). _
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2). _
         SubListviewItems.Item(3). _
         SubListviewItems.Item(6). _
         SubListviewItems.Item = New Form1.MyListviewItemStruct(1) {}
         ' NOTE:  Always Add 1 to the number of total sub Items(Including SubLevel Items that Must also be dimed). In this instance 1 + 1 = 2
 
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
             SubListviewItems.Item(6).SubListviewItems.ExtractDataOfSelectedItemOnly = False
         ' Leaf node: the entries below have no child lists.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
             SubListviewItems.Item(6).SubListviewItems.IsEndOfBranch = True
 
 
         ' -1 is outside slots 0 to 1, so nothing starts selected.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
         SubListviewItems.Item(6).SubListviewItems.CurrentlySelectedItem = -1
         '  First Level SubItems of Command-String
         ' NOTE:  Listview Index Starts with zero(0)
 
 
-        NetCommandsVirtualListviewTrEE_.Item(7). _
+        NetCommandsVirtualListviewTree_.Item(7). _
         SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems.Item(6). _
         SubListviewItems.ParentName = "Netsh Diagnostics Ping IP"
 
 
         '///////////////////////// Level 0 SubItem (Listview Index 0) Data ///////////////////////
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
                   SubListviewItems.Item(6). _
         SubListviewItems.Item(0)
             ' Index matches the array slot and must be kept in step with it.
@@ -374,7 +374,7 @@ Module Diagnostics_Ping_IP
 
 
         '///////////////////////// Level 0 (SecondLevel) SubItem (Listview Index 1) Data ///////////////////////
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
         SubListviewItems.Item(6). _
         SubListviewItems.Item(1)
             ' Help at slot 1, run on double-click with "/?".
@@ -382,7 +382,7 @@ Module Diagnostics_Ping_IP
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = SyntaxKeys.Switch_
         End With
@@ -400,40 +400,40 @@ Module Diagnostics_Ping_IPHost
     ''' </summary>
     Public Function InitializeNetshDiagnosticsPingIPHostData() As Form1.MyListviewItemsStruct
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2). _
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2). _
         SubListviewItems.Item(3). _
         SubListviewItems.Item(7).SubListviewItems.Count = 2
         ' NOTE: Always Add 1 to the Current Number of SubItems. In this Instance 1 + 1 = 2.
 
         '' IMPORTANT ------
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2). _
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2). _
         SubListviewItems.Item(3). _
         SubListviewItems.Item(7). _
         SubListviewItems.Item = New Form1.MyListviewItemStruct(1) {}
         ' NOTE:  Always Add 1 to the number of total sub Items(Including SubLevel Items that Must also be dimed). In this instance 1 + 1 = 2
 
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
             SubListviewItems.Item(7).SubListviewItems.ExtractDataOfSelectedItemOnly = False
         ' Leaf node: the entries below have no child lists.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
             SubListviewItems.Item(7).SubListviewItems.IsEndOfBranch = True
 
 
         ' -1 is outside slots 0 to 1, so nothing starts selected.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
         SubListviewItems.Item(7).SubListviewItems.CurrentlySelectedItem = -1
         '  First Level SubItems of Command-String
         ' NOTE:  Listview Index Starts with zero(0)
 
 
-        NetCommandsVirtualListviewTrEE_.Item(7). _
+        NetCommandsVirtualListviewTree_.Item(7). _
         SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems.Item(7). _
         SubListviewItems.ParentName = "Netsh Diagnostics Ping IPHost"
 
 
         '///////////////////////// Level 0 SubItem (Listview Index 0) Data ///////////////////////
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
                   SubListviewItems.Item(7). _
         SubListviewItems.Item(0)
             ' Index matches the array slot and must be kept in step with it.
@@ -447,7 +447,7 @@ Module Diagnostics_Ping_IPHost
 
 
         '///////////////////////// Level 0 (SecondLevel) SubItem (Listview Index 1) Data ///////////////////////
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
         SubListviewItems.Item(7). _
         SubListviewItems.Item(1)
             ' Help at slot 1, run on double-click with "/?".
@@ -455,7 +455,7 @@ Module Diagnostics_Ping_IPHost
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = SyntaxKeys.Switch_
         End With
@@ -474,40 +474,40 @@ Module Diagnostics_Ping_Wins
     ''' </summary>
     Public Function InitializeNetshDiagnosticsPingWinsData() As Form1.MyListviewItemsStruct
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2). _
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2). _
         SubListviewItems.Item(3). _
         SubListviewItems.Item(11).SubListviewItems.Count = 2
         ' NOTE: Always Add 1 to the Current Number of SubItems. In this Instance 1 + 1 = 2.
 
         '' IMPORTANT ------
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2). _
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2). _
         SubListviewItems.Item(3). _
         SubListviewItems.Item(11). _
         SubListviewItems.Item = New Form1.MyListviewItemStruct(1) {}
         ' NOTE:  Always Add 1 to the number of total sub Items(Including SubLevel Items that Must also be dimed). In this instance 1 + 1 = 2
 
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
             SubListviewItems.Item(11).SubListviewItems.ExtractDataOfSelectedItemOnly = False
         ' Leaf node: the entries below have no child lists.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
             SubListviewItems.Item(11).SubListviewItems.IsEndOfBranch = True
 
 
         ' -1 is outside slots 0 to 1, so nothing starts selected.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
         SubListviewItems.Item(11).SubListviewItems.CurrentlySelectedItem = -1
         '  First Level SubItems of Command-String
         ' NOTE:  Listview Index Starts with zero(0)
 
 
-        NetCommandsVirtualListviewTrEE_.Item(7). _
+        NetCommandsVirtualListviewTree_.Item(7). _
         SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems.Item(11). _
         SubListviewItems.ParentName = "Netsh Diagnostics Ping Wins"
 
 
         '///////////////////////// Level 0 SubItem (Listview Index 0) Data ///////////////////////
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
                   SubListviewItems.Item(11). _
         SubListviewItems.Item(0)
             ' Index matches the array slot and must be kept in step with it.
@@ -522,7 +522,7 @@ Module Diagnostics_Ping_Wins
 
 
         '///////////////////////// Level 0 (SecondLevel) SubItem (Listview Index 1) Data ///////////////////////
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3). _
         SubListviewItems.Item(11). _
         SubListviewItems.Item(1)
             ' Help at slot 1, run on double-click with "/?".
@@ -530,7 +530,7 @@ Module Diagnostics_Ping_Wins
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = SyntaxKeys.Switch_
         End With

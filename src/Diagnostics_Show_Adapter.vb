@@ -11,18 +11,18 @@ Module Diagnostics_Show_Adapter
     ''' </summary>
     Function InitializeNetshDiagnosticsShowAdapterData() As MyListviewItemsStruct
         'indices need to be based on zero;
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Count = 3
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Count = 3
         ' Upper bound 2 gives 3 slots, which matches Count above. Without Preserve, this ReDim
         ' also drops any entries already here.
-        ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(2)
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.IsEndOfBranch = True
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.CurrentlySelectedItem = -1
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.ParentName = "Netsh Diagnostics Show Adapter"
+        ReDim NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(2)
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.IsEndOfBranch = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.CurrentlySelectedItem = -1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.ParentName = "Netsh Diagnostics Show Adapter"
 
         ' SyntaxID runs 5, 6, 7 in item order here, and Help keeps the highest number. Index
         ' repeats the slot number.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(0)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(0)
             .Index = 0
             .NameText = "Adapter"
             .InputControlType = 1
@@ -32,7 +32,7 @@ Module Diagnostics_Show_Adapter
         End With
 
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(1)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(1)
             .Index = 1
             .NameText = "Display"
             .InputControlType = 4
@@ -51,12 +51,12 @@ Module Diagnostics_Show_Adapter
 
         ' Help stays in the last slot and uses the help background colour, not the group colour
         ' the fields share.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(2)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(2)
             .Index = 2
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 7
         End With

@@ -5,15 +5,15 @@ Module Diagnostics_Show_OS
     ''' </summary>
     Function InitializeNetshDiagnosticsShowOSData() As Form1.MyListviewItemsStruct
         ' For Netsh Diagnostics Show OS
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(12).SubListviewItems.Count = 2
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(12).SubListviewItems.Count = 2
         ' Count must be set first, because this ReDim takes Count - 1 as its upper bound. Count 2
         ' gives slots 0 and 1. Without Preserve, any earlier entries are dropped.
-        ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(12).SubListviewItems.Item(NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(12).SubListviewItems.Count - 1)
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(12).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(12).SubListviewItems.IsEndOfBranch = True
+        ReDim NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(12).SubListviewItems.Item(NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(12).SubListviewItems.Count - 1)
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(12).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(12).SubListviewItems.IsEndOfBranch = True
         ' -1 is outside the valid slots 0 to 1, so no entry starts as selected.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(12).SubListviewItems.CurrentlySelectedItem = -1
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(12).SubListviewItems.ParentName = "Netsh Diagnostics Show OS"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(12).SubListviewItems.CurrentlySelectedItem = -1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(12).SubListviewItems.ParentName = "Netsh Diagnostics Show OS"
         Dim lvis As Form1.MyListviewItemsStruct
         ' Display
         Dim lvi1 As New Form1.MyListviewItemStruct
@@ -35,7 +35,7 @@ Module Diagnostics_Show_OS
             ' SyntaxID runs in entry order here: 5 for Display, 6 for Help.
             .SyntaxID = 5
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(12).SubListviewItems.Item(0) = lvi1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(12).SubListviewItems.Item(0) = lvi1
         ' Help
         Dim lvi2 As New Form1.MyListviewItemStruct
         With lvi2
@@ -44,11 +44,11 @@ Module Diagnostics_Show_OS
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 6
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(12).SubListviewItems.Item(1) = lvi2
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(12).SubListviewItems.Item(1) = lvi2
         Return lvis
     End Function
 End Module

@@ -5,15 +5,15 @@ Module Diagnostics_Show_Version
     ''' </summary>
     Function InitializeNetshDiagnosticsShowVersionData() As Form1.MyListviewItemsStruct
         ' For Netsh Diagnostics Show Version
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(14).SubListviewItems.Count = 2
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(14).SubListviewItems.Count = 2
         ' This relies on Count being set just before. The bound Count - 1 = 1 gives slots 0 and 1.
         ' Without Preserve, any earlier entries are dropped.
-        ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(14).SubListviewItems.Item(NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(14).SubListviewItems.Count - 1)
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(14).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(14).SubListviewItems.IsEndOfBranch = True
+        ReDim NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(14).SubListviewItems.Item(NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(14).SubListviewItems.Count - 1)
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(14).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(14).SubListviewItems.IsEndOfBranch = True
         ' -1 is outside slots 0 to 1, so no entry starts selected.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(14).SubListviewItems.CurrentlySelectedItem = -1
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(14).SubListviewItems.ParentName = "Netsh Diagnostics Show Version"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(14).SubListviewItems.CurrentlySelectedItem = -1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(14).SubListviewItems.ParentName = "Netsh Diagnostics Show Version"
         Dim lvis As Form1.MyListviewItemsStruct
         ' Display
         Dim lvi1 As New Form1.MyListviewItemStruct
@@ -34,7 +34,7 @@ Module Diagnostics_Show_Version
             ' SyntaxID runs in entry order: 5 here, 6 for Help.
             .SyntaxID = 5
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(14).SubListviewItems.Item(0) = lvi1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(14).SubListviewItems.Item(0) = lvi1
         ' Help
         Dim lvi2 As New Form1.MyListviewItemStruct
         With lvi2
@@ -43,11 +43,11 @@ Module Diagnostics_Show_Version
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 6
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(14).SubListviewItems.Item(1) = lvi2
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(14).SubListviewItems.Item(1) = lvi2
         Return lvis
     End Function
 End Module

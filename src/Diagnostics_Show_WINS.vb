@@ -5,15 +5,15 @@ Module Diagnostics_Show_WINS
     ''' </summary>
     Function InitializeNetshDiagnosticsShowWINSData() As Form1.MyListviewItemsStruct
         ' For Netsh Diagnostics Show WINS
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(15).SubListviewItems.Count = 3
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(15).SubListviewItems.Count = 3
         ' Count 3 must be set before this line. The ReDim bound is Count - 1 = 2, giving slots 0
         ' to 2, and earlier entries are dropped.
-        ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(15).SubListviewItems.Item(NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(15).SubListviewItems.Count - 1)
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(15).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(15).SubListviewItems.IsEndOfBranch = True
+        ReDim NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(15).SubListviewItems.Item(NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(15).SubListviewItems.Count - 1)
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(15).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(15).SubListviewItems.IsEndOfBranch = True
         ' -1 lies outside slots 0 to 2, so nothing starts selected.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(15).SubListviewItems.CurrentlySelectedItem = -1
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(15).SubListviewItems.ParentName = "Netsh Diagnostics Show WINS"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(15).SubListviewItems.CurrentlySelectedItem = -1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(15).SubListviewItems.ParentName = "Netsh Diagnostics Show WINS"
         Dim lvis As Form1.MyListviewItemsStruct
 
         ' Adapter
@@ -29,7 +29,7 @@ Module Diagnostics_Show_WINS
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 5
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(15).SubListviewItems.Item(0) = lvi0
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(15).SubListviewItems.Item(0) = lvi0
 
         ' Display
         Dim lvi1 As New Form1.MyListviewItemStruct
@@ -51,7 +51,7 @@ Module Diagnostics_Show_WINS
             ' in the commands without Adapter.
             .SyntaxID = 6
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(15).SubListviewItems.Item(1) = lvi1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(15).SubListviewItems.Item(1) = lvi1
         ' Help
         Dim lvi2 As New Form1.MyListviewItemStruct
         With lvi2
@@ -59,11 +59,11 @@ Module Diagnostics_Show_WINS
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 7
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(15).SubListviewItems.Item(2) = lvi2
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(15).SubListviewItems.Item(2) = lvi2
         Return lvis
     End Function
 End Module

@@ -2,9 +2,9 @@ Friend Module DiskManagement
     ''' <summary>
     ''' Shared top-level list of the disk-management commands. The function below fills it in place.
     ''' </summary>
-    Public DiskMgmtVirtualListviewTrEE_ As New Form1.MyListviewItemsStruct
-    Public Function InitializeDiskMgmtVirtualListviewTrEE_Items() As Form1.MyListviewItemsStruct
-        With DiskMgmtVirtualListviewTrEE_
+    Public DiskMgmtVirtualListviewTree_ As New Form1.MyListviewItemsStruct
+    Public Function InitializeDiskMgmtVirtualListviewTree_Items() As Form1.MyListviewItemsStruct
+        With DiskMgmtVirtualListviewTree_
             ' ReDim comes before Count here, and both must describe eight items, slots 0 to 7.
             ReDim .Item(7) '0;1;2;3;4;5;6;7 = 8 items
             .Count = 8

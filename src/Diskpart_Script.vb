@@ -49,7 +49,7 @@ Module Diskpart_Script
         myTmpListviewItem.NameText = "Help"
         myTmpListviewItem.Switch = "/?"
         myTmpListviewItem.ExecuteOnDBLClick = True
-        myTmpListviewItem.PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+        myTmpListviewItem.PermanentBgColor = structures.globalHelpItemBackgroundColor_
         myTmpListviewItem.IsHelpItem = True
         myTmpListviewItem.SyntaxID = 6
         myTmpListviewItems.Item(2) = myTmpListviewItem

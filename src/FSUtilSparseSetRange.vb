@@ -55,7 +55,7 @@ Module FSUtilSparseSetRange
         ItemHelp.NameText = "Help"
         ItemHelp.Switch = "/?"
         ItemHelp.ExecuteOnDBLClick = True
-        ItemHelp.PermanentBgColor = globalHelpItemBackgroundColoR_
+        ItemHelp.PermanentBgColor = globalHelpItemBackgroundColor_
         ItemHelp.IsHelpItem = True
         ItemHelp.SyntaxID = 7
         MyListviewItems.Item(3) = ItemHelp

@@ -107,7 +107,7 @@ Module FSUtil_Behavior_Set
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+                .PermanentBgColor = structures.globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 ' Help is last, with SyntaxID 10.
                 .SyntaxID = 10

@@ -32,7 +32,7 @@ Module FSUtil_Dirty_Query
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+                .PermanentBgColor = structures.globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 5
             End With

@@ -60,7 +60,7 @@ Module FSUtil_USN_CreateJournal
         ItemHelp.NameText = "Help"
         ItemHelp.Switch = "/?"
         ItemHelp.ExecuteOnDBLClick = True
-        ItemHelp.PermanentBgColor = globalHelpItemBackgroundColoR_
+        ItemHelp.PermanentBgColor = globalHelpItemBackgroundColor_
         ItemHelp.IsHelpItem = True
         ItemHelp.SyntaxID = 7
         MyListviewItems.Item(3) = ItemHelp

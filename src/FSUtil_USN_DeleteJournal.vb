@@ -52,7 +52,7 @@ Module FSUtil_USN_DeleteJournal
         ItemHelp.NameText = "Help"
         ItemHelp.Switch = "/?"
         ItemHelp.ExecuteOnDBLClick = True
-        ItemHelp.PermanentBgColor = globalHelpItemBackgroundColoR_
+        ItemHelp.PermanentBgColor = globalHelpItemBackgroundColor_
         ItemHelp.IsHelpItem = True
         ItemHelp.SyntaxID = 6
         MyListviewItems.Item(2) = ItemHelp

@@ -65,7 +65,7 @@ Module FSUtil_USN_EnumerateData
         ItemHelp.NameText = "Help"
         ItemHelp.Switch = "/?"
         ItemHelp.ExecuteOnDBLClick = True
-        ItemHelp.PermanentBgColor = globalHelpItemBackgroundColoR_
+        ItemHelp.PermanentBgColor = globalHelpItemBackgroundColor_
         ItemHelp.IsHelpItem = True
         ' Help ends the SyntaxID run at 8, one past the last parameter.
         ItemHelp.SyntaxID = 8

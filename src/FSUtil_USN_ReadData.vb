@@ -33,7 +33,7 @@ Module FSUtil_USN_ReadData
         ItemHelp.NameText = "Help"
         ItemHelp.Switch = "/?"
         ItemHelp.ExecuteOnDBLClick = True
-        ItemHelp.PermanentBgColor = globalHelpItemBackgroundColoR_
+        ItemHelp.PermanentBgColor = globalHelpItemBackgroundColor_
         ItemHelp.IsHelpItem = True
         ' Help takes SyntaxID 5, one past the file name.
         ItemHelp.SyntaxID = 5

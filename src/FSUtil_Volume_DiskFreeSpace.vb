@@ -33,7 +33,7 @@ Module FSUtil_Volume_DiskFreeSpace
         ItemHelp.NameText = "Help"
         ItemHelp.Switch = "/?"
         ItemHelp.ExecuteOnDBLClick = True
-        ItemHelp.PermanentBgColor = globalHelpItemBackgroundColoR_
+        ItemHelp.PermanentBgColor = globalHelpItemBackgroundColor_
         ItemHelp.IsHelpItem = True
         ' Help takes the next SyntaxID after the path, here 5.
         ItemHelp.SyntaxID = 5

@@ -6,7 +6,7 @@ Imports CommandXpress.Form1
 ''' that path must follow any reordering in PortProxy.
 ''' </summary>
 Module PortProxy_Set
-#Region "Initialization of Helper Data to be put in NetCommandsVirtualListviewTrEE_"
+#Region "Initialization of Helper Data to be put in NetCommandsVirtualListviewTree_"
     ''' <summary>
     ''' presets the helper data for "Netsh Interface PortProxy Set"
     ''' </summary>
@@ -17,7 +17,7 @@ Module PortProxy_Set
         'Netsh Interface PortProxy Set v4tov6 >> <v4tov6>
         'Netsh Interface PortProxy Set v6tov4 >> <v6tov4>
         'Netsh Interface PortProxy Set v6tov6 >> <v6tov6>
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(4)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(4)
             ' ReDim takes the upper bound, so 3 gives four slots, 0 to 3, and Count below must
             ' stay equal to it. Without Preserve it drops whatever this list held before.
             ReDim .SubListviewItems.Item(3)
@@ -67,7 +67,7 @@ End Module
 ''' </summary>
 Module PortProxy_Show
 
-#Region "Initialization of Helper Data to be put in NetCommandsVirtualListviewTrEE_"
+#Region "Initialization of Helper Data to be put in NetCommandsVirtualListviewTree_"
     ''' <summary>
     ''' presets the helper data for "Netsh Interface PortProxy Show"
     ''' </summary>
@@ -80,7 +80,7 @@ Module PortProxy_Show
         'Netsh Interface PortProxy Show v6tov4 >> <v6tov4>
         'Netsh Interface PortProxy Show v6tov6 >> <v6tov6>
         '<PortProxyShow>
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(5)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(5)
             ' Upper bound 4 gives five slots, All plus the four protocol pairs, matching Count 5.
             ReDim .SubListviewItems.Item(4)
             .SubListviewItems.Count = 5
@@ -136,7 +136,7 @@ End Module
 ''' </summary>
 Module PortProxy
 
-#Region "Initialization of Helper Data to be put in NetCommandsVirtualListviewTrEE_"
+#Region "Initialization of Helper Data to be put in NetCommandsVirtualListviewTree_"
     ''' <summary>
     ''' presets the helper data for "Netsh Interface PortProxy"
     ''' </summary>
@@ -148,7 +148,7 @@ Module PortProxy
         'Netsh Interface PortProxy Reset >> <PortProxyReset>
         'Netsh Interface PortProxy Set >> <PortProxySet>
         'Netsh Interface PortProxy Show >> <PortProxyShow>
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems
             ' This ReDim resets all six entries, so it must come before the Set and Show
             ' initializers, which write below Item(4) and Item(5) through the same path; run
             ' earlier, their entries would be wiped.

@@ -11,11 +11,11 @@ Partial Public Class Form1
         'Verify that there are items selected
         If CommandsListView5.SelectedItems.Count > 0 Then
             'Store the index of the selected item
-            globalCommandsListviewCurrentlySelecteD_(5) = CommandsListView5.SelectedItems(0).Index
+            globalCommandsListviewCurrentlySelected_(5) = CommandsListView5.SelectedItems(0).Index
             'Store the index of the currently selected item
-            currentMyListviewItemTreE_(globalCurrentMyListviewTreeIndeX_).Item(globalCommandsListviewCurrentlySelecteD_(1)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(2)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(3)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(4)).SubListviewItems.CurrentlySelectedItem = globalCommandsListviewCurrentlySelecteD_(5)
+            currentMyListviewItemTree_(globalCurrentMyListviewTreeIndex_).Item(globalCommandsListviewCurrentlySelected_(1)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(2)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(3)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(4)).SubListviewItems.CurrentlySelectedItem = globalCommandsListviewCurrentlySelected_(5)
             'Assign the item selected subitem branch to the currently selected item's subitems
-            globalCurrentMyListviewItemsBrancH_ = currentMyListviewItemTreE_(globalCurrentMyListviewTreeIndeX_).Item(globalCommandsListviewCurrentlySelecteD_(1)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(2)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(3)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(4)).SubListviewItems
+            globalCurrentMyListviewItemsBranch_ = currentMyListviewItemTree_(globalCurrentMyListviewTreeIndex_).Item(globalCommandsListviewCurrentlySelected_(1)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(2)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(3)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(4)).SubListviewItems
             'Process the next commands listview
             ProcessCommandsListviews(5)
         End If
@@ -26,11 +26,11 @@ Partial Public Class Form1
         'Verify that there are items selected
         If CommandsListView6.SelectedItems.Count > 0 Then
             'Store the index of the selected item
-            globalCommandsListviewCurrentlySelecteD_(6) = CommandsListView6.SelectedItems(0).Index
+            globalCommandsListviewCurrentlySelected_(6) = CommandsListView6.SelectedItems(0).Index
             'Assign the item selected subitem branch to the currently selected item's subitems
-            globalCurrentMyListviewItemsBrancH_ = currentMyListviewItemTreE_(globalCurrentMyListviewTreeIndeX_).Item(globalCommandsListviewCurrentlySelecteD_(1)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(2)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(3)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(4)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(5)).SubListviewItems
+            globalCurrentMyListviewItemsBranch_ = currentMyListviewItemTree_(globalCurrentMyListviewTreeIndex_).Item(globalCommandsListviewCurrentlySelected_(1)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(2)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(3)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(4)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(5)).SubListviewItems
             'Store the index of the currently selected item
-            currentMyListviewItemTreE_(globalCurrentMyListviewTreeIndeX_).Item(globalCommandsListviewCurrentlySelecteD_(1)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(2)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(3)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(4)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(5)).SubListviewItems.CurrentlySelectedItem = globalCommandsListviewCurrentlySelecteD_(6)
+            currentMyListviewItemTree_(globalCurrentMyListviewTreeIndex_).Item(globalCommandsListviewCurrentlySelected_(1)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(2)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(3)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(4)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(5)).SubListviewItems.CurrentlySelectedItem = globalCommandsListviewCurrentlySelected_(6)
             'Process the next commands listview
             ProcessCommandsListviews(6)
         End If
@@ -39,28 +39,28 @@ Partial Public Class Form1
     'Lengthen the LastCommandsListView and build the command string, then restore the previous selection
     Public Function ExecuteHelp() As Integer
         'Lengthen the LastCommandsListView and build command string by setting flags to true before calling ProcessLastCommandsListview
-        globalBuildCommandStrinG_ = True
+        globalBuildCommandString_ = True
         'Trying to run the execution code multiple times will give wrong results
         'This flag will force ProcessLastCommandsListview to run multiple times (for each command item) ONLY ONCE (once per command)
-        globalCallFromexEcuteHelP_ = True
+        globalCallFromExecuteHelp_ = True
         ' The help flag stays True only for this call and is cleared right after, so later builds
         ' do not repeat the help execution.
         ProcessLastCommandsListView(False, False, False, False, True)
         'once we execute everything for the command reset so that we don't execute it any other time
-        globalCallFromexEcuteHelP_ = False
+        globalCallFromExecuteHelp_ = False
         'Put the focus back on the list item that was previously selected before this one
-        If globalCommandsListviewPreviouslySelecteD_(7) >= 0 Then
+        If globalCommandsListviewPreviouslySelected_(7) >= 0 Then
             ' Setting Selected raises LastCommandsListView_SelectedIndexChanged, which stores the
             ' selection and runs ProcessLastCommandsListView itself. The explicit call below then
             ' runs on top of that one.
-            LastCommandsListView.Items.Item(globalCommandsListviewPreviouslySelecteD_(7)).Selected = True
+            LastCommandsListView.Items.Item(globalCommandsListviewPreviouslySelected_(7)).Selected = True
         Else
             ' With no earlier selection (-1), the first item is selected instead. This needs the
             ' listview to hold at least one item.
             LastCommandsListView.Items.Item(0).Selected = True
         End If
         'Call ProcessLastCommandsListView to shorten the LastCommandsListView and rebuild the command string
-        globalBuildCommandStrinG_ = True
+        globalBuildCommandString_ = True
         ' The build flag is set again before this second pass, which restores the normal view and
         ' rebuilds the command string.
         ProcessLastCommandsListView(False, False, False, False, False)
@@ -68,12 +68,12 @@ Partial Public Class Form1
     'This event is fired when an item is selected from the LastCommandsListView
     'Manually handle Help by executing the help when the particular "| Help" MyListviewItem is selected
     Private Sub LastCommandsListView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LastCommandsListView.Click
-        If globalEnableExecutionTracinG_ Then
+        If globalEnableExecutionTracing_ Then
             ' When tracing is on, the handler name is appended to the trace box.
             ExecutionTracingTextBox.Text &= " LastCommandsListView_Click" & vbNewLine
         End If
         'Ensure that an item is selected and check if the Help item was selected.  If so, execute it.
-        If globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem <> -1 AndAlso globalCurrentMyListviewItemsBrancH_.Item(globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).NameText = "Help" Then
+        If globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem <> -1 AndAlso globalCurrentMyListviewItemsBranch_.Item(globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem).NameText = "Help" Then
             'Execute Help
             ExecuteHelp()
         End If
@@ -85,22 +85,22 @@ Partial Public Class Form1
     'This event is fired when an item is checked or unchecked in LastCommandsListView
     'Update the checked state of the current item in the current listview items branch
     Private Sub LastCommandsListView_ItemChecked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ItemCheckedEventArgs) Handles LastCommandsListView.ItemChecked
-        If globalEnableExecutionTracinG_ Then
+        If globalEnableExecutionTracing_ Then
             ExecutionTracingTextBox.Text &= " LastCommandsListView_ItemChecked" & vbNewLine
         End If
         'Store the index of the modified item
-        globalLastListviewModifiedItemIndeX_ = LastCommandsListView.Items(e.Item.Index).Index
+        globalLastListviewModifiedItemIndex_ = LastCommandsListView.Items(e.Item.Index).Index
         'If globalCallFromExposeAndPopulateNextListview_ is true don't run this subroutine
-        'If globalCallFromResetListVieW_ is true don't run this subroutine
-        If globalCallFromExposeAndPopulateNextListvieW_ = False And globalCallFromResetListVieW_ = False And globalCallFromLastCommandsListViewItemChecked_ = False Then
+        'If globalCallFromResetListView_ is true don't run this subroutine
+        If globalCallFromExposeAndPopulateNextListview_ = False And globalCallFromResetListView_ = False And globalCallFromLastCommandsListViewItemChecked_ = False Then
             'Check the item if the "e.Item.Checked" is True
             If e.Item.Checked = True Then
                 'Check the "InputCheckBox" control if True
-                If (globalCurrentMyListviewItemsBrancH_.Item(e.Item.Index).InputControlType = 2) Or (globalCurrentMyListviewItemsBrancH_.Item(e.Item.Index).InputControlType = 6) Then
-                    'Check the corresponding item in the "currentMyListviewItemTreE_"
-                    globalCurrentMyListviewItemsBrancH_.Item(e.Item.Index).IsChecked = True
+                If (globalCurrentMyListviewItemsBranch_.Item(e.Item.Index).InputControlType = 2) Or (globalCurrentMyListviewItemsBranch_.Item(e.Item.Index).InputControlType = 6) Then
+                    'Check the corresponding item in the "currentMyListviewItemTree_"
+                    globalCurrentMyListviewItemsBranch_.Item(e.Item.Index).IsChecked = True
                     'Check the InputCheckBox if the item checked is the selected item in the LastCommandsListView
-                    If (LastCommandsListView.SelectedItems.Count > 0 AndAlso globalLastListviewModifiedItemIndeX_ = LastCommandsListView.SelectedItems(0).Index) Then
+                    If (LastCommandsListView.SelectedItems.Count > 0 AndAlso globalLastListviewModifiedItemIndex_ = LastCommandsListView.SelectedItems(0).Index) Then
                         'Set the global variable to True to avoid double processing of the LastCommandsListView
                         globalCallFromLastCommandsListViewItemChecked_ = True
                         'Set the InputCheckBox control to checked if the item being checked in the listview is the one currently selected in the listview
@@ -110,31 +110,31 @@ Partial Public Class Form1
                     End If
                 End If
                 'Check the item in the current listview items branch
-                globalCurrentMyListviewItemsBrancH_.Item(e.Item.Index).IsCheckedInListview = True
+                globalCurrentMyListviewItemsBranch_.Item(e.Item.Index).IsCheckedInListview = True
                 'Process exclusivity of list items on next build process
-                globalProcessItemsExclusivitY_ = True
+                globalProcessItemsExclusivity_ = True
                 'Handle the exclusive item colors on the next build process
-                globalProcessItemsColorS_ = True
+                globalProcessItemsColors_ = True
                 'rebuild the command string unless we are executing a multi input change which triggers this index changed event
                 'In a multi input change we set the globals ourself and don't want to rebuild the string yet.
-                If globalCallFromMultiInputTextChangeD_ = False Then
+                If globalCallFromMultiInputTextChanged_ = False Then
                     ' This only requests the rebuild. The build itself happens in the
                     ' ProcessLastCommandsListView call at the end of this handler.
-                    globalBuildCommandStrinG_ = True
+                    globalBuildCommandString_ = True
                 End If
                 'If the item is not Checked
             Else
                 ' Only non-read-only items may be unchecked. The Else branch puts the check mark
                 ' back.
-                If globalCurrentMyListviewItemsBrancH_.Item(e.Item.Index).IsReadOnly = False Then
+                If globalCurrentMyListviewItemsBranch_.Item(e.Item.Index).IsReadOnly = False Then
                     ' Types 2 and 6 are the types that carry a checkbox, as ClearSelected_Click
                     ' shows. Only for these is the item's IsChecked value and the InputCheckBox
                     ' kept in step.
-                    If (globalCurrentMyListviewItemsBrancH_.Item(e.Item.Index).InputControlType = 2) Or (globalCurrentMyListviewItemsBrancH_.Item(e.Item.Index).InputControlType = 6) Then
+                    If (globalCurrentMyListviewItemsBranch_.Item(e.Item.Index).InputControlType = 2) Or (globalCurrentMyListviewItemsBranch_.Item(e.Item.Index).InputControlType = 6) Then
                         'Uncheck the corresponding item in the current listview items branch
-                        globalCurrentMyListviewItemsBrancH_.Item(e.Item.Index).IsChecked = False
+                        globalCurrentMyListviewItemsBranch_.Item(e.Item.Index).IsChecked = False
                         'Uncheck the InputCheckBox if the item currently selected in the LastCommandsListView is the one unchecked
-                        If (LastCommandsListView.SelectedItems.Count > 0 AndAlso globalLastListviewModifiedItemIndeX_ = LastCommandsListView.SelectedItems(0).Index) Then
+                        If (LastCommandsListView.SelectedItems.Count > 0 AndAlso globalLastListviewModifiedItemIndex_ = LastCommandsListView.SelectedItems(0).Index) Then
                             'Set the global variable to True to avoid double processing of the LastCommandsListView
                             globalCallFromLastCommandsListViewItemChecked_ = True
                             'Set the InputCheckBox control to unchecked if the item being unchecked in the listview is the one currently selected in the listview
@@ -143,16 +143,16 @@ Partial Public Class Form1
                             globalCallFromLastCommandsListViewItemChecked_ = False
                         End If
                     End If
-                    'Uncheck the corresponding item in the currentMyListviewItemTreE_
-                    globalCurrentMyListviewItemsBrancH_.Item(e.Item.Index).IsCheckedInListview = False
+                    'Uncheck the corresponding item in the currentMyListviewItemTree_
+                    globalCurrentMyListviewItemsBranch_.Item(e.Item.Index).IsCheckedInListview = False
                     'Remove the exclusive highlighting of items with the next build
-                    globalProcessItemsColorS_ = True
+                    globalProcessItemsColors_ = True
                     'rebuild the command string unless we are executing a multi input change which triggers this index changed event
                     'In a multi input change we set the globals ourself and don't want to rebuild the string yet.
-                    If globalCallFromMultiInputTextChangeD_ = False Then
+                    If globalCallFromMultiInputTextChanged_ = False Then
                         ' As above, this only requests the rebuild for the call at the end of the
                         ' handler.
-                        globalBuildCommandStrinG_ = True
+                        globalBuildCommandString_ = True
                     End If
                 Else
                     'Don't let read only item be unchecked.
@@ -179,7 +179,7 @@ Partial Public Class Form1
     'Manually handle Help by executing the help when the particular "| Help" MyListviewItem is selected
     Private Sub LastCommandsListView_ItemDrag(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ItemDragEventArgs) Handles LastCommandsListView.ItemDrag
         'Ensure that an item is selected and check if the Help item was selected.  If so, execute it.
-        If globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem <> -1 AndAlso globalCurrentMyListviewItemsBrancH_.Item(globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).NameText = "Help" Then
+        If globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem <> -1 AndAlso globalCurrentMyListviewItemsBranch_.Item(globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem).NameText = "Help" Then
             'Execute Help
             ExecuteHelp()
         End If
@@ -207,13 +207,13 @@ Partial Public Class Form1
     'are synchronized.  This is partially handled by "PassFocus" but can also be handled by the code in this event
     'when calling from procedure "ExposeAndPopulateNextListview" (since the calls from this event procedure are "focus" free.
     Private Sub LastCommandsListView_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LastCommandsListView.SelectedIndexChanged
-        If globalEnableExecutionTracinG_ Then
+        If globalEnableExecutionTracing_ Then
             ExecutionTracingTextBox.Text &= " LastCommandsListView_SelectedIndexChanged" & vbNewLine
         End If
         'Verify that there are items selected
         If LastCommandsListView.SelectedItems.Count > 0 Then
             'Store the index of the selected item
-            globalCommandsListviewCurrentlySelecteD_(7) = LastCommandsListView.SelectedItems.Item(0).Index
+            globalCommandsListviewCurrentlySelected_(7) = LastCommandsListView.SelectedItems.Item(0).Index
 
             'Store the index of the previously selected item
             If CommandsListView1.Visible = True And CommandsListView2.Visible = False Then
@@ -221,60 +221,60 @@ Partial Public Class Form1
                 ' only the deepest visible commands listview decides which branch owns the last
                 ' list. The previous selection must be read before it is overwritten, because
                 ' ExecuteHelp restores it from slot 7.
-                globalCommandsListviewPreviouslySelecteD_(7) = currentMyListviewItemTreE_(globalCurrentMyListviewTreeIndeX_).Item(globalCommandsListviewCurrentlySelecteD_(1)).SubListviewItems.CurrentlySelectedItem
+                globalCommandsListviewPreviouslySelected_(7) = currentMyListviewItemTree_(globalCurrentMyListviewTreeIndex_).Item(globalCommandsListviewCurrentlySelected_(1)).SubListviewItems.CurrentlySelectedItem
                 'Store the index of the currently selected item
-                currentMyListviewItemTreE_(globalCurrentMyListviewTreeIndeX_).Item(globalCommandsListviewCurrentlySelecteD_(1)).SubListviewItems.CurrentlySelectedItem = LastCommandsListView.SelectedItems(0).Index
+                currentMyListviewItemTree_(globalCurrentMyListviewTreeIndex_).Item(globalCommandsListviewCurrentlySelected_(1)).SubListviewItems.CurrentlySelectedItem = LastCommandsListView.SelectedItems(0).Index
             End If
             If CommandsListView2.Visible = True And CommandsListView3.Visible = False Then
-                globalCommandsListviewPreviouslySelecteD_(7) = currentMyListviewItemTreE_(globalCurrentMyListviewTreeIndeX_).Item(globalCommandsListviewCurrentlySelecteD_(1)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(2)).SubListviewItems.CurrentlySelectedItem
+                globalCommandsListviewPreviouslySelected_(7) = currentMyListviewItemTree_(globalCurrentMyListviewTreeIndex_).Item(globalCommandsListviewCurrentlySelected_(1)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(2)).SubListviewItems.CurrentlySelectedItem
                 'Store the index of the currently selected item
-                currentMyListviewItemTreE_(globalCurrentMyListviewTreeIndeX_).Item(globalCommandsListviewCurrentlySelecteD_(1)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(2)).SubListviewItems.CurrentlySelectedItem = LastCommandsListView.SelectedItems(0).Index
+                currentMyListviewItemTree_(globalCurrentMyListviewTreeIndex_).Item(globalCommandsListviewCurrentlySelected_(1)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(2)).SubListviewItems.CurrentlySelectedItem = LastCommandsListView.SelectedItems(0).Index
             End If
             If CommandsListView3.Visible = True And CommandsListView4.Visible = False Then
-                globalCommandsListviewPreviouslySelecteD_(7) = currentMyListviewItemTreE_(globalCurrentMyListviewTreeIndeX_).Item(globalCommandsListviewCurrentlySelecteD_(1)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(2)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(3)).SubListviewItems.CurrentlySelectedItem
+                globalCommandsListviewPreviouslySelected_(7) = currentMyListviewItemTree_(globalCurrentMyListviewTreeIndex_).Item(globalCommandsListviewCurrentlySelected_(1)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(2)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(3)).SubListviewItems.CurrentlySelectedItem
                 'Store the index of the currently selected item
-                currentMyListviewItemTreE_(globalCurrentMyListviewTreeIndeX_).Item(globalCommandsListviewCurrentlySelecteD_(1)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(2)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(3)).SubListviewItems.CurrentlySelectedItem = LastCommandsListView.SelectedItems(0).Index
+                currentMyListviewItemTree_(globalCurrentMyListviewTreeIndex_).Item(globalCommandsListviewCurrentlySelected_(1)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(2)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(3)).SubListviewItems.CurrentlySelectedItem = LastCommandsListView.SelectedItems(0).Index
             End If
             If CommandsListView4.Visible = True And CommandsListView5.Visible = False Then
-                globalCommandsListviewPreviouslySelecteD_(7) = currentMyListviewItemTreE_(globalCurrentMyListviewTreeIndeX_).Item(globalCommandsListviewCurrentlySelecteD_(1)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(2)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(3)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(4)).SubListviewItems.CurrentlySelectedItem
+                globalCommandsListviewPreviouslySelected_(7) = currentMyListviewItemTree_(globalCurrentMyListviewTreeIndex_).Item(globalCommandsListviewCurrentlySelected_(1)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(2)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(3)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(4)).SubListviewItems.CurrentlySelectedItem
                 'Store the index of the currently selected item
-                currentMyListviewItemTreE_(globalCurrentMyListviewTreeIndeX_).Item(globalCommandsListviewCurrentlySelecteD_(1)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(2)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(3)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(4)).SubListviewItems.CurrentlySelectedItem = LastCommandsListView.SelectedItems(0).Index
+                currentMyListviewItemTree_(globalCurrentMyListviewTreeIndex_).Item(globalCommandsListviewCurrentlySelected_(1)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(2)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(3)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(4)).SubListviewItems.CurrentlySelectedItem = LastCommandsListView.SelectedItems(0).Index
             End If
             If CommandsListView5.Visible = True And CommandsListView6.Visible = False Then
-                globalCommandsListviewPreviouslySelecteD_(7) = currentMyListviewItemTreE_(globalCurrentMyListviewTreeIndeX_).Item(globalCommandsListviewCurrentlySelecteD_(1)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(2)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(3)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(4)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(5)).SubListviewItems.CurrentlySelectedItem
+                globalCommandsListviewPreviouslySelected_(7) = currentMyListviewItemTree_(globalCurrentMyListviewTreeIndex_).Item(globalCommandsListviewCurrentlySelected_(1)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(2)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(3)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(4)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(5)).SubListviewItems.CurrentlySelectedItem
                 'Store the index of the currently selected item
-                currentMyListviewItemTreE_(globalCurrentMyListviewTreeIndeX_).Item(globalCommandsListviewCurrentlySelecteD_(1)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(2)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(3)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(4)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(5)).SubListviewItems.CurrentlySelectedItem = LastCommandsListView.SelectedItems(0).Index
+                currentMyListviewItemTree_(globalCurrentMyListviewTreeIndex_).Item(globalCommandsListviewCurrentlySelected_(1)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(2)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(3)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(4)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(5)).SubListviewItems.CurrentlySelectedItem = LastCommandsListView.SelectedItems(0).Index
             End If
             ' No listview lies beyond the sixth, so its visibility alone is enough here.
             If CommandsListView6.Visible = True Then
-                globalCommandsListviewPreviouslySelecteD_(7) = currentMyListviewItemTreE_(globalCurrentMyListviewTreeIndeX_).Item(globalCommandsListviewCurrentlySelecteD_(1)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(2)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(3)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(4)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(5)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(6)).SubListviewItems.CurrentlySelectedItem
+                globalCommandsListviewPreviouslySelected_(7) = currentMyListviewItemTree_(globalCurrentMyListviewTreeIndex_).Item(globalCommandsListviewCurrentlySelected_(1)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(2)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(3)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(4)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(5)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(6)).SubListviewItems.CurrentlySelectedItem
                 'Store the index of the currently selected item
-                currentMyListviewItemTreE_(globalCurrentMyListviewTreeIndeX_).Item(globalCommandsListviewCurrentlySelecteD_(1)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(2)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(3)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(4)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(5)).SubListviewItems.Item(globalCommandsListviewCurrentlySelecteD_(6)).SubListviewItems.CurrentlySelectedItem = LastCommandsListView.SelectedItems(0).Index
+                currentMyListviewItemTree_(globalCurrentMyListviewTreeIndex_).Item(globalCommandsListviewCurrentlySelected_(1)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(2)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(3)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(4)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(5)).SubListviewItems.Item(globalCommandsListviewCurrentlySelected_(6)).SubListviewItems.CurrentlySelectedItem = LastCommandsListView.SelectedItems(0).Index
             End If
             '* Begin selecting the item in the current listview items subbranch
-            globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem = LastCommandsListView.SelectedItems(0).Index
+            globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem = LastCommandsListView.SelectedItems(0).Index
             'If the last command item is a switch and can include a value, then let the user set the quote checkbox option
-            Select Case globalCurrentMyListviewItemsBrancH_.Item(globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).InputControlType
+            Select Case globalCurrentMyListviewItemsBranch_.Item(globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem).InputControlType
                 ' Types 1, 5 and 6 are the ones with a text value, as ClearSelected_Click shows.
                 ' Only these offer the automatic quote option, loaded from the item's own
                 ' QuoteIfSpace setting.
                 Case 1, 5, 6
-                    AutomaticQuoteMarksToolStripMenuItem.Checked = globalCurrentMyListviewItemsBrancH_.Item(globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).QuoteIfSpace
+                    AutomaticQuoteMarksToolStripMenuItem.Checked = globalCurrentMyListviewItemsBranch_.Item(globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem).QuoteIfSpace
                     AutomaticQuoteMarksToolStripMenuItem.Visible = True
                 Case Else
                     AutomaticQuoteMarksToolStripMenuItem.Visible = False
             End Select
             ' The item's stored values are copied into the input controls during the
             ' ProcessLastCommandsListView call below.
-            globalLoadItemDataFromTreeIntoControlS_ = True
+            globalLoadItemDataFromTreeIntoControls_ = True
             'Build the string when ExposeAndPopulate is executing
-            If globalCallFromExposeAndPopulateNextListvieW_ = True Then
-                globalBuildCommandStrinG_ = True
+            If globalCallFromExposeAndPopulateNextListview_ = True Then
+                globalBuildCommandString_ = True
             End If
             'set globalProcessItemsColors_ only if not currently ExposeAndPopulate is executing
             'Otherwise an exception could occure because of a mismatch of lastlistviewitems and itemstruct
-            If globalCallFromExposeAndPopulateNextListvieW_ = False Then
-                globalProcessItemsColorS_ = True
+            If globalCallFromExposeAndPopulateNextListview_ = False Then
+                globalProcessItemsColors_ = True
             End If
             ' This single call applies every flag set above. Flags set without it take effect only
             ' at the next call.
@@ -299,8 +299,8 @@ Partial Public Class Form1
         'If only one item is selected then it's OK to execute the command selected
         If HistoryListView.SelectedIndices.Count = 1 Then
             'Cancel the history capture, otherwise everything in the listview will be added to it.
-            globalCaptureHistorY_ = False
-            globalFalseReturnPresS_ = False
+            globalCaptureHistory_ = False
+            globalFalseReturnPress_ = False
             ' Only a single selected history entry is executed, and its text is trimmed first.
             ExecuteCMD(Trim(HistoryListView.SelectedItems(0).Text), False)
         End If
@@ -334,7 +334,7 @@ Partial Public Class Form1
         'If there's something in the command box then execute it first!
         If Len(CommandBox.Text) > 0 Then
             'Temporarily set the FalseReturnPress off, just in case...
-            globalFalseReturnPresS_ = False
+            globalFalseReturnPress_ = False
             'Execute the command line and reset the textbox with any myListviewItem errors
             ExecuteCMD(CommandBox.Text, True)
         End If
@@ -348,24 +348,24 @@ Partial Public Class Form1
 
         'Must be in this order....otherwise Form1 will steal focus right at the end and the pipe will not be sent!
 
-        If procesS_.HasExited = False Then
+        If process_.HasExited = False Then
             ' AppActivate brings the shell window to the front so that SendKeys types into it
             ' rather than into this form.
-            AppActivate(procesS_.Id)
+            AppActivate(process_.Id)
             ' SendWait blocks until the keys have been processed, which must happen before this
             ' form takes focus back.
             SendKeys.SendWait(" | ")
             ' WaitForExit(500) acts as a pause of at most 500 ms. It returns early only if the
             ' shell exits.
-            procesS_.WaitForExit(500)
+            process_.WaitForExit(500)
             ' Focus comes back to this form only after the keys have been sent and the pause has
             ' ended.
             Me.Activate()
         Else
             ' If the shell has exited, it is started again from the same Process object and no
             ' pipe is sent.
-            procesS_.Start()
-            procesS_.WaitForExit(500)
+            process_.Start()
+            process_.WaitForExit(500)
             Me.Activate()
         End If
     End Sub
@@ -388,7 +388,7 @@ Partial Public Class Form1
         If Trim(CommandSearchTextBox.Text).Length > 0 Then
             ' Last index of the tree array. With an empty array, the loop below does not run and
             ' the error flash starts.
-            t = currentMyListviewItemTreE_.Length - 1
+            t = currentMyListviewItemTree_.Length - 1
             'the new command is scmd
             scmd = Trim(CommandSearchTextBox.Text)
             'Check if we are checking the same command from previous search, then skip the ones already checked.
@@ -405,14 +405,14 @@ Partial Public Class Form1
             ' the beginning.
             For P_ = LastTreeIndex_ To t
                 'Loop starts from last branch index
-                For I_ = LastBranchNo_ To currentMyListviewItemTreE_(P_).Count - 1
+                For I_ = LastBranchNo_ To currentMyListviewItemTree_(P_).Count - 1
                     ' InStr is 1-based and returns 0 when the text is not found.
-                    pos_ = InStr(currentMyListviewItemTreE_(P_).Item(I_).Switch, scmd, CompareMethod.Text)
+                    pos_ = InStr(currentMyListviewItemTree_(P_).Item(I_).Switch, scmd, CompareMethod.Text)
                     ' Both tests must hold, and the Left test requires the switch to start with
                     ' the search text. Under Option Compare Text, the = comparison ignores case,
                     ' like the InStr call.
-                    If pos_ > 0 And Strings.Left(currentMyListviewItemTreE_(P_).Item(I_).Switch, scmd.Length) = scmd Then
-                        globalCurrentMyListviewTreeIndeX_ = P_
+                    If pos_ > 0 And Strings.Left(currentMyListviewItemTree_(P_).Item(I_).Switch, scmd.Length) = scmd Then
+                        globalCurrentMyListviewTreeIndex_ = P_
                         ' The next search with the same text resumes at the branch after this
                         ' match. LastComIndex_ is left as it is.
                         LastBranchNo_ = I_ + 1
@@ -421,14 +421,14 @@ Partial Public Class Form1
                         LastSearchString_ = scmd
                         ' The match is stored as the tree's selection before the listviews are
                         ' exposed from the first level.
-                        currentMyListviewItemTreE_(P_).CurrentlySelectedItem = I_
+                        currentMyListviewItemTree_(P_).CurrentlySelectedItem = I_
                         ExposeAndPopulateNextListview(1, 0, True)
                         Exit Function
                     End If
                     'Loop through the sub items of the branch starting from the last command index
-                    For J_ = LastComIndex_ To currentMyListviewItemTreE_(P_).Item(I_).SubListviewItems.Count - 1
-                        pos_ = InStr(currentMyListviewItemTreE_(P_).Item(I_).SubListviewItems.Item(J_).Switch, scmd, CompareMethod.Text)
-                        If pos_ > 0 And Strings.Left(currentMyListviewItemTreE_(P_).Item(I_).SubListviewItems.Item(J_).Switch, scmd.Length) = scmd Then
+                    For J_ = LastComIndex_ To currentMyListviewItemTree_(P_).Item(I_).SubListviewItems.Count - 1
+                        pos_ = InStr(currentMyListviewItemTree_(P_).Item(I_).SubListviewItems.Item(J_).Switch, scmd, CompareMethod.Text)
+                        If pos_ > 0 And Strings.Left(currentMyListviewItemTree_(P_).Item(I_).SubListviewItems.Item(J_).Switch, scmd.Length) = scmd Then
                             ' The resume point is both a branch and a sub-item offset. For
                             ' example, a match at branch 3, sub-item 5 makes the next search start
                             ' at branch 3, with its sub-items scanned from index 6.
@@ -436,11 +436,11 @@ Partial Public Class Form1
                             LastComIndex_ = J_ + 1
                             LastTreeIndex_ = P_
                             LastSearchString_ = scmd
-                            globalCurrentMyListviewTreeIndeX_ = P_
+                            globalCurrentMyListviewTreeIndex_ = P_
                             ' Both the branch and sub-item selections are stored before the
                             ' listviews are exposed.
-                            currentMyListviewItemTreE_(P_).CurrentlySelectedItem = I_
-                            currentMyListviewItemTreE_(P_).Item(I_).SubListviewItems.CurrentlySelectedItem = J_
+                            currentMyListviewItemTree_(P_).CurrentlySelectedItem = I_
+                            currentMyListviewItemTree_(P_).Item(I_).SubListviewItems.CurrentlySelectedItem = J_
                             ExposeAndPopulateNextListview(1, 0, True)
                             Exit Function
                         End If
@@ -481,7 +481,7 @@ Partial Public Class Form1
             End If
             ' The message is written on every tick. It is replaced only when
             ' RefreshOnFindCommandError rebuilds the string.
-            CommandBox.Text = findCommandErrorMessagE_
+            CommandBox.Text = findCommandErrorMessage_
             findCommandTimes += 1
         End If
     End Sub
@@ -564,15 +564,15 @@ Partial Public Class Form1
     Private Sub MenuItem8_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem8.Click
         ' Each menu item opens one fixed tree by its index, so these indices must follow the order
         ' of the tree array.
-        globalCurrentMyListviewTreeIndeX_ = 4
+        globalCurrentMyListviewTreeIndex_ = 4
         ExposeAndPopulateNextListview(1, 0, True)
     End Sub
     Private Sub MenuItem18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem18.Click
-        globalCurrentMyListviewTreeIndeX_ = 7
+        globalCurrentMyListviewTreeIndex_ = 7
         ExposeAndPopulateNextListview(1, 0, True)
     End Sub
     Private Sub MenuItem12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem12.Click
-        globalCurrentMyListviewTreeIndeX_ = 6
+        globalCurrentMyListviewTreeIndex_ = 6
         ExposeAndPopulateNextListview(1, 0, True)
     End Sub
     Private Sub MenuItem10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpSubMenuItem.Click
@@ -598,12 +598,12 @@ Partial Public Class Form1
         '* listview item
         Dim l_ As Integer
         'set the item
-        If globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem >= 0 Then
+        If globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem >= 0 Then
             ' CurrentlySelectedItem is -1 when nothing is selected. The test above skips that
             ' case.
-            l_ = globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem
-            If Not globalCurrentMyListviewItemsBrancH_.Item(l_).IsReadOnly Then
-                Select Case globalCurrentMyListviewItemsBrancH_.Item(l_).InputControlType
+            l_ = globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem
+            If Not globalCurrentMyListviewItemsBranch_.Item(l_).IsReadOnly Then
+                Select Case globalCurrentMyListviewItemsBranch_.Item(l_).InputControlType
                     Case 1
                         MultiInputText.Text = ""
                     Case 2
@@ -629,13 +629,13 @@ Partial Public Class Form1
     Private Sub ClearAllCheckboxesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearAllCheckboxesToolStripMenuItem.Click
         Dim m_ As Integer
         Dim command_ As Integer
-        m_ = globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem
+        m_ = globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem
         'The listview to clear is the "LastCommandsListView" listview
         'Clear all checked items that are not read-only
         For command_ = 0 To LastCommandsListView.Items.Count - 1
             ' The listview index is used directly as the branch index. This relies on the branch
             ' holding the same items in the same order as LastCommandsListView.
-            If Not globalCurrentMyListviewItemsBrancH_.Item(command_).IsReadOnly Then
+            If Not globalCurrentMyListviewItemsBranch_.Item(command_).IsReadOnly Then
                 ' Each actual change raises LastCommandsListView_ItemChecked, which rebuilds once
                 ' per item.
                 LastCommandsListView.Items(command_).Checked = False
@@ -643,46 +643,46 @@ Partial Public Class Form1
         Next
 
         'Call the procedures to make sure the checkboxes are processed
-        globalProcessItemsExclusivitY_ = True
+        globalProcessItemsExclusivity_ = True
 
-        globalBuildCommandStrinG_ = True
-        globalLoadItemDataFromTreeIntoControlS_ = True
-        globalProcessItemsColorS_ = True
+        globalBuildCommandString_ = True
+        globalLoadItemDataFromTreeIntoControls_ = True
+        globalProcessItemsColors_ = True
         ' A final full pass applies exclusivity and colours and reloads the input controls after
         ' all items are unchecked.
         ProcessLastCommandsListView(False, False, False, False, False)
     End Sub
     Private Sub StopExecutionButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StopExecutionButton.Click
-        If Not procesS_.HasExited Then
+        If Not process_.HasExited Then
             'activate the shell window and send the ^C to
             'terminate the foreground operation
-            AppActivate(procesS_.Id)
+            AppActivate(process_.Id)
 
             ' In SendKeys, ^ is the Ctrl modifier. No pause or reactivation follows here, so the
             ' shell keeps the focus.
             SendKeys.SendWait("^C")
         Else
             ' The shell is restarted when it has exited, and nothing is sent to it.
-            procesS_.Start()
+            process_.Start()
         End If
     End Sub
     Private Sub ClearOutputScreenButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearOutputScreenButton.Click
-        If Not procesS_.HasExited Then
-            AppActivate(procesS_.Id)
+        If Not process_.HasExited Then
+            AppActivate(process_.Id)
             ' {ENTER} is the SendKeys code for the Enter key, so cls is submitted as a command.
             SendKeys.SendWait("Cls {ENTER}")
-            procesS_.WaitForExit(500)
+            process_.WaitForExit(500)
             Me.Activate()
         Else
-            procesS_.Start()
+            process_.Start()
             ' As with the pipe, the shell is restarted and nothing is typed into it.
-            procesS_.WaitForExit(500)
+            process_.WaitForExit(500)
             Me.Activate()
         End If
     End Sub
     Private Sub ExecuteCommandButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExecuteCommandButton.Click
         'Temporarily set the FalseReturnPress off, just in case...
-        globalFalseReturnPresS_ = False
+        globalFalseReturnPress_ = False
         'Execute the command line and reset the textbox with any myListviewItem errors
         ExecuteCMD(Trim(CommandBox.Text), False)
     End Sub
@@ -696,25 +696,25 @@ Partial Public Class Form1
         End If
         ' The listview and branch are reset before the input controls are cleared and the flags
         ' are set for the rebuild below.
-        ResetListView(LastCommandsListView, globalCurrentMyListviewItemsBrancH_)
+        ResetListView(LastCommandsListView, globalCurrentMyListviewItemsBranch_)
         ClearAndHideInputControls(False, False)
-        globalProcessItemsColorS_ = True
+        globalProcessItemsColors_ = True
         'Set the build command string flag to true to rebuild the command string
-        globalBuildCommandStrinG_ = True
+        globalBuildCommandString_ = True
         'Load all the items in this branch
-        globalLoadItemDataFromTreeIntoControlS_ = True
+        globalLoadItemDataFromTreeIntoControls_ = True
         'This is used to keep the last command string in the dhcp scope command which is needed to resubmit the scope
         ' and is used only for this purpose.
 
-        If globalCurrentMyListviewItemsBrancH_.ParentName = "Netsh DHCP Server MScope Set MScope" Then
-            globalDHCPMscopE_ = ""
+        If globalCurrentMyListviewItemsBranch_.ParentName = "Netsh DHCP Server MScope Set MScope" Then
+            globalDHCPMscope_ = ""
             ' The switch text of this fixed tree node is reset to its plain name. The index path
             ' must match the tree layout.
-            NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(6).Switch = "MScope"
-        ElseIf globalCurrentMyListviewItemsBrancH_.ParentName = "Netsh DHCP Server Scope Set Scope" Then
-            globalDHCPScopE_ = ""
+            NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(6).Switch = "MScope"
+        ElseIf globalCurrentMyListviewItemsBranch_.ParentName = "Netsh DHCP Server Scope Set Scope" Then
+            globalDHCPScope_ = ""
             ' The same applies to the Scope node, one position further along in the same branch.
-            NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).Switch = "Scope"
+            NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(7).Switch = "Scope"
         End If
         ProcessLastCommandsListView(False, False, False, False, False)
     End Sub
@@ -749,9 +749,9 @@ Partial Public Class Form1
     Public Function RefreshOnFindCommandError() As Integer
         '* If the command string is still showing the error message and the focus is removed from the CommandSearchTextBox
         '* box then delete the error message and rebuild the command string.
-        If CommandBox.Text = findCommandErrorMessagE_ Then
+        If CommandBox.Text = findCommandErrorMessage_ Then
             'Call the default to build the command string
-            globalBuildCommandStrinG_ = True
+            globalBuildCommandString_ = True
             ' Rebuilding the command string overwrites the error message.
             ProcessLastCommandsListView(False, False, False, False, False)
         End If
@@ -790,7 +790,7 @@ Partial Public Class Form1
 
     Private Sub CommandBox_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CommandBox.KeyUp
         If (e.KeyCode = Keys.Enter) Then
-            globalFalseReturnPresS_ = False
+            globalFalseReturnPress_ = False
             ' Enter executes the trimmed command box text, the same as the Execute button.
             ExecuteCMD(Trim(CommandBox.Text), False)
         End If

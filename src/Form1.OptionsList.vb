@@ -16,41 +16,41 @@ Partial Public Class Form1
 
 #Region "Functions/Subs"
 
-   Function ResetListView(ByVal listVieW_ As ListView, _
-       ByVal supplementaryDatA_ As MyListviewItemsStruct) As Integer
+   Function ResetListView(ByVal listView_ As ListView, _
+       ByVal supplementaryData_ As MyListviewItemsStruct) As Integer
 
         ' The listview index is used directly as the branch index, so both must hold their items
         ' in the same order.
-        For iterationS As Integer = 0 To listVieW_.Items.Count - 1
+        For iterationS As Integer = 0 To listView_.Items.Count - 1
             'see if checked state of selected listview item is false
             'set it to false if it's not, reset corresponding items in collection
             'also reset item data values
-            If globalCurrentMyListviewItemsBrancH_.Item(iterationS).IsReadOnly = False Then
+            If globalCurrentMyListviewItemsBranch_.Item(iterationS).IsReadOnly = False Then
                 ProcessListviewItemFlags()
 
                 ' This flag lets the item-checked handler tell this reset apart from a user click.
-                globalCallFromResetListVieW_ = True
-                listVieW_.Items(iterationS).Checked = False
-                globalCallFromResetListVieW_ = False
+                globalCallFromResetListView_ = True
+                listView_.Items(iterationS).Checked = False
+                globalCallFromResetListView_ = False
 
-                globalCurrentMyListviewItemsBrancH_.Item(iterationS).IsChecked = False
-                globalCurrentMyListviewItemsBrancH_.Item(iterationS).IsCheckedInListview = _
+                globalCurrentMyListviewItemsBranch_.Item(iterationS).IsChecked = False
+                globalCurrentMyListviewItemsBranch_.Item(iterationS).IsCheckedInListview = _
                     False
 
-                globalCurrentMyListviewItemsBrancH_.Item(iterationS).TextValue = ""
+                globalCurrentMyListviewItemsBranch_.Item(iterationS).TextValue = ""
 
-                globalCurrentMyListviewItemsBrancH_.Item(iterationS).TextAndComboTextValue = _
+                globalCurrentMyListviewItemsBranch_.Item(iterationS).TextAndComboTextValue = _
                     ""
 
-                globalCurrentMyListviewItemsBrancH_.Item(iterationS).CheckboxAndTextboxValue = _
+                globalCurrentMyListviewItemsBranch_.Item(iterationS).CheckboxAndTextboxValue = _
                     ""
 
             End If
 
-            If globalCurrentMyListviewItemsBrancH_.Item(iterationS).ComboBoxItems.Count > 0 Then
-                For comboBoxiterations As Integer = 0 To globalCurrentMyListviewItemsBrancH_.Item( _
+            If globalCurrentMyListviewItemsBranch_.Item(iterationS).ComboBoxItems.Count > 0 Then
+                For comboBoxiterations As Integer = 0 To globalCurrentMyListviewItemsBranch_.Item( _
                     iterationS).ComboBoxItems.Count - 1
-                    globalCurrentMyListviewItemsBrancH_.Item(iterationS).ComboBoxItems.Item( _
+                    globalCurrentMyListviewItemsBranch_.Item(iterationS).ComboBoxItems.Item( _
                     comboBoxiterations).IsSelected = False
                 Next
 
@@ -71,67 +71,67 @@ Partial Public Class Form1
         End If
 
     End Function
-    Function ProcessLastCommandsListView(Optional ByVal buildCommandStrinG_ As Boolean = False, _
-        Optional ByVal processColorS_ As Boolean = False, _
-        Optional ByVal processExclusivitY_ As Boolean = False, _
-        Optional ByVal loadItemDataFromTreeIntoControlS_ As Boolean = False, _
-        Optional ByVal executE_ As Boolean = False) As Integer
+    Function ProcessLastCommandsListView(Optional ByVal buildCommandString_ As Boolean = False, _
+        Optional ByVal processColors_ As Boolean = False, _
+        Optional ByVal processExclusivity_ As Boolean = False, _
+        Optional ByVal loadItemDataFromTreeIntoControls_ As Boolean = False, _
+        Optional ByVal execute_ As Boolean = False) As Integer
 
-        If globalEnableExecutionTracinG_ = True Then
+        If globalEnableExecutionTracing_ = True Then
             ExecutionTracingTextBox.Text = ExecutionTracingTextBox.Text & _
                 " ProcessLastCommandsListView" & ControlChars.CrLf
         End If
         'if is currently selected parent listview item on last commands listview or
         'parentitem control values into child controls
-        If structures.globalLoadItemDataFromTreeIntoControlS_ = True Then
+        If structures.globalLoadItemDataFromTreeIntoControls_ = True Then
             LoadListviewItemDataFromTreeIntoControls(LastCommandsListView, _
-                InputCheckGroupBox, MultiInputText, LastCommandsListViewItemCustomDatA_)
+                InputCheckGroupBox, MultiInputText, LastCommandsListViewItemCustomData_)
         End If
 
         ' Exclusivity runs only when both the request flag and the feature switch are on.
-        If structures.globalProcessItemsExclusivitY_ = True And _
-            structures.globalEnableSwitchExclusivityProcessinG_ = True Then
+        If structures.globalProcessItemsExclusivity_ = True And _
+            structures.globalEnableSwitchExclusivityProcessing_ = True Then
             'if neccessary set switch exclusivity
             ProcessCurrentlySelectedLisviewItemExclusivity(LastCommandsListView, _
-                True, LastCommandsListViewItemCustomDatA_)
+                True, LastCommandsListViewItemCustomData_)
         End If
 
-        If structures.globalProcessItemsColorS_ = True Then
+        If structures.globalProcessItemsColors_ = True Then
             ProcessLastListviewItemsColors(LastCommandsListView, _
-                LastCommandsListViewItemCustomDatA_)
+                LastCommandsListViewItemCustomData_)
         End If
 
         ' The command string is built after the data, exclusivity and colour steps have run.
-        If structures.globalBuildCommandStrinG_ = True Then
+        If structures.globalBuildCommandString_ = True Then
             Dim tempStringvar As String = BuildCommandString()
         End If
 
         ' All request flags are cleared here, so each request is served once and callers must set
         ' the flags again before the next call.
-        globalLoadItemDataFromTreeIntoControlS_ = False
-        globalProcessItemsColorS_ = False
-        globalProcessItemsExclusivitY_ = False
-        globalBuildCommandStrinG_ = False
+        globalLoadItemDataFromTreeIntoControls_ = False
+        globalProcessItemsColors_ = False
+        globalProcessItemsExclusivity_ = False
+        globalBuildCommandString_ = False
 
         ' Execution happens only on request and only when there is command text.
-        If executE_ = True And Len(CommandBox.Text) > 0 Then
-            globalFalseReturnPresS_ = False
+        If execute_ = True And Len(CommandBox.Text) > 0 Then
+            globalFalseReturnPress_ = False
             ExecuteCMD(CommandBox.Text, False)
         End If
 
     End Function
-    Function ProcessInputCheckBox(ByVal togglE_ As Boolean) As Integer
+    Function ProcessInputCheckBox(ByVal toggle_ As Boolean) As Integer
 
         If InputCheckBox.Checked = True And _
-          globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem >= 0 Then
+          globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem >= 0 Then
 
             ' This branch needs a selected row in the last listview, since it reads
             ' SelectedItems(0).
-            globalCurrentMyListviewItemsBrancH_.Item(LastCommandsListView.SelectedItems(0).Index).IsChecked = True
+            globalCurrentMyListviewItemsBranch_.Item(LastCommandsListView.SelectedItems(0).Index).IsChecked = True
             LastCommandsListView.SelectedItems(0).Checked = True
 
         Else
-            LastCommandsListView.Items(globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).Checked = _
+            LastCommandsListView.Items(globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem).Checked = _
                 False
 
         End If
@@ -140,7 +140,7 @@ Partial Public Class Form1
     Private Sub InputCheckBox_KeyUp(ByVal sender As Object, _
         ByVal e As System.Windows.Forms.KeyEventArgs) Handles InputCheckBox.KeyUp
         If e.KeyCode = Keys.Enter Then
-            globalFalseReturnPresS_ = False
+            globalFalseReturnPress_ = False
             ' Enter runs the command text after trimming it.
             ExecuteCMD(Trim(CommandBox.Text), False)
         Else
@@ -164,12 +164,12 @@ Partial Public Class Form1
         If globalCallFromLastCommandsListViewItemChecked_ = False Then
 
             If LastCommandsListView.SelectedItems.Count > 0 Then
-                globalLastListviewModifiedItemIndeX_ = LastCommandsListView.SelectedItems(0).Index
+                globalLastListviewModifiedItemIndex_ = LastCommandsListView.SelectedItems(0).Index
             End If
 
             ' Clearing or hiding the input controls also changes Checked, and those changes must
             ' not update the item.
-            If globalCallFromClearAndHideInputControlS_ = False And globalCallFromClearSelecteD_ = _
+            If globalCallFromClearAndHideInputControls_ = False And globalCallFromClearSelected_ = _
                     False Then
                 ProcessInputCheckBox(False)
             End If
@@ -178,7 +178,7 @@ Partial Public Class Form1
     End Sub
     Function BuildCommandString() As String
 
-      If globalEnableExecutionTracinG_ = True Then
+      If globalEnableExecutionTracing_ = True Then
          ExecutionTracingTextBox.Text = ExecutionTracingTextBox.Text & _
              " BuildCommandString" & ControlChars.CrLf
       End If
@@ -186,102 +186,102 @@ Partial Public Class Form1
       ' Each level's data is taken fresh from the tree by walking the selected index of every
       ' level above it. Level 4, for instance, is the category, then the item at selection 1, then
       ' at 2, then at 3, then its SubListviewItems.
-      globalListviewArraY_.Item(1).SupplementaryDataForItems = currentMyListviewItemTreE_(globalCurrentMyListviewTreeIndeX_)
+      globalListviewArray_.Item(1).SupplementaryDataForItems = currentMyListviewItemTree_(globalCurrentMyListviewTreeIndex_)
 
       If CommandsListView2.Items.Count > 0 Then
-         globalListviewArraY_.Item(2).SupplementaryDataForItems = _
-             currentMyListviewItemTreE_(globalCurrentMyListviewTreeIndeX_).Item( _
-             globalCommandsListviewCurrentlySelecteD_(1)).SubListviewItems
+         globalListviewArray_.Item(2).SupplementaryDataForItems = _
+             currentMyListviewItemTree_(globalCurrentMyListviewTreeIndex_).Item( _
+             globalCommandsListviewCurrentlySelected_(1)).SubListviewItems
       Else
          ' An empty listview gets an empty collection so that data from an earlier path is not
          ' collected.
-         globalListviewArraY_.Item(2).SupplementaryDataForItems = _
+         globalListviewArray_.Item(2).SupplementaryDataForItems = _
              New MyListviewItemsStruct
       End If
 
       If CommandsListView3.Items.Count > 0 Then
-         globalListviewArraY_.Item(3).SupplementaryDataForItems = _
-             currentMyListviewItemTreE_(globalCurrentMyListviewTreeIndeX_).Item( _
-             globalCommandsListviewCurrentlySelecteD_(1)).SubListviewItems.Item( _
-             globalCommandsListviewCurrentlySelecteD_(2)).SubListviewItems
+         globalListviewArray_.Item(3).SupplementaryDataForItems = _
+             currentMyListviewItemTree_(globalCurrentMyListviewTreeIndex_).Item( _
+             globalCommandsListviewCurrentlySelected_(1)).SubListviewItems.Item( _
+             globalCommandsListviewCurrentlySelected_(2)).SubListviewItems
       Else
-         globalListviewArraY_.Item(3).SupplementaryDataForItems = _
+         globalListviewArray_.Item(3).SupplementaryDataForItems = _
              New MyListviewItemsStruct
       End If
 
       If CommandsListView4.Items.Count > 0 Then
-         globalListviewArraY_.Item(4).SupplementaryDataForItems = _
-             currentMyListviewItemTreE_(globalCurrentMyListviewTreeIndeX_).Item( _
-             globalCommandsListviewCurrentlySelecteD_(1)).SubListviewItems.Item( _
-             globalCommandsListviewCurrentlySelecteD_(2)).SubListviewItems.Item( _
-             globalCommandsListviewCurrentlySelecteD_(3)).SubListviewItems
+         globalListviewArray_.Item(4).SupplementaryDataForItems = _
+             currentMyListviewItemTree_(globalCurrentMyListviewTreeIndex_).Item( _
+             globalCommandsListviewCurrentlySelected_(1)).SubListviewItems.Item( _
+             globalCommandsListviewCurrentlySelected_(2)).SubListviewItems.Item( _
+             globalCommandsListviewCurrentlySelected_(3)).SubListviewItems
       Else
-         globalListviewArraY_.Item(4).SupplementaryDataForItems = _
+         globalListviewArray_.Item(4).SupplementaryDataForItems = _
              New MyListviewItemsStruct
       End If
 
       If CommandsListView5.Items.Count > 0 Then
-         globalListviewArraY_.Item(5).SupplementaryDataForItems = _
-             currentMyListviewItemTreE_(globalCurrentMyListviewTreeIndeX_).Item( _
-             globalCommandsListviewCurrentlySelecteD_(1)).SubListviewItems.Item( _
-             globalCommandsListviewCurrentlySelecteD_(2)).SubListviewItems.Item( _
-             globalCommandsListviewCurrentlySelecteD_(3)).SubListviewItems.Item( _
-             globalCommandsListviewCurrentlySelecteD_(4)).SubListviewItems
+         globalListviewArray_.Item(5).SupplementaryDataForItems = _
+             currentMyListviewItemTree_(globalCurrentMyListviewTreeIndex_).Item( _
+             globalCommandsListviewCurrentlySelected_(1)).SubListviewItems.Item( _
+             globalCommandsListviewCurrentlySelected_(2)).SubListviewItems.Item( _
+             globalCommandsListviewCurrentlySelected_(3)).SubListviewItems.Item( _
+             globalCommandsListviewCurrentlySelected_(4)).SubListviewItems
       Else
-         globalListviewArraY_.Item(5).SupplementaryDataForItems = _
+         globalListviewArray_.Item(5).SupplementaryDataForItems = _
              New MyListviewItemsStruct
       End If
 
       If CommandsListView6.Items.Count > 0 Then
-         globalListviewArraY_.Item(6).SupplementaryDataForItems = _
-             currentMyListviewItemTreE_(globalCurrentMyListviewTreeIndeX_).Item( _
-             globalCommandsListviewCurrentlySelecteD_(1)).SubListviewItems.Item( _
-             globalCommandsListviewCurrentlySelecteD_(2)).SubListviewItems.Item( _
-             globalCommandsListviewCurrentlySelecteD_(3)).SubListviewItems.Item( _
-             globalCommandsListviewCurrentlySelecteD_(4)).SubListviewItems.Item( _
-             globalCommandsListviewCurrentlySelecteD_(5)).SubListviewItems
+         globalListviewArray_.Item(6).SupplementaryDataForItems = _
+             currentMyListviewItemTree_(globalCurrentMyListviewTreeIndex_).Item( _
+             globalCommandsListviewCurrentlySelected_(1)).SubListviewItems.Item( _
+             globalCommandsListviewCurrentlySelected_(2)).SubListviewItems.Item( _
+             globalCommandsListviewCurrentlySelected_(3)).SubListviewItems.Item( _
+             globalCommandsListviewCurrentlySelected_(4)).SubListviewItems.Item( _
+             globalCommandsListviewCurrentlySelected_(5)).SubListviewItems
       Else
-         globalListviewArraY_.Item(6).SupplementaryDataForItems = New MyListviewItemsStruct
+         globalListviewArray_.Item(6).SupplementaryDataForItems = New MyListviewItemsStruct
       End If
 
       If LastCommandsListView.Items.Count > 0 Then
          ' The last level uses the current branch, which holds the values edited through the input
          ' controls.
-         globalListviewArraY_.Item(7).SupplementaryDataForItems = globalCurrentMyListviewItemsBrancH_
+         globalListviewArray_.Item(7).SupplementaryDataForItems = globalCurrentMyListviewItemsBranch_
       Else
-         globalListviewArraY_.Item(7).SupplementaryDataForItems = New MyListviewItemsStruct
+         globalListviewArray_.Item(7).SupplementaryDataForItems = New MyListviewItemsStruct
       End If
 
       Dim tempStructureCommandReturned As CommandStructArray = _
-          CollectAllListViewData(globalListviewArraY_)
+          CollectAllListViewData(globalListviewArray_)
 
       ' CommandBox is passed in as the target, and the formatted result is also returned.
       Return ColourFormatToCommandTextBox("", tempStructureCommandReturned, _
           CommandBox)
 
    End Function
-   Private Function ExposeAndPopulateNextListview(ByVal depT_ As Integer, _
-       ByVal previousDepT_ As Integer, _
-       Optional ByVal setCurrentlySelecteD_ As Boolean = True) As Integer
+   Private Function ExposeAndPopulateNextListview(ByVal dept_ As Integer, _
+       ByVal previousDept_ As Integer, _
+       Optional ByVal setCurrentlySelected_ As Boolean = True) As Integer
 
       CaptureAutocomplete()
 
-      Dim childLabeL_ As String = "<--"
-      Dim singleCheckBoxChilD_ As String = "<--> "
+      Dim childLabel_ As String = "<--"
+      Dim singleCheckBoxChild_ As String = "<--> "
       Dim iterationS As Integer
 
-      Dim lastListViewBooL_ As Boolean
+      Dim lastListViewBool_ As Boolean
 
-      If depT_ = 7 Then
-         lastListViewBooL_ = True
+      If dept_ = 7 Then
+         lastListViewBool_ = True
       Else
-         lastListViewBooL_ = False
+         lastListViewBool_ = False
       End If
 
       ' The label is set only at depth 1, and category indexes outside 0 to 7 leave it unchanged.
-      If depT_ = 1 Then
+      If dept_ = 1 Then
          'show command type label
-         Select Case globalCurrentMyListviewTreeIndeX_
+         Select Case globalCurrentMyListviewTreeIndex_
              Case 0
                  CommandCategoryLabel.Text = "AD Management"
              Case 1
@@ -302,23 +302,23 @@ Partial Public Class Form1
       End If
 
       'clear listview and hide subsequent listviews if previous selected index
-      If lastListViewBooL_ = True Then
-         ' For the last level, only the levels after previousDepT_ are hidden, so
+      If lastListViewBool_ = True Then
+         ' For the last level, only the levels after previousDept_ are hidden, so
          ' ExpandLastListview can dock the last group against the deepest level still shown.
-         For iterationS = previousDepT_ + 1 To globalListviewArraY_.Count - 1
-            globalListviewArraY_.GroupBox(iterationS).Visible = False
-            globalListviewArraY_.Item(iterationS).Listview_.Clear()
+         For iterationS = previousDept_ + 1 To globalListviewArray_.Count - 1
+            globalListviewArray_.GroupBox(iterationS).Visible = False
+            globalListviewArray_.Item(iterationS).Listview_.Clear()
          Next
       Else
          ' Any other depth hides and clears every deeper level, since their contents came from the
          ' old selection.
-         For iterationS = depT_ + 1 To globalListviewArraY_.Count
-            globalListviewArraY_.GroupBox(iterationS).Visible = False
-            globalListviewArraY_.Item(iterationS).Listview_.Clear()
+         For iterationS = dept_ + 1 To globalListviewArray_.Count
+            globalListviewArray_.GroupBox(iterationS).Visible = False
+            globalListviewArray_.Item(iterationS).Listview_.Clear()
          Next
       End If
 
-      If lastListViewBooL_ = False Then
+      If lastListViewBool_ = False Then
          ' A new selection above the last level changes the command path, so the old command text
          ' is dropped. Picking within the last level keeps it.
          CommandBox.Text = ""
@@ -326,100 +326,100 @@ Partial Public Class Form1
 
       ' This flag marks handler calls caused by the Clear, Checked and Selected changes below as
       ' coming from population rather than from the user.
-      globalCallFromExposeAndPopulateNextListvieW_ = True
-      globalCommandsListviewPreviouslySelecteD_(depT_) = -1
+      globalCallFromExposeAndPopulateNextListview_ = True
+      globalCommandsListviewPreviouslySelected_(dept_) = -1
       'find current super-parent that has supplied subitem control values
-      globalCurrentMyListviewItemsBrancH_ = _
-          GetCurrentMyListviewItemTreeLevel(previousDepT_ + 1)
+      globalCurrentMyListviewItemsBranch_ = _
+          GetCurrentMyListviewItemTreeLevel(previousDept_ + 1)
 
-      globalListviewArraY_.Item(depT_).Listview_.BeginUpdate()
+      globalListviewArray_.Item(dept_).Listview_.BeginUpdate()
 
       'redraw existing subitem with all items as unchecked (i.e. clear)
-      globalListviewArraY_.Item(depT_).Listview_.Clear()
+      globalListviewArray_.Item(dept_).Listview_.Clear()
 
-      If lastListViewBooL_ = True Then
+      If lastListViewBool_ = True Then
          ' This is called after the deeper levels are hidden, because it sizes itself from which
          ' group boxes are visible.
          ExpandLastListview()
       End If
 
       'enable user input control for listview item
-      For iterationS = 0 To globalCurrentMyListviewItemsBrancH_.Count - 1
+      For iterationS = 0 To globalCurrentMyListviewItemsBranch_.Count - 1
 
          ProcessSharedItems(iterationS, False)
 
          'populate listview with horizontal bmp images
-         If globalCurrentMyListviewItemsBrancH_.Item(iterationS).InputControlType = 2 Then
-             globalListviewArraY_.Item(depT_).Listview_.Items.Add(childLabeL_ + _
-                 globalCurrentMyListviewItemsBrancH_.Item(iterationS).NameText)
+         If globalCurrentMyListviewItemsBranch_.Item(iterationS).InputControlType = 2 Then
+             globalListviewArray_.Item(dept_).Listview_.Items.Add(childLabel_ + _
+                 globalCurrentMyListviewItemsBranch_.Item(iterationS).NameText)
          ElseIf _
-             globalCurrentMyListviewItemsBrancH_.Item(iterationS).InputControlType = 6 Then
-             globalListviewArraY_.Item(depT_).Listview_.Items.Add(singleCheckBoxChilD_ + _
-                 globalCurrentMyListviewItemsBrancH_.Item( _
+             globalCurrentMyListviewItemsBranch_.Item(iterationS).InputControlType = 6 Then
+             globalListviewArray_.Item(dept_).Listview_.Items.Add(singleCheckBoxChild_ + _
+                 globalCurrentMyListviewItemsBranch_.Item( _
                  iterationS).NameText)
          Else
-             globalListviewArraY_.Item(depT_).Listview_.Items.Add( _
-                globalCurrentMyListviewItemsBrancH_.Item(iterationS).NameText)
+             globalListviewArray_.Item(dept_).Listview_.Items.Add( _
+                globalCurrentMyListviewItemsBranch_.Item(iterationS).NameText)
          End If
 
-         If globalCurrentMyListviewItemsBrancH_.Item(iterationS).IsRequired = True Then
+         If globalCurrentMyListviewItemsBranch_.Item(iterationS).IsRequired = True Then
 
              ' Required items are shown in bold.
-             globalListviewArraY_.Item(depT_).Listview_.Items(iterationS).Font = New _
+             globalListviewArray_.Item(dept_).Listview_.Items(iterationS).Font = New _
                Drawing.Font(Drawing.FontFamily.GenericSansSerif, 8, FontStyle.Bold)
 
          End If
 
-         If globalCurrentMyListviewItemsBrancH_.Item(iterationS).IsCheckedInListview = True _
+         If globalCurrentMyListviewItemsBranch_.Item(iterationS).IsCheckedInListview = True _
              Then
 
-             globalListviewArraY_.Item(depT_).Listview_.Items(iterationS).Checked = True
+             globalListviewArray_.Item(dept_).Listview_.Items(iterationS).Checked = True
              ' A pre-checked item means the rebuilt list already contributes to the command, so
              ' rebuilding the command string is requested.
-             globalBuildCommandStrinG_ = True
+             globalBuildCommandString_ = True
 
-         ElseIf lastListViewBooL_ = True Then
+         ElseIf lastListViewBool_ = True Then
 
-             globalListviewArraY_.Item(depT_).Listview_.Items(iterationS).Checked = False
+             globalListviewArray_.Item(dept_).Listview_.Items(iterationS).Checked = False
 
          End If
 
       Next
 
-      globalListviewArraY_.Item(depT_).Listview_.EndUpdate()
+      globalListviewArray_.Item(dept_).Listview_.EndUpdate()
 
-      If lastListViewBooL_ = True Then
-         globalListviewArraY_.GroupBox(depT_).BringToFront()
+      If lastListViewBool_ = True Then
+         globalListviewArray_.GroupBox(dept_).BringToFront()
       End If
 
-      If globalListviewArraY_.Item(depT_).Listview_.Items.Count > 0 Then
-         globalListviewArraY_.GroupBox(depT_).Visible = True
+      If globalListviewArray_.Item(dept_).Listview_.Items.Count > 0 Then
+         globalListviewArray_.GroupBox(dept_).Visible = True
       Else
-         globalListviewArraY_.GroupBox(depT_).Visible = False
+         globalListviewArray_.GroupBox(dept_).Visible = False
       End If
 
       ' The stored selection is restored only when the caller allows it and the list has items.
       ' Otherwise this level is recorded as having no selection.
-      If globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem <> -1 And _
-         globalListviewArraY_.Item(depT_).Listview_.Items.Count > 0 And _
-         setCurrentlySelecteD_ = True Then
+      If globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem <> -1 And _
+         globalListviewArray_.Item(dept_).Listview_.Items.Count > 0 And _
+         setCurrentlySelected_ = True Then
          'select the last item in the current listview
-         globalListviewArraY_.Item(depT_).Listview_.EnsureVisible( _
-               globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem)
-         globalListviewArraY_.Item(depT_).Listview_.Items( _
-               globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).Selected = True
+         globalListviewArray_.Item(dept_).Listview_.EnsureVisible( _
+               globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem)
+         globalListviewArray_.Item(dept_).Listview_.Items( _
+               globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem).Selected = True
 
       Else
          'show no listview items are currently selected
 
-         globalCommandsListviewCurrentlySelecteD_(depT_) = -1
+         globalCommandsListviewCurrentlySelected_(dept_) = -1
 
       End If
 
-      globalCallFromExposeAndPopulateNextListvieW_ = False
+      globalCallFromExposeAndPopulateNextListview_ = False
 
-      If lastListViewBooL_ = True Then
-         globalProcessItemsColorS_ = True
+      If lastListViewBool_ = True Then
+         globalProcessItemsColors_ = True
       End If
       'this ensures autocomplete listbox (hidden) doesn't come to front. Just used as a hack
       ToolStripPanel1.BringToFront()
@@ -432,17 +432,17 @@ Partial Public Class Form1
       Dim iterationS As Integer
 
       For iterationS = 6 To 1 Step -1
-         If globalListviewArraY_.GroupBox(iterationS).Visible = True Then
+         If globalListviewArray_.GroupBox(iterationS).Visible = True Then
             ' The last group box starts at the right edge of the rightmost visible level and fills
             ' the rest of the client area. Client width 1000 and Right 700 give Left 700 and Width
             ' 301.
             tempint = Me.ClientRectangle.Width - _
-               globalListviewArraY_.GroupBox(iterationS).Right
+               globalListviewArray_.GroupBox(iterationS).Right
             LastCommandsListViewGroupBox.Left = _
-               globalListviewArraY_.GroupBox(iterationS).Right
+               globalListviewArray_.GroupBox(iterationS).Right
             LastCommandsListViewGroupBox.Width = tempint + 1
             LastCommandsListView.Width = LastCommandsListViewGroupBox.Width - _
-                  globalControlsRightmargiN_
+                  globalControlsRightmargin_
             Exit For
          End If
       Next
@@ -457,24 +457,24 @@ Partial Public Class Form1
 
          MultiInputTextGroupBox.Width = tempint2
          MultiInputText.Width = MultiInputTextGroupBox.Width - _
-             globalControlsRightmargiN_
+             globalControlsRightmargin_
          InputCheckGroupBox.Width = tempint2
          DataGridComboBox1GroupBox.Width = tempint2
          DataGridComboBox1.Width = DataGridComboBox1GroupBox.Width - _
-             globalControlsRightmargiN_
+             globalControlsRightmargin_
 
       Else
 
          MultiInputTextGroupBox.Width = LastCommandsListViewGroupBox.Width - _
-            globalControlsRightmargiN_
+            globalControlsRightmargin_
          MultiInputText.Width = MultiInputTextGroupBox.Width - _
-             globalControlsRightmargiN_
+             globalControlsRightmargin_
          InputCheckGroupBox.Width = LastCommandsListViewGroupBox.Width - _
-             globalControlsRightmargiN_
+             globalControlsRightmargin_
          DataGridComboBox1GroupBox.Width = LastCommandsListViewGroupBox.Width - _
-             globalControlsRightmargiN_
+             globalControlsRightmargin_
          DataGridComboBox1.Width = DataGridComboBox1GroupBox.Width - _
-             globalControlsRightmargiN_
+             globalControlsRightmargin_
 
       End If
 
@@ -488,15 +488,15 @@ Partial Public Class Form1
       If LastCommandsListView.SelectedItems.Count > 0 Then
          'this variable is needed to ensure last modified item isn't highlighted
          'subsequently
-         globalLastListviewModifiedItemIndeX_ = _
-             globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem
+         globalLastListviewModifiedItemIndex_ = _
+             globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem
       End If
 
       If globalDataGridComboBox_1_ChangeD_ = True Then
          'trigger events
-         globalProcessItemsColorS_ = True
-         globalProcessItemsExclusivitY_ = True
-         globalBuildCommandStrinG_ = True
+         globalProcessItemsColors_ = True
+         globalProcessItemsExclusivity_ = True
+         globalBuildCommandString_ = True
 
          'only trigger change if from 'no selection' to something else
          If DataGridComboBox1.SelectedIndex = 0 Then
@@ -505,45 +505,45 @@ Partial Public Class Form1
 
             ' For type 5 the text box and combo share one value. Falling back to blank keeps any
             ' typed text as the value, and with no text the item is unchecked.
-            If globalCurrentMyListviewItemsBrancH_.Item( _
-               globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).InputControlType = 5 _
+            If globalCurrentMyListviewItemsBranch_.Item( _
+               globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem).InputControlType = 5 _
                  And Len(MultiInputText.Text) > 0 Then
 
-               globalCurrentMyListviewItemsBrancH_.Item( _
-                   globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem). _
+               globalCurrentMyListviewItemsBranch_.Item( _
+                   globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem). _
                    TextAndComboTextValue = MultiInputText.Text
 
-            ElseIf globalCurrentMyListviewItemsBrancH_.Item( _
-               globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).InputControlType = 5 _
+            ElseIf globalCurrentMyListviewItemsBranch_.Item( _
+               globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem).InputControlType = 5 _
                  And Len(MultiInputText.Text) = 0 Then
 
-               globalCurrentMyListviewItemsBrancH_.Item( _
-                   globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem). _
+               globalCurrentMyListviewItemsBranch_.Item( _
+                   globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem). _
                    TextAndComboTextValue = ""
                LastCommandsListView.Items( _
-                   globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).Checked = False
+                   globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem).Checked = False
 
             Else
 
                ' Other types have no text alternative, so the blank entry clears the value and
                ' unchecks the item.
-               globalCurrentMyListviewItemsBrancH_.Item( _
-                  globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).TextValue = ""
+               globalCurrentMyListviewItemsBranch_.Item( _
+                  globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem).TextValue = ""
 
                LastCommandsListView.Items( _
-                   globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).Checked = False
+                   globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem).Checked = False
 
-               globalCurrentMyListviewItemsBrancH_.Item( _
-                  globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).IsChecked = False
+               globalCurrentMyListviewItemsBranch_.Item( _
+                  globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem).IsChecked = False
 
             End If
             'deselect all combo items as no combo box item has been selected for this
             'item in collection
 
-            For comboitemcountS As Integer = 0 To globalCurrentMyListviewItemsBrancH_.Item( _
-                globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).ComboBoxItems.Count - 1
-               globalCurrentMyListviewItemsBrancH_.Item( _
-                  globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).ComboBoxItems.Item( _
+            For comboitemcountS As Integer = 0 To globalCurrentMyListviewItemsBranch_.Item( _
+                globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem).ComboBoxItems.Count - 1
+               globalCurrentMyListviewItemsBranch_.Item( _
+                  globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem).ComboBoxItems.Item( _
                       comboitemcountS).IsSelected = False
             Next
 
@@ -554,34 +554,34 @@ Partial Public Class Form1
             'assign item textbox value to selected combobox item
             'set the combobox item isselected value to true
 
-            If globalCurrentMyListviewItemsBrancH_.Item( _
-               globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem). _
+            If globalCurrentMyListviewItemsBranch_.Item( _
+               globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem). _
                  InputControlType = 5 Then
 
                ' Combo position 0 is the blank "no selection" entry, so the item list is offset by
                ' one: SelectedIndex 3 reads ComboBoxItems(2).
-               globalCurrentMyListviewItemsBrancH_.Item( _
-                  globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem). _
-                  TextAndComboTextValue = globalCurrentMyListviewItemsBrancH_.Item( _
-                      globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).ComboBoxItems.Item( _
+               globalCurrentMyListviewItemsBranch_.Item( _
+                  globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem). _
+                  TextAndComboTextValue = globalCurrentMyListviewItemsBranch_.Item( _
+                      globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem).ComboBoxItems.Item( _
                       DataGridComboBox1.SelectedIndex - 1).Switch
 
             Else
 
-               globalCurrentMyListviewItemsBrancH_.Item( _
-                  globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).TextValue = _
-                      globalCurrentMyListviewItemsBrancH_.Item( _
-                      globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).ComboBoxItems.Item( _
+               globalCurrentMyListviewItemsBranch_.Item( _
+                  globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem).TextValue = _
+                      globalCurrentMyListviewItemsBranch_.Item( _
+                      globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem).ComboBoxItems.Item( _
                       DataGridComboBox1.SelectedIndex - 1).Switch
 
             End If
 
-            globalCurrentMyListviewItemsBrancH_.Item( _
-               globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).ComboBoxItems.Item( _
+            globalCurrentMyListviewItemsBranch_.Item( _
+               globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem).ComboBoxItems.Item( _
                    DataGridComboBox1.SelectedIndex - 1).IsSelected = True
 
             LastCommandsListView.Items( _
-                globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).Checked = True
+                globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem).Checked = True
 
          End If
 
@@ -613,7 +613,7 @@ Partial Public Class Form1
    Private Sub DataGridComboBox1_KeyUp(ByVal sender As Object, _
        ByVal e As System.Windows.Forms.KeyEventArgs) Handles DataGridComboBox1.KeyUp
       If e.KeyCode = Keys.Enter Then
-         globalFalseReturnPresS_ = False
+         globalFalseReturnPress_ = False
          ExecuteCMD(Trim(CommandBox.Text), False)
       Else
          SelectAboveOrBelowCurrentlySelectedListviewItem(LastCommandsListView, e)
@@ -630,48 +630,48 @@ Partial Public Class Form1
    Private Sub BrowseButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) _
        Handles BrowseButton.Click
 
-      If globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem <> -1 Then
+      If globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem <> -1 Then
          ' BrowseDialogType 1 opens a file, 2 saves one and 3 picks a folder; any other value
          ' shows nothing. FileFilterString must be in the "description|pattern" form, or assigning
          ' Filter throws ArgumentException.
-         If globalCurrentMyListviewItemsBrancH_.Item(globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).BrowseDialogType = _
+         If globalCurrentMyListviewItemsBranch_.Item(globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem).BrowseDialogType = _
              1 Then
              'display open file dialog if appropriate and set text bo valsue to selected file name/ filepath
-             OpenFileDialog1.Filter = globalCurrentMyListviewItemsBrancH_.Item(globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem). _
+             OpenFileDialog1.Filter = globalCurrentMyListviewItemsBranch_.Item(globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem). _
                 FileFilterString
              OpenFileDialog1.ShowDialog()
              If OpenFileDialog1.FileName.Length > 0 Then
                  ' The modified flag is set before Text changes so that TextChanged saves the path
                  ' into the item and checks it.
-                 globalMultiInputTextModifieD_ = True
-                 globalBuildCommandStrinG_ = True
+                 globalMultiInputTextModified_ = True
+                 globalBuildCommandString_ = True
                  MultiInputText.Text = OpenFileDialog1.FileName
              End If
              ' Resetting after each use leaves FileName empty for the next use, so a cancelled
              ' dialog fails the length check and keeps the current text. The ShowDialog result
              ' itself is not checked.
              OpenFileDialog1.Reset()
-         ElseIf globalCurrentMyListviewItemsBrancH_.Item(globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).BrowseDialogType = _
+         ElseIf globalCurrentMyListviewItemsBranch_.Item(globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem).BrowseDialogType = _
              2 Then
 
              'display save file dialog if appropriate and set text bo valsue to selected file name/ filepath
-             SaveFileDialog1.Filter = globalCurrentMyListviewItemsBrancH_.Item(globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem). _
+             SaveFileDialog1.Filter = globalCurrentMyListviewItemsBranch_.Item(globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem). _
                 FileFilterString
              SaveFileDialog1.ShowDialog()
              If SaveFileDialog1.FileName.Length > 0 Then
-                 globalMultiInputTextModifieD_ = True
-                 globalBuildCommandStrinG_ = True
+                 globalMultiInputTextModified_ = True
+                 globalBuildCommandString_ = True
                  MultiInputText.Text = SaveFileDialog1.FileName
              End If
              SaveFileDialog1.Reset()
 
-         ElseIf globalCurrentMyListviewItemsBrancH_.Item(globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).BrowseDialogType = _
+         ElseIf globalCurrentMyListviewItemsBranch_.Item(globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem).BrowseDialogType = _
              3 Then
              'display folderbrowser dialog and set text bo valsue to selected file folder name/ filepath
              FolderBrowserDialog1.ShowDialog()
              If FolderBrowserDialog1.SelectedPath.Length > 0 Then
-                 globalMultiInputTextModifieD_ = True
-                 globalBuildCommandStrinG_ = True
+                 globalMultiInputTextModified_ = True
+                 globalBuildCommandString_ = True
                  MultiInputText.Text = FolderBrowserDialog1.SelectedPath
              End If
              FolderBrowserDialog1.Reset()
@@ -690,17 +690,17 @@ Partial Public Class Form1
 
    Public Function ProcessAutocomplete() As Integer
 
-      If globalEnableExecutionTracinG_ = True Then
+      If globalEnableExecutionTracing_ = True Then
          ExecutionTracingTextBox.Text = ExecutionTracingTextBox.Text & _
              " ProcessAutocomplete" & ControlChars.CrLf
       End If
 
-      If globalEnableAutocompletE_ = True Then
+      If globalEnableAutocomplete_ = True Then
 
          'show listbox popup below multiinputtextbox if there are matches
 
          'use ycoordinate as item height
-         Dim pointsizeS_ As Int32 = (SystemFonts.DefaultFont.GetHeight() + 3)
+         Dim pointsizes_ As Int32 = (SystemFonts.DefaultFont.GetHeight() + 3)
          Dim iterationS As Int32
 
          If MultiInputText.Text.Length > 0 And MultiInputText.Focused = True Then
@@ -708,15 +708,15 @@ Partial Public Class Form1
             AutocompleteListBox.Items.Clear()
             AutocompleteListBox.BeginUpdate()
 
-            For iterationS = 0 To globalAutocompleteStorE_.Count - 1
+            For iterationS = 0 To globalAutocompleteStore_.Count - 1
                ' With Option Compare Text the prefix test ignores case, and entries the same
                ' length as the typed text are left out. For example, "c:\win" offers "C:\Windows"
                ' but not "C:\WIN".
-               If Strings.Left(globalAutocompleteStorE_(iterationS), _
+               If Strings.Left(globalAutocompleteStore_(iterationS), _
                    Len(MultiInputText.Text)) = MultiInputText.Text _
-                   And globalAutocompleteStorE_(iterationS).Length <> MultiInputText.Text.Length _
+                   And globalAutocompleteStore_(iterationS).Length <> MultiInputText.Text.Length _
                        Then
-                  AutocompleteListBox.Items.Add(globalAutocompleteStorE_(iterationS))
+                  AutocompleteListBox.Items.Add(globalAutocompleteStore_(iterationS))
                End If
             Next
 
@@ -737,9 +737,9 @@ Partial Public Class Form1
                ' The list gets one row per match, up to seven rows. Eight or more matches show
                ' seven rows. Example: with 17-pixel rows, 5 matches give a height of 85.
                If AutocompleteListBox.Items.Count < 8 Then
-                  AutocompleteListBox.Height = AutocompleteListBox.Items.Count * pointsizeS_
+                  AutocompleteListBox.Height = AutocompleteListBox.Items.Count * pointsizes_
                Else
-                  AutocompleteListBox.Height = 7 * pointsizeS_
+                  AutocompleteListBox.Height = 7 * pointsizes_
                End If
                AutocompleteListBox.Visible = True
                AutocompleteListBox.BringToFront()
@@ -762,7 +762,7 @@ Partial Public Class Form1
 
    Private Sub MultiInputText_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) _
        Handles MultiInputText.GotFocus
-      If globalEnableExecutionTracinG_ = True Then
+      If globalEnableExecutionTracing_ = True Then
          ExecutionTracingTextBox.Text = ExecutionTracingTextBox.Text & _
              " MultiInputText_GotFocus" & ControlChars.CrLf
       End If
@@ -772,7 +772,7 @@ Partial Public Class Form1
 
    Private Sub MultiInputText_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) _
        Handles MultiInputText.LostFocus
-      If globalEnableExecutionTracinG_ = True Then
+      If globalEnableExecutionTracing_ = True Then
          ExecutionTracingTextBox.Text = ExecutionTracingTextBox.Text & _
              " MultiInputText_LostFocus" & ControlChars.CrLf
       End If
@@ -787,49 +787,49 @@ Partial Public Class Form1
 
    Private Sub MultiInputText_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
        Handles MultiInputText.TextChanged
-      If globalEnableExecutionTracinG_ = True Then
+      If globalEnableExecutionTracing_ = True Then
          ExecutionTracingTextBox.Text = ExecutionTracingTextBox.Text & _
              " MultiInputText_TextChanged" & ControlChars.CrLf
       End If
       ' Autocomplete runs only for edits, not for text set while the processed flag is on.
-      If globalMultiInputTextModifieD_ = True And _
-          globalMultiInputTextProcesseD_ = False Then
+      If globalMultiInputTextModified_ = True And _
+          globalMultiInputTextProcessed_ = False Then
          ProcessAutocomplete()
       End If
       'build command string if text has been modified (i.e. not key down or multiinputtext function)
-      If globalMultiInputTextKeyDowN_ = False And _
-        globalMultiinputTextNoProcessinG_ = False Then
+      If globalMultiInputTextKeyDown_ = False And _
+        globalMultiinputTextNoProcessing_ = False Then
 
          ' Saving is skipped for text set during key-down handling or while processing is turned
          ' off.
-         Dim singleCheckBoxListviewItemUncheckeD_ As Boolean = False
+         Dim singleCheckBoxListviewItemUnchecked_ As Boolean = False
 
          If LastCommandsListView.SelectedItems.Count > 0 Then
-            globalLastListviewModifiedItemIndeX_ = LastCommandsListView.SelectedItems(0).Index
+            globalLastListviewModifiedItemIndex_ = LastCommandsListView.SelectedItems(0).Index
          End If
 
-         If globalMultiInputTextModifieD_ = True And _
-             globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem >= 0 And _
+         If globalMultiInputTextModified_ = True And _
+             globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem >= 0 And _
              MultiInputText.Visible = True Then
              'save textbox data into appropriate item listview collection
              'check last comamdns listview item if text box null to not null
-             If globalCurrentMyListviewItemsBrancH_.Item(globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).InputControlType = _
+             If globalCurrentMyListviewItemsBranch_.Item(globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem).InputControlType = _
                  6 Then
 
                  ' Type 6 stores the text into CheckboxAndTextboxValue and ticks the checkbox once
                  ' the text is non-empty. Emptying the text does not untick it here.
-                 globalCurrentMyListviewItemsBrancH_.Item(globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem). _
+                 globalCurrentMyListviewItemsBranch_.Item(globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem). _
                     CheckboxAndTextboxValue = Trim(MultiInputText.Text)
 
                  If InputCheckBox.Checked = False And MultiInputText.Text.Length > 0 Then
                      InputCheckBox.Checked = True
-                     globalCallFromMultiInputTextChangeD_ = True
+                     globalCallFromMultiInputTextChanged_ = True
                      ProcessInputCheckBox(False)
-                     globalCallFromMultiInputTextChangeD_ = False
+                     globalCallFromMultiInputTextChanged_ = False
                  End If
 
              Else
-                 If globalCurrentMyListviewItemsBrancH_.Item(globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem). _
+                 If globalCurrentMyListviewItemsBranch_.Item(globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem). _
                     InputControlType = 5 Then
 
                      If DataGridComboBox1.SelectedIndex <> 0 Then
@@ -844,54 +844,54 @@ Partial Public Class Form1
                      End If
 
                      ' Type 5 also stores the same trimmed text into TextValue below.
-                     globalCurrentMyListviewItemsBrancH_.Item(globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem). _
+                     globalCurrentMyListviewItemsBranch_.Item(globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem). _
                         TextAndComboTextValue = Trim(MultiInputText.Text)
 
                  End If
 
-                 globalCurrentMyListviewItemsBrancH_.Item(globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).TextValue = _
+                 globalCurrentMyListviewItemsBranch_.Item(globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem).TextValue = _
                      Trim(MultiInputText.Text)
 
                  ' This flag marks the Checked changes below as coming from typing, so the
                  ' item-checked handler does not treat them as clicks.
-                 globalCallFromMultiInputTextChangeD_ = True
+                 globalCallFromMultiInputTextChanged_ = True
 
                  ' Non-empty text checks the item and empty text unchecks it, keeping the listview
                  ' in step with the stored value.
                  If Len(MultiInputText.Text) > 0 And _
-                     LastCommandsListView.Items(globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).Checked _
+                     LastCommandsListView.Items(globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem).Checked _
                      = False Then
-                     LastCommandsListView.Items(globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).Checked _
+                     LastCommandsListView.Items(globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem).Checked _
                          = True
 
-                     globalCurrentMyListviewItemsBrancH_.Item(globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).IsCheckedInListview = True
+                     globalCurrentMyListviewItemsBranch_.Item(globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem).IsCheckedInListview = True
 
-                     singleCheckBoxListviewItemUncheckeD_ = True
+                     singleCheckBoxListviewItemUnchecked_ = True
 
                  ElseIf Len(MultiInputText.Text) = 0 And _
-                     LastCommandsListView.Items(globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).Checked _
+                     LastCommandsListView.Items(globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem).Checked _
                      = True Then
                      'set check state of singlecheckbox listview item to unchecked
-                     LastCommandsListView.Items(globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).Checked _
+                     LastCommandsListView.Items(globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem).Checked _
                          = False
 
-                     globalCurrentMyListviewItemsBrancH_.Item(globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).IsCheckedInListview = False
+                     globalCurrentMyListviewItemsBranch_.Item(globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem).IsCheckedInListview = False
 
-                     singleCheckBoxListviewItemUncheckeD_ = True
+                     singleCheckBoxListviewItemUnchecked_ = True
 
                  End If
 
-                 globalCallFromMultiInputTextChangeD_ = False
+                 globalCallFromMultiInputTextChanged_ = False
 
                  ProcessListviewItemFlags()
 
              End If
-             ProcessSharedItems(globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem, True)
-            globalBuildCommandStrinG_ = True
+             ProcessSharedItems(globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem, True)
+            globalBuildCommandString_ = True
 
-         ElseIf globalMultiInputTextProcesseD_ = True Then
+         ElseIf globalMultiInputTextProcessed_ = True Then
 
-             globalBuildCommandStrinG_ = True
+             globalBuildCommandString_ = True
 
          End If
 
@@ -899,8 +899,8 @@ Partial Public Class Form1
 
       ' Both flags are reset after every change, so the next change counts as a user edit unless a
       ' caller sets them first.
-      globalMultiInputTextModifieD_ = True
-      globalMultiInputTextProcesseD_ = False
+      globalMultiInputTextModified_ = True
+      globalMultiInputTextProcessed_ = False
 
       ProcessCutCopyPasteStates()
 

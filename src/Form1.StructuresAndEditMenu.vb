@@ -15,7 +15,7 @@ Partial Public Class Form1
         Dim ForceTextValueAsSwitch As Boolean
         Dim [Switch] As String
         Dim Text As String
-        Dim headeR_ As Boolean
+        Dim header_ As Boolean
         Dim IsCommandRoot As Boolean
         Dim isListviewItem As Boolean
         Dim ConcatenateTextValueToPrevText As Boolean
@@ -220,8 +220,8 @@ Partial Public Class Form1
 
         ' Option Compare Text makes this <> check case-insensitive, so text that differs from the
         ' error message only in letter case also counts as the error. Execute and paste stay
-        ' disabled for empty text, for the error message, and while globalNoExecutE_ is set.
-        If CommandBox.Text.Length > 0 And CommandBox.Text <> findCommandErrorMessagE_ And globalNoExecutE_ = False Then
+        ' disabled for empty text, for the error message, and while globalNoExecute_ is set.
+        If CommandBox.Text.Length > 0 And CommandBox.Text <> findCommandErrorMessage_ And globalNoExecute_ = False Then
             ExecuteCommandButton.Enabled = True
             PasteCommandButton.Enabled = True
         Else
@@ -243,21 +243,21 @@ Partial Public Class Form1
 
         ' The dialog is loaded from the current globals before it is shown, so it reflects changes
         ' made since it was last closed.
-        If globalEnableAutocompletE_ = True Then
+        If globalEnableAutocomplete_ = True Then
             PreferencesWindow.AutoCompleteCheckBox.Checked = True
         Else
             PreferencesWindow.AutoCompleteCheckBox.Checked = False
         End If
 
-        If globalEnableAutoQuotePaddinG_ = True Then
+        If globalEnableAutoQuotePadding_ = True Then
             PreferencesWindow.AutoQuoteCheckBox.Checked = True
         Else
             PreferencesWindow.AutoQuoteCheckBox.Checked = False
         End If
 
-        ' globalAutocompleteStorE_ must already exist when this menu opens, since reading Count on
+        ' globalAutocompleteStore_ must already exist when this menu opens, since reading Count on
         ' Nothing throws.
-        If globalAutocompleteStorE_.Count > 0 Then
+        If globalAutocompleteStore_.Count > 0 Then
             PreferencesWindow.ClearAutoCompleteButton.Enabled = True
         Else
             PreferencesWindow.ClearAutoCompleteButton.Enabled = False
@@ -301,7 +301,7 @@ Partial Public Class Form1
         PasteText()
     End Sub
     Private Sub MenuItem11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem11.Click
-        globalCurrentMyListviewTreeIndeX_ = 5
+        globalCurrentMyListviewTreeIndex_ = 5
         ExposeAndPopulateNextListview(1, 0, True)
     End Sub
 
@@ -408,14 +408,14 @@ Partial Public Class Form1
 
         ' The item is updated only when entry 7 of the selection array is zero or more. Otherwise
         ' only the menu check mark changes.
-        If globalCommandsListviewCurrentlySelecteD_(7) >= 0 Then
+        If globalCommandsListviewCurrentlySelected_(7) >= 0 Then
             ' The branch is a structure but its Item array is a reference, so this write changes
             ' the element in place for every copy of the branch that shares that array.
             ' ProcessSharedItems runs next with the same index so a shared slot can pick up the
             ' new setting.
-            globalCurrentMyListviewItemsBrancH_.Item(globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem).QuoteIfSpace = AutomaticQuoteMarksToolStripMenuItem.Checked
-            ProcessSharedItems(globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem, True)
-            globalBuildCommandStrinG_ = True
+            globalCurrentMyListviewItemsBranch_.Item(globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem).QuoteIfSpace = AutomaticQuoteMarksToolStripMenuItem.Checked
+            ProcessSharedItems(globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem, True)
+            globalBuildCommandString_ = True
             ProcessLastCommandsListView(False, False, False, False, False)
         End If
 
@@ -468,8 +468,8 @@ Partial Public Class Form1
         If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         ' Both flags are set to False before each run from this menu, whatever earlier commands
         ' left in them.
-        globalFalseReturnPresS_ = False
-        globalCaptureHistorY_ = False
+        globalFalseReturnPress_ = False
+        globalCaptureHistory_ = False
         ExecuteCMD(OpenFileDialog1.FileName, False)
         ' Reset clears FileName and the other dialog settings, so the next open starts empty.
         OpenFileDialog1.Reset()
@@ -561,9 +561,9 @@ Module _IIS_Password_Shared_Switch
         ' Static flag, so the slot is filled only on the first call in the process. Later calls
         ' skip the setup and return whatever the slot holds by then, so changes written back to
         ' SharedItems.Item(3) carry into every branch that includes the Password switch.
-        Static Dim StorE_ As Boolean = True
+        Static Dim Store_ As Boolean = True
 
-        If StorE_ = True Then
+        If Store_ = True Then
 
             ' Index 2 matches the Password switch's position as Data.Item(2) in the backup
             ' branches. SharedItemIndex 3 is its slot in SharedItems, which is a different
@@ -577,7 +577,7 @@ Module _IIS_Password_Shared_Switch
             SharedItems.Item(3).PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             SharedItems.Item(3).SyntaxID = 4
 
-            StorE_ = False
+            Store_ = False
 
         End If
 
@@ -594,9 +594,9 @@ Module _IIS_Server_Switch
     Function InitializeIISServerSharedSwitchData() As MyListviewItemStruct
         ' Same once-only setup as the Password switch. Later calls return the current contents of
         ' slot 1.
-        Static Dim StorE_ As Boolean = True
+        Static Dim Store_ As Boolean = True
 
-        If StorE_ = True Then
+        If Store_ = True Then
 
             ' Index 0 matches this switch's position as Data.Item(0) in every backup branch.
             SharedItems.Item(1).Index = 0
@@ -608,7 +608,7 @@ Module _IIS_Server_Switch
             SharedItems.Item(1).PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             SharedItems.Item(1).SyntaxID = 2
 
-            StorE_ = False
+            Store_ = False
 
         End If
 
@@ -622,9 +622,9 @@ Module _IIS_User_Shared_Switch
 
     Function InitializeIISUserSharedSwitchData() As MyListviewItemStruct
         ' Same once-only setup. Slot 2 keeps any edits made after the first call.
-        Static Dim StorE_ As Boolean = True
+        Static Dim Store_ As Boolean = True
 
-        If StorE_ = True Then
+        If Store_ = True Then
 
             ' Index 1 matches Data.Item(1) in the branches that use the User switch.
             SharedItems.Item(2).Index = 1
@@ -636,7 +636,7 @@ Module _IIS_User_Shared_Switch
             SharedItems.Item(2).PermanentBgColor = globalItemGroup_3_BackgroundColoR_
             SharedItems.Item(2).SyntaxID = 3
 
-            StorE_ = False
+            Store_ = False
 
         End If
 
@@ -691,7 +691,7 @@ Module IIS_Application
         Temp.NameText = "Help"
         Temp.Switch = "/?"
         Temp.ExecuteOnDBLClick = True
-        Temp.PermanentBgColor = globalHelpItemBackgroundColoR_
+        Temp.PermanentBgColor = globalHelpItemBackgroundColor_
         Temp.IsHelpItem = True
         Temp.SyntaxID = 4
         Data.Item(2) = Temp
@@ -764,7 +764,7 @@ Module IIS_Backup_Backup
         Temp.NameText = "Help"
         Temp.Switch = "/backup /?"
         Temp.ExecuteOnDBLClick = True
-        Temp.PermanentBgColor = globalHelpItemBackgroundColoR_
+        Temp.PermanentBgColor = globalHelpItemBackgroundColor_
         Temp.IsHelpItem = True
         Temp.SyntaxID = 10
         Data.Item(7) = Temp
@@ -819,7 +819,7 @@ Module IIS_Backup_Delete
         Temp.NameText = "Help"
         Temp.Switch = "/delete /?"
         Temp.ExecuteOnDBLClick = True
-        Temp.PermanentBgColor = globalHelpItemBackgroundColoR_
+        Temp.PermanentBgColor = globalHelpItemBackgroundColor_
         Temp.IsHelpItem = True
         Temp.SyntaxID = 8
         Data.Item(5) = Temp
@@ -852,7 +852,7 @@ Module IIS_Backup_List
         Temp.NameText = "Help"
         Temp.Switch = "/list /?"
         Temp.ExecuteOnDBLClick = True
-        Temp.PermanentBgColor = globalHelpItemBackgroundColoR_
+        Temp.PermanentBgColor = globalHelpItemBackgroundColor_
         Temp.IsHelpItem = True
         Temp.SyntaxID = 6
         Data.Item(3) = Temp

@@ -32,13 +32,13 @@ Partial Public Class Form1
         If firstCalL = True Then
             firstCalL = False
             Try
-                globalAutocompleteStorE_ = My.Settings("AutoComplete")
-                MultiInputText.AutoCompleteCustomSource = globalAutocompleteStorE_
+                globalAutocompleteStore_ = My.Settings("AutoComplete")
+                MultiInputText.AutoCompleteCustomSource = globalAutocompleteStore_
             Catch ex As Exception
             End Try
 
             ' CShort throws if the width is above 32767.
-            globalInitialInputTextBoxWidtH_ = CShort(MultiInputText.Width)
+            globalInitialInputTextBoxWidth_ = CShort(MultiInputText.Width)
             Try
                 ' Errors while loading settings are ignored, so the current values stay.
                 LoadConfig()
@@ -61,27 +61,27 @@ Partial Public Class Form1
 
         ' Index 0 is left empty. Item has slots 1 to 8 for all eight listviews, GroupBox has slots
         ' 1 to 7, and Count is the number of group boxes.
-        ReDim globalListviewArraY_.Item(8)
-        ReDim globalListviewArraY_.GroupBox(7)
-        globalListviewArraY_.Count = 7
+        ReDim globalListviewArray_.Item(8)
+        ReDim globalListviewArray_.GroupBox(7)
+        globalListviewArray_.Count = 7
 
-        globalListviewArraY_.Item(1).Listview_ = CommandsListView1
-        globalListviewArraY_.Item(2).Listview_ = CommandsListView2
-        globalListviewArraY_.Item(3).Listview_ = CommandsListView3
-        globalListviewArraY_.Item(4).Listview_ = CommandsListView4
-        globalListviewArraY_.Item(5).Listview_ = CommandsListView5
-        globalListviewArraY_.Item(6).Listview_ = CommandsListView6
-        globalListviewArraY_.Item(7).Listview_ = LastCommandsListView
+        globalListviewArray_.Item(1).Listview_ = CommandsListView1
+        globalListviewArray_.Item(2).Listview_ = CommandsListView2
+        globalListviewArray_.Item(3).Listview_ = CommandsListView3
+        globalListviewArray_.Item(4).Listview_ = CommandsListView4
+        globalListviewArray_.Item(5).Listview_ = CommandsListView5
+        globalListviewArray_.Item(6).Listview_ = CommandsListView6
+        globalListviewArray_.Item(7).Listview_ = LastCommandsListView
         ' The history listview has no group box, so GroupBox stops at 7 while Item goes to 8.
-        globalListviewArraY_.Item(8).Listview_ = HistoryListView
+        globalListviewArray_.Item(8).Listview_ = HistoryListView
 
-        globalListviewArraY_.GroupBox(1) = CommandsListView1GroupBox
-        globalListviewArraY_.GroupBox(2) = CommandsListView2GroupBox
-        globalListviewArraY_.GroupBox(3) = CommandsListView3GroupBox
-        globalListviewArraY_.GroupBox(4) = CommandsListView4GroupBox
-        globalListviewArraY_.GroupBox(5) = CommandsListView5GroupBox
-        globalListviewArraY_.GroupBox(6) = CommandsListView6GroupBox
-        globalListviewArraY_.GroupBox(7) = LastCommandsListViewGroupBox
+        globalListviewArray_.GroupBox(1) = CommandsListView1GroupBox
+        globalListviewArray_.GroupBox(2) = CommandsListView2GroupBox
+        globalListviewArray_.GroupBox(3) = CommandsListView3GroupBox
+        globalListviewArray_.GroupBox(4) = CommandsListView4GroupBox
+        globalListviewArray_.GroupBox(5) = CommandsListView5GroupBox
+        globalListviewArray_.GroupBox(6) = CommandsListView6GroupBox
+        globalListviewArray_.GroupBox(7) = LastCommandsListViewGroupBox
 
         MyListviewItemStruct.SharedItems.Count = 12
         ' ReDim to 12 gives 13 elements, 0 to 12.
@@ -89,12 +89,12 @@ Partial Public Class Form1
 
         ' ReDim to 1 gives two elements, 0 and 1, matching Count = 2. NameText is shown to the
         ' user and Switch holds the lowercase option text.
-        ReDim structures.yesNoCombO_.Item(1)
-        structures.yesNoCombO_.Count = 2
-        structures.yesNoCombO_.Item(0).NameText = "Yes"
-        structures.yesNoCombO_.Item(0).Switch = "yes"
-        structures.yesNoCombO_.Item(1).NameText = "No"
-        structures.yesNoCombO_.Item(1).Switch = "no"
+        ReDim structures.yesNoCombo_.Item(1)
+        structures.yesNoCombo_.Count = 2
+        structures.yesNoCombo_.Item(0).NameText = "Yes"
+        structures.yesNoCombo_.Item(0).Switch = "yes"
+        structures.yesNoCombo_.Item(1).NameText = "No"
+        structures.yesNoCombo_.Item(1).Switch = "no"
 
         ReDim structures.onOffCombo_.Item(1)
         structures.onOffCombo_.Count = 2
@@ -125,57 +125,57 @@ Partial Public Class Form1
         structures.helpIteM1_.IsHelpItem = True
 
 
-        ' Branch gets globalHistoryLevelS_ + 1 entries, each with Level slots 0 to 7.
-        ReDim globalHistoryTreE_.Branch(globalHistoryLevelS_)
+        ' Branch gets globalHistoryLevels_ + 1 entries, each with Level slots 0 to 7.
+        ReDim globalHistoryTree_.Branch(globalHistoryLevels_)
         Dim i As Integer
-        For i = 0 To globalHistoryLevelS_
-            ReDim globalHistoryTreE_.Branch(i).Level(7)
+        For i = 0 To globalHistoryLevels_
+            ReDim globalHistoryTree_.Branch(i).Level(7)
         Next
 
         InitializeADCommandsListvieTreE_Items()
 
         InitializeNetCommandsListvieTreE_Items()
 
-        InitializeDiskMgmtVirtualListviewTrEE_Items()
+        InitializeDiskMgmtVirtualListviewTree_Items()
 
-        InitializeSecurityMgmtVirtualListviewTrEE_Items()
+        InitializeSecurityMgmtVirtualListviewTree_Items()
 
-        InitializeSysMgmtToolsVirtualListviewTrEE_Items()
+        InitializeSysMgmtToolsVirtualListviewTree_Items()
 
-        InitializeInternetMgmtToolsVirtualListviewTrEE_Items()
+        InitializeInternetMgmtToolsVirtualListviewTree_Items()
 
-        InitializeProcessAndServicesVirtualListviewTrEE_Items()
+        InitializeProcessAndServicesVirtualListviewTree_Items()
 
-        ReDim currentMyListviewItemTreE_(7)
+        ReDim currentMyListviewItemTree_(7)
 
-        currentMyListviewItemTreE_(0) = ADCommandsVirtualListviewTrEE_
-        currentMyListviewItemTreE_(2) = NetCommandsVirtualListviewTrEE_
-        currentMyListviewItemTreE_(3) = DiskMgmtVirtualListviewTrEE_
-        currentMyListviewItemTreE_(4) = SecurityMgmtVirtualListviewTrEE_
-        currentMyListviewItemTreE_(5) = SysMgmtToolsVirtualListviewTrEE_
-        currentMyListviewItemTreE_(6) = InternetMgmtToolsVirtualListviewTrEE_
-        currentMyListviewItemTreE_(7) = ProcessAndServicesVirtualListviewTrEE_
+        currentMyListviewItemTree_(0) = ADCommandsVirtualListviewTree_
+        currentMyListviewItemTree_(2) = NetCommandsVirtualListviewTree_
+        currentMyListviewItemTree_(3) = DiskMgmtVirtualListviewTree_
+        currentMyListviewItemTree_(4) = SecurityMgmtVirtualListviewTree_
+        currentMyListviewItemTree_(5) = SysMgmtToolsVirtualListviewTree_
+        currentMyListviewItemTree_(6) = InternetMgmtToolsVirtualListviewTree_
+        currentMyListviewItemTree_(7) = ProcessAndServicesVirtualListviewTree_
 
         ' -1 marks a listview with no selected item.
-        globalCommandsListviewCurrentlySelecteD_(1) = -1
-        globalCommandsListviewCurrentlySelecteD_(2) = -1
-        globalCommandsListviewCurrentlySelecteD_(3) = -1
-        globalCommandsListviewCurrentlySelecteD_(4) = -1
-        globalCommandsListviewCurrentlySelecteD_(5) = -1
-        globalCommandsListviewCurrentlySelecteD_(6) = -1
-        globalCommandsListviewCurrentlySelecteD_(7) = -1
+        globalCommandsListviewCurrentlySelected_(1) = -1
+        globalCommandsListviewCurrentlySelected_(2) = -1
+        globalCommandsListviewCurrentlySelected_(3) = -1
+        globalCommandsListviewCurrentlySelected_(4) = -1
+        globalCommandsListviewCurrentlySelected_(5) = -1
+        globalCommandsListviewCurrentlySelected_(6) = -1
+        globalCommandsListviewCurrentlySelected_(7) = -1
 
-        globalCommandsListviewPreviouslySelecteD_(1) = -1
-        globalCommandsListviewPreviouslySelecteD_(2) = -1
-        globalCommandsListviewPreviouslySelecteD_(3) = -1
-        globalCommandsListviewPreviouslySelecteD_(4) = -1
-        globalCommandsListviewPreviouslySelecteD_(5) = -1
-        globalCommandsListviewPreviouslySelecteD_(6) = -1
-        globalCommandsListviewPreviouslySelecteD_(7) = -1
+        globalCommandsListviewPreviouslySelected_(1) = -1
+        globalCommandsListviewPreviouslySelected_(2) = -1
+        globalCommandsListviewPreviouslySelected_(3) = -1
+        globalCommandsListviewPreviouslySelected_(4) = -1
+        globalCommandsListviewPreviouslySelected_(5) = -1
+        globalCommandsListviewPreviouslySelected_(6) = -1
+        globalCommandsListviewPreviouslySelected_(7) = -1
 
         ' Until other credentials are given, the prompt is shown as running under the current
         ' Windows user.
-        globalPromptWindowUseR_ = My.User.Name
+        globalPromptWindowUser_ = My.User.Name
 
         TotalExecutionsStatus.Text = My.Settings.TotalExecutions.ToString()
 
@@ -197,56 +197,56 @@ Partial Public Class Form1
         If initialize = True Then
             ' Give StartInfo a password object on the first call, so the Copy and Clear calls
             ' below always have one to work on.
-            procesS_.StartInfo.Password = New SecureString
+            process_.StartInfo.Password = New SecureString
         End If
 
         ' Keep the credentials now in StartInfo so a failed start can put them back.
-        If globalCallFromLoginForM_ = True Then
-            savedUser = procesS_.StartInfo.UserName
+        If globalCallFromLoginForm_ = True Then
+            savedUser = process_.StartInfo.UserName
             ' Copy, so later changes to StartInfo.Password do not alter the saved value.
-            SecurePwd = procesS_.StartInfo.Password.Copy
-            procesS_.StartInfo.UserName = globalPromptWindowUseR_
+            SecurePwd = process_.StartInfo.Password.Copy
+            process_.StartInfo.UserName = globalPromptWindowUser_
             ' Copy, so clearing StartInfo.Password does not wipe the password held in
-            ' globalPromptWindowPassworD_.
-            procesS_.StartInfo.Password = globalPromptWindowPassworD_.Copy
+            ' globalPromptWindowPassword_.
+            process_.StartInfo.Password = globalPromptWindowPassword_.Copy
         End If
 
         Try
             ' Kill the running prompt only when new credentials come from the login form. The
             ' first call skips this, because HasExited throws before any process has been started.
-            If initialize = False AndAlso (globalCallFromLoginForM_ = True And procesS_.HasExited = False) Then
-                procesS_.Kill()
+            If initialize = False AndAlso (globalCallFromLoginForm_ = True And process_.HasExited = False) Then
+                process_.Kill()
             End If
             InitializeProcessParameters()
-            procesS_.Start()
+            process_.Start()
 
         Catch ex As Exception
             MsgBox("The username and/or password provided is invalid. Please try again.", , "Invalid Credentials")
             ' An empty saved password means there are no earlier credentials to restore, so fall
             ' back to a blank user name, which starts cmd as the current user.
             If SecurePwd.Length = 0 Then
-                procesS_.StartInfo.UserName = ""
-                procesS_.StartInfo.Password.Clear()
-                globalPromptWindowUseR_ = My.User.Name
+                process_.StartInfo.UserName = ""
+                process_.StartInfo.Password.Clear()
+                globalPromptWindowUser_ = My.User.Name
             Else
-                procesS_.StartInfo.UserName = savedUser
-                procesS_.StartInfo.Password = SecurePwd
-                globalPromptWindowUseR_ = savedUser
+                process_.StartInfo.UserName = savedUser
+                process_.StartInfo.Password = SecurePwd
+                globalPromptWindowUser_ = savedUser
             End If
             InitializeProcessParameters()
 
             ' This retry is outside the Try, so a second failure reaches the caller.
-            procesS_.Start()
+            process_.Start()
         End Try
 
-        CurrentUserStatusBox.Text = globalPromptWindowUseR_
+        CurrentUserStatusBox.Text = globalPromptWindowUser_
         Dim u As Integer
         Dim Id As Integer
         ' Retry reading Id up to 2000 times, leaving the loop at the first read that does not
         ' throw.
         For u = 1 To 2000
             Try
-                Id = procesS_.Id
+                Id = process_.Id
             Catch ex As Exception
                 Continue For
             End Try
@@ -259,14 +259,14 @@ Partial Public Class Form1
     Public Overloads Function InitializeProcessParameters() As Int16
 
         Dim path As String = Environment.GetEnvironmentVariable("windir")
-        procesS_.StartInfo.Arguments = "/T:17"
+        process_.StartInfo.Arguments = "/T:17"
         ' Must stay False; Process.Start uses UserName and Password only without the shell.
-        procesS_.StartInfo.UseShellExecute = False
+        process_.StartInfo.UseShellExecute = False
         ' systemdrive has no trailing backslash, so "C:" becomes "C:\".
-        procesS_.StartInfo.WorkingDirectory = Environment.GetEnvironmentVariable("systemdrive") & "\"
+        process_.StartInfo.WorkingDirectory = Environment.GetEnvironmentVariable("systemdrive") & "\"
         ' With windir "C:\Windows" this gives "C:\Windows\system32\cmd.exe".
-        procesS_.StartInfo.FileName = path & "\system32\cmd.exe"
-        procesS_.StartInfo.WindowStyle = ProcessWindowStyle.Normal
+        process_.StartInfo.FileName = path & "\system32\cmd.exe"
+        process_.StartInfo.WindowStyle = ProcessWindowStyle.Normal
     End Function
 
     ''' <summary>
@@ -275,9 +275,9 @@ Partial Public Class Form1
     Private Sub Form1_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
 
         SaveConfig()
-        If procesS_.HasExited = False Then
+        If process_.HasExited = False Then
             ' Stop cmd so it does not outlive the form.
-            procesS_.Kill()
+            process_.Kill()
 
         End If
 
@@ -290,7 +290,7 @@ Partial Public Class Form1
     Private Sub Form1_ResizeBegin(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ResizeBegin
         Dim k As Integer
         For k = 1 To 8
-            globalListviewArraY_.Item(k).Listview_.BeginUpdate()
+            globalListviewArray_.Item(k).Listview_.BeginUpdate()
 
         Next
     End Sub
@@ -298,7 +298,7 @@ Partial Public Class Form1
     Private Sub Form1_ResizeEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ResizeEnd
         Dim k As Integer
         For k = 1 To 8
-            globalListviewArraY_.Item(k).Listview_.EndUpdate()
+            globalListviewArray_.Item(k).Listview_.EndUpdate()
 
         Next
     End Sub
@@ -322,19 +322,19 @@ Partial Public Class Form1
                 Static initializE As Boolean = False
                 ' Static, set to the width at the first call, and afterwards the last width
                 ' handled.
-                Static expandedInitialWidtH_ As Integer = ClientRectangle.Width
+                Static expandedInitialWidth_ As Integer = ClientRectangle.Width
 
                 Dim i As Integer
                 Dim FormIncrement_ As Integer
                 FormIncrement_ = ClientRectangle.Width - 2
 
                 If initializE = True Then
-                    For i = 1 To globalListviewArraY_.Count - 1
-                        FormIncrement_ = FormIncrement_ - globalListviewArraY_.GroupBox(i).Width
+                    For i = 1 To globalListviewArray_.Count - 1
+                        FormIncrement_ = FormIncrement_ - globalListviewArray_.GroupBox(i).Width
                     Next
                     'last command listview
-                    FormIncrement_ = FormIncrement_ - globalListviewArraY_.GroupBox(7).Width
-                    globalListviewArraY_.GroupBox(7).Width = globalListviewArraY_.GroupBox(7).Width + FormIncrement_
+                    FormIncrement_ = FormIncrement_ - globalListviewArray_.GroupBox(7).Width
+                    globalListviewArray_.GroupBox(7).Width = globalListviewArray_.GroupBox(7).Width + FormIncrement_
                     LastCommandsListView.Width = LastCommandsListView.Width + FormIncrement_
 
                     'MultiInputText
@@ -349,13 +349,13 @@ Partial Public Class Form1
 
                     initializE = False
                 Else
-                    If expandedInitialWidtH_ <> ClientRectangle.Width Then
+                    If expandedInitialWidth_ <> ClientRectangle.Width Then
                         ' If the last width was 800 and it is now 900, each stretchable control
                         ' grows by 100 and BrowseButton moves 100 to the right.
-                        FormIncrement_ = ClientRectangle.Width - expandedInitialWidtH_
+                        FormIncrement_ = ClientRectangle.Width - expandedInitialWidth_
 
                         'last command listview
-                        globalListviewArraY_.GroupBox(7).Width = globalListviewArraY_.GroupBox(7).Width + FormIncrement_
+                        globalListviewArray_.GroupBox(7).Width = globalListviewArray_.GroupBox(7).Width + FormIncrement_
                         LastCommandsListView.Width = LastCommandsListView.Width + FormIncrement_
                         'MultiInputText
                         MultiInputText.Width = MultiInputText.Width + FormIncrement_
@@ -368,7 +368,7 @@ Partial Public Class Form1
                         BrowseButton.Left = BrowseButton.Left + FormIncrement_
                         ' Store the width just handled, so the next resize adds only the new
                         ' difference.
-                        expandedInitialWidtH_ = ClientRectangle.Width
+                        expandedInitialWidth_ = ClientRectangle.Width
                     End If
                 End If
 
@@ -383,8 +383,8 @@ Partial Public Class Form1
 
     Public Function LoadConfig() As Boolean
 
-        globalEnableAutocompletE_ = My.Settings.AutoCompleteEnabled
-        globalEnableAutoQuotePaddinG_ = My.Settings.AutoQuotePadding
+        globalEnableAutocomplete_ = My.Settings.AutoCompleteEnabled
+        globalEnableAutoQuotePadding_ = My.Settings.AutoQuotePadding
         ' Only the height is saved and restored, not the width.
         Me.Height = My.Settings.FormHeight
 
@@ -392,8 +392,8 @@ Partial Public Class Form1
 
     Public Function SaveConfig() As Boolean
 
-        My.Settings.AutoCompleteEnabled = globalEnableAutocompletE_
-        My.Settings.AutoQuotePadding = globalEnableAutoQuotePaddinG_
+        My.Settings.AutoCompleteEnabled = globalEnableAutocomplete_
+        My.Settings.AutoQuotePadding = globalEnableAutoQuotePadding_
         If WindowState = FormWindowState.Normal Then
             My.Settings.FormHeight = Me.Height
         Else
@@ -407,11 +407,11 @@ Partial Public Class Form1
     ''' global background used unless it is Color.Empty. A read-only item with a value gets the
     ''' read-only colors. The selected item is colored last, so its colors win.
     ''' </summary>
-    Public Function ProcessLastListviewItemsColors(ByVal lastcommandslistview As ListView, ByVal supplementaryDatA_ As ListviewItemSupplementaryDataStructArray) As Boolean
+    Public Function ProcessLastListviewItemsColors(ByVal lastcommandslistview As ListView, ByVal supplementaryData_ As ListviewItemSupplementaryDataStructArray) As Boolean
 
         Dim x As Integer
 
-        If globalEnableExecutionTracinG_ Then
+        If globalEnableExecutionTracing_ Then
             ExecutionTracingTextBox.Text = ExecutionTracingTextBox.Text & " ProcessLastListviewItemsColors" + vbCrLf
         End If
 
@@ -421,28 +421,28 @@ Partial Public Class Form1
         For x = 0 To CShort(lastcommandslistview.Items.Count - 1)
 
             ProcessSharedItems(x, False)
-            If Len(globalCurrentMyListviewItemsBrancH_.Item(x).TextValue) > 0 Or Len(globalCurrentMyListviewItemsBrancH_.Item(x).CheckboxAndTextboxValue) > 0 Or globalCurrentMyListviewItemsBrancH_.Item(x).IsChecked = True Or Len(globalCurrentMyListviewItemsBrancH_.Item(x).TextAndComboTextValue) > 0 Then
-                If globalCurrentMyListviewItemsBrancH_.Item(x).IsReadOnly = False Then
+            If Len(globalCurrentMyListviewItemsBranch_.Item(x).TextValue) > 0 Or Len(globalCurrentMyListviewItemsBranch_.Item(x).CheckboxAndTextboxValue) > 0 Or globalCurrentMyListviewItemsBranch_.Item(x).IsChecked = True Or Len(globalCurrentMyListviewItemsBranch_.Item(x).TextAndComboTextValue) > 0 Then
+                If globalCurrentMyListviewItemsBranch_.Item(x).IsReadOnly = False Then
 
-                    If Not globalSetItemBackgroundColoR_ = Color.Empty Then
-                        lastcommandslistview.Items(x).BackColor = globalSetItemBackgroundColoR_
+                    If Not globalSetItemBackgroundColor_ = Color.Empty Then
+                        lastcommandslistview.Items(x).BackColor = globalSetItemBackgroundColor_
                     Else
-                        lastcommandslistview.Items(x).BackColor = globalCurrentMyListviewItemsBrancH_.Item(x).PermanentBgColor
+                        lastcommandslistview.Items(x).BackColor = globalCurrentMyListviewItemsBranch_.Item(x).PermanentBgColor
                     End If
-                    lastcommandslistview.Items(x).ForeColor = globalSetItemForegroundColoR_
+                    lastcommandslistview.Items(x).ForeColor = globalSetItemForegroundColor_
 
                 Else
 
 
-                    lastcommandslistview.Items(x).BackColor = globalReadOnlyItemBackgroundColoR_
-                    lastcommandslistview.Items(x).ForeColor = globalReadOnlyItemForegroundColoR_
+                    lastcommandslistview.Items(x).BackColor = globalReadOnlyItemBackgroundColor_
+                    lastcommandslistview.Items(x).ForeColor = globalReadOnlyItemForegroundColor_
 
 
                 End If
 
             Else
-                If Not globalCurrentMyListviewItemsBrancH_.Item(x).PermanentBgColor.IsEmpty Then
-                    lastcommandslistview.Items(x).BackColor = globalCurrentMyListviewItemsBrancH_.Item(x).PermanentBgColor
+                If Not globalCurrentMyListviewItemsBranch_.Item(x).PermanentBgColor.IsEmpty Then
+                    lastcommandslistview.Items(x).BackColor = globalCurrentMyListviewItemsBranch_.Item(x).PermanentBgColor
 
                     lastcommandslistview.Items(x).ForeColor = Color.Black
                 Else
@@ -453,13 +453,13 @@ Partial Public Class Form1
 
         Next
         ' -1 means no item is selected.
-        If globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem >= 0 Then
+        If globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem >= 0 Then
 
             Dim selecteditem As System.Windows.Forms.ListViewItem
 
-            selecteditem = lastcommandslistview.Items(globalCurrentMyListviewItemsBrancH_.CurrentlySelectedItem)
-            selecteditem.BackColor = globalSelectionBackgroundColoR_
-            selecteditem.ForeColor = globalSelectionForegroundColoR_
+            selecteditem = lastcommandslistview.Items(globalCurrentMyListviewItemsBranch_.CurrentlySelectedItem)
+            selecteditem.BackColor = globalSelectionBackgroundColor_
+            selecteditem.ForeColor = globalSelectionForegroundColor_
 
         End If
 
@@ -470,18 +470,18 @@ Partial Public Class Form1
     ''' </summary>
     Public Overloads Function CaptureAutocomplete() As Integer
 
-        If globalEnableAutocompletE_ Then
+        If globalEnableAutocomplete_ Then
             ' New text is stored only if it is longer than one character, the box is visible, and
             ' it is not already in the list.
-            If Len(MultiInputText.Text) > 1 And MultiInputText.Visible = True And globalAutocompleteStorE_.Contains(Trim(MultiInputText.Text)) = False Then
+            If Len(MultiInputText.Text) > 1 And MultiInputText.Visible = True And globalAutocompleteStore_.Contains(Trim(MultiInputText.Text)) = False Then
 
 
-                globalAutocompleteStorE_.Insert(0, Trim(MultiInputText.Text))
+                globalAutocompleteStore_.Insert(0, Trim(MultiInputText.Text))
 
-            ElseIf globalAutocompleteStorE_.Contains(Trim(MultiInputText.Text)) = True And globalAutocompleteStorE_.IndexOf(Trim(MultiInputText.Text)) <> 0 Then
-                globalAutocompleteStorE_.Remove(Trim(MultiInputText.Text))
+            ElseIf globalAutocompleteStore_.Contains(Trim(MultiInputText.Text)) = True And globalAutocompleteStore_.IndexOf(Trim(MultiInputText.Text)) <> 0 Then
+                globalAutocompleteStore_.Remove(Trim(MultiInputText.Text))
 
-                globalAutocompleteStorE_.Insert(0, Trim(MultiInputText.Text))
+                globalAutocompleteStore_.Insert(0, Trim(MultiInputText.Text))
 
             End If
         End If

@@ -19,77 +19,77 @@ Partial Public Class Form1
     ''' Both password fields are SecureStrings rather than Strings, so they are read and changed
     ''' through SecureString methods. Each is created once, when the form is built.
     ''' </summary>
-    Public globalPromptWindowPassworD_ As New Security.SecureString
-    Public globalPromptWindowUseR_ As String
-    Public globalPromptWindowPrevPassworD_ As New Security.SecureString
-    Public globalPromptWindowPrevUseR_ As String
+    Public globalPromptWindowPassword_ As New Security.SecureString
+    Public globalPromptWindowUser_ As String
+    Public globalPromptWindowPrevPassword_ As New Security.SecureString
+    Public globalPromptWindowPrevUser_ As String
     ''' <summary>
     ''' These flags are Public and start False, so code outside this form can set them before this
     ''' form reads them.
     ''' </summary>
-    Public globalCallFromLoginForM_ As Boolean = False
+    Public globalCallFromLoginForm_ As Boolean = False
     Public globalLoginFormEnterKeyDown_ As Boolean = False
 
-    Private globalEnableExecutionTracinG_ As Boolean = False
-    Private globalListviewArraY_ As MyListviewStructs
+    Private globalEnableExecutionTracing_ As Boolean = False
+    Private globalListviewArray_ As MyListviewStructs
     ''' <summary>
     ''' Starts at -1 rather than 0, so no list view counts as current until a real index is stored.
     ''' </summary>
-    Private globalCurrentListvieW_ As Integer = -1
-    Private findCommandErrorMessagE_ As String = "Search has reached the end of the supported command list. For the list of supported commands, please refer to the CommandXpress helpfile."
+    Private globalCurrentListview_ As Integer = -1
+    Private findCommandErrorMessage_ As String = "Search has reached the end of the supported command list. For the list of supported commands, please refer to the CommandXpress helpfile."
     ''' <summary>
     ''' This flag and the next one start True, not False. Code that reads them before any event has
     ''' run sees True.
     ''' </summary>
     Private globalDataGridComboBox_1_ChangeD_ As Boolean = True
-    Private globalMultiInputTextModifieD_ As Boolean = True
-    Private globalMultiInputTextProcesseD_ As Boolean = False
-    Private globalMultiInputTextPreviousValuE_ As String
-    Private globalMultiInputTextPreviousValueSnappeD_ As Boolean = False
-    Private globalCallFromLastListvieW_ As Boolean
-    Private globalCallFromResetListVieW_ As Boolean
-    Private globalCallFromClearSelecteD_ As Boolean
-    Private globalCallFromMultiInputTextChangeD_ As Boolean
-    Private globalLastListviewModifiedItemIndeX_ As Integer
-    Private LastCommandsListViewItemCustomDatA_ As ListviewItemSupplementaryDataStructArray
+    Private globalMultiInputTextModified_ As Boolean = True
+    Private globalMultiInputTextProcessed_ As Boolean = False
+    Private globalMultiInputTextPreviousValue_ As String
+    Private globalMultiInputTextPreviousValueSnapped_ As Boolean = False
+    Private globalCallFromLastListview_ As Boolean
+    Private globalCallFromResetListView_ As Boolean
+    Private globalCallFromClearSelected_ As Boolean
+    Private globalCallFromMultiInputTextChanged_ As Boolean
+    Private globalLastListviewModifiedItemIndex_ As Integer
+    Private LastCommandsListViewItemCustomData_ As ListviewItemSupplementaryDataStructArray
     ''' <summary>
     ''' In VB the number in the declaration is the upper bound, so this array has 8 elements,
     ''' indices 0 to 7. The array on the next-but-two line is declared the same way.
     ''' </summary>
-    Private globalCommandsListviewPreviouslySelecteD_(7) As Integer
-    Private globalNoExecutE_ As Boolean
-    Private globalLastCommandsListviewDefaultHeighT_ As Integer = 209
+    Private globalCommandsListviewPreviouslySelected_(7) As Integer
+    Private globalNoExecute_ As Boolean
+    Private globalLastCommandsListviewDefaultHeight_ As Integer = 209
     ''' <summary>
     ''' Same shape as the previously-selected array, 0 to 7, so the two can be compared entry by
     ''' entry at the same index.
     ''' </summary>
-    Private globalCommandsListviewCurrentlySelecteD_(7) As Integer
-    Private globalMultiInputTextKeyDowN_ As Boolean = False
-    Private globalInitialInputTextBoxWidtH_ As Integer
-    Private currentMyListviewItemTreE_() As MyListviewItemsStruct
-    Private globalCurrentMyListviewItemsBrancH_ As MyListviewItemsStruct
-    Private globalCurrentMyListviewTreeIndeX_ As Integer
-    Private globalCallFromClearAndHideInputControlS_ As Boolean
+    Private globalCommandsListviewCurrentlySelected_(7) As Integer
+    Private globalMultiInputTextKeyDown_ As Boolean = False
+    Private globalInitialInputTextBoxWidth_ As Integer
+    Private currentMyListviewItemTree_() As MyListviewItemsStruct
+    Private globalCurrentMyListviewItemsBranch_ As MyListviewItemsStruct
+    Private globalCurrentMyListviewTreeIndex_ As Integer
+    Private globalCallFromClearAndHideInputControls_ As Boolean
     Private globalCallFromLastCommandsListViewItemChecked_ As Boolean
-    Private globalMultiinputTextNoProcessinG_ As Boolean
-    Private globalCallFromExposeAndPopulateNextListvieW_ As Boolean
-    Private globalCallFromexEcuteHelP_ As Boolean
+    Private globalMultiinputTextNoProcessing_ As Boolean
+    Private globalCallFromExposeAndPopulateNextListview_ As Boolean
+    Private globalCallFromExecuteHelp_ As Boolean
     ''' <summary>
     ''' Public and True by default, unlike most flags here, which are Private and False.
     ''' </summary>
-    Public globalFalseReturnPresS_ As Boolean = True
+    Public globalFalseReturnPress_ As Boolean = True
     ''' <summary>
     ''' One Process object is made with the form, so every use of this field refers to the same
     ''' instance.
     ''' </summary>
-    Private procesS_ As Process = New Process
-    Private globalHistoryLevelS_ As Integer = 100
-    Private globalHistoryTreE_ As MyCommandHistoryTreeStruct = New MyCommandHistoryTreeStruct
+    Private process_ As Process = New Process
+    Private globalHistoryLevels_ As Integer = 100
+    Private globalHistoryTree_ As MyCommandHistoryTreeStruct = New MyCommandHistoryTreeStruct
     ''' <summary>
     ''' Public, so other code can add entries to this AutoCompleteStringCollection directly.
     ''' </summary>
-    Public globalAutocompleteStorE_ As New AutoCompleteStringCollection
-    Private globalCaptureHistorY_ As Boolean = True
+    Public globalAutocompleteStore_ As New AutoCompleteStringCollection
+    Private globalCaptureHistory_ As Boolean = True
 
     ''' <summary>
     ''' Because the field is WithEvents, assigning a new control to it moves any Handles-clause
@@ -99,7 +99,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Dim at class level makes this field Private.
     ''' </summary>
-    Dim globalControlsRightmargiN_ As Integer = 8
+    Dim globalControlsRightmargin_ As Integer = 8
 
     ''' <summary>
     ''' This can still be Nothing when Dispose runs, which is why Dispose checks it first.

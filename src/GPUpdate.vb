@@ -111,7 +111,7 @@ Module GPUpdate
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+                .PermanentBgColor = structures.globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 9
             End With

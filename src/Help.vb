@@ -242,7 +242,7 @@ Module Help
             ' colour and IsHelpItem instead of a group colour.
             .ExecuteOnDBLClick = True
 
-            .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            .PermanentBgColor = structures.globalHelpItemBackgroundColor_
             .IsHelpItem = True
 
             .SyntaxID = SyntaxID

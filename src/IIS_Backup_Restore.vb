@@ -83,7 +83,7 @@ Module IIS_Backup_Restore
                 ' help.
                 .Switch = "/restore /?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 9
             End With

@@ -84,7 +84,7 @@ Module IIS_Config_Copy
                 ' The Help switch repeats "/copy" so the help request names this sub-command.
                 .Switch = "/copy /?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 9
             End With

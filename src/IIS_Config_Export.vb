@@ -113,7 +113,7 @@ Module IIS_Config_Export
                 .NameText = "Help"
                 .Switch = "/export /?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 ' SyntaxIDs run 6 to 10 over the inputs, and Help takes 11.
                 .SyntaxID = 11

@@ -143,7 +143,7 @@ Module IIS_Config_Import
                 ' Help names the import sub-command ahead of "/?".
                 .Switch = "/import /?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 ' SyntaxIDs run 6 to 12 over the inputs, and Help takes 13, one past the last
                 ' input.

@@ -35,7 +35,7 @@ Module IIS_Config_Save
                 .NameText = "Help"
                 .Switch = "/save /?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 ' With no inputs of its own, Help takes SyntaxID 6, the first number after the
                 ' parent entries' 5.

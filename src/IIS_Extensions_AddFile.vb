@@ -129,7 +129,7 @@ Module IIS_Extensions_AddFile
                 ' Unlike the other extension lists, Help here names the sub-command before "/?".
                 .Switch = "/addfile /?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 11
             End With

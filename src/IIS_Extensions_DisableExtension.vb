@@ -50,7 +50,7 @@ Module IIS_Extensions_DisableExtension
                 ' Help sends only "/?", with no sub-command word in front.
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 7
             End With

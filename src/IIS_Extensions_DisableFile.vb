@@ -53,7 +53,7 @@ Module IIS_Extensions_DisableFile
                 ' Help sends only "/?", with no sub-command word in front.
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 7
             End With

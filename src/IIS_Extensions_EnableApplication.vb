@@ -42,7 +42,7 @@ Module IIS_Extensions_EnableApplication
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+                .PermanentBgColor = structures.globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 ' SyntaxID runs on by one from the field before it.
                 .SyntaxID = 7

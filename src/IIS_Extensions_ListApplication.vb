@@ -29,7 +29,7 @@ Module IIS_Extensions_ListApplication
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+                .PermanentBgColor = structures.globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 ' Help takes SyntaxID 6 here because no input field sits before it.
                 .SyntaxID = 6

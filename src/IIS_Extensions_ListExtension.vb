@@ -29,7 +29,7 @@ Module IIS_Extensions_ListExtension
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+                .PermanentBgColor = structures.globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 ' SyntaxID is 6 because Help directly follows the shared items.
                 .SyntaxID = 6

@@ -51,7 +51,7 @@ Module IIS_Extensions_RemoveDependency
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+                .PermanentBgColor = structures.globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 ' SyntaxID 8 follows the two input fields at 6 and 7.
                 .SyntaxID = 8

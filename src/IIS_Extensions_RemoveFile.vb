@@ -39,7 +39,7 @@ Module IIS_Extensions_RemoveFile
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+                .PermanentBgColor = structures.globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 ' SyntaxID runs on by one from FileName.
                 .SyntaxID = 7

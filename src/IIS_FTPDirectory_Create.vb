@@ -78,7 +78,7 @@ Module IIS_FTPDirectory_Create
                 ' alone.
                 .Switch = "/create /?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+                .PermanentBgColor = structures.globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 10
             End With

@@ -62,7 +62,7 @@ Module IIS_FTPDirectory_Delete
                 ' Help carries the /delete switch ahead of /?.
                 .Switch = "/delete /?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+                .PermanentBgColor = structures.globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 9
             End With

@@ -50,7 +50,7 @@ Module IIS_FTPDirectory_Query
                 ' Help carries the /query switch ahead of /?.
                 .Switch = "/query /?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+                .PermanentBgColor = structures.globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 8
             End With

@@ -113,7 +113,7 @@ Module IIS_FTPSite_Create
         Item.NameText = "Help"
         Item.Switch = "/create /?"
         Item.ExecuteOnDBLClick = True
-        Item.PermanentBgColor = globalHelpItemBackgroundColoR_
+        Item.PermanentBgColor = globalHelpItemBackgroundColor_
         Item.IsHelpItem = True
         Item.SyntaxID = 15
         ItemsList.Item(12) = Item

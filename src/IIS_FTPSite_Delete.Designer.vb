@@ -29,7 +29,7 @@ Module IIS_FTPSite_Delete
         Item.NameText = "Help"
         Item.Switch = "/delete /?"
         Item.ExecuteOnDBLClick = True
-        Item.PermanentBgColor = globalHelpItemBackgroundColoR_
+        Item.PermanentBgColor = globalHelpItemBackgroundColor_
         Item.IsHelpItem = True
         Item.SyntaxID = 7
         ItemsList.Item(4) = Item

@@ -44,7 +44,7 @@ Module IIS_FTPSite_GetADProp
         Item.NameText = "Help"
         Item.Switch = "/getadprop /?"
         Item.ExecuteOnDBLClick = True
-        Item.PermanentBgColor = globalHelpItemBackgroundColoR_
+        Item.PermanentBgColor = globalHelpItemBackgroundColor_
         Item.IsHelpItem = True
         Item.SyntaxID = 8
         ItemsList.Item(5) = Item

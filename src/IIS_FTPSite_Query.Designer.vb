@@ -27,7 +27,7 @@ Module IIS_FTPSite_Query
         Item.NameText = "Help"
         Item.Switch = "/query /?"
         Item.ExecuteOnDBLClick = True
-        Item.PermanentBgColor = globalHelpItemBackgroundColoR_
+        Item.PermanentBgColor = globalHelpItemBackgroundColor_
         Item.IsHelpItem = True
         Item.SyntaxID = 7
         ItemsList.Item(4) = Item

@@ -55,7 +55,7 @@ Module IIS_FTPSite_SetADProp
         Item.NameText = "Help"
         Item.Switch = "/setadprop /?"
         Item.ExecuteOnDBLClick = True
-        Item.PermanentBgColor = globalHelpItemBackgroundColoR_
+        Item.PermanentBgColor = globalHelpItemBackgroundColor_
         Item.IsHelpItem = True
         Item.SyntaxID = 9
         ItemsList.Item(6) = Item

@@ -28,7 +28,7 @@ Module IIS_FTPSite_Start
         Item.NameText = "Help"
         Item.Switch = "/start /?"
         Item.ExecuteOnDBLClick = True
-        Item.PermanentBgColor = globalHelpItemBackgroundColoR_
+        Item.PermanentBgColor = globalHelpItemBackgroundColor_
         Item.IsHelpItem = True
         Item.SyntaxID = 7
         ItemsList.Item(4) = Item

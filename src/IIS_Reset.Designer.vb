@@ -116,7 +116,7 @@ Module IIS_Reset
         Item.NameText = "Help"
         Item.Switch = "/?"
         Item.ExecuteOnDBLClick = True
-        Item.PermanentBgColor = globalHelpItemBackgroundColoR_
+        Item.PermanentBgColor = globalHelpItemBackgroundColor_
         Item.IsHelpItem = True
         Item.SyntaxID = 13
         ItemsList.Item(11) = Item

@@ -129,7 +129,7 @@ Module IPConfig
         TempListviewItem.Switch = "/?"
         ' Help has no InputControlType and takes no value. It runs /? on double-click instead.
         TempListviewItem.ExecuteOnDBLClick = True
-        TempListviewItem.PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+        TempListviewItem.PermanentBgColor = structures.globalHelpItemBackgroundColor_
         TempListviewItem.IsHelpItem = True
         TempListviewItem.SyntaxID = 11
         InitializeIPConfigData.Item(9) = TempListviewItem

@@ -10,7 +10,7 @@ Module IPSecurity_Dynamic_Add
     ''' </summary>
     Function InitializeNetshIPSecurityDynamicAddData() As Form1.MyListviewItemsStruct
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems
             ' ReDim without Preserve clears any sub-lists built by an earlier run, so rerunning
             ' this rebuilds the whole Add branch.
             ReDim .Item(2)
@@ -20,9 +20,9 @@ Module IPSecurity_Dynamic_Add
 
             'The title of the listview that holds this listview item.
             .ParentName = "Netsh IPSecurity Dynamic Add"
-        End With 'NetCommandsVirtualListviewTrEE_
+        End With 'NetCommandsVirtualListviewTree_
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0)
             .NameText = "MMPolicy"
             .Switch = "mmpolicy"
             .SyntaxID = 6
@@ -30,7 +30,7 @@ Module IPSecurity_Dynamic_Add
         End With
         IPSecurity_Dynamic_Add_MMPolicy.InitializeNetshIPSecurityDynamicAddMMPolicyData()
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(1)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(1)
             .NameText = "QMPolicy"
             .Switch = "qmpolicy"
             .SyntaxID = 6
@@ -38,7 +38,7 @@ Module IPSecurity_Dynamic_Add
         End With
         IPSecurity_Dynamic_Add_QMPolicy.InitializeNetshIPSecurityDynamicAddQMPolicyData()
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2)
             .NameText = "Rule"
             .Switch = "rule"
             .SyntaxID = 6

@@ -3,14 +3,14 @@ Module IPSecurity_Dynamic_Add_MMPolicy
         ' This writes straight into the global tree under the IPSecurity context. Every array
         ' along this path must already be allocated by the parent initializers, or this line
         ' throws.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Count = 6
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Count = 6
         ' An upper bound of 5 gives six slots, which matches Count = 6: five parameters plus Help.
-        ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(5)
+        ReDim NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(5)
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.IsEndOfBranch = True
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.CurrentlySelectedItem = -1
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.ParentName = "Netsh IPSecurity Dynamic Add MMPolicy"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.IsEndOfBranch = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.CurrentlySelectedItem = -1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.ParentName = "Netsh IPSecurity Dynamic Add MMPolicy"
 
         Dim subChildItem As Form1.MyListviewItemStruct
         Dim NetshIPSecurityAddMMPolicyRoot As New Form1.MyListviewItemsStruct
@@ -27,7 +27,7 @@ Module IPSecurity_Dynamic_Add_MMPolicy
         subChildItem.ConcatenateTextValueToPrevText = True
         subChildItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         subChildItem.SyntaxID = 7
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(0) = subChildItem
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(0) = subChildItem
 
         ' The same reset happens before every entry. Dropping it would carry IsRequired from Name
         ' into every later parameter.
@@ -40,7 +40,7 @@ Module IPSecurity_Dynamic_Add_MMPolicy
         subChildItem.ConcatenateTextValueToPrevText = True
         subChildItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         subChildItem.SyntaxID = 8
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(1) = subChildItem
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(1) = subChildItem
 
         subChildItem = Nothing
         subChildItem.Index = 2
@@ -51,7 +51,7 @@ Module IPSecurity_Dynamic_Add_MMPolicy
         subChildItem.ConcatenateTextValueToPrevText = True
         subChildItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         subChildItem.SyntaxID = 9
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(2) = subChildItem
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(2) = subChildItem
 
         subChildItem = Nothing
         subChildItem.Index = 3
@@ -62,7 +62,7 @@ Module IPSecurity_Dynamic_Add_MMPolicy
         subChildItem.ConcatenateTextValueToPrevText = True
         subChildItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         subChildItem.SyntaxID = 10
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(3) = subChildItem
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(3) = subChildItem
 
         subChildItem = Nothing
         subChildItem.Index = 4
@@ -73,7 +73,7 @@ Module IPSecurity_Dynamic_Add_MMPolicy
         subChildItem.ConcatenateTextValueToPrevText = True
         subChildItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         subChildItem.SyntaxID = 11
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(4) = subChildItem
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(4) = subChildItem
 
         ' Help uses a fresh local, so none of the parameter settings carry over. It fills the last
         ' slot, 5, and that slot number must stay equal to Count - 1.
@@ -82,10 +82,10 @@ Module IPSecurity_Dynamic_Add_MMPolicy
         NetshIPSecurityDynamicAddMMPolicyHelpItem.NameText = "Help"
         NetshIPSecurityDynamicAddMMPolicyHelpItem.Switch = "/?"
         NetshIPSecurityDynamicAddMMPolicyHelpItem.ExecuteOnDBLClick = True
-        NetshIPSecurityDynamicAddMMPolicyHelpItem.PermanentBgColor = globalHelpItemBackgroundColoR_
+        NetshIPSecurityDynamicAddMMPolicyHelpItem.PermanentBgColor = globalHelpItemBackgroundColor_
         NetshIPSecurityDynamicAddMMPolicyHelpItem.IsHelpItem = True
         NetshIPSecurityDynamicAddMMPolicyHelpItem.SyntaxID = 12
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(5) = NetshIPSecurityDynamicAddMMPolicyHelpItem
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0).SubListviewItems.Item(5) = NetshIPSecurityDynamicAddMMPolicyHelpItem
 
         Return NetshIPSecurityAddMMPolicyRoot
     End Function

@@ -2,15 +2,15 @@ Module IPSecurity_Dynamic_Add_QMPolicy
     Public Function InitializeNetshIPSecurityDynamicAddQMPolicyData() As Form1.MyListviewItemsStruct
         ' This is the sibling of the MMPolicy list under the same parent, Item(1) instead of
         ' Item(0). The same parent arrays must already exist.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Count = 5
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Count = 5
         ' An upper bound of 4 gives five slots, which matches Count = 5: four parameters plus
         ' Help.
-        ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(4)
+        ReDim NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(4)
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.IsEndOfBranch = True
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.CurrentlySelectedItem = -1
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.ParentName = "Netsh IPSecurity Dynamic Add QMPolicy"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.IsEndOfBranch = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.CurrentlySelectedItem = -1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.ParentName = "Netsh IPSecurity Dynamic Add QMPolicy"
 
         Dim NetshIPSecurityAddQMPolicyRoot As New Form1.MyListviewItemsStruct
         ' Each entry gets its own New local, so no field values leak from one entry to the next.
@@ -24,7 +24,7 @@ Module IPSecurity_Dynamic_Add_QMPolicy
         NetshIPSecurityAddQMPolicyItem0.ConcatenateTextValueToPrevText = True
         NetshIPSecurityAddQMPolicyItem0.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         NetshIPSecurityAddQMPolicyItem0.SyntaxID = 7
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(0) = NetshIPSecurityAddQMPolicyItem0
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(0) = NetshIPSecurityAddQMPolicyItem0
 
         ' combobox
         Dim NetshIPSecurityAddQMPolicyItem1 As New Form1.MyListviewItemStruct
@@ -45,7 +45,7 @@ Module IPSecurity_Dynamic_Add_QMPolicy
         NetshIPSecurityAddQMPolicyItem1.ConcatenateTextValueToPrevText = True
         NetshIPSecurityAddQMPolicyItem1.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         NetshIPSecurityAddQMPolicyItem1.SyntaxID = 8
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(1) = NetshIPSecurityAddQMPolicyItem1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(1) = NetshIPSecurityAddQMPolicyItem1
 
         ' combobox
         Dim NetshIPSecurityAddQMPolicyItem2 As New Form1.MyListviewItemStruct
@@ -69,7 +69,7 @@ Module IPSecurity_Dynamic_Add_QMPolicy
         NetshIPSecurityAddQMPolicyItem2.ConcatenateTextValueToPrevText = True
         NetshIPSecurityAddQMPolicyItem2.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         NetshIPSecurityAddQMPolicyItem2.SyntaxID = 9
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(2) = NetshIPSecurityAddQMPolicyItem2
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(2) = NetshIPSecurityAddQMPolicyItem2
 
         Dim NetshIPSecurityAddQMPolicyItem3 As New Form1.MyListviewItemStruct
         NetshIPSecurityAddQMPolicyItem3.Index = 3
@@ -81,7 +81,7 @@ Module IPSecurity_Dynamic_Add_QMPolicy
         NetshIPSecurityAddQMPolicyItem3.ConcatenateTextValueToPrevText = True
         NetshIPSecurityAddQMPolicyItem3.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         NetshIPSecurityAddQMPolicyItem3.SyntaxID = 10
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(3) = NetshIPSecurityAddQMPolicyItem3
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(3) = NetshIPSecurityAddQMPolicyItem3
 
         ' Help takes the last slot, 4, which must stay equal to Count - 1.
         Dim NetshIPSecurityAddQMPolicyHelpItem As New Form1.MyListviewItemStruct
@@ -89,10 +89,10 @@ Module IPSecurity_Dynamic_Add_QMPolicy
         NetshIPSecurityAddQMPolicyHelpItem.NameText = "Help"
         NetshIPSecurityAddQMPolicyHelpItem.Switch = "/?"
         NetshIPSecurityAddQMPolicyHelpItem.ExecuteOnDBLClick = True
-        NetshIPSecurityAddQMPolicyHelpItem.PermanentBgColor = globalHelpItemBackgroundColoR_
+        NetshIPSecurityAddQMPolicyHelpItem.PermanentBgColor = globalHelpItemBackgroundColor_
         NetshIPSecurityAddQMPolicyHelpItem.IsHelpItem = True
         NetshIPSecurityAddQMPolicyHelpItem.SyntaxID = 11
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(4) = NetshIPSecurityAddQMPolicyHelpItem
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(4) = NetshIPSecurityAddQMPolicyHelpItem
 
         Return NetshIPSecurityAddQMPolicyRoot
     End Function

@@ -13,7 +13,7 @@ Module IPSecurity_Dynamic_Add_Rule
         ' The fixed path Item(7), Item(4), Item(1), Item(0), Item(2) has to match the slot order
         ' set by the parent initializers. Moving any ancestor entry makes this write into another
         ' menu.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems
             ' Count has to equal the array length. ReDim .Item(17) gives slots 0 through 17, which
             ' is 18 items. Adding an option means raising both and keeping the help entry in the
             ' last slot.
@@ -27,7 +27,7 @@ Module IPSecurity_Dynamic_Add_Rule
 
             'The title of the listview that holds this listview item.
             .ParentName = "Netsh IPSecurity Dynamic Add Rule"
-        End With 'NetCommandsVirtualListviewTrEE_
+        End With 'NetCommandsVirtualListviewTree_
 
         ' Each item starts from New, so fields left unset keep their default values. IsRequired on
         ' the optional entries is one such field.
@@ -51,7 +51,7 @@ Module IPSecurity_Dynamic_Add_Rule
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 7
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(0) = sourceAddrItem
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(0) = sourceAddrItem
 
         destinationAddrItem = New Form1.MyListviewItemStruct
         With destinationAddrItem
@@ -65,7 +65,7 @@ Module IPSecurity_Dynamic_Add_Rule
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 8
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(1) = destinationAddrItem
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(1) = destinationAddrItem
 
         mmPolicyItem = New Form1.MyListviewItemStruct
         With mmPolicyItem
@@ -79,7 +79,7 @@ Module IPSecurity_Dynamic_Add_Rule
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 9
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(2) = mmPolicyItem
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(2) = mmPolicyItem
 
         qmPolicyItem = New Form1.MyListviewItemStruct
         With qmPolicyItem
@@ -92,7 +92,7 @@ Module IPSecurity_Dynamic_Add_Rule
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 10
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(3) = qmPolicyItem
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(3) = qmPolicyItem
 
         protocolItem = New Form1.MyListviewItemStruct
         With protocolItem
@@ -121,7 +121,7 @@ Module IPSecurity_Dynamic_Add_Rule
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 11
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(4) = protocolItem
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(4) = protocolItem
 
         Dim sourceMaskItem, sourcePortItem As Form1.MyListviewItemStruct
 
@@ -139,7 +139,7 @@ Module IPSecurity_Dynamic_Add_Rule
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 12
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(5) = sourcePortItem
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(5) = sourcePortItem
 
         destinationPortItem = New Form1.MyListviewItemStruct
         With destinationPortItem
@@ -152,7 +152,7 @@ Module IPSecurity_Dynamic_Add_Rule
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 13
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(6) = destinationPortItem
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(6) = destinationPortItem
 
         mirroredItem = New Form1.MyListviewItemStruct
         With mirroredItem
@@ -170,7 +170,7 @@ Module IPSecurity_Dynamic_Add_Rule
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 14
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(7) = mirroredItem
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(7) = mirroredItem
 
         connectionTypeItem = New Form1.MyListviewItemStruct
         With connectionTypeItem
@@ -190,7 +190,7 @@ Module IPSecurity_Dynamic_Add_Rule
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 15
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(8) = connectionTypeItem
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(8) = connectionTypeItem
 
         actionInboundItem = New Form1.MyListviewItemStruct
         With actionInboundItem
@@ -210,7 +210,7 @@ Module IPSecurity_Dynamic_Add_Rule
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 16
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(9) = actionInboundItem
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(9) = actionInboundItem
 
         actionOutboundItem = New Form1.MyListviewItemStruct
         With actionOutboundItem
@@ -230,7 +230,7 @@ Module IPSecurity_Dynamic_Add_Rule
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 17
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(10) = actionOutboundItem
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(10) = actionOutboundItem
 
         sourceMaskItem = New Form1.MyListviewItemStruct
         With sourceMaskItem
@@ -243,7 +243,7 @@ Module IPSecurity_Dynamic_Add_Rule
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 18
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(11) = sourceMaskItem
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(11) = sourceMaskItem
 
         destinationMaskItem = New Form1.MyListviewItemStruct
         With destinationMaskItem
@@ -256,7 +256,7 @@ Module IPSecurity_Dynamic_Add_Rule
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 19
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(12) = destinationMaskItem
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(12) = destinationMaskItem
 
         Dim tunnelDstAddressItem As Form1.MyListviewItemStruct
 
@@ -271,7 +271,7 @@ Module IPSecurity_Dynamic_Add_Rule
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 20
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(13) = tunnelDstAddressItem
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(13) = tunnelDstAddressItem
 
         kerberosItem = New Form1.MyListviewItemStruct
         With kerberosItem
@@ -279,14 +279,14 @@ Module IPSecurity_Dynamic_Add_Rule
             .NameText = "Kerberos"
             .Switch = "kerberos="
             .InputControlType = 4
-            ' Kerberos takes the shared yesNoCombO_ list rather than building its own choices the
+            ' Kerberos takes the shared yesNoCombo_ list rather than building its own choices the
             ' way Mirrored does.
-            .ComboBoxItems = yesNoCombO_
+            .ComboBoxItems = yesNoCombo_
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 21
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(14) = kerberosItem
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(14) = kerberosItem
 
         presharedKeyItem = New Form1.MyListviewItemStruct
         With presharedKeyItem
@@ -299,7 +299,7 @@ Module IPSecurity_Dynamic_Add_Rule
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 22
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(15) = presharedKeyItem
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(15) = presharedKeyItem
 
         rootCAItem = New Form1.MyListviewItemStruct
         With rootCAItem
@@ -312,7 +312,7 @@ Module IPSecurity_Dynamic_Add_Rule
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 23
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(16) = rootCAItem
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(16) = rootCAItem
 
         helpItem = New Form1.MyListviewItemStruct
         With helpItem
@@ -322,13 +322,13 @@ Module IPSecurity_Dynamic_Add_Rule
             ' plain "/?" switch flagged with IsHelpItem and kept in the last slot.
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
 
             'Flags
             .IsHelpItem = True
             .SyntaxID = 24
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(17) = helpItem
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(17) = helpItem
 
     End Function 'Netsh -> IPSecurity -> Dynamic -> Add Rule
 #End Region

@@ -12,46 +12,46 @@ Module IPSecurity_Dynamic_Delete
         ' Replaces the whole list with a new four-slot array (upper bound 3). This must come
         ' before the calls below, because the Rule initializer writes into slot 3's sub-list, and
         ' allocating afterwards would drop that sub-list.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item = New Form1.MyListviewItemStruct(3) {}
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item = New Form1.MyListviewItemStruct(3) {}
         ' Count = 4 matches the four slots created above.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Count = 4
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Count = 4
 
 
         ' True, so only the chosen one of All, MMPolicy, QMPolicy and Rule is used. The parameter
         ' lists below set this to False.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.ExtractDataOfSelectedItemOnly = True
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.CurrentlySelectedItem = -1
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.ParentName = "Netsh IPSecurity Dynamic Delete"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.ExtractDataOfSelectedItemOnly = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.CurrentlySelectedItem = -1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.ParentName = "Netsh IPSecurity Dynamic Delete"
 
         ' All has no sub-list; it is a leaf that runs on double-click.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0).NameText = "All"
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0).Switch = "all"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0).NameText = "All"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0).Switch = "all"
         ' All four choices share SyntaxID 6.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0).SyntaxID = 6
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0).Index = 0
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0).ExecuteOnDBLClick = True
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0).IsLeaf = True
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(1).NameText = "MMPolicy"
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(1).Switch = "mmpolicy"
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(1).SyntaxID = 6
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(1).Index = 1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0).SyntaxID = 6
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0).Index = 0
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0).ExecuteOnDBLClick = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0).IsLeaf = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(1).NameText = "MMPolicy"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(1).Switch = "mmpolicy"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(1).SyntaxID = 6
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(1).Index = 1
 
 
         ' Called only after slot 1's name, switch and index are set.
         InitializeNetshIPSecurityDynamicDeleteMMPolicyData()
 
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).NameText = "QMPolicy"
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).Switch = "qmpolicy"
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SyntaxID = 6
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).Index = 2
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).NameText = "QMPolicy"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).Switch = "qmpolicy"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).SyntaxID = 6
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2).Index = 2
 
         InitializeNetshIPSecurityDynamicDeleteQMPolicyData()
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).NameText = "Rule"
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).Switch = "rule"
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SyntaxID = 6
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).Index = 3
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).NameText = "Rule"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).Switch = "rule"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SyntaxID = 6
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).Index = 3
 
         ' Fills the Rule parameters into slot 3's sub-list and relies on the four-slot array
         ' allocated above.

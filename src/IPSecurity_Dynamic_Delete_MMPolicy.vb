@@ -9,7 +9,7 @@ Module IPSecurity_Dynamic_Delete_MMPolicy
     ''' </summary>
     Function InitializeNetshIPSecurityDynamicDeleteMMPolicyData() As Form1.MyListviewItemsStruct
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems
             ' Count has to equal the array length. ReDim .Item(1) gives slots 0 and 1, and it
             ' drops anything the list held before.
             .Count = 2
@@ -20,7 +20,7 @@ Module IPSecurity_Dynamic_Delete_MMPolicy
 
             'The title of the listview that holds this listview item.
             .ParentName = "Netsh IPSecurity Dynamic Delete MMPolicy"
-        End With 'NetCommandsVirtualListviewTrEE_
+        End With 'NetCommandsVirtualListviewTree_
 
         Dim helpItem, nameItem As Form1.MyListviewItemStruct
 
@@ -38,7 +38,7 @@ Module IPSecurity_Dynamic_Delete_MMPolicy
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 7
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0) = nameItem
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0) = nameItem
 
         helpItem = New Form1.MyListviewItemStruct
         With helpItem
@@ -46,13 +46,13 @@ Module IPSecurity_Dynamic_Delete_MMPolicy
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
 
             'Flags
             .IsHelpItem = True
             .SyntaxID = 8
         End With
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(1) = helpItem
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(1) = helpItem
 
     End Function 'Netsh -> IPSecurity -> Dynamic -> Delete MMPolicy
 #End Region

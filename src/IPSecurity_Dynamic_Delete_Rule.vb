@@ -15,18 +15,18 @@ Module IPSecurity_Dynamic_Delete_Rule
 
         ' Count and the ReDim upper bound must agree. Upper bound 10 gives slots 0 to 10, which is
         ' 11 entries, so a new parameter means raising both.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Count = 11
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Count = 11
         ' ReDim without Preserve discards any entries already in this list, so a repeated call
         ' rebuilds the list from scratch.
-        ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(10)
+        ReDim NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(10)
 
         ' False here, unlike the parent list, so entries are not limited to the single selected
         ' one.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.IsEndOfBranch = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.IsEndOfBranch = True
         ' -1 means no entry is selected at the start.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.CurrentlySelectedItem = -1
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.ParentName = "Netsh IPSecurity Dynamic Delete Rule"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.CurrentlySelectedItem = -1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.ParentName = "Netsh IPSecurity Dynamic Delete Rule"
 
         ' The local names do not match what they hold. Go by each struct's NameText and Switch;
         ' for example, BootExemptions carries SourceAddr.
@@ -47,7 +47,7 @@ Module IPSecurity_Dynamic_Delete_Rule
 
         ' Stored in slot 0, matching Index = 0 above. The slot and the Index must move together
         ' when entries are reordered.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0) = BootExemptions
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0) = BootExemptions
 
 
         '########################## DestinationAddr ############################
@@ -62,7 +62,7 @@ Module IPSecurity_Dynamic_Delete_Rule
         BootMode.SyntaxID = 8
 
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(1) = BootMode
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(1) = BootMode
 
         '########################## Protocol ############################
         IKELogging.Index = 2
@@ -89,7 +89,7 @@ Module IPSecurity_Dynamic_Delete_Rule
         IKELogging.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         IKELogging.SyntaxID = 9
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(2) = IKELogging
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(2) = IKELogging
 
         Dim SourceMask, SourcePort As Form1.MyListviewItemStruct
 
@@ -105,7 +105,7 @@ Module IPSecurity_Dynamic_Delete_Rule
         SourcePort.SyntaxID = 10
 
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(3) = SourcePort
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(3) = SourcePort
 
 
         '########################## DestinationPort ############################
@@ -120,7 +120,7 @@ Module IPSecurity_Dynamic_Delete_Rule
         DestinationPort.SyntaxID = 11
 
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(4) = DestinationPort
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(4) = DestinationPort
 
         '########################## Mirrored ############################
         QMPolicy.Index = 5
@@ -142,7 +142,7 @@ Module IPSecurity_Dynamic_Delete_Rule
         QMPolicy.SyntaxID = 12
 
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(5) = QMPolicy
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(5) = QMPolicy
 
 
         '########################## ConnectionType ############################
@@ -165,7 +165,7 @@ Module IPSecurity_Dynamic_Delete_Rule
         MMPolicy.SyntaxID = 13
 
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(6) = MMPolicy
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(6) = MMPolicy
 
         '########################## SourceMask ############################
         SourceMask.Index = 7
@@ -180,7 +180,7 @@ Module IPSecurity_Dynamic_Delete_Rule
         SourceMask.SyntaxID = 14
 
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(7) = SourceMask
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(7) = SourceMask
 
 
         '########################## DestinationMask ############################
@@ -194,7 +194,7 @@ Module IPSecurity_Dynamic_Delete_Rule
         DestinationMask.SyntaxID = 15
 
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(8) = DestinationMask
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(8) = DestinationMask
 
         Dim TunnelDstAddress As Form1.MyListviewItemStruct
 
@@ -209,7 +209,7 @@ Module IPSecurity_Dynamic_Delete_Rule
         TunnelDstAddress.SyntaxID = 16
 
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(9) = TunnelDstAddress
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(9) = TunnelDstAddress
 
 
         '########################## Help ############################
@@ -219,13 +219,13 @@ Module IPSecurity_Dynamic_Delete_Rule
         Help.NameText = "Help"
         Help.Switch = "/?"
         Help.ExecuteOnDBLClick = True
-        Help.PermanentBgColor = globalHelpItemBackgroundColoR_
+        Help.PermanentBgColor = globalHelpItemBackgroundColor_
         Help.IsHelpItem = True
         Help.SyntaxID = 17
 
         ' Slot 10 is the last one the ReDim above allows. A further entry needs the bound and
         ' Count raised first.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(10) = Help
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(10) = Help
 
 
     End Function

@@ -5,7 +5,7 @@ Module IPSecurity_Dynamic_Set
     ''' path must already be sized, or the lookup throws before anything is set.
     ''' </summary>
     Public Function InitializeNetshIPSecurityDynamicSetData() As Form1.MyListviewItemsStruct
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4). _
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4). _
                         SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems
             ' ReDim takes the upper bound, so 3 gives four slots, which matches Count.
             ReDim .Item(3)

@@ -14,19 +14,19 @@ Module IPSecurity_Dynamic_SetConfig_Config
     Public Function InitializeNetshIPSecurityDynamicSetConfigData() As MyListviewItemsStruct
 
         '**************************************************************************************
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item = New MyListviewItemStruct(6) {}
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item = New MyListviewItemStruct(6) {}
         ' The array created just above has upper bound 6, which gives seven elements, so Count
         ' must be 7. Adding an eighth setting means New MyListviewItemStruct(7) together with
         ' Count = 8. Assigning a New array also discards every setting branch built by an earlier
         ' call, which is why all seven slots and their branches are filled in again below.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Count = 7
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Count = 7
         ' This level sets True, while every setting branch below sets False. Keep that split when
         ' a setting is added.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.ExtractDataOfSelectedItemOnly = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.ExtractDataOfSelectedItemOnly = True
         ' -1 is below the first valid index of 0, so no setting starts out selected.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.CurrentlySelectedItem = -1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.CurrentlySelectedItem = -1
         ' The setting branches use this same ParentName string.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.ParentName = "Netsh IPSecurity Dynamic Set Config"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.ParentName = "Netsh IPSecurity Dynamic Set Config"
 
         '**************************************************************************************
         '*
@@ -38,21 +38,21 @@ Module IPSecurity_Dynamic_SetConfig_Config
 
 
         'Then, as each item is added below, it will be caught up by the preceeding redim
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(0).NameText = "IPSecDiagnostics"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(0).NameText = "IPSecDiagnostics"
         ' Each setting module writes into Item(n).SubListviewItems, so Item(n) has to exist
         ' already. That holds only because the array was created at the top, before any module is
         ' called.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(0).Switch = "ipsecdiagnostics"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(0).Switch = "ipsecdiagnostics"
         ' Every setting in this list carries SyntaxID 7, its Value item carries 8 and its Help
         ' item carries 9. A new setting keeps the same pattern.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(0).SyntaxID = 7
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(0).SyntaxID = 7
 
         '*****************************************************************************
         'This is a dynamic Branch, and it MUST encompass the use of the item's index property,
-        'Since our user may run the sub addItemsToTrEE() to add a branch several times,
+        'Since our user may run the sub addItemsToTree() to add a branch several times,
         'If the items ordering is not defined here, it will be defined at the sub InitializeDiagnosticsSuiteComboBoxItems()
         '****************************************************************************
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(0).Index = 0
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(0).Index = 0
 
         '************************************************************************************************
         'Next, Initialize everything above that branch, for the Intialization looping to be complete
@@ -61,17 +61,17 @@ Module IPSecurity_Dynamic_SetConfig_Config
         IPSecurity_Dynamic_Set_Config_IPSecDiagnostics.InitializeNetshIPSecurityDynamicSetConfigIPSecDiagnosticsData()
         ' Each setting's Index equals its slot in the array, 0 to 6, as the block comments
         ' require. Keep the two equal when settings are reordered.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(1).NameText = "IPSecExemptions"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(1).NameText = "IPSecExemptions"
         ' The Switch is not taken from NameText. Here it reads ipsecexempt while the label reads
         ' IPSecExemptions, so each Switch must be set on its own.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(1).Switch = "ipsecexempt"
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(1).SyntaxID = 7
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(1).Switch = "ipsecexempt"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(1).SyntaxID = 7
         '*****************************************************************************
         'This is a dynamic Branch, and it MUST encompass the use of the item's index property,
-        'Since our user may run the sub addItemsToTrEE() to add a branch several times,
+        'Since our user may run the sub addItemsToTree() to add a branch several times,
         'If the items ordering is not defined here, it will be defined at the sub InitializeDiagnosticsSuiteComboBoxItems()
         '****************************************************************************
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(1).Index = 1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(1).Index = 1
 
         '************************************************************************************************
         'Next, Initialize everything above that branch, for the Intialization looping to be complete
@@ -79,15 +79,15 @@ Module IPSecurity_Dynamic_SetConfig_Config
         '************************************************************************************************
         IPSecurity_Dynamic_Set_Config_IPSecExemptions.InitializeNetshIPSecurityDynamicSetConfigIPSecExemptionsData()
         ' Slot 2 must agree with IPSecLogInterval.vb, which writes to SubListviewItems.Item(2).
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(2).NameText = "IPSecLogInterval"
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(2).Switch = "ipsecloginterval"
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(2).SyntaxID = 7
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(2).NameText = "IPSecLogInterval"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(2).Switch = "ipsecloginterval"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(2).SyntaxID = 7
         '*****************************************************************************
         'This is a dynamic Branch, and it MUST encompass the use of the item's index property,
-        'Since our user may run the sub addItemsToTrEE() to add a branch several times,
+        'Since our user may run the sub addItemsToTree() to add a branch several times,
         'If the items ordering is not defined here, it will be defined at the sub InitializeDiagnosticsSuiteComboBoxItems()
         '****************************************************************************
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(2).Index = 2
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(2).Index = 2
 
         '************************************************************************************************
         'Next, Initialize everything above that branch, for the Intialization looping to be complete
@@ -95,15 +95,15 @@ Module IPSecurity_Dynamic_SetConfig_Config
         '************************************************************************************************
         IPSecurity_Dynamic_Set_Config_IPSecLogInterval.InitializeNetshIPSecurityDynamicSetConfigIPSecLogIntervalData()
         ' Slot 3 must agree with the slot the IKELogging module writes into.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(3).NameText = "IKELogging"
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(3).Switch = "ikelogging"
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(3).SyntaxID = 7
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(3).NameText = "IKELogging"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(3).Switch = "ikelogging"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(3).SyntaxID = 7
         '*****************************************************************************
         'This is a dynamic Branch, and it MUST encompass the use of the item's index property,
-        'Since our user may run the sub addItemsToTrEE() to add a branch several times,
+        'Since our user may run the sub addItemsToTree() to add a branch several times,
         'If the items ordering is not defined here, it will be defined at the sub InitializeDiagnosticsSuiteComboBoxItems()
         '****************************************************************************
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(3).Index = 3
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(3).Index = 3
 
         '************************************************************************************************
         'Next, Initialize everything above that branch, for the Intialization looping to be complete
@@ -111,30 +111,30 @@ Module IPSecurity_Dynamic_SetConfig_Config
         '************************************************************************************************
         IPSecurity_Dynamic_Set_Config_IKELogging.InitializeNetshIPSecurityDynamicSetConfigIKELoggingData()
         ' Slot 4 must agree with StrongCRLCheck.vb, which writes to SubListviewItems.Item(4).
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(4).NameText = "StrongCRLCheck"
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(4).Switch = "strongcrlcheck"
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(4).SyntaxID = 7
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(4).NameText = "StrongCRLCheck"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(4).Switch = "strongcrlcheck"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(4).SyntaxID = 7
         '*****************************************************************************
         'This is a dynamic Branch, and it MUST encompass the use of the item's index property,
-        'Since our user may run the sub addItemsToTrEE() to add a branch several times,
+        'Since our user may run the sub addItemsToTree() to add a branch several times,
         'If the items ordering is not defined here, it will be defined at the sub InitializeDiagnosticsSuiteComboBoxItems()
         '****************************************************************************
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(4).Index = 4
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(4).Index = 4
 
         '************************************************************************************************
         'Next, Initialize everything above that branch, for the Intialization looping to be complete
         'All command hierarchy structures MUST be initialized below!
         '************************************************************************************************
         IPSecurity_Dynamic_Set_Config_StrongCRLCheck.InitializeNetshIPSecurityDynamicSetConfigStrongCRLCheckData()
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(5).NameText = "BootMode"
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(5).Switch = "bootmode"
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(5).SyntaxID = 7
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(5).NameText = "BootMode"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(5).Switch = "bootmode"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(5).SyntaxID = 7
         '*****************************************************************************
         'This is a dynamic Branch, and it MUST encompass the use of the item's index property,
-        'Since our user may run the sub addItemsToTrEE() to add a branch several times,
+        'Since our user may run the sub addItemsToTree() to add a branch several times,
         'If the items ordering is not defined here, it will be defined at the sub InitializeDiagnosticsSuiteComboBoxItems()
         '****************************************************************************
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(5).Index = 5
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(5).Index = 5
 
         '************************************************************************************************
         'Next, Initialize everything above that branch, for the Intialization looping to be complete
@@ -143,15 +143,15 @@ Module IPSecurity_Dynamic_SetConfig_Config
         IPSecurity_Dynamic_Set_Config_BootMode.InitializeNetshIPSecurityDynamicSetConfigBootModeData()
         ' Slot 6 is the highest index the array allows. A further setting needs the array and
         ' Count enlarged first.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(6).NameText = "BootExemptions"
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(6).Switch = "bootexemptions"
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(6).SyntaxID = 7
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(6).NameText = "BootExemptions"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(6).Switch = "bootexemptions"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(6).SyntaxID = 7
         '*****************************************************************************
         'This is a dynamic Branch, and it MUST encompass the use of the item's index property,
-        'Since our user may run the sub addItemsToTrEE() to add a branch several times,
+        'Since our user may run the sub addItemsToTree() to add a branch several times,
         'If the items ordering is not defined here, it will be defined at the sub InitializeDiagnosticsSuiteComboBoxItems()
         '****************************************************************************
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(6).Index = 6
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(6).Index = 6
 
         '************************************************************************************************
         'Next, Initialize everything above that branch, for the Intialization looping to be complete

@@ -11,13 +11,13 @@ Module IPSecurity_Dynamic_Set_Config_BootExemptions
 
         ' Count = 2 matches the ReDim upper bound of 1 below, with Value in slot 0 and Help in
         ' slot 1. ReDim clears the list, so a repeated call rebuilds it.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(6).SubListviewItems.Count = 2
-        ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(6).SubListviewItems.Item(1)
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(6).SubListviewItems.Count = 2
+        ReDim NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(6).SubListviewItems.Item(1)
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(6).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(6).SubListviewItems.IsEndOfBranch = True
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(6).SubListviewItems.CurrentlySelectedItem = -1
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(6).SubListviewItems.ParentName = "Netsh IPSecurity Dynamic Set Config"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(6).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(6).SubListviewItems.IsEndOfBranch = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(6).SubListviewItems.CurrentlySelectedItem = -1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(6).SubListviewItems.ParentName = "Netsh IPSecurity Dynamic Set Config"
 
         Dim Value, Help As Form1.MyListviewItemStruct
 
@@ -34,7 +34,7 @@ Module IPSecurity_Dynamic_Set_Config_BootExemptions
         Value.SyntaxID = 8
 
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(6).SubListviewItems.Item(0) = Value
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(6).SubListviewItems.Item(0) = Value
 
 
         '########################## Help ############################
@@ -42,13 +42,13 @@ Module IPSecurity_Dynamic_Set_Config_BootExemptions
         Help.NameText = "Help"
         Help.Switch = "/?"
         Help.ExecuteOnDBLClick = True
-        Help.PermanentBgColor = globalHelpItemBackgroundColoR_
+        Help.PermanentBgColor = globalHelpItemBackgroundColor_
         Help.IsHelpItem = True
         ' Value and Help use SyntaxID 8 and 9, the same pair as the other set config settings
         ' shown.
         Help.SyntaxID = 9
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(6).SubListviewItems.Item(1) = Help
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems.Item(6).SubListviewItems.Item(1) = Help
 
     End Function
 

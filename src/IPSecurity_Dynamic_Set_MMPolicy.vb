@@ -10,7 +10,7 @@ Module IPSecurity_Dynamic_Set_MMPolicy 'to view netsh ipsecurity dynamic set mmp
     ''' </summary>
     Public Function InitializeNetshIPSecurityDynamicSetMMPolicyData() As Form1.MyListviewItemsStruct
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(1).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(1).SubListviewItems
             ' Count must be set before the ReDim, which sizes the array to Count slots (0 through
             ' 5). ReDim without Preserve drops any items built here earlier.
             .Count = 6
@@ -22,7 +22,7 @@ Module IPSecurity_Dynamic_Set_MMPolicy 'to view netsh ipsecurity dynamic set mmp
             .ParentName = "Netsh IPSecurity Dynamic Set MMPolicy"
         End With
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(1).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(1).SubListviewItems
             With .Item(0)
                 ' Index repeats the array position. Keep them equal if items are added or
                 ' reordered.
@@ -87,7 +87,7 @@ Module IPSecurity_Dynamic_Set_MMPolicy 'to view netsh ipsecurity dynamic set mmp
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 12
             End With

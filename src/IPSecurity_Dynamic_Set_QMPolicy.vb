@@ -10,7 +10,7 @@ Module IPSecurity_Dynamic_Set_QMPolicy 'to view netsh ipsecurity dynamic set Qmp
     ''' </summary>
     Public Function InitializeNetshIPSecurityDynamicSetQMPolicyData() As Form1.MyListviewItemsStruct
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(2).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(2).SubListviewItems
             ' Five slots, 0 through 4. Adding an option means raising Count as well as adding a
             ' With block.
             .Count = 5
@@ -22,7 +22,7 @@ Module IPSecurity_Dynamic_Set_QMPolicy 'to view netsh ipsecurity dynamic set Qmp
         End With
 
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(2).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(2).SubListviewItems
             With .Item(0)
                 .Index = 0
                 .NameText = "Name"
@@ -88,7 +88,7 @@ Module IPSecurity_Dynamic_Set_QMPolicy 'to view netsh ipsecurity dynamic set Qmp
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 11
             End With

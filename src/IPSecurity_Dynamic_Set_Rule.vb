@@ -10,7 +10,7 @@ Module IPSecurity_Dynamic_Set_Rule 'to view netsh ipsecurity dynamic set rule he
     ''' </summary>
     Public Function InitializeNetshIPSecurityDynamicSetRuleData() As Form1.MyListviewItemsStruct
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(3).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(3).SubListviewItems
             ' 18 slots, indices 0 through 17, with Help in the last one.
             .Count = 18
             ReDim .Item(.Count - 1)
@@ -21,7 +21,7 @@ Module IPSecurity_Dynamic_Set_Rule 'to view netsh ipsecurity dynamic set rule he
         End With
 
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(3).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(3).SubListviewItems
             ' Index equals the array position for every item here. Inserting an option means
             ' shifting the Index of every item after it.
             With .Item(0)
@@ -264,7 +264,7 @@ Module IPSecurity_Dynamic_Set_Rule 'to view netsh ipsecurity dynamic set rule he
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 24
             End With

@@ -98,6 +98,6 @@ Module IPSecurity_Dynamic_Show
         ' This path must already exist. The caller allocates the five-slot array under 7/4/1
         ' before calling here, and slot 4 is its Show entry; running this before that allocation
         ' would throw.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems = showData
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems = showData
     End Function
 End Module

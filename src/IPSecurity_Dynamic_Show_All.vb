@@ -20,7 +20,7 @@ Module IPSecurity_Dynamic_Show_All
         aItem.Switch = "resolvedns="
         aItem.InputControlType = 4
         aItem.QuoteIfSpace = True
-        aItem.ComboBoxItems = yesNoCombO_
+        aItem.ComboBoxItems = yesNoCombo_
         aItem.ConcatenateTextValueToPrevText = True
         aItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         aItem.SyntaxID = 7
@@ -46,7 +46,7 @@ Module IPSecurity_Dynamic_Show_All
         cItem.Switch = "/?"
         ' Help sets no input control and no quoting, and runs on double-click.
         cItem.ExecuteOnDBLClick = True
-        cItem.PermanentBgColor = globalHelpItemBackgroundColoR_
+        cItem.PermanentBgColor = globalHelpItemBackgroundColor_
         cItem.IsHelpItem = True
         cItem.SyntaxID = 9
         MainListViewItemsEvent.Item(2) = cItem

@@ -33,7 +33,7 @@ Module IPSecurity_Dynamic_Show_Config
         ' Help keeps the default input settings and runs on double-click.
         bItem.Switch = "/?"
         bItem.ExecuteOnDBLClick = True
-        bItem.PermanentBgColor = globalHelpItemBackgroundColoR_
+        bItem.PermanentBgColor = globalHelpItemBackgroundColor_
         bItem.IsHelpItem = True
         bItem.SyntaxID = 8
         MainListViewItemsEvent.Item(1) = bItem

@@ -104,8 +104,8 @@ Module IPSecurity_Dynamic_Show_MMFilter
         gItem.Switch = "resolvedns="
         gItem.InputControlType = 4
         gItem.QuoteIfSpace = True
-        ' Takes its choices from the common yesNoCombO_ list.
-        gItem.ComboBoxItems = yesNoCombO_
+        ' Takes its choices from the common yesNoCombo_ list.
+        gItem.ComboBoxItems = yesNoCombo_
         gItem.ConcatenateTextValueToPrevText = True
         gItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         gItem.SyntaxID = 13
@@ -130,7 +130,7 @@ Module IPSecurity_Dynamic_Show_MMFilter
         iItem.Switch = "/?"
         ' Help has no input control or quoting and runs on double-click.
         iItem.ExecuteOnDBLClick = True
-        iItem.PermanentBgColor = globalHelpItemBackgroundColoR_
+        iItem.PermanentBgColor = globalHelpItemBackgroundColor_
         iItem.IsHelpItem = True
         iItem.SyntaxID = 15
         MainListViewItemsEvent.Item(8) = iItem

@@ -49,7 +49,7 @@ Module IPSecurity_Dynamic_Show_MMPolicy
         cItem.NameText = "Help"
         cItem.Switch = "/?"
         cItem.ExecuteOnDBLClick = True
-        cItem.PermanentBgColor = globalHelpItemBackgroundColoR_
+        cItem.PermanentBgColor = globalHelpItemBackgroundColor_
         cItem.IsHelpItem = True
         cItem.SyntaxID = 9
         MainListViewItemsEvent.Item(2) = cItem

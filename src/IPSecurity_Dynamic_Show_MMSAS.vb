@@ -73,7 +73,7 @@ Module IPSecurity_Dynamic_Show_MMSAS
         eItem.Switch = "resolvedns="
         eItem.InputControlType = 4
         eItem.QuoteIfSpace = True
-        eItem.ComboBoxItems = yesNoCombO_
+        eItem.ComboBoxItems = yesNoCombo_
         eItem.ConcatenateTextValueToPrevText = True
         eItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         eItem.SyntaxID = 13
@@ -98,7 +98,7 @@ Module IPSecurity_Dynamic_Show_MMSAS
         gItem.Switch = "/?"
         ' Help keeps the default input settings and runs on double-click.
         gItem.ExecuteOnDBLClick = True
-        gItem.PermanentBgColor = globalHelpItemBackgroundColoR_
+        gItem.PermanentBgColor = globalHelpItemBackgroundColor_
         gItem.IsHelpItem = True
         gItem.SyntaxID = 15
         MainListViewItemsEvent.Item(6) = gItem

@@ -210,9 +210,9 @@ Friend Module IPSecurity_Dynamic_Show_QMFilter
             .Item(11).Switch = "resolvedns="
             .Item(11).InputControlType = InputControlTypeEnum.EditableComboBox
             .Item(11).QuoteIfSpace = True
-            ' Takes the common yesNoCombO_ list instead of building one, so no ReDim or Count is
+            ' Takes the common yesNoCombo_ list instead of building one, so no ReDim or Count is
             ' set for this row.
-            .Item(11).ComboBoxItems = yesNoCombO_
+            .Item(11).ComboBoxItems = yesNoCombo_
             .Item(11).ConcatenateTextValueToPrevText = True
             .Item(11).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .Item(11).SyntaxID = 18
@@ -240,7 +240,7 @@ Friend Module IPSecurity_Dynamic_Show_QMFilter
             ' its own help colour.
             .Item(13).Switch = "/?"
             .Item(13).ExecuteOnDBLClick = True
-            .Item(13).PermanentBgColor = globalHelpItemBackgroundColoR_
+            .Item(13).PermanentBgColor = globalHelpItemBackgroundColor_
             .Item(13).IsHelpItem = True
             .Item(13).SyntaxID = 20
         End With

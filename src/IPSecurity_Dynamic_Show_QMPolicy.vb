@@ -77,7 +77,7 @@ Friend Module IPSecurity_Dynamic_Show_QMPolicy
             ' Help takes no value. It runs on double-click and uses the help colour instead of a
             ' group colour.
             .Item(2).ExecuteOnDBLClick = True
-            .Item(2).PermanentBgColor = globalHelpItemBackgroundColoR_
+            .Item(2).PermanentBgColor = globalHelpItemBackgroundColor_
             .Item(2).IsHelpItem = True
             .Item(2).SyntaxID = 9
         End With

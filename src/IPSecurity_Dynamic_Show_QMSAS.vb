@@ -123,8 +123,8 @@ Friend Module IPSecurity_Dynamic_Show_QMSAS
             .Item(5).Switch = "resolvedns="
             .Item(5).InputControlType = InputControlTypeEnum.EditableComboBox
             .Item(5).QuoteIfSpace = True
-            ' Uses the common yesNoCombO_ list, so there is no local ReDim or Count for this row.
-            .Item(5).ComboBoxItems = yesNoCombO_
+            ' Uses the common yesNoCombo_ list, so there is no local ReDim or Count for this row.
+            .Item(5).ComboBoxItems = yesNoCombo_
             .Item(5).ConcatenateTextValueToPrevText = True
             .Item(5).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .Item(5).SyntaxID = 12
@@ -148,7 +148,7 @@ Friend Module IPSecurity_Dynamic_Show_QMSAS
             .Item(7).Switch = "/?"
             ' Help takes no value and runs on double-click.
             .Item(7).ExecuteOnDBLClick = True
-            .Item(7).PermanentBgColor = globalHelpItemBackgroundColoR_
+            .Item(7).PermanentBgColor = globalHelpItemBackgroundColor_
             .Item(7).IsHelpItem = True
             .Item(7).SyntaxID = 14
         End With

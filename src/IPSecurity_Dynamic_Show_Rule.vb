@@ -185,8 +185,8 @@ Friend Module IPSecurity_Dynamic_Show_Rule
             .Item(10).Switch = "resolvedns="
             .Item(10).InputControlType = InputControlTypeEnum.EditableComboBox
             .Item(10).QuoteIfSpace = True
-            ' Uses the common yesNoCombO_ list, so no ReDim or Count is set here.
-            .Item(10).ComboBoxItems = yesNoCombO_
+            ' Uses the common yesNoCombo_ list, so no ReDim or Count is set here.
+            .Item(10).ComboBoxItems = yesNoCombo_
             .Item(10).ConcatenateTextValueToPrevText = True
             .Item(10).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .Item(10).SyntaxID = 17
@@ -211,7 +211,7 @@ Friend Module IPSecurity_Dynamic_Show_Rule
             .Item(12).Switch = "/?"
             ' Help has no input control. It runs on double-click and takes the help colour.
             .Item(12).ExecuteOnDBLClick = True
-            .Item(12).PermanentBgColor = globalHelpItemBackgroundColoR_
+            .Item(12).PermanentBgColor = globalHelpItemBackgroundColor_
             .Item(12).IsHelpItem = True
             .Item(12).SyntaxID = 19
         End With

@@ -78,7 +78,7 @@ Friend Module IPSecurity_Dynamic_Show_Stats
             .Item(2).Switch = "/?"
             ' Help takes no value. It runs on double-click and uses the help colour.
             .Item(2).ExecuteOnDBLClick = True
-            .Item(2).PermanentBgColor = globalHelpItemBackgroundColoR_
+            .Item(2).PermanentBgColor = globalHelpItemBackgroundColor_
             .Item(2).IsHelpItem = True
             .Item(2).SyntaxID = 9
         End With

@@ -136,9 +136,9 @@ Module IPSecurity_Static_Add_Filter
                 .NameText = "Mirrored"
                 .Switch = "mirrored="
                 .InputControlType = InputControlTypeEnum.ComboBox
-                ' The yes/no choices come from the shared yesNoCombO_, which the FilterAction list
+                ' The yes/no choices come from the shared yesNoCombo_, which the FilterAction list
                 ' also uses.
-                .ComboBoxItems = yesNoCombO_
+                .ComboBoxItems = yesNoCombo_
 
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -177,7 +177,7 @@ Module IPSecurity_Static_Add_Filter
                 ' on double click.
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 18
             End With

@@ -43,7 +43,7 @@ Module IPSecurity_Static_Add_FilterAction
                 .Switch = "qmpfs="
                 .InputControlType = InputControlTypeEnum.ComboBox
                 .QuoteIfSpace = True
-                .ComboBoxItems = yesNoCombO_
+                .ComboBoxItems = yesNoCombo_
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 9
@@ -56,7 +56,7 @@ Module IPSecurity_Static_Add_FilterAction
                 .Switch = "inpass="
                 .InputControlType = InputControlTypeEnum.ComboBox
                 .QuoteIfSpace = True
-                .ComboBoxItems = yesNoCombO_
+                .ComboBoxItems = yesNoCombo_
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 10
@@ -68,9 +68,9 @@ Module IPSecurity_Static_Add_FilterAction
                 .NameText = "Soft"
                 .Switch = "soft="
                 .InputControlType = InputControlTypeEnum.ComboBox
-                ' Soft, QMPFS and InPass all take their choices from yesNoCombO_, the same list
+                ' Soft, QMPFS and InPass all take their choices from yesNoCombo_, the same list
                 ' the Filter entry Mirrored uses.
-                .ComboBoxItems = yesNoCombO_
+                .ComboBoxItems = yesNoCombo_
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 11
@@ -120,7 +120,7 @@ Module IPSecurity_Static_Add_FilterAction
                 .Switch = "/?"
                 ' Help row, the last entry; it takes no input and is run on double click.
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 14
             End With

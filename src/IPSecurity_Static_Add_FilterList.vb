@@ -47,7 +47,7 @@ Module IPSecurity_Static_Add_FilterList
                 .Switch = "/?"
                 ' Help is run on double click rather than taking a value.
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 9
             End With

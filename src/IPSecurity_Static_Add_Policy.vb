@@ -52,12 +52,12 @@ Module IPSecurity_Static_Add_Policy
             .NameText = "MMPFS"
             .Switch = "mmpfs="
 
-            ' Yes/no choices come from the shared structures.yesNoCombO_ list rather than a list
+            ' Yes/no choices come from the shared structures.yesNoCombo_ list rather than a list
             ' built here.
             .InputControlType = 4
             .QuoteIfSpace = True
 
-            .ComboBoxItems = structures.yesNoCombO_
+            .ComboBoxItems = structures.yesNoCombo_
             .ConcatenateTextValueToPrevText = True
 
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -101,7 +101,7 @@ Module IPSecurity_Static_Add_Policy
             ' Unlike MMPFS and Assign, this choice item does not set QuoteIfSpace.
             .InputControlType = 4
 
-            .ComboBoxItems = structures.yesNoCombO_
+            .ComboBoxItems = structures.yesNoCombo_
             .ConcatenateTextValueToPrevText = True
 
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -131,7 +131,7 @@ Module IPSecurity_Static_Add_Policy
             .InputControlType = 4
             .QuoteIfSpace = True
 
-            .ComboBoxItems = structures.yesNoCombO_
+            .ComboBoxItems = structures.yesNoCombo_
             .ConcatenateTextValueToPrevText = True
 
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -160,7 +160,7 @@ Module IPSecurity_Static_Add_Policy
             .Switch = "/?"
 
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            .PermanentBgColor = structures.globalHelpItemBackgroundColor_
             .IsHelpItem = True
 
             .SyntaxID = 16

@@ -101,7 +101,7 @@ Module IPSecurity_Static_Add_Rule
             ' None of the three values below contains a space, and no QuoteIfSpace is set.
             .InputControlType = 4
 
-            ' This list is built here instead of using yesNoCombO_. ReDim Item(2) gives three
+            ' This list is built here instead of using yesNoCombo_. ReDim Item(2) gives three
             ' entries, which must match Count = 3 on the next line.
             ReDim .ComboBoxItems.Item(2)
             .ComboBoxItems.Count = 3
@@ -130,7 +130,7 @@ Module IPSecurity_Static_Add_Rule
 
             .InputControlType = 4
 
-            .ComboBoxItems = structures.yesNoCombO_
+            .ComboBoxItems = structures.yesNoCombo_
             .ConcatenateTextValueToPrevText = True
 
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -159,7 +159,7 @@ Module IPSecurity_Static_Add_Rule
 
             .InputControlType = 4
 
-            .ComboBoxItems = structures.yesNoCombO_
+            .ComboBoxItems = structures.yesNoCombo_
             .ConcatenateTextValueToPrevText = True
 
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -202,7 +202,7 @@ Module IPSecurity_Static_Add_Rule
             .Switch = "/?"
 
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            .PermanentBgColor = structures.globalHelpItemBackgroundColor_
             .IsHelpItem = True
 
             .SyntaxID = 18

@@ -170,7 +170,7 @@ Module IPSecurity_Static_Delete_Filter
             .InputControlType = 4
 
             ' Mirrored reuses the shared yes/no list and sets no QuoteIfSpace.
-            .ComboBoxItems = structures.yesNoCombO_
+            .ComboBoxItems = structures.yesNoCombo_
             .ConcatenateTextValueToPrevText = True
 
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -185,7 +185,7 @@ Module IPSecurity_Static_Delete_Filter
             .Switch = "/?"
 
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            .PermanentBgColor = structures.globalHelpItemBackgroundColor_
             .IsHelpItem = True
 
             .SyntaxID = 16

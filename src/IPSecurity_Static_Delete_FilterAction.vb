@@ -55,7 +55,7 @@ Module IPSecurity_Static_Delete_FilterAction
             .Switch = "/?"
 
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            .PermanentBgColor = structures.globalHelpItemBackgroundColor_
             .IsHelpItem = True
 
             .SyntaxID = 9

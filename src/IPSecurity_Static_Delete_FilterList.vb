@@ -54,7 +54,7 @@ Module IPSecurity_Static_Delete_FilterList
             .Switch = "/?"
 
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            .PermanentBgColor = structures.globalHelpItemBackgroundColor_
             .IsHelpItem = True
 
             .SyntaxID = 9

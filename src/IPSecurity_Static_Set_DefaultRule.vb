@@ -37,9 +37,9 @@ Module IPSecurity_Static_Set_DefaultRule
                 .Switch = "qmpfs="
                 .InputControlType = 4
                 .QuoteIfSpace = True
-                ' Yes/no items take their choices from the shared yesNoCombO_ instead of a local
+                ' Yes/no items take their choices from the shared yesNoCombo_ instead of a local
                 ' list.
-                .ComboBoxItems = yesNoCombO_
+                .ComboBoxItems = yesNoCombo_
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 8
@@ -50,7 +50,7 @@ Module IPSecurity_Static_Set_DefaultRule
                 .NameText = "Activate"
                 .Switch = "activate="
                 .InputControlType = 4
-                .ComboBoxItems = yesNoCombO_
+                .ComboBoxItems = yesNoCombo_
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 9
@@ -72,7 +72,7 @@ Module IPSecurity_Static_Set_DefaultRule
                 .NameText = "Kerberos"
                 .Switch = "kerberos="
                 .InputControlType = 4
-                .ComboBoxItems = yesNoCombO_
+                .ComboBoxItems = yesNoCombo_
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 11
@@ -106,7 +106,7 @@ Module IPSecurity_Static_Set_DefaultRule
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 ' Help stays the last slot with the highest SyntaxID, 14 in this list.
                 .SyntaxID = 14

@@ -70,8 +70,8 @@ Module IPSecurity_Static_Set_FilterAction
                 .Switch = "qmpfs="
                 .InputControlType = 4
                 .QuoteIfSpace = True
-                ' QMPFS, InPass and Soft all reuse yesNoCombO_, so their choices stay identical.
-                .ComboBoxItems = yesNoCombO_
+                ' QMPFS, InPass and Soft all reuse yesNoCombo_, so their choices stay identical.
+                .ComboBoxItems = yesNoCombo_
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 11
@@ -83,7 +83,7 @@ Module IPSecurity_Static_Set_FilterAction
                 .Switch = "inpass="
                 .InputControlType = 4
                 .QuoteIfSpace = True
-                .ComboBoxItems = yesNoCombO_
+                .ComboBoxItems = yesNoCombo_
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 12
@@ -94,7 +94,7 @@ Module IPSecurity_Static_Set_FilterAction
                 .NameText = "Soft"
                 .Switch = "soft="
                 .InputControlType = 4
-                .ComboBoxItems = yesNoCombO_
+                .ComboBoxItems = yesNoCombo_
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 13
@@ -138,7 +138,7 @@ Module IPSecurity_Static_Set_FilterAction
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 16
             End With

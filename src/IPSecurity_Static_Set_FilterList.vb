@@ -72,7 +72,7 @@ Module IPSecurity_Static_Set_FilterList
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 ' Help stays last, with SyntaxID 11 ending the 7 to 11 sequence.
                 .SyntaxID = 11

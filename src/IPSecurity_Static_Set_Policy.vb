@@ -98,9 +98,9 @@ Public Function InitializeNetshIPSecurityStaticSetPolicyData() As Form1.MyListvi
     tmpListviewItem.Switch = "mmpfs="
     tmpListviewItem.InputControlType = 4 'combo
     tmpListviewItem.QuoteIfSpace = True
-    ' yesNoCombO_ holds its entries in an Item array, and arrays are shared by reference. Every
+    ' yesNoCombo_ holds its entries in an Item array, and arrays are shared by reference. Every
     ' option assigned this list uses the same entries, so changing one in place changes them all.
-    tmpListviewItem.ComboBoxItems = yesNoCombO_
+    tmpListviewItem.ComboBoxItems = yesNoCombo_
     tmpListviewItem.ConcatenateTextValueToPrevText = True
     tmpListviewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
     tmpListviewItem.SyntaxID = 10 'syntax color 
@@ -144,7 +144,7 @@ Public Function InitializeNetshIPSecurityStaticSetPolicyData() As Form1.MyListvi
     tmpListviewItem.NameText = "ActivateDefaultRule"
     tmpListviewItem.Switch = "activatedefaultrule="
     tmpListviewItem.InputControlType = 4 'combo
-    tmpListviewItem.ComboBoxItems = yesNoCombO_
+    tmpListviewItem.ComboBoxItems = yesNoCombo_
     tmpListviewItem.ConcatenateTextValueToPrevText = True
     tmpListviewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
     tmpListviewItem.SyntaxID = 13 'syntax color 
@@ -173,7 +173,7 @@ Public Function InitializeNetshIPSecurityStaticSetPolicyData() As Form1.MyListvi
     tmpListviewItem.Switch = "assign="
     tmpListviewItem.InputControlType = 4 'combo
     tmpListviewItem.QuoteIfSpace = True
-    tmpListviewItem.ComboBoxItems = yesNoCombO_
+    tmpListviewItem.ComboBoxItems = yesNoCombo_
     tmpListviewItem.ConcatenateTextValueToPrevText = True
     tmpListviewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
     tmpListviewItem.SyntaxID = 15 'syntax color 
@@ -217,7 +217,7 @@ Public Function InitializeNetshIPSecurityStaticSetPolicyData() As Form1.MyListvi
     ' Help stays last and has no input control set. It runs "/?" on double-click.
     tmpListviewItem.Switch = "/?"
     tmpListviewItem.ExecuteOnDBLClick = True
-    tmpListviewItem.PermanentBgColor = globalHelpItemBackgroundColoR_
+    tmpListviewItem.PermanentBgColor = globalHelpItemBackgroundColor_
     tmpListviewItem.IsHelpItem = True
     tmpListviewItem.SyntaxID = 18      'syntax color 
     x.Item(12) = tmpListviewItem

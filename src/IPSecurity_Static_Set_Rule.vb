@@ -179,9 +179,9 @@ Public Function InitializeNetshIPSecurityStaticSetRuleData() As Form1.MyListview
     tmpListviewItem.NameText = "Activate"
     tmpListviewItem.Switch = "activate="
     tmpListviewItem.InputControlType = 4 'combo
-    ' yesNoCombO_ is shared through its Item array. Altering its entries in place affects every
+    ' yesNoCombo_ is shared through its Item array. Altering its entries in place affects every
     ' option that uses it.
-    tmpListviewItem.ComboBoxItems = yesNoCombO_
+    tmpListviewItem.ComboBoxItems = yesNoCombo_
     tmpListviewItem.ConcatenateTextValueToPrevText = True
     tmpListviewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
     tmpListviewItem.SyntaxID = 16 'syntax color 
@@ -195,7 +195,7 @@ Public Function InitializeNetshIPSecurityStaticSetRuleData() As Form1.MyListview
     tmpListviewItem.NameText = "Kerberos"
     tmpListviewItem.Switch = "kerberos="
     tmpListviewItem.InputControlType = 4 'combo
-    tmpListviewItem.ComboBoxItems = yesNoCombO_
+    tmpListviewItem.ComboBoxItems = yesNoCombo_
     tmpListviewItem.ConcatenateTextValueToPrevText = True
     tmpListviewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
     tmpListviewItem.SyntaxID = 17 'syntax color 
@@ -238,7 +238,7 @@ Public Function InitializeNetshIPSecurityStaticSetRuleData() As Form1.MyListview
     ' Help must stay the last entry, and its SyntaxID continues the running sequence.
     tmpListviewItem.Switch = "/?"
     tmpListviewItem.ExecuteOnDBLClick = True
-    tmpListviewItem.PermanentBgColor = globalHelpItemBackgroundColoR_
+    tmpListviewItem.PermanentBgColor = globalHelpItemBackgroundColor_
     tmpListviewItem.IsHelpItem = True
     tmpListviewItem.SyntaxID = 20      'syntax color 
     x.Item(13) = tmpListviewItem

@@ -69,7 +69,7 @@ Public Function InitializeNetshIPSecurityStaticSetStoreData() As Form1.MyListvie
     tmpListviewItem.NameText = "Help"
     tmpListviewItem.Switch = "/?"
     tmpListviewItem.ExecuteOnDBLClick = True
-    tmpListviewItem.PermanentBgColor = globalHelpItemBackgroundColoR_
+    tmpListviewItem.PermanentBgColor = globalHelpItemBackgroundColor_
     tmpListviewItem.IsHelpItem = True
     tmpListviewItem.SyntaxID = 9      'syntax color 
     x.Item(2) = tmpListviewItem

@@ -47,8 +47,8 @@ Public Function InitializeNetshIPSecurityStaticShowAllData() As Form1.MyListview
     tmpListviewItem.Switch = "wide="
     tmpListviewItem.InputControlType = 4 'combo
     tmpListviewItem.QuoteIfSpace = True
-    ' Shares the yesNoCombO_ entries by reference with every other yes/no option.
-    tmpListviewItem.ComboBoxItems = yesNoCombO_
+    ' Shares the yesNoCombo_ entries by reference with every other yes/no option.
+    tmpListviewItem.ComboBoxItems = yesNoCombo_
     tmpListviewItem.ConcatenateTextValueToPrevText = True
     tmpListviewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
     tmpListviewItem.SyntaxID = 8 'syntax color 
@@ -78,7 +78,7 @@ Public Function InitializeNetshIPSecurityStaticShowAllData() As Form1.MyListview
     tmpListviewItem.NameText = "Help"
     tmpListviewItem.Switch = "/?"
     tmpListviewItem.ExecuteOnDBLClick = True
-    tmpListviewItem.PermanentBgColor = globalHelpItemBackgroundColoR_
+    tmpListviewItem.PermanentBgColor = globalHelpItemBackgroundColor_
     tmpListviewItem.IsHelpItem = True
     tmpListviewItem.SyntaxID = 10      'syntax color 
     x.Item(3) = tmpListviewItem

@@ -122,7 +122,7 @@ Public Function InitializeNetshIPSecurityStaticShowFilterActionData() As Form1.M
     tmpListviewItem.Switch = "wide="
     tmpListviewItem.InputControlType = 4 'combo
     tmpListviewItem.QuoteIfSpace = True
-    tmpListviewItem.ComboBoxItems = yesNoCombO_
+    tmpListviewItem.ComboBoxItems = yesNoCombo_
     tmpListviewItem.ConcatenateTextValueToPrevText = True
     tmpListviewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
     tmpListviewItem.SyntaxID = 12 'syntax color 
@@ -153,7 +153,7 @@ Public Function InitializeNetshIPSecurityStaticShowFilterActionData() As Form1.M
     ' Help stays last and runs "/?" on double-click.
     tmpListviewItem.Switch = "/?"
     tmpListviewItem.ExecuteOnDBLClick = True
-    tmpListviewItem.PermanentBgColor = globalHelpItemBackgroundColoR_
+    tmpListviewItem.PermanentBgColor = globalHelpItemBackgroundColor_
     tmpListviewItem.IsHelpItem = True
     tmpListviewItem.SyntaxID = 14      'syntax color 
     x.Item(7) = tmpListviewItem

@@ -126,8 +126,8 @@ Module IPSecurity_Static_Show_FilterList
         sc_ResolveDNS.Switch = "resolvedns="
         sc_ResolveDNS.InputControlType = 4
         sc_ResolveDNS.QuoteIfSpace = True
-        ' The yes and no choices come from yesNoCombO_ and are not built in this list.
-        sc_ResolveDNS.ComboBoxItems = yesNoCombO_
+        ' The yes and no choices come from yesNoCombo_ and are not built in this list.
+        sc_ResolveDNS.ComboBoxItems = yesNoCombo_
         sc_ResolveDNS.ConcatenateTextValueToPrevText = True
         sc_ResolveDNS.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         sc_ResolveDNS.SyntaxID = 12
@@ -141,7 +141,7 @@ Module IPSecurity_Static_Show_FilterList
         sc_Wide.Switch = "wide="
         sc_Wide.InputControlType = 4
         sc_Wide.QuoteIfSpace = True
-        sc_Wide.ComboBoxItems = yesNoCombO_
+        sc_Wide.ComboBoxItems = yesNoCombo_
         sc_Wide.ConcatenateTextValueToPrevText = True
         sc_Wide.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         sc_Wide.SyntaxID = 13
@@ -173,7 +173,7 @@ Module IPSecurity_Static_Show_FilterList
         sc_Help.NameText = "Help"
         sc_Help.Switch = "/?"
         sc_Help.ExecuteOnDBLClick = True
-        sc_Help.PermanentBgColor = globalHelpItemBackgroundColoR_
+        sc_Help.PermanentBgColor = globalHelpItemBackgroundColor_
         sc_Help.IsHelpItem = True
         sc_Help.SyntaxID = 15
         netshIPSecurityStaticShowFilterListData.Item(8) = sc_Help

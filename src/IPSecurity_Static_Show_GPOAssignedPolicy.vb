@@ -59,7 +59,7 @@ Module IPSecurity_Static_Show_GPOAssignedPolicy
         sc_Help.NameText = "Help"
         sc_Help.Switch = "/?"
         sc_Help.ExecuteOnDBLClick = True
-        sc_Help.PermanentBgColor = globalHelpItemBackgroundColoR_
+        sc_Help.PermanentBgColor = globalHelpItemBackgroundColor_
         sc_Help.IsHelpItem = True
         sc_Help.SyntaxID = 9
         netshIPSecurityStaticShowGPOAssignedPolicyData.Item(2) = sc_Help

@@ -104,8 +104,8 @@ Module IPSecurity_Static_Show_Policy
         sc_Wide.Switch = "wide="
         sc_Wide.InputControlType = 4
         sc_Wide.QuoteIfSpace = True
-        ' Wide takes its choices from yesNoCombO_, the same as in the filterlist and rule lists.
-        sc_Wide.ComboBoxItems = yesNoCombO_
+        ' Wide takes its choices from yesNoCombo_, the same as in the filterlist and rule lists.
+        sc_Wide.ComboBoxItems = yesNoCombo_
         sc_Wide.ConcatenateTextValueToPrevText = True
         sc_Wide.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         sc_Wide.SyntaxID = 11
@@ -134,7 +134,7 @@ Module IPSecurity_Static_Show_Policy
         sc_Help.NameText = "Help"
         sc_Help.Switch = "/?"
         sc_Help.ExecuteOnDBLClick = True
-        sc_Help.PermanentBgColor = globalHelpItemBackgroundColoR_
+        sc_Help.PermanentBgColor = globalHelpItemBackgroundColor_
         sc_Help.IsHelpItem = True
         sc_Help.SyntaxID = 13
         netshIPSecurityStaticShowPolicyData.Item(6) = sc_Help

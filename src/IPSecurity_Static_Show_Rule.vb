@@ -167,7 +167,7 @@ Module IPSecurity_Static_Show_Rule
         sc_Wide.Switch = "wide="
         sc_Wide.InputControlType = 4
         sc_Wide.QuoteIfSpace = True
-        sc_Wide.ComboBoxItems = yesNoCombO_
+        sc_Wide.ComboBoxItems = yesNoCombo_
         sc_Wide.ConcatenateTextValueToPrevText = True
         sc_Wide.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         sc_Wide.SyntaxID = 15
@@ -196,7 +196,7 @@ Module IPSecurity_Static_Show_Rule
         sc_Help.NameText = "Help"
         sc_Help.Switch = "/?"
         sc_Help.ExecuteOnDBLClick = True
-        sc_Help.PermanentBgColor = globalHelpItemBackgroundColoR_
+        sc_Help.PermanentBgColor = globalHelpItemBackgroundColor_
         sc_Help.IsHelpItem = True
         sc_Help.SyntaxID = 17
         netshIPSecurityStaticShowRuleData.Item(10) = sc_Help

@@ -72,7 +72,7 @@ Module RemoteAccess_IP_Add_Range
             ' Help has no InputControlType and nothing to fill in; it is marked to run on a
             ' double-click instead.
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            .PermanentBgColor = structures.globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 9
         End With
@@ -167,7 +167,7 @@ Module RemoteAccess_IP_Delete_Range
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 9
         End With
@@ -263,7 +263,7 @@ Module RemoteAccess_IP_Dump
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            .PermanentBgColor = structures.globalHelpItemBackgroundColor_
             .IsHelpItem = True
             ' Help is 8 here because only one field comes before it.
             .SyntaxID = 8
@@ -318,7 +318,7 @@ Module RemoteAccess_IP_Set_Access
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            .PermanentBgColor = structures.globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 8
         End With
@@ -371,7 +371,7 @@ Module RemoteAccess_IP_Set_AddrAssign
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            .PermanentBgColor = structures.globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 8
         End With
@@ -423,7 +423,7 @@ Module RemoteAccess_IP_Set_AddrRequest
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            .PermanentBgColor = structures.globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 8
         End With
@@ -472,7 +472,7 @@ Module RemoteAccess_IP_Set_BroadcastNameResolution
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            .PermanentBgColor = structures.globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 8
         End With
@@ -525,7 +525,7 @@ Module RemoteAccess_IP_Set_Negotiation
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            .PermanentBgColor = structures.globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 8
         End With

@@ -9,7 +9,7 @@ Friend Module IPv6
     ''' this node must stay at that position.
     ''' </summary>
     Function InitializeNetshInterfaceIPv6Data() As Form1.MyListviewItemsStruct
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems
             ' This must run before any child initializer, because they fill these slots. Running
             ' it again without Preserve discards every child list. Upper bound 10 gives eleven
             ' slots, matching Count.

@@ -4,7 +4,7 @@ Function InitializeNetshInterfaceIPv66to4Data() As Form1.MyListviewItemsStruct
 
     ' Fills this node of the shared tree in place, at a fixed index path; any change to the path
     ' must match the modules that fill its children.
-    With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems
+    With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems
         ' The array has to exist before any .Item(n) is written. Count must stay equal to its four
         ' slots.
         .Item = New Form1.MyListviewItemStruct() {Nothing, Nothing, Nothing, Nothing}

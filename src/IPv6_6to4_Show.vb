@@ -7,7 +7,7 @@ Module IPv6_6to4_Show
     Public Function InitializeNetshInterfaceIPv66to4ShowData() As Form1.MyListviewItemsStruct
 
         ' The Show sub-commands sit at slot 3 of the 6to4 level, and Set sits at slot 2.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(3).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(3).SubListviewItems
             ' ReDim clears the array, so it must come before the child call below. Otherwise the
             ' Interface options it builds would be discarded. Bound 3 matches Count 4.
             ReDim .Item(3)

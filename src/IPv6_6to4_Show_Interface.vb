@@ -6,7 +6,7 @@ Module IPv6_6to4_Show_Interface
     Public Function InitializeNetshInterfaceIPv66to4ShowInterfaceData() As Form1.MyListviewItemsStruct
         ' Fills the options under Show's Interface entry, which is slot 0 of the Show list. The
         ' path must keep pointing at that slot, or the options land under another node.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(3).SubListviewItems.Item(0).SubListviewItems
             .Count = 2           'How many child OPTIONS for interface does the Netsh command accept?
             ' Count is set first because the ReDim sizes from it: 2 gives slots 0 and 1. ReDim
             ' without Preserve also drops anything stored here before.
@@ -34,7 +34,7 @@ Module IPv6_6to4_Show_Interface
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 8
             End With

@@ -7,7 +7,7 @@ Module IPv6_6to4_set
     Public Function InitializeNetshInterfaceIPv66to4SetData() As Form1.MyListviewItemsStruct
         ' This is slot 2 of the 6to4 level. Each child initializer called below hard-codes this
         ' path plus its own slot, so Index, array slot and child path must stay in step.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems
             ' This must run before the four child calls, since ReDim drops any children already
             ' stored in the items. Upper bound 3 matches Count 4.
             ReDim .Item(3)

@@ -8,7 +8,7 @@ Module IPv6_6to4_set_Routing
 
         ' These are the options for Set Routing, at slot 2 under the Set list, matching the Index
         ' Routing gets there. IsEndOfBranch marks that nothing deeper is built.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(2).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(2).SubListviewItems
             .Count = 3           'How many child OPTIONS for interface does the Netsh command accept?
             ' Count 3 gives slots 0 to 2: two settings plus Help.
             ReDim .Item(.Count - 1)
@@ -72,7 +72,7 @@ Module IPv6_6to4_set_Routing
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 9
             End With

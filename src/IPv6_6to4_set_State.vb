@@ -8,7 +8,7 @@ Module IPv6_6to4_set_State
 
         ' These are the options for Set State, at slot 3 under the Set list, matching the Index
         ' State gets there. IsEndOfBranch marks that nothing deeper is built.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(0).SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems
             .Count = 3           'How many child OPTIONS for interface does the Netsh command accept?
             ' Count drives the ReDim: 3 gives slots 0 to 2, the last being Help.
             ReDim .Item(.Count - 1)
@@ -71,7 +71,7 @@ Module IPv6_6to4_set_State
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 10
             End With

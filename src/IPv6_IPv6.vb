@@ -5,7 +5,7 @@ Module IPv6_IPv6
 
         ' Array slot and Index differ here. Index runs 0 to 8 in menu order, while the filled
         ' slots are 0, 1 and 4 to 10, so Add is slot 1 but listed first.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems
             ' Eleven slots are allocated but nine are filled, which matches Count. Anything
             ' reading by Count must not assume slots 0 to 8 are the filled ones.
             .Item = New Form1.MyListviewItemStruct() {Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing}

@@ -5,56 +5,56 @@ Module IPv6_IPv6_Add
         ' ReDim with upper bound 5 makes six slots, 0 through 5, matching Count below. Without
         ' Preserve it also drops any children already there, so it has to run before any Item(k)
         ' here is filled.
-        ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(5)
+        ReDim NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(5)
 
         ' Must stay equal to the slot count made by the ReDim. Adding a sub-command means raising
         ' both and adding a NameText, Switch, SyntaxID and Index block plus its initializer call.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Count = 6
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Count = 6
         ' True here, so only the chosen sub-command is taken when the line is built. The parameter
         ' lists under Delete set this to False instead.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.ExtractDataOfSelectedItemOnly = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.ExtractDataOfSelectedItemOnly = True
         ' -1 means no sub-command is selected yet; valid picks run from 0 to 5.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.CurrentlySelectedItem = -1
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.ParentName = "Netsh IPv6 Add"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.CurrentlySelectedItem = -1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.ParentName = "Netsh IPv6 Add"
 
         ' NameText is the label shown and Switch is the lowercase word used for the command. Index
         ' must equal the slot number, and every sibling at this level shares SyntaxID 6.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).NameText = "6over4Tunnel"
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).Switch = "6over4tunnel"
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SyntaxID = 6
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).Index = 0
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).NameText = "6over4Tunnel"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).Switch = "6over4tunnel"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SyntaxID = 6
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).Index = 0
         ' Each sub-command fills its own list through its initializer, called in the same order as
         ' the slots.
         Call InitializeNetshInterfaceIPv6IPv6Add6over4TunnelData()
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).NameText = "Address"
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).Switch = "address"
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SyntaxID = 6
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).Index = 1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).NameText = "Address"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).Switch = "address"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SyntaxID = 6
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).Index = 1
         Call InitializeNetshInterfaceIPv6IPv6AddAddressData()
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(2).NameText = "DNS"
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(2).Switch = "dns"
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(2).SyntaxID = 6
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(2).Index = 2
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(2).NameText = "DNS"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(2).Switch = "dns"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(2).SyntaxID = 6
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(2).Index = 2
         Call InitializeNetshInterfaceIPv6IPv6AddDNSData()
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).NameText = "PrefixPolicy"
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).Switch = "prefixpolicy"
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SyntaxID = 6
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).Index = 3
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).NameText = "PrefixPolicy"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).Switch = "prefixpolicy"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SyntaxID = 6
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).Index = 3
         Call InitializeNetshInterfaceIPv6IPv6AddPrefixPolicyData()
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(4).NameText = "Route"
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(4).Switch = "route"
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(4).SyntaxID = 6
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(4).Index = 4
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(4).NameText = "Route"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(4).Switch = "route"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(4).SyntaxID = 6
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(4).Index = 4
         Call InitializeNetshInterfaceIPv6IPv6AddRouteData()
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(5).NameText = "v6v4Tunnel"
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(5).Switch = "v6v4tunnel"
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(5).SyntaxID = 6
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(5).Index = 5
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(5).NameText = "v6v4Tunnel"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(5).Switch = "v6v4tunnel"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(5).SyntaxID = 6
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(5).Index = 5
         Call InitializeNetshInterfaceIPv6IPv6Addv6v4TunnelData()
     End Function
 

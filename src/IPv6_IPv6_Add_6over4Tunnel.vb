@@ -4,7 +4,7 @@ Module IPv6_IPv6_Add_6over4Tunnel
 
         ' Parameter level. Unlike the menu levels above, which set True,
         ' ExtractDataOfSelectedItemOnly is False, and IsEndOfBranch marks that nothing lies below.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems
             .Count = 4
             .Item = New Form1.MyListviewItemStruct() {Nothing, Nothing, Nothing, Nothing}
             .ExtractDataOfSelectedItemOnly = False
@@ -17,7 +17,7 @@ Module IPv6_IPv6_Add_6over4Tunnel
         ' fields are set.
         Dim MyMiscListviewItem As New Form1.MyListviewItemStruct
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0)
             .Index = 0
             .NameText = "Interface"
             .Switch = "interface="
@@ -35,7 +35,7 @@ Module IPv6_IPv6_Add_6over4Tunnel
 
         End With
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(1)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(1)
             .Index = 1
             .NameText = "LocalIPv4Addr"
             .Switch = "localaddress="
@@ -49,7 +49,7 @@ Module IPv6_IPv6_Add_6over4Tunnel
         End With
 
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2)
             .Index = 2
             .NameText = "Store"
             .Switch = "store="
@@ -76,14 +76,14 @@ Module IPv6_IPv6_Add_6over4Tunnel
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            .PermanentBgColor = structures.globalHelpItemBackgroundColor_
             .IsHelpItem = True
             ' Help must keep the last slot, 3, so the field slots 0 to 2 stay contiguous.
             .SyntaxID = 10
 
         End With
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems
             .Item(3) = MyMiscListviewItem
 
         End With

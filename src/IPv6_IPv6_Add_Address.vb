@@ -5,7 +5,7 @@ Module IPv6_IPv6_Add_Address
 
         ' Parameter level with seven slots: six fields plus Help. Count and the array length must
         ' change together.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems
             .Count = 7
             .Item = New Form1.MyListviewItemStruct() {Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing}
             .ExtractDataOfSelectedItemOnly = False
@@ -18,7 +18,7 @@ Module IPv6_IPv6_Add_Address
         ' set.
         Dim MyMiscListviewItem As New Form1.MyListviewItemStruct
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(0)
             .Index = 0
             .NameText = "Interface"
             .Switch = "interface="
@@ -33,7 +33,7 @@ Module IPv6_IPv6_Add_Address
         End With
 
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(1)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(1)
             .Index = 1
             .NameText = "LocalIPv6Addr"
             ' The shown name is LocalIPv6Addr, but the value is written after "address=".
@@ -46,7 +46,7 @@ Module IPv6_IPv6_Add_Address
             .SyntaxID = 8
         End With
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(2)
             .Index = 2
             .NameText = "Type"
             .Switch = "type="
@@ -66,7 +66,7 @@ Module IPv6_IPv6_Add_Address
             .SyntaxID = 9
         End With
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(3)
             .Index = 3
             .NameText = "ValidLifeTime"
             .Switch = "validlifetime="
@@ -82,7 +82,7 @@ Module IPv6_IPv6_Add_Address
         End With
 
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(4)
             .Index = 4
             .NameText = "PreferredLifeTime"
             .Switch = "preferredlifetime="
@@ -95,7 +95,7 @@ Module IPv6_IPv6_Add_Address
         End With
 
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems.Item(5)
             .Index = 5
             .NameText = "Store"
             .Switch = "store="
@@ -123,12 +123,12 @@ Module IPv6_IPv6_Add_Address
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            .PermanentBgColor = structures.globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 13
         End With
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(1).SubListviewItems.Item(1).SubListviewItems
             ' Slot 6 is the last array slot. Writing past it would fail, because the array was
             ' sized to seven.
             .Item(6) = MyMiscListviewItem

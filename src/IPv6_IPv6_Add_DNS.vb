@@ -11,7 +11,7 @@ Module IPv6_IPv6_Add_DNS
     ''' </summary>
     Public Function InitializeNetshInterfaceIPv6IPv6AddDNSData() As Form1.MyListviewItemsStruct
 
-        With Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems. _
+        With Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems. _
             Item(4).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems
             ' Count and the array length must agree. Count 4 gives Item(0) to Item(3), and Help is
             ' Item(3).
@@ -65,7 +65,7 @@ Module IPv6_IPv6_Add_DNS
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+                .PermanentBgColor = structures.globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 10
             End With

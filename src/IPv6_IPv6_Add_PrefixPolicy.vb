@@ -12,7 +12,7 @@ Module IPv6_IPv6_Add_PrefixPolicy
     Public Function InitializeNetshInterfaceIPv6IPv6AddPrefixPolicyData() As Form1.MyListviewItemsStruct
 
 
-        With Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems. _
+        With Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems. _
             Item(4).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems
             ' Five entries, Item(0) to Item(4).
             .Count = 5
@@ -91,7 +91,7 @@ Module IPv6_IPv6_Add_PrefixPolicy
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+                .PermanentBgColor = structures.globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 11
             End With

@@ -11,7 +11,7 @@ Module IPv6_IPv6_Add_Route
     ''' </summary>
     Public Function InitializeNetshInterfaceIPv6IPv6AddRouteData() As Form1.MyListviewItemsStruct
 
-        With Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems. _
+        With Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems. _
             Item(4).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems
             ' Ten entries, Item(0) to Item(9). ReDim sizes the array from Count, so adding a
             ' parameter means raising Count first.
@@ -160,7 +160,7 @@ Module IPv6_IPv6_Add_Route
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+                .PermanentBgColor = structures.globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 16
             End With

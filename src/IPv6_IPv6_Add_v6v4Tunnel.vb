@@ -12,7 +12,7 @@ Module IPv6_IPv6_Add_v6v4Tunnel
     Public Function InitializeNetshInterfaceIPv6IPv6Addv6v4TunnelData() As Form1.MyListviewItemsStruct
 
 
-        With Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems. _
+        With Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems. _
             Item(4).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems
             ' Six entries, Item(0) to Item(5).
             .Count = 6
@@ -115,7 +115,7 @@ Module IPv6_IPv6_Add_v6v4Tunnel
                 ' The Help entry sets no InputControlType or IsRequired. Its "/?" switch is marked
                 ' to run on double-click instead.
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+                .PermanentBgColor = structures.globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 12
             End With

@@ -5,16 +5,16 @@ Module IPv6_IPv6_Delete_PrefixPolicy
     Public Function InitializeNetshInterfaceIPv6IPv6DeletePrefixPolicyData() As Form1.MyListviewItemsStruct
         ' Count must match the slot count the ReDim below creates. Upper bound 2 gives three
         ' entries: Prefix, Store and Help.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(5).SubListviewItems.Count = 3
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(5).SubListviewItems.Count = 3
         ' ReDim without Preserve discards any entries this list already held, so running this
         ' again rebuilds the list instead of adding to it.
-        ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(5).SubListviewItems.Item(2)
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(5).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(5).SubListviewItems.IsEndOfBranch = True
+        ReDim NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(5).SubListviewItems.Item(2)
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(5).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(5).SubListviewItems.IsEndOfBranch = True
         ' Every list in these files starts with CurrentlySelectedItem at -1.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(5).SubListviewItems.CurrentlySelectedItem = -1
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(5).SubListviewItems.ParentName = "Netsh Interface IPv6 Delete PrefixPolicy"
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(5).SubListviewItems
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(5).SubListviewItems.CurrentlySelectedItem = -1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(5).SubListviewItems.ParentName = "Netsh Interface IPv6 Delete PrefixPolicy"
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(5).SubListviewItems
             Dim SubItem As New Form1.MyListviewItemStruct
             With SubItem
                 .Index = 0
@@ -59,7 +59,7 @@ Module IPv6_IPv6_Delete_PrefixPolicy
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 9
             End With

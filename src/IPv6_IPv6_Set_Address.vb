@@ -11,7 +11,7 @@ Module IPv6_IPv6_Set_Address
         Dim myItemsStruct As Form1.MyListviewItemsStruct
         ' This list sits at .Item(0) under the shared parent path. Set Global and Set Interface
         ' use .Item(1) and .Item(2), so reordering that parent means updating all three paths.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(0).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(0).SubListviewItems
             ' Count must equal the number of items filled below. With 7, ReDim gives slots 0 to 6,
             ' and any slot left unfilled stays empty.
             .Count = 7
@@ -133,7 +133,7 @@ Module IPv6_IPv6_Set_Address
                 ' writes "/?".
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 13
             End With

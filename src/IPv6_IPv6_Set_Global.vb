@@ -11,7 +11,7 @@ Module IPv6_IPv6_Set_Global
         Dim myItemsStruct As Form1.MyListviewItemsStruct
         ' This list is the .Item(1) sibling of Set Address and Set Interface under the same
         ' parent.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(1).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(1).SubListviewItems
             ' Six slots, 0 to 5. Count must match the items filled below.
             .Count = 6
             ReDim .Item(.Count - 1)
@@ -104,7 +104,7 @@ Module IPv6_IPv6_Set_Global
                 ' Help is last and has no input kind. It is marked to run on double-click.
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 12
             End With

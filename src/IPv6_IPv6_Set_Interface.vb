@@ -11,7 +11,7 @@ Module IPv6_IPv6_Set_Interface
         Dim myItemsStruct As Form1.MyListviewItemsStruct
         ' This list is the .Item(2) sibling of Set Address and Set Global under the same parent
         ' path.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(2).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(2).SubListviewItems
             ' Ten slots, 0 to 9. Count, the ReDim size and the filled items must agree, or
             ' trailing slots stay empty.
             .Count = 10
@@ -185,7 +185,7 @@ Module IPv6_IPv6_Set_Interface
                 ' Help takes no input kind. It is marked to run on double-click and writes "/?".
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 16
             End With

@@ -11,17 +11,17 @@ Module IPv6_IPv6_Set_Route
 
 		' Count must equal the array length. Upper bound 9 gives 10 entries, indexes 0 to 9, so a
 		' new option needs both raised and the next Index and SyntaxID.
-		Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(6).SubListviewItems.Count = 10
+		Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(6).SubListviewItems.Count = 10
 
-		Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(6).SubListviewItems.Item = New Form1.MyListviewItemStruct(9) {}
+		Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(6).SubListviewItems.Item = New Form1.MyListviewItemStruct(9) {}
 
-		Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(6).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+		Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(6).SubListviewItems.ExtractDataOfSelectedItemOnly = False
 		' This is a leaf list. Its options are set side by side, unlike the Set list above, which
 		' sets ExtractDataOfSelectedItemOnly to True.
-		Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(6).SubListviewItems.IsEndOfBranch = True
+		Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(6).SubListviewItems.IsEndOfBranch = True
 		' -1 means nothing is selected, because 0 is a valid entry.
-		Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(6).SubListviewItems.CurrentlySelectedItem = - 1
-		Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(6).SubListviewItems.ParentName = "Netsh Interface IPv6 Set Route"
+		Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(6).SubListviewItems.CurrentlySelectedItem = - 1
+		Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(6).SubListviewItems.ParentName = "Netsh Interface IPv6 Set Route"
 
 
 		Dim MyListviewItemStruct_33_0_ As Form1.MyListviewItemStruct
@@ -41,7 +41,7 @@ Module IPv6_IPv6_Set_Route
 		' SyntaxID runs from 7 to 16 in entry order here, after the 6 shared by the Set entries.
 		' Keep the run unbroken when inserting.
 		MyListviewItemStruct_33_0_.SyntaxID = 7
-		Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(6).SubListviewItems.Item(0) = MyListviewItemStruct_33_0_
+		Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(6).SubListviewItems.Item(0) = MyListviewItemStruct_33_0_
 
 
 		Dim MyListviewItemStruct_34_1_ As Form1.MyListviewItemStruct
@@ -57,7 +57,7 @@ Module IPv6_IPv6_Set_Route
 		MyListviewItemStruct_34_1_.ConcatenateTextValueToPrevText = True
 		MyListviewItemStruct_34_1_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 		MyListviewItemStruct_34_1_.SyntaxID = 8
-		Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(6).SubListviewItems.Item(1) = MyListviewItemStruct_34_1_
+		Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(6).SubListviewItems.Item(1) = MyListviewItemStruct_34_1_
 
 
 		Dim MyListviewItemStruct_35_2_ As Form1.MyListviewItemStruct
@@ -70,7 +70,7 @@ Module IPv6_IPv6_Set_Route
 		MyListviewItemStruct_35_2_.ConcatenateTextValueToPrevText = True
 		MyListviewItemStruct_35_2_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 		MyListviewItemStruct_35_2_.SyntaxID = 9
-		Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(6).SubListviewItems.Item(2) = MyListviewItemStruct_35_2_
+		Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(6).SubListviewItems.Item(2) = MyListviewItemStruct_35_2_
 
 
 		Dim MyListviewItemStruct_36_3_ As Form1.MyListviewItemStruct
@@ -83,7 +83,7 @@ Module IPv6_IPv6_Set_Route
 		MyListviewItemStruct_36_3_.ConcatenateTextValueToPrevText = True
 		MyListviewItemStruct_36_3_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 		MyListviewItemStruct_36_3_.SyntaxID = 10
-		Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(6).SubListviewItems.Item(3) = MyListviewItemStruct_36_3_
+		Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(6).SubListviewItems.Item(3) = MyListviewItemStruct_36_3_
 
 
 		Dim MyListviewItemStruct_37_4_ As Form1.MyListviewItemStruct
@@ -96,7 +96,7 @@ Module IPv6_IPv6_Set_Route
 		MyListviewItemStruct_37_4_.ConcatenateTextValueToPrevText = True
 		MyListviewItemStruct_37_4_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 		MyListviewItemStruct_37_4_.SyntaxID = 11
-		Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(6).SubListviewItems.Item(4) = MyListviewItemStruct_37_4_
+		Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(6).SubListviewItems.Item(4) = MyListviewItemStruct_37_4_
 
 
 		Dim MyListviewItemStruct_38_5_ As Form1.MyListviewItemStruct
@@ -121,7 +121,7 @@ Module IPv6_IPv6_Set_Route
 		MyListviewItemStruct_38_5_.ComboBoxItems.Item(2).NameText = "Dont Publish"
 		MyListviewItemStruct_38_5_.ComboBoxItems.Item(2).Switch = "no"
 		MyListviewItemStruct_38_5_.SyntaxID = 12
-		Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(6).SubListviewItems.Item(5) = MyListviewItemStruct_38_5_
+		Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(6).SubListviewItems.Item(5) = MyListviewItemStruct_38_5_
 
 
 		Dim MyListviewItemStruct_39_6_ As Form1.MyListviewItemStruct
@@ -134,7 +134,7 @@ Module IPv6_IPv6_Set_Route
 		MyListviewItemStruct_39_6_.ConcatenateTextValueToPrevText = True
 		MyListviewItemStruct_39_6_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 		MyListviewItemStruct_39_6_.SyntaxID = 13
-		Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(6).SubListviewItems.Item(6) = MyListviewItemStruct_39_6_
+		Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(6).SubListviewItems.Item(6) = MyListviewItemStruct_39_6_
 
 
 		Dim MyListviewItemStruct_40_7_ As Form1.MyListviewItemStruct
@@ -147,7 +147,7 @@ Module IPv6_IPv6_Set_Route
 		MyListviewItemStruct_40_7_.ConcatenateTextValueToPrevText = True
 		MyListviewItemStruct_40_7_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 		MyListviewItemStruct_40_7_.SyntaxID = 14
-		Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(6).SubListviewItems.Item(7) = MyListviewItemStruct_40_7_
+		Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(6).SubListviewItems.Item(7) = MyListviewItemStruct_40_7_
 
 
 		Dim MyListviewItemStruct_41_8_ As Form1.MyListviewItemStruct
@@ -167,7 +167,7 @@ Module IPv6_IPv6_Set_Route
 		MyListviewItemStruct_41_8_.ComboBoxItems.Item(1).NameText = "Persistent"
 		MyListviewItemStruct_41_8_.ComboBoxItems.Item(1).Switch = "persistent"
 		MyListviewItemStruct_41_8_.SyntaxID = 15
-		Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(6).SubListviewItems.Item(8) = MyListviewItemStruct_41_8_
+		Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(6).SubListviewItems.Item(8) = MyListviewItemStruct_41_8_
 
 
 		Dim MyListviewItemStruct_42_9_ As Form1.MyListviewItemStruct
@@ -178,9 +178,9 @@ Module IPv6_IPv6_Set_Route
 		' the help item and runs on double click.
 		MyListviewItemStruct_42_9_.Switch = "/?"
 		MyListviewItemStruct_42_9_.ExecuteOnDBLClick = True
-		MyListviewItemStruct_42_9_.PermanentBgColor = globalHelpItemBackgroundColoR_
+		MyListviewItemStruct_42_9_.PermanentBgColor = globalHelpItemBackgroundColor_
 		MyListviewItemStruct_42_9_.IsHelpItem = True
 		MyListviewItemStruct_42_9_.SyntaxID = 16
-		Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(6).SubListviewItems.Item(9) = MyListviewItemStruct_42_9_
+		Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(6).SubListviewItems.Item(9) = MyListviewItemStruct_42_9_
 	End Function
 End Module

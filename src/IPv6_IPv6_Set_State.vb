@@ -9,15 +9,15 @@ Module IPv6_IPv6_Set_State
 	Function InitializeNetshInterfaceIPv6IPv6SetStateData() As Form1.MyListviewItemsStruct
 
 		' Count 3 matches upper bound 2: two settings plus Help.
-		Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(7).SubListviewItems.Count = 3
+		Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(7).SubListviewItems.Count = 3
 
-		Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(7).SubListviewItems.Item = New Form1.MyListviewItemStruct(2) {}
+		Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(7).SubListviewItems.Item = New Form1.MyListviewItemStruct(2) {}
 
 		' False with IsEndOfBranch True marks a leaf list, as in Route and Show Address.
-		Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(7).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-		Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(7).SubListviewItems.IsEndOfBranch = True
-		Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(7).SubListviewItems.CurrentlySelectedItem = - 1
-		Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(7).SubListviewItems.ParentName = "Netsh Interface IPv6 Set State"
+		Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(7).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+		Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(7).SubListviewItems.IsEndOfBranch = True
+		Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(7).SubListviewItems.CurrentlySelectedItem = - 1
+		Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(7).SubListviewItems.ParentName = "Netsh Interface IPv6 Set State"
 
 
 		Dim MyListviewItemStruct_43_0_ As Form1.MyListviewItemStruct
@@ -43,7 +43,7 @@ Module IPv6_IPv6_Set_State
 		MyListviewItemStruct_43_0_.ComboBoxItems.Item(2).Switch = "disabled"
 		' SyntaxID restarts at 7 in each leaf list here, just as in Route and Show Address.
 		MyListviewItemStruct_43_0_.SyntaxID = 7
-		Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(7).SubListviewItems.Item(0) = MyListviewItemStruct_43_0_
+		Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(7).SubListviewItems.Item(0) = MyListviewItemStruct_43_0_
 
 
 		Dim MyListviewItemStruct_44_1_ As Form1.MyListviewItemStruct
@@ -64,7 +64,7 @@ Module IPv6_IPv6_Set_State
 		MyListviewItemStruct_44_1_.ComboBoxItems.Item(2).NameText = "Disable"
 		MyListviewItemStruct_44_1_.ComboBoxItems.Item(2).Switch = "disabled"
 		MyListviewItemStruct_44_1_.SyntaxID = 8
-		Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(7).SubListviewItems.Item(1) = MyListviewItemStruct_44_1_
+		Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(7).SubListviewItems.Item(1) = MyListviewItemStruct_44_1_
 
 
 		Dim MyListviewItemStruct_45_2_ As Form1.MyListviewItemStruct
@@ -75,9 +75,9 @@ Module IPv6_IPv6_Set_State
 		' raising Count and the array bound.
 		MyListviewItemStruct_45_2_.Switch = "/?"
 		MyListviewItemStruct_45_2_.ExecuteOnDBLClick = True
-		MyListviewItemStruct_45_2_.PermanentBgColor = globalHelpItemBackgroundColoR_
+		MyListviewItemStruct_45_2_.PermanentBgColor = globalHelpItemBackgroundColor_
 		MyListviewItemStruct_45_2_.IsHelpItem = True
 		MyListviewItemStruct_45_2_.SyntaxID = 9
-		Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(7).SubListviewItems.Item(2) = MyListviewItemStruct_45_2_
+		Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(8).SubListviewItems.Item(7).SubListviewItems.Item(2) = MyListviewItemStruct_45_2_
 	End Function
 End Module

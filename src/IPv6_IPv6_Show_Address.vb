@@ -9,14 +9,14 @@ Module IPv6_IPv6_Show_Address
 	Function InitializeNetshInterfaceIPv6IPv6ShowAddressData() As Form1.MyListviewItemsStruct
 
 		' Count 4 with bound 3: three options plus Help.
-		Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(0).SubListviewItems.Count = 4
+		Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(0).SubListviewItems.Count = 4
 
-		Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(0).SubListviewItems.Item = New Form1.MyListviewItemStruct(3) {}
+		Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(0).SubListviewItems.Item = New Form1.MyListviewItemStruct(3) {}
 
-		Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(0).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-		Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(0).SubListviewItems.IsEndOfBranch = True
-		Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(0).SubListviewItems.CurrentlySelectedItem = - 1
-		Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(0).SubListviewItems.ParentName = "Netsh Interface IPv6 Show Address"
+		Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(0).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+		Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(0).SubListviewItems.IsEndOfBranch = True
+		Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(0).SubListviewItems.CurrentlySelectedItem = - 1
+		Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(0).SubListviewItems.ParentName = "Netsh Interface IPv6 Show Address"
 
 
 		Dim MyListviewItemStruct_24_0_ As Form1.MyListviewItemStruct
@@ -31,7 +31,7 @@ Module IPv6_IPv6_Show_Address
 		MyListviewItemStruct_24_0_.ConcatenateTextValueToPrevText = True
 		MyListviewItemStruct_24_0_.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 		MyListviewItemStruct_24_0_.SyntaxID = 7
-		Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(0).SubListviewItems.Item(0) = MyListviewItemStruct_24_0_
+		Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(0).SubListviewItems.Item(0) = MyListviewItemStruct_24_0_
 
 
 		Dim MyListviewItemStruct_25_1_ As Form1.MyListviewItemStruct
@@ -51,7 +51,7 @@ Module IPv6_IPv6_Show_Address
 		MyListviewItemStruct_25_1_.ComboBoxItems.Item(1).NameText = "Verbose"
 		MyListviewItemStruct_25_1_.ComboBoxItems.Item(1).Switch = "verbose"
 		MyListviewItemStruct_25_1_.SyntaxID = 8
-		Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(0).SubListviewItems.Item(1) = MyListviewItemStruct_25_1_
+		Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(0).SubListviewItems.Item(1) = MyListviewItemStruct_25_1_
 
 
 		Dim MyListviewItemStruct_26_2_ As Form1.MyListviewItemStruct
@@ -72,7 +72,7 @@ Module IPv6_IPv6_Show_Address
 		MyListviewItemStruct_26_2_.ComboBoxItems.Item(1).NameText = "Show Persistent Information"
 		MyListviewItemStruct_26_2_.ComboBoxItems.Item(1).Switch = "persistent"
 		MyListviewItemStruct_26_2_.SyntaxID = 9
-		Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(0).SubListviewItems.Item(2) = MyListviewItemStruct_26_2_
+		Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(0).SubListviewItems.Item(2) = MyListviewItemStruct_26_2_
 
 
 		Dim MyListviewItemStruct_27_3_ As Form1.MyListviewItemStruct
@@ -82,9 +82,9 @@ Module IPv6_IPv6_Show_Address
 		' Help stays last and ends the SyntaxID run from 7 to 10.
 		MyListviewItemStruct_27_3_.Switch = "/?"
 		MyListviewItemStruct_27_3_.ExecuteOnDBLClick = True
-		MyListviewItemStruct_27_3_.PermanentBgColor = globalHelpItemBackgroundColoR_
+		MyListviewItemStruct_27_3_.PermanentBgColor = globalHelpItemBackgroundColor_
 		MyListviewItemStruct_27_3_.IsHelpItem = True
 		MyListviewItemStruct_27_3_.SyntaxID = 10
-		Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(0).SubListviewItems.Item(3) = MyListviewItemStruct_27_3_
+		Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(0).SubListviewItems.Item(3) = MyListviewItemStruct_27_3_
 	End Function
 End Module

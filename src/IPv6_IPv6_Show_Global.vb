@@ -6,14 +6,14 @@ Option Compare Text
 Module IPv6_IPv6_Show_Global
     Function InitializeNetshInterfaceIPv6IPv6ShowGlobalData() As Form1.MyListviewItemsStruct
         ' Two entries. The ReDim bound of 1 below yields two elements and must follow this Count.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(4).SubListviewItems.Count = 2
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(4).SubListviewItems.Count = 2
         ' ReDim without Preserve throws away earlier entries, so the list is rebuilt on each call.
-        ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(4).SubListviewItems.Item(1)
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(4).SubListviewItems.ExtractDataOfSelectedItemOnly = False '2007/10/17
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(4).SubListviewItems.IsEndOfBranch = True        '= "IPv6 IPv6 Show Global"
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(4).SubListviewItems.CurrentlySelectedItem = -1 '2007/09/27
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(4).SubListviewItems.ParentName = "Netsh Interface IPv6 Show Global"
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(4).SubListviewItems.Item(0) 'the subitems of the extending netcommand
+        ReDim NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(4).SubListviewItems.Item(1)
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(4).SubListviewItems.ExtractDataOfSelectedItemOnly = False '2007/10/17
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(4).SubListviewItems.IsEndOfBranch = True        '= "IPv6 IPv6 Show Global"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(4).SubListviewItems.CurrentlySelectedItem = -1 '2007/09/27
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(4).SubListviewItems.ParentName = "Netsh Interface IPv6 Show Global"
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(4).SubListviewItems.Item(0) 'the subitems of the extending netcommand
             .Index = 0
             .NameText = "Store"
             .Switch = "store="
@@ -32,12 +32,12 @@ Module IPv6_IPv6_Show_Global
             .SyntaxID = 7
         End With
         ' Help stays last, with SyntaxID 8 following Store's 7.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(4).SubListviewItems.Item(1)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(4).SubListviewItems.Item(1)
             .Index = 1
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 8
         End With

@@ -8,16 +8,16 @@ Module IPv6_IPv6_Show_Interface
     Function InitializeNetshInterfaceIPv6IPv6ShowInterfaceData() As Form1.MyListviewItemsStruct
         ' Four entries: Interface, Level, Store and Help. The ReDim upper bound of 3 gives the
         ' same four elements.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(5).SubListviewItems.Count = 4
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(5).SubListviewItems.Count = 4
         ' There is no Preserve, so earlier items are discarded and the list is built again from
         ' scratch.
-        ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(5).SubListviewItems.Item(3)
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(5).SubListviewItems.ExtractDataOfSelectedItemOnly = False '2007/10/17
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(5).SubListviewItems.IsEndOfBranch = True        '= "IPv6 IPv6 Show Interface"
+        ReDim NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(5).SubListviewItems.Item(3)
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(5).SubListviewItems.ExtractDataOfSelectedItemOnly = False '2007/10/17
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(5).SubListviewItems.IsEndOfBranch = True        '= "IPv6 IPv6 Show Interface"
         ' -1 means no item is selected yet, since indices run from 0 to 3.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(5).SubListviewItems.CurrentlySelectedItem = -1 '2007/09/27
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(5).SubListviewItems.ParentName = "Netsh Interface IPv6 Show Interface"
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(5).SubListviewItems.Item(0) 'the subitems of the extending netcommand, 'extending_parameters = 4 total subitems
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(5).SubListviewItems.CurrentlySelectedItem = -1 '2007/09/27
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(5).SubListviewItems.ParentName = "Netsh Interface IPv6 Show Interface"
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(5).SubListviewItems.Item(0) 'the subitems of the extending netcommand, 'extending_parameters = 4 total subitems
             .Index = 0
             .NameText = "Interface"
             .Switch = "interface="
@@ -27,7 +27,7 @@ Module IPv6_IPv6_Show_Interface
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 7
         End With
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(5).SubListviewItems.Item(1)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(5).SubListviewItems.Item(1)
             .Index = 1
             .NameText = "Level"
             .Switch = "level="
@@ -45,7 +45,7 @@ Module IPv6_IPv6_Show_Interface
             .ComboBoxitems.Item(1).Switch = "verbose"
             .SyntaxID = 8
         End With
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(5).SubListviewItems.Item(2)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(5).SubListviewItems.Item(2)
             .Index = 2
             .NameText = "Store"
             .Switch = "store="
@@ -64,12 +64,12 @@ Module IPv6_IPv6_Show_Interface
             .SyntaxID = 9
         End With
         ' Help is last, with SyntaxID 10 after 7, 8 and 9.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(5).SubListviewItems.Item(3)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(5).SubListviewItems.Item(3)
             .Index = 3
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 10
         End With

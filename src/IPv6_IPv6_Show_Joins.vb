@@ -7,15 +7,15 @@ Module IPv6_IPv6_Show_Joins
     Function InitializeNetshInterfaceIPv6IPv6ShowJoinsData() As Form1.MyListviewItemsStruct
         ' Three entries: Interface, Level and Help. The ReDim upper bound of 2 gives three
         ' elements.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(6).SubListviewItems.Count = 3
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(6).SubListviewItems.Count = 3
         ' ReDim without Preserve clears anything set earlier, so repeated calls start over.
-        ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(6).SubListviewItems.Item(2)
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(6).SubListviewItems.ExtractDataOfSelectedItemOnly = False '2007/10/17
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(6).SubListviewItems.IsEndOfBranch = True        '= "IPv6 IPv6 Show Joins"
+        ReDim NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(6).SubListviewItems.Item(2)
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(6).SubListviewItems.ExtractDataOfSelectedItemOnly = False '2007/10/17
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(6).SubListviewItems.IsEndOfBranch = True        '= "IPv6 IPv6 Show Joins"
         ' -1 marks no selection, as indices run from 0 to 2.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(6).SubListviewItems.CurrentlySelectedItem = -1 '2007/09/27
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(6).SubListviewItems.ParentName = "Netsh Interface IPv6 Show Joins"
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(6).SubListviewItems.Item(0) 'the subitems of the extending netcommand
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(6).SubListviewItems.CurrentlySelectedItem = -1 '2007/09/27
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(6).SubListviewItems.ParentName = "Netsh Interface IPv6 Show Joins"
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(6).SubListviewItems.Item(0) 'the subitems of the extending netcommand
             .Index = 0
             .NameText = "Interface"
             .Switch = "interface="
@@ -25,7 +25,7 @@ Module IPv6_IPv6_Show_Joins
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 7
         End With
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(6).SubListviewItems.Item(1)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(6).SubListviewItems.Item(1)
             .Index = 1
             .NameText = "Level"
             .Switch = "level="
@@ -45,12 +45,12 @@ Module IPv6_IPv6_Show_Joins
             .SyntaxID = 8
         End With
         ' Help stays last, with SyntaxID 9 following Interface's 7 and Level's 8.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(6).SubListviewItems.Item(2)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(6).SubListviewItems.Item(2)
             .Index = 2
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 9
         End With

@@ -6,15 +6,15 @@ Option Compare Text
 Module IPv6_IPv6_Show_Mobility
     Function InitializeNetshInterfaceIPv6IPv6ShowMobilityData() As Form1.MyListviewItemsStruct
         ' Two entries, Store and Help. The ReDim bound of 1 below gives exactly two elements.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(7).SubListviewItems.Count = 2
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(7).SubListviewItems.Count = 2
         ' There is no Preserve, so a second call discards the earlier list.
-        ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(7).SubListviewItems.Item(1)
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(7).SubListviewItems.ExtractDataOfSelectedItemOnly = False '2007/10/17
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(7).SubListviewItems.IsEndOfBranch = True        '= "IPv6 IPv6 Show Mobility"
+        ReDim NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(7).SubListviewItems.Item(1)
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(7).SubListviewItems.ExtractDataOfSelectedItemOnly = False '2007/10/17
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(7).SubListviewItems.IsEndOfBranch = True        '= "IPv6 IPv6 Show Mobility"
         ' -1 means no item is selected yet, since indices start at 0.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(7).SubListviewItems.CurrentlySelectedItem = -1 '2007/09/27
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(7).SubListviewItems.ParentName = "Netsh Interface IPv6 Show Mobility"
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(7).SubListviewItems.Item(0) 'the subitems of the extending netcommand
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(7).SubListviewItems.CurrentlySelectedItem = -1 '2007/09/27
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(7).SubListviewItems.ParentName = "Netsh Interface IPv6 Show Mobility"
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(7).SubListviewItems.Item(0) 'the subitems of the extending netcommand
             .Index = 0
             .NameText = "Store"
             .Switch = "store="
@@ -33,12 +33,12 @@ Module IPv6_IPv6_Show_Mobility
             .SyntaxID = 7
         End With
         ' Help sits at the last index and takes SyntaxID 8, after Store's 7.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(7).SubListviewItems.Item(1)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(7).SubListviewItems.Item(1)
             .Index = 1
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 8
         End With

@@ -5,7 +5,7 @@ Module IPv6_IPv6_Show_Privacy
 
         ' Item(10) is this command's slot under the IPv6 Show node. The second With repeats the
         ' same path, so both must change together.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems
             .Item(10).SubListviewItems.Count = 2 'Set The Number Of Items In The Control's Listview
 
             ' Upper bound 1 gives two slots, matching Count above. Resize both together when
@@ -19,7 +19,7 @@ Module IPv6_IPv6_Show_Privacy
             .Item(10).SubListviewItems.ParentName = "Netsh Interface IPv6 Show Privacy"
         End With
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(10).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(10).SubListviewItems
             'Nullify Default Listview Item Containers
             .Item(0) = Nothing
             .Item(1) = Nothing
@@ -55,7 +55,7 @@ Module IPv6_IPv6_Show_Privacy
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 8
             End With

@@ -5,7 +5,7 @@ Module IPv6_IPv6_Show_Routes
 
         ' Item(11) is this command's slot under the IPv6 Show node. The second With repeats the
         ' same path, so both must change together.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems
             .Item(11).SubListviewItems.Count = 3 'Set The Number Of Items In The Control's Listview
 
             ' Upper bound 2 gives three slots, matching Count = 3. Resize both together when
@@ -19,7 +19,7 @@ Module IPv6_IPv6_Show_Routes
             .Item(11).SubListviewItems.ParentName = "Netsh Interface IPv6 Show Routes"
         End With
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(11).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(9).SubListviewItems.Item(11).SubListviewItems
             'Nullify Default Listview Item Containers
             .Item(0) = Nothing
             .Item(1) = Nothing
@@ -78,7 +78,7 @@ Module IPv6_IPv6_Show_Routes
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 9
             End With

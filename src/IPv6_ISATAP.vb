@@ -9,7 +9,7 @@ Friend Module IPv6_ISATAP
     ''' value.
     ''' </summary>
     Function InitializeNetshInterfaceIPv6ISATAPData() As Form1.MyListviewItemsStruct
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems
             ' ReDim without Preserve drops any earlier children. Upper bound 2 gives three slots,
             ' so Count must stay 3.
             ReDim .Item(2)

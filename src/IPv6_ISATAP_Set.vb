@@ -7,7 +7,7 @@ Friend Module IPv6_ISATAP_Set
     Function InitializeNetshInterfaceIPv6ISATAPSetData() As Form1.MyListviewItemsStruct
         ' The final Item(1) is this Set entry's slot in the ISATAP list, so reordering that list
         ' breaks this path.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems
             ' Upper bound 1 gives two slots, which must match Count = 2.
             ReDim .Item(1)
             .Count = 2

@@ -6,7 +6,7 @@ Friend Module IPv6_ISATAP_Show
 
     Function InitializeNetshInterfaceIPv6ISATAPShowData() As Form1.MyListviewItemsStruct
         ' The final Item(2) must match Show's slot in the ISATAP list.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item(2).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems.Item(5).SubListviewItems.Item(2).SubListviewItems
             ' Two slots, indices 0 and 1, matching Count.
             ReDim .Item(1)
             .Count = 2

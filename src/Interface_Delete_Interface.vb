@@ -52,7 +52,7 @@ Module Interface_Delete_Interface
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 ' Help takes SyntaxID 7 here but 8 in the Add interface and Dump forms, so the
                 ' value is not fixed by the option's role.

@@ -320,7 +320,7 @@ Module LDIFDE
                 ' Help in this list uses -? rather than the /? used by the other lists.
                 .Switch = "-?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+                .PermanentBgColor = structures.globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 26
             End With

@@ -7,17 +7,17 @@ Public Class LoginForm1
         ' The name is stored before the password is checked, so an empty password still leaves the
         ' new name in place.
         If UsernameTextBox.TextLength > 0 Then
-            Form1.globalPromptWindowUseR_ = UsernameTextBox.Text
+            Form1.globalPromptWindowUser_ = UsernameTextBox.Text
         Else
             MsgBox("Please provide a user name")
             Exit Sub
         End If
         If PasswordTextBox.TextLength > 0 Then
             ' Cleared first so no earlier password characters remain.
-            Form1.globalPromptWindowPassworD_.Clear()
+            Form1.globalPromptWindowPassword_.Clear()
             Dim i As Integer
             For i = 0 To PasswordTextBox.TextLength - 1
-                Form1.globalPromptWindowPassworD_.AppendChar(PasswordTextBox.Text(i))
+                Form1.globalPromptWindowPassword_.AppendChar(PasswordTextBox.Text(i))
             Next
         Else
             MsgBox("Please provide a password")
@@ -27,9 +27,9 @@ Public Class LoginForm1
         UsernameTextBox.Text = ""
         PasswordTextBox.Text = ""
         ' Raised only for the duration of RunPrompt.
-        Form1.globalCallFromLoginForM_ = True
+        Form1.globalCallFromLoginForm_ = True
         Form1.RunPrompt()
-        Form1.globalCallFromLoginForM_ = False
+        Form1.globalCallFromLoginForm_ = False
     End Sub
 
     Private Sub Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.Click

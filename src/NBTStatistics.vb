@@ -123,7 +123,7 @@ Module NBTStatistics
         TempListviewItem.NameText = "Help"
         TempListviewItem.Switch = "/?"
         TempListviewItem.ExecuteOnDBLClick = True
-        TempListviewItem.PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+        TempListviewItem.PermanentBgColor = structures.globalHelpItemBackgroundColor_
         TempListviewItem.IsHelpItem = True
         TempListviewItem.SyntaxID = 12
         InitializeNBTStatisticsData.Item(10) = TempListviewItem

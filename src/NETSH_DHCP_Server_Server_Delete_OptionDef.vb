@@ -10,15 +10,15 @@ Module NETSH_DHCP_Server_Server_Delete_OptionDef
 ''' </summary>
 Function InitializeNetshDHCPServerServerDeleteOptionDefinitionData() As Form1.MyListviewItemsStruct
     
-NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Count = 3
-NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.IsEndOfBranch = True
-NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.CurrentlySelectedItem = -1
-NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.ParentName = "Netsh DHCP Server Delete OptionDef"
+NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Count = 3
+NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.IsEndOfBranch = True
+NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.CurrentlySelectedItem = -1
+NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.ParentName = "Netsh DHCP Server Delete OptionDef"
 ' Upper bound 2 gives three slots, which matches Count = 3 above.
-NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item = New Form1.MyListviewItemStruct(2) {}
+NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item = New Form1.MyListviewItemStruct(2) {}
         
-With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0)
+With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(0)
     .Index = 0
     .NameText = "OptionCode"
     .InputControlType = 1
@@ -30,7 +30,7 @@ End With
      
 ' Optional field, since IsRequired is not set, and coloured as group 2. Its "vendor=" switch and
 ' the entered value are joined to the previous text.
-With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(1)
+With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(1)
     .Index = 1
     .NameText = "VendorClassName"
     .Switch = "vendor="
@@ -42,13 +42,13 @@ With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListvie
 End With
         
 ' One extra field comes before Help, so Help takes Index 2 and SyntaxID 8.
-With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(2) 'Help
+With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems.Item(2) 'Help
     .Index = 2
     .NameText = "Help"
     .Switch = "/?"
     .ExecuteOnDBLClick = True
     .IsHelpItem = True
-    .PermanentBgColor = globalHelpItemBackgroundColoR_
+    .PermanentBgColor = globalHelpItemBackgroundColor_
     .SyntaxID = 8
 End With
 

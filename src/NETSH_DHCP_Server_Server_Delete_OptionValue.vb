@@ -10,15 +10,15 @@ Module NETSH_DHCP_Server_Server_Delete_OptionValue
 ''' </summary>
 Function InitializeNetshDHCPServerServerDeleteOptionValueData() As Form1.MyListviewItemsStruct
     
-NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Count = 4
-NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.IsEndOfBranch = True
-NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.CurrentlySelectedItem = -1
-NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.ParentName = "Netsh DHCP Server Delete OptionValue"
+NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Count = 4
+NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.IsEndOfBranch = True
+NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.CurrentlySelectedItem = -1
+NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.ParentName = "Netsh DHCP Server Delete OptionValue"
 ' Upper bound 3 gives four slots, which matches Count = 4 above.
-NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item = New Form1.MyListviewItemStruct(3) {}
+NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item = New Form1.MyListviewItemStruct(3) {}
         
-With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0)
+With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(0)
     .Index = 0
     .NameText = "OptionCode"
     .InputControlType = 1
@@ -30,7 +30,7 @@ End With
         
 ' Vendor and user class are both optional group 2 fields. Each is joined to the previous text and
 ' quoted when it holds a space.
-With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1)
+With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(1)
     .Index = 1
     .NameText = "VendorClassName"
     .Switch = "vendor="
@@ -41,7 +41,7 @@ With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListvie
     .SyntaxID = 7
 End With
         
-With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2)
+With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(2)
     .Index = 2
     .NameText = "UserClassName"
     .Switch = "user="
@@ -53,13 +53,13 @@ With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListvie
 End With
         
 ' Help stays last. SyntaxID rises by one per item from 6, so it ends at 9 here.
-With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3) 'Help
+With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4).SubListviewItems.Item(3) 'Help
     .Index = 3
     .NameText = "Help"
     .Switch = "/?"
     .ExecuteOnDBLClick = True
     .IsHelpItem = True
-    .PermanentBgColor = globalHelpItemBackgroundColoR_
+    .PermanentBgColor = globalHelpItemBackgroundColor_
     .SyntaxID = 9
 End With
 

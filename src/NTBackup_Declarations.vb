@@ -1,6 +1,6 @@
 Module NTBackup_Declarations
 
-    Public brancH_ As Form1.MyListviewItemsStruct
+    Public branch_ As Form1.MyListviewItemsStruct
 
 #Region "NTBackup"
 
@@ -158,7 +158,7 @@ Module NTBackup_Declarations
             ' gives "/V:Yes" with no space between.
             .Item(13).ConcatenateTextValueToPrevText = True
             .Item(13).SyntaxID = 15
-            .Item(13).ComboBoxItems = structures.yesNoCombO_
+            .Item(13).ComboBoxItems = structures.yesNoCombo_
             .Item(13).PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_
 
             .Item(14).Index = 14
@@ -166,7 +166,7 @@ Module NTBackup_Declarations
             .Item(14).NameText = "Restrict"
             .Item(14).Switch = "/R:"
             .Item(14).ConcatenateTextValueToPrevText = True
-            .Item(14).ComboBoxItems = structures.yesNoCombO_
+            .Item(14).ComboBoxItems = structures.yesNoCombo_
             .Item(14).SyntaxID = 16
             .Item(14).PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_
 
@@ -215,7 +215,7 @@ Module NTBackup_Declarations
             .Item(17).InputControlType = InputControlTypeEnum.ComboBox
             .Item(17).NameText = "RemoteStorageData" '... because listview does not support ":" in text
             .Item(17).Switch = "/RS:"
-            .Item(17).ComboBoxItems = structures.yesNoCombO_
+            .Item(17).ComboBoxItems = structures.yesNoCombo_
             .Item(17).ConcatenateTextValueToPrevText = True
             .Item(17).SyntaxID = 19
             .Item(17).PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_

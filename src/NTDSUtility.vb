@@ -23,7 +23,7 @@ Module NTDSUtility_Popups
                 .Index = 0
                 .NameText = "Setting"
                 ' InputControlType 4 is used here with onOffCombo_. The VerboseMode group uses 5
-                ' with yesNoCombO_, and plain text fields use 1, so the control type and the combo
+                ' with yesNoCombo_, and plain text fields use 1, so the control type and the combo
                 ' list should be changed together.
                 .ComboBoxItems = onOffCombo_
                 .InputControlType = 4
@@ -220,7 +220,7 @@ Module NTDSUtility_SmticDBAnalysis_GetRecord
 End Module
 
 ''' <summary>
-''' Input group for Verbose: one required field picked from yesNoCombO_.
+''' Input group for Verbose: one required field picked from yesNoCombo_.
 ''' </summary>
 Module NTDSUtility_SmticDBAnalysis_VerboseMode
     Private Const LISTVIEW_ITEM_NOT_SELECTED As Integer = -1
@@ -235,9 +235,9 @@ Module NTDSUtility_SmticDBAnalysis_VerboseMode
             With .Item(0)
                 .Index = 0
                 .NameText = "Setting"
-                ' Same pairing as the Popups group: yesNoCombO_ goes with InputControlType 5. The
+                ' Same pairing as the Popups group: yesNoCombo_ goes with InputControlType 5. The
                 ' text input groups set no ComboBoxItems at all.
-                .ComboBoxItems = yesNoCombO_
+                .ComboBoxItems = yesNoCombo_
                 .InputControlType = 5
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -312,7 +312,7 @@ Module NetDiagnostics
                 ' The help entry is marked to run on double-click and carries its own background
                 ' colour and help flag.
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+                .PermanentBgColor = structures.globalHelpItemBackgroundColor_
                 .IsHelpItem = True
 
                 .SyntaxID = My_command_ID

@@ -119,7 +119,7 @@ Module Net_Accounts
             lHelp.NameText = kNetAccountsData_.TEXT_HELP
             lHelp.Switch = kNetAccountsData_.SWItCH_HELP
             lHelp.ExecuteOnDBLClick = True
-            lHelp.PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            lHelp.PermanentBgColor = structures.globalHelpItemBackgroundColor_
             lHelp.IsHelpItem = True
             lHelp.SyntaxID = kNetCommandListView_Shell_Help_.SWITCHHELP_
             .Item(kNetAccountsData_.HELP) = lHelp

@@ -98,7 +98,7 @@ Module Net_Accounts
             TempListviewItem.NameText = "Help"
             TempListviewItem.Switch = "help Accounts"
             TempListviewItem.ExecuteOnDBLClick = True
-            TempListviewItem.PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            TempListviewItem.PermanentBgColor = structures.globalHelpItemBackgroundColor_
             TempListviewItem.IsHelpItem = True
             ' In the net lists SyntaxID 2 goes to Help, and the other entries start at 3. Here
             ' they run from 3 on ForceLogOff to 8 on Domain.

@@ -58,7 +58,7 @@ Module Net_Computer
             TempListviewItem.NameText = "Help"
             TempListviewItem.Switch = "help Computer"
             TempListviewItem.ExecuteOnDBLClick = True
-            TempListviewItem.PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            TempListviewItem.PermanentBgColor = structures.globalHelpItemBackgroundColor_
             TempListviewItem.IsHelpItem = True
             TempListviewItem.SyntaxID = 2
             InitializeNetComputerData.Item(2) = TempListviewItem

@@ -57,7 +57,7 @@ Module Net_Config
             lHelp.NameText = kNetConfigData_.TEXT_HELP
             lHelp.Switch = kNetConfigData_.SWItCH_HELP
             lHelp.ExecuteOnDBLClick = True
-            lHelp.PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            lHelp.PermanentBgColor = structures.globalHelpItemBackgroundColor_
             lHelp.IsHelpItem = True
             lHelp.SyntaxID = kNetCommandListView_Shell_Help_.SWITCHHELP_
             .Item(kNetConfigData_.HELP) = lHelp

@@ -48,7 +48,7 @@ Module Net_Config
         TempListviewItem.NameText = "Help"
         TempListviewItem.Switch = "help Config"
         TempListviewItem.ExecuteOnDBLClick = True
-        TempListviewItem.PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+        TempListviewItem.PermanentBgColor = structures.globalHelpItemBackgroundColor_
         TempListviewItem.IsHelpItem = True
         TempListviewItem.SyntaxID = 2
         InitializeNetConfigData.Item(2) = TempListviewItem

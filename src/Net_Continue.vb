@@ -42,7 +42,7 @@ Module Net_Continue
             TempListviewItem.NameText = "Help"
             TempListviewItem.Switch = "help Continue"
             TempListviewItem.ExecuteOnDBLClick = True
-            TempListviewItem.PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            TempListviewItem.PermanentBgColor = structures.globalHelpItemBackgroundColor_
             TempListviewItem.IsHelpItem = True
             TempListviewItem.SyntaxID = 2
             InitializeNetContinueData.Item(1) = TempListviewItem

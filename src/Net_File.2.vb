@@ -59,7 +59,7 @@ Module Net_File
             lHelp.NameText = kNetFileData_.TEXT_HELP
             lHelp.Switch = kNetFileData_.SWItCH_HELP
             lHelp.ExecuteOnDBLClick = True
-            lHelp.PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            lHelp.PermanentBgColor = structures.globalHelpItemBackgroundColor_
             lHelp.IsHelpItem = True
             lHelp.SyntaxID = kNetCommandListView_Shell_Help_.SWITCHHELP_
             .Item(kNetFileData_.HELP) = lHelp

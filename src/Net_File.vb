@@ -45,7 +45,7 @@ Module Net_File
         TempListviewItem.NameText = "Help"
         TempListviewItem.Switch = "help File"
         TempListviewItem.ExecuteOnDBLClick = True
-        TempListviewItem.PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+        TempListviewItem.PermanentBgColor = structures.globalHelpItemBackgroundColor_
         TempListviewItem.IsHelpItem = True
         TempListviewItem.SyntaxID = 2
         InitializeNetFileData.Item(2) = TempListviewItem

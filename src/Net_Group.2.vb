@@ -69,7 +69,7 @@ Module Net_Group
             lHelp.NameText = kNetGroupData_.TEXT_HELP
             lHelp.Switch = kNetGroupData_.SWItCH_HELP
             lHelp.ExecuteOnDBLClick = True
-            lHelp.PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            lHelp.PermanentBgColor = structures.globalHelpItemBackgroundColor_
             lHelp.IsHelpItem = True
             lHelp.SyntaxID = kNetCommandListView_Shell_Help_.SWITCHHELP_
             .Item(kNetGroupData_.HELP) = lHelp

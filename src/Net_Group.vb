@@ -92,7 +92,7 @@ Module Net_Group
             TempListviewItem.NameText = "Help"
             TempListviewItem.Switch = "help Group"
             TempListviewItem.ExecuteOnDBLClick = True
-            TempListviewItem.PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            TempListviewItem.PermanentBgColor = structures.globalHelpItemBackgroundColor_
             TempListviewItem.IsHelpItem = True
             TempListviewItem.SyntaxID = 2
             InitializeNetGroupData.Item(6) = TempListviewItem

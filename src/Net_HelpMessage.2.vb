@@ -42,7 +42,7 @@ Module Net_HelpMessage
             lHelp.NameText = kNetHelpMessageData_.TEXT_HELP
             lHelp.Switch = kNetHelpMessageData_.SWItCH_HELP
             lHelp.ExecuteOnDBLClick = True
-            lHelp.PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            lHelp.PermanentBgColor = structures.globalHelpItemBackgroundColor_
             lHelp.IsHelpItem = True
             lHelp.SyntaxID = kNetCommandListView_Shell_Help_.SWITCHHELP_
             .Item(kNetHelpMessageData_.HELP) = lHelp

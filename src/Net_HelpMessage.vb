@@ -29,7 +29,7 @@ Module Net_HelpMessage
                 .NameText = "Help"
                 .Switch = "help HelpMessage"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = enumSyntaxTypeID.StandardHelpSwitch_1
             End With

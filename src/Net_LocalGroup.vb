@@ -79,7 +79,7 @@ Module Net_LocalGroup
                 .NameText = "Help"
                 .Switch = "help LocalGroup"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = enumSyntaxTypeID.StandardHelpSwitch_1
             End With

@@ -48,7 +48,7 @@ Module Net_Name
                 .NameText = "Help"
                 .Switch = "help Name"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 ' This help item uses NetName_4_SWITCH_Help, while the Pause and Session lists use
                 ' StandardHelpSwitch_1.

@@ -34,7 +34,7 @@ Module Net_Pause
                     .NameText = "Help"
                     .Switch = "help Pause"
                     .ExecuteOnDBLClick = True
-                    .PermanentBgColor = globalHelpItemBackgroundColoR_
+                    .PermanentBgColor = globalHelpItemBackgroundColor_
                     .IsHelpItem = True
                     .SyntaxID = enumSyntaxTypeID.StandardHelpSwitch_1
                 End With

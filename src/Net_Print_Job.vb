@@ -59,7 +59,7 @@ Module Net_Print_Job
                 ' flag.
                 .Switch = "help Print Job"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = enumSyntaxTypeID.StandardHelpSwitch_1
             End With

@@ -30,7 +30,7 @@ Module Net_Print_Queue
                 .NameText = "Help"
                 .Switch = "help Print Queue"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = enumSyntaxTypeID.StandardHelpSwitch_1
             End With

@@ -76,7 +76,7 @@ Module Net_Send
                 .NameText = "Help"
                 .Switch = "help Send"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = enumSyntaxTypeID.NetSend_6_SWITCH_Help
             End With

@@ -57,7 +57,7 @@ Module Net_Session
             lHelp.NameText = kNetSessionData_.TEXT_HELP
             lHelp.Switch = kNetSessionData_.SWItCH_HELP
             lHelp.ExecuteOnDBLClick = True
-            lHelp.PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            lHelp.PermanentBgColor = structures.globalHelpItemBackgroundColor_
             lHelp.IsHelpItem = True
             lHelp.SyntaxID = kNetCommandListView_Shell_Help_.SWITCHHELP_
             .Item(kNetSessionData_.HELP) = lHelp

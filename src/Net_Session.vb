@@ -37,7 +37,7 @@ Module Net_Session
                 .NameText = "Help"
                 .Switch = "help Session"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = enumSyntaxTypeID.StandardHelpSwitch_1
             End With

@@ -69,7 +69,7 @@ Module Net_Share
             lHelp.NameText = kNetShareData_.TEXT_HELP
             lHelp.Switch = kNetShareData_.SWItCH_HELP
             lHelp.ExecuteOnDBLClick = True
-            lHelp.PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            lHelp.PermanentBgColor = structures.globalHelpItemBackgroundColor_
             lHelp.IsHelpItem = True
             lHelp.SyntaxID = kNetCommandListView_Shell_Help_.SWITCHHELP_
             .Item(kNetShareData_.HELP) = lHelp

@@ -98,7 +98,7 @@ Module Net_Share_Modify
                 .NameText = "Help"
                 .Switch = "help Share"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+                .PermanentBgColor = structures.globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 2
             End With

@@ -43,7 +43,7 @@ Module Net_Start
                 .Switch = "help Start"
                 .ExecuteOnDBLClick = True
                 .IsHelpItem = True
-                .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+                .PermanentBgColor = structures.globalHelpItemBackgroundColor_
             End With
 
         End With

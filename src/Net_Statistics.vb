@@ -51,7 +51,7 @@ Module Net_Statistics
                 .Switch = "help Statistics"
                 .ExecuteOnDBLClick = True
                 .IsHelpItem = True
-                .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+                .PermanentBgColor = structures.globalHelpItemBackgroundColor_
             End With
 
         End With

@@ -44,7 +44,7 @@ Module Net_Stop
                 .Switch = "help Stop"
                 .ExecuteOnDBLClick = True
                 .IsHelpItem = True
-                .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+                .PermanentBgColor = structures.globalHelpItemBackgroundColor_
             End With
 
         End With

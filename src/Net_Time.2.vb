@@ -68,7 +68,7 @@ Module Net_Time
             lHelp.NameText = kNetTimeData_.TEXT_HELP
             lHelp.Switch = kNetTimeData_.SWItCH_HELP
             lHelp.ExecuteOnDBLClick = True
-            lHelp.PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            lHelp.PermanentBgColor = structures.globalHelpItemBackgroundColor_
             lHelp.IsHelpItem = True
             lHelp.SyntaxID = kNetCommandListView_Shell_Help_.SWITCHHELP_
             .Item(kNetTimeData_.HELP) = lHelp

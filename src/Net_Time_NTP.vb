@@ -56,7 +56,7 @@ Module Net_Time_NTP
                 .Switch = "help Time"
                 .ExecuteOnDBLClick = True
                 .IsHelpItem = True
-                .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+                .PermanentBgColor = structures.globalHelpItemBackgroundColor_
             End With
 
         End With

@@ -69,7 +69,7 @@ Module Net_Time_Synchronize
                 .Switch = "help Time"
                 .ExecuteOnDBLClick = True
                 .IsHelpItem = True
-                .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+                .PermanentBgColor = structures.globalHelpItemBackgroundColor_
             End With
 
         End With

@@ -98,9 +98,9 @@ Module Net_Use_Connect
                 .Index = 8
                 .ExclusiveList = "/delete-"
                 .InputControlType = InputControlTypeEnum.ComboBox
-                ' The choices come from the shared structures.yesNoCombO_ list; net use takes
+                ' The choices come from the shared structures.yesNoCombo_ list; net use takes
                 ' /persistent:yes or /persistent:no.
-                .ComboBoxItems = structures.yesNoCombO_
+                .ComboBoxItems = structures.yesNoCombo_
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 11
@@ -111,7 +111,7 @@ Module Net_Use_Connect
                 .Index = 9
                 .ExecuteOnDBLClick = True
                 .IsHelpItem = True
-                .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+                .PermanentBgColor = structures.globalHelpItemBackgroundColor_
                 .SyntaxID = 2
             End With
         End With

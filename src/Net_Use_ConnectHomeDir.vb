@@ -49,7 +49,7 @@ Module Net_Use_ConnectHomeDir
                 .Index = 3
                 .ExecuteOnDBLClick = True
                 .IsHelpItem = True
-                .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+                .PermanentBgColor = structures.globalHelpItemBackgroundColor_
                 .SyntaxID = 6
             End With
         End With

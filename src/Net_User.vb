@@ -107,9 +107,9 @@ Module Net_User
                 ' so the value follows the colon directly, e.g. /active:yes.
                 lActive_.Switch = "/active:"
                 lActive_.InputControlType = 4
-                ' Yes/no choices come from the shared yesNoCombO_ list, which PasswordChange and
+                ' Yes/no choices come from the shared yesNoCombo_ list, which PasswordChange and
                 ' PasswordRequired also use.
-                lActive_.ComboBoxItems = yesNoCombO_
+                lActive_.ComboBoxItems = yesNoCombo_
                 lActive_.ConcatenateTextValueToPrevText = True
                 lActive_.PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_
                 lActive_.SyntaxID = 8
@@ -184,7 +184,7 @@ Module Net_User
                 lPasswordChange.NameText = "PasswordChange"
                 lPasswordChange.Switch = "/passwordchg:"
                 lPasswordChange.InputControlType = 4
-                lPasswordChange.ComboBoxItems = yesNoCombO_
+                lPasswordChange.ComboBoxItems = yesNoCombo_
                 lPasswordChange.ConcatenateTextValueToPrevText = True
                 lPasswordChange.PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_
                 lPasswordChange.SyntaxID = 14
@@ -196,7 +196,7 @@ Module Net_User
                 lPasswordRequired.NameText = "PasswordRequired"
                 lPasswordRequired.Switch = "/passwordreq:"
                 lPasswordRequired.InputControlType = 4
-                lPasswordRequired.ComboBoxItems = yesNoCombO_
+                lPasswordRequired.ComboBoxItems = yesNoCombo_
                 lPasswordRequired.ConcatenateTextValueToPrevText = True
                 lPasswordRequired.PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_
                 lPasswordRequired.SyntaxID = 15
@@ -273,7 +273,7 @@ Module Net_User
                 ' The help entry's switch is the full "help user" text rather than a single flag.
                 lHelp.Switch = "help user"
                 lHelp.ExecuteOnDBLClick = True
-                lHelp.PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+                lHelp.PermanentBgColor = structures.globalHelpItemBackgroundColor_
                 lHelp.IsHelpItem = True
                 lHelp.SyntaxID = 2
                 .Item(18) = lHelp

@@ -82,7 +82,7 @@ Module Net_View
             ' Help carries the full "help View" text as its switch rather than a single flag.
             lHelp.Switch = "help View"
             lHelp.ExecuteOnDBLClick = True
-            lHelp.PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            lHelp.PermanentBgColor = structures.globalHelpItemBackgroundColor_
             lHelp.IsHelpItem = True
             lHelp.SyntaxID = 2
             .Item(4) = lHelp

@@ -37,7 +37,7 @@ Module IPv6_ISATAP_Dump
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True ' The Help For this sub item will popup
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 8
             End With

@@ -40,7 +40,7 @@ Module IPv6_ISATAP_Set_State
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True ' The Help For this sub item will popup
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 10
             End With

@@ -3,7 +3,7 @@ Imports CommandXpress.Form1
 
 Module Netsh_AAAA_Declarations
 
-#Region "Initialization of Helper Data to be put in NetCommandsVirtualListviewTrEE_"
+#Region "Initialization of Helper Data to be put in NetCommandsVirtualListviewTree_"
     ''' <summary>
     ''' presets the helper data for the "Netsh AAAA"
     ''' </summary>
@@ -11,7 +11,7 @@ Module Netsh_AAAA_Declarations
 
         ' The ReDim below resets all three entries, so the Set and Show initializers must run
         ' after it; upper bound 2 gives slots 0 to 2, matching Count 3.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(0).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(0).SubListviewItems
             'AAAA
             'Netsh AAAA Dump
             'Netsh AAAA Set

@@ -4,7 +4,7 @@ Imports CommandXpress.Form1
 Module Netsh_AAAA_Dump
 
 
-#Region "Initialization of Helper Data to be put in NetCommandsVirtualListviewTrEE_"
+#Region "Initialization of Helper Data to be put in NetCommandsVirtualListviewTree_"
     ''' <summary>
     ''' presets the helper data for The  Netsh AAAA Dump
     ''' </summary>
@@ -50,7 +50,7 @@ Module Netsh_AAAA_Dump
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 8
         End With

@@ -10,7 +10,7 @@ Module Netsh_AAAA_Set_Config
     ''' </summary>
     Public Function InitializeNetshAAAASetConfigData() As Form1.MyListviewItemsStruct
 
-        With NetCommandsVirtualListviewTrEE_
+        With NetCommandsVirtualListviewTree_
             ' Count must match the array created below. New ...(2) {} has upper bound 2, which
             ' gives three slots, 0 to 2.
             .Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Count = 3
@@ -39,7 +39,7 @@ Module Netsh_AAAA_Set_Config
             .SyntaxID = 6
         End With
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0) = AAAASetConfigItem0Cnt
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(0) = AAAASetConfigItem0Cnt
 
         Dim AAAASetConfigItem1Typ As New Form1.MyListviewItemStruct
 
@@ -75,7 +75,7 @@ Module Netsh_AAAA_Set_Config
 
         End With
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(1) = AAAASetConfigItem1Typ
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(1) = AAAASetConfigItem1Typ
 
         Dim AAAASetConfigItem2Hlp As New Form1.MyListviewItemStruct
 
@@ -85,11 +85,11 @@ Module Netsh_AAAA_Set_Config
             .Index = 2
             .ExecuteOnDBLClick = True
             .IsHelpItem = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .SyntaxID = 7
         End With
 
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2) = AAAASetConfigItem2Hlp
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(0).SubListviewItems.Item(2) = AAAASetConfigItem2Hlp
 
     End Function
 

@@ -8,21 +8,21 @@ Module Netsh_AAAA_Set_Declarations
     ''' </summary>
     Public Function InitializeNetshAAAASetData() As Form1.MyListviewItemsStruct
         'AAAA Set Subfolders
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item = New Form1.MyListviewItemStruct(0) {}
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item = New Form1.MyListviewItemStruct(0) {}
         ' The array above has upper bound 0, so one slot and Count = 1.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Count = 1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Count = 1
         ' This is True on branch nodes like this one and False on the end-of-branch parameter
         ' lists.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.ExtractDataOfSelectedItemOnly = True
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.IsEndOfBranch = False
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.CurrentlySelectedItem = -1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.ExtractDataOfSelectedItemOnly = True
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.IsEndOfBranch = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.CurrentlySelectedItem = -1
 
 
         'Netsh AAAA Set (Level 3)
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(0).NameText = "Config"
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(0).Switch = "Config"
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(0).SyntaxID = 4
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(0).Index = 0
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(0).NameText = "Config"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(0).Switch = "Config"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(0).SyntaxID = 4
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(0).Index = 0
 
         ' Must run after the Config slot above exists, because it writes into that slot's child
         ' list.

@@ -47,7 +47,7 @@ Module Netsh_AAAA_Show_ServerSettings
             .Switch = "/?"
             ' Double-clicking runs the command with /? directly instead of asking for a value.
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 8
         End With

@@ -36,7 +36,7 @@ Module RPC_Add
             .Item(1).Switch = "/?"
             .Item(1).ExecuteOnDBLClick = True
 
-            .Item(1).PermanentBgColor = globalHelpItemBackgroundColoR_
+            .Item(1).PermanentBgColor = globalHelpItemBackgroundColor_
             .Item(1).IsHelpItem = True
 
             .Item(1).SyntaxID = 5
@@ -80,7 +80,7 @@ Module RPC_Delete
             .Item(1).Switch = "/?"
             .Item(1).ExecuteOnDBLClick = True
 
-            .Item(1).PermanentBgColor = globalHelpItemBackgroundColoR_
+            .Item(1).PermanentBgColor = globalHelpItemBackgroundColor_
             .Item(1).IsHelpItem = True
 
             .Item(1).SyntaxID = 5
@@ -125,7 +125,7 @@ Module RPC_Dump
             .Item(1).Switch = "/?"
             .Item(1).ExecuteOnDBLClick = True
 
-            .Item(1).PermanentBgColor = globalHelpItemBackgroundColoR_
+            .Item(1).PermanentBgColor = globalHelpItemBackgroundColor_
             .Item(1).IsHelpItem = True
 
             .Item(1).SyntaxID = 5

@@ -46,7 +46,7 @@ Module Routing_IPX_Show_Interface
             .Item(1).Switch = "/?"
             .Item(1).ExecuteOnDBLClick = True
 
-            .Item(1).PermanentBgColor = globalHelpItemBackgroundColoR_
+            .Item(1).PermanentBgColor = globalHelpItemBackgroundColor_
             .Item(1).IsHelpItem = True
 
             .Item(1).SyntaxID = 8
@@ -87,7 +87,7 @@ Module Routing_IPX_Show_Route
             .Item(1).Switch = "/?"
             .Item(1).ExecuteOnDBLClick = True
 
-            .Item(1).PermanentBgColor = globalHelpItemBackgroundColoR_
+            .Item(1).PermanentBgColor = globalHelpItemBackgroundColor_
             .Item(1).IsHelpItem = True
 
             .Item(1).SyntaxID = 8
@@ -136,7 +136,7 @@ Module Routing_IPX_Show_Service
             .Item(2).Switch = "/?"
             .Item(2).ExecuteOnDBLClick = True
 
-            .Item(2).PermanentBgColor = globalHelpItemBackgroundColoR_
+            .Item(2).PermanentBgColor = globalHelpItemBackgroundColor_
             .Item(2).IsHelpItem = True
 
             .Item(2).SyntaxID = 9
@@ -183,7 +183,7 @@ Module Routing_IPX_Show_StaticRoute
             .Item(2).Switch = "/?"
             .Item(2).ExecuteOnDBLClick = True
 
-            .Item(2).PermanentBgColor = globalHelpItemBackgroundColoR_
+            .Item(2).PermanentBgColor = globalHelpItemBackgroundColor_
             .Item(2).IsHelpItem = True
 
             .Item(2).SyntaxID = 9
@@ -238,7 +238,7 @@ Module Routing_IPX_Show_StaticService
             .Item(3).Switch = "/?"
             .Item(3).ExecuteOnDBLClick = True
 
-            .Item(3).PermanentBgColor = globalHelpItemBackgroundColoR_
+            .Item(3).PermanentBgColor = globalHelpItemBackgroundColor_
             .Item(3).IsHelpItem = True
 
             .Item(3).SyntaxID = 10
@@ -369,7 +369,7 @@ Module Routing_IPX_Update
             .Item(1).Switch = "/?"
             .Item(1).ExecuteOnDBLClick = True
 
-            .Item(1).PermanentBgColor = globalHelpItemBackgroundColoR_
+            .Item(1).PermanentBgColor = globalHelpItemBackgroundColor_
             .Item(1).IsHelpItem = True
 
             .Item(1).SyntaxID = 8

@@ -51,7 +51,7 @@ Module Netsh_Set_File
 			.Item(3).NameText = "Help"
 			.Item(3).Switch = "/?"
 			.Item(3).ExecuteOnDBLClick = True
-			.Item(3).PermanentBgColor = globalHelpItemBackgroundColoR_
+			.Item(3).PermanentBgColor = globalHelpItemBackgroundColor_
 			.Item(3).IsHelpItem = True
 			.Item(3).SyntaxID = 7
 

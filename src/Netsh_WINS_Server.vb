@@ -38,7 +38,7 @@ Module WINS_Dump
             .Item(1).Switch = "/?"
             .Item(1).ExecuteOnDBLClick = True
 
-            .Item(1).PermanentBgColor = globalHelpItemBackgroundColoR_
+            .Item(1).PermanentBgColor = globalHelpItemBackgroundColor_
             .Item(1).IsHelpItem = True
 
             .Item(1).SyntaxID = 6
@@ -98,7 +98,7 @@ Module WINS_Server_Add_Filter
             .Item(2).Switch = "/?"
             .Item(2).ExecuteOnDBLClick = True
 
-            .Item(2).PermanentBgColor = globalHelpItemBackgroundColoR_
+            .Item(2).PermanentBgColor = globalHelpItemBackgroundColor_
             .Item(2).IsHelpItem = True
 
             .Item(2).SyntaxID = 7

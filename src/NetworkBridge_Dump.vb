@@ -26,7 +26,7 @@ Module NetworkBridge_Dump
 			.Item(1).NameText = "Help"
 			.Item(1).Switch = "/?"
 			.Item(1).ExecuteOnDBLClick = True
-			.Item(1).PermanentBgColor = globalHelpItemBackgroundColoR_
+			.Item(1).PermanentBgColor = globalHelpItemBackgroundColor_
 			.Item(1).IsHelpItem = True
 			.Item(1).SyntaxID = 5
 		End With

@@ -38,7 +38,7 @@ Module NetworkBridge_Set_Adapter
 			.Item(2).NameText = "Help"
 			.Item(2).Switch = "/?"
 			.Item(2).ExecuteOnDBLClick = True
-			.Item(2).PermanentBgColor = globalHelpItemBackgroundColoR_
+			.Item(2).PermanentBgColor = globalHelpItemBackgroundColor_
 			.Item(2).IsHelpItem = True
 			.Item(2).SyntaxID = 7
 		End With

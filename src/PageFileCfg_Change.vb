@@ -123,7 +123,7 @@ Module PageFileCfg_Change
         TempStructForHelp.NameText = "Help"
         TempStructForHelp.Switch = "/?"
         TempStructForHelp.ExecuteOnDBLClick = True
-        TempStructForHelp.PermanentBgColor = globalHelpItemBackgroundColoR_
+        TempStructForHelp.PermanentBgColor = globalHelpItemBackgroundColor_
         TempStructForHelp.IsHelpItem = True
 
         'Assign SyntaxID

@@ -124,7 +124,7 @@ Module PageFileCfg_Create
         TempStructForHelp.NameText = "Help"
         TempStructForHelp.Switch = "/?"
         TempStructForHelp.ExecuteOnDBLClick = True
-        TempStructForHelp.PermanentBgColor = globalHelpItemBackgroundColoR_
+        TempStructForHelp.PermanentBgColor = globalHelpItemBackgroundColor_
         TempStructForHelp.IsHelpItem = True
 
         'Assign SyntaxID

@@ -80,7 +80,7 @@ Module PageFileCfg_Delete
         TempStructForHelp.NameText = "Help"
         TempStructForHelp.Switch = "/?"
         TempStructForHelp.ExecuteOnDBLClick = True
-        TempStructForHelp.PermanentBgColor = globalHelpItemBackgroundColoR_
+        TempStructForHelp.PermanentBgColor = globalHelpItemBackgroundColor_
         TempStructForHelp.IsHelpItem = True
 
         'Assign SyntaxID

@@ -106,7 +106,7 @@ Module PageFileCfg_Query
         TempStructForHelp.NameText = "Help"
         TempStructForHelp.Switch = "/?"
         TempStructForHelp.ExecuteOnDBLClick = True
-        TempStructForHelp.PermanentBgColor = globalHelpItemBackgroundColoR_
+        TempStructForHelp.PermanentBgColor = globalHelpItemBackgroundColor_
         TempStructForHelp.IsHelpItem = True
 
         'Assign SyntaxID

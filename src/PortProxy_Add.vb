@@ -19,7 +19,7 @@ Module PortProxy_Add
 
         ' ReDim .Item(3) makes slots 0 to 3 and drops any old items. It must run before Item(0) to
         ' Item(3) are set below, and Count = 4 must match it.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems
             ReDim .Item(3)
             .Count = 4
             .ExtractDataOfSelectedItemOnly = True
@@ -31,7 +31,7 @@ Module PortProxy_Add
 
 #Region " Netsh Interface PortProxy Add v4tov4 "
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.Item(0)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.Item(0)
             .NameText = "v4tov4"
             .Switch = "v4tov4"
             ' SyntaxID 6 is shared by all four variants, both in this list and under Delete.
@@ -46,7 +46,7 @@ Module PortProxy_Add
 
 #Region " Netsh Interface PortProxy Add v4tov6 "
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.Item(1)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.Item(1)
             .NameText = "v4tov6"
             .Switch = "v4tov6"
             .SyntaxID = 6
@@ -59,7 +59,7 @@ Module PortProxy_Add
 
 #Region " Netsh Interface PortProxy Add v6tov4 "
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.Item(2)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.Item(2)
             .NameText = "v6tov4"
             .Switch = "v6tov4"
             .SyntaxID = 6
@@ -72,7 +72,7 @@ Module PortProxy_Add
 
 #Region " Netsh Interface PortProxy Add v6tov6 "
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.Item(3)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.Item(3)
             .NameText = "v6tov6"
             .Switch = "v6tov6"
             .SyntaxID = 6

@@ -5,18 +5,18 @@ Module PortProxy_Add_v4tov6
         ' Writes straight into slot 1 under Item(7).Item(3).Item(5).Item(0) of the shared tree,
         ' beside the other port proxy lists in slots 0, 2 and 3. Every level on that path must
         ' already be sized to reach it, or this line throws.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Count = 6
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Count = 6
         ' Count must be set first because the bound comes from it: 6 - 1 = 5 gives entries 0 to 5.
         ' ReDim without Preserve drops whatever this slot held before.
-        ReDim NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Count - 1)
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.IsEndOfBranch = True
+        ReDim NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Count - 1)
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.IsEndOfBranch = True
         ' -1 lies outside 0 to 5, so it points at no entry.
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.CurrentlySelectedItem = -1
-        NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.ParentName = "Netsh Interface PortProxy Add v4tov6"
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.CurrentlySelectedItem = -1
+        NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.ParentName = "Netsh Interface PortProxy Add v4tov6"
 
         'INDEX  0
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(0)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(0)
             ' Each Index repeats its array position; keep the two equal when adding or reordering
             ' entries.
             .Index = 0
@@ -32,7 +32,7 @@ Module PortProxy_Add_v4tov6
         End With
 
         'INDEX 1
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(1)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(1)
             .Index = 1
             .NameText = "ConnectAddress"
             .Switch = "connectaddress="
@@ -44,7 +44,7 @@ Module PortProxy_Add_v4tov6
         End With
 
         'INDEX 2
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(2)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(2)
             .Index = 2
             .NameText = "ConnectPort"
             .Switch = "connectport="
@@ -56,7 +56,7 @@ Module PortProxy_Add_v4tov6
         End With
 
         'INDEX 3
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(3)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(3)
             .Index = 3
             .NameText = "ListenAddress"
             .Switch = "listenaddress="
@@ -68,7 +68,7 @@ Module PortProxy_Add_v4tov6
         End With
 
         'INDEX 4
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(4)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(4)
             .Index = 4
             .NameText = "Protocol"
             .Switch = "protocol="
@@ -82,14 +82,14 @@ Module PortProxy_Add_v4tov6
         End With
 
         'INDEX 5
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(5)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems.Item(5)
             .Index = 5
             .NameText = "Help"
             ' The help entry has no input control and runs on double-click instead of taking a
             ' value.
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 12
         End With

@@ -20,7 +20,7 @@ Module PortProxy_Delete
 
         ' ReDim .Item(3) makes slots 0 to 3 and drops any old items. It must run before Item(0) to
         ' Item(3) are set below, and Count = 4 must match it.
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems
             ReDim .Item(3)
             .Count = 4
             .ExtractDataOfSelectedItemOnly = True
@@ -32,7 +32,7 @@ Module PortProxy_Delete
 
 #Region " Netsh Interface PortProxy Delete v4tov4 "
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(0)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(0)
             .NameText = "v4tov4"
             .Switch = "v4tov4"
             .SyntaxID = 6
@@ -48,7 +48,7 @@ Module PortProxy_Delete
 
 #Region " Netsh Interface PortProxy Delete v4tov6 "
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(1)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(1)
             .NameText = "v4tov6"
             .Switch = "v4tov6"
             .SyntaxID = 6
@@ -61,7 +61,7 @@ Module PortProxy_Delete
 
 #Region " Netsh Interface PortProxy Delete v6tov4 "
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(2)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(2)
             .NameText = "v6tov4"
             .Switch = "v6tov4"
             .SyntaxID = 6
@@ -74,7 +74,7 @@ Module PortProxy_Delete
 
 #Region " Netsh Interface PortProxy Delete v6tov6 "
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(3)
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(3)
             .NameText = "v6tov6"
             .Switch = "v6tov6"
             .SyntaxID = 6

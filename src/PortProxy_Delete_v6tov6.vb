@@ -18,7 +18,7 @@ Module PortProxy_Delete_v6tov6
 
 #Region " Netsh Interface PortProxy Delete v6tov6 Declaration "
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems
             ' ReDim .Item(3) makes slots 0 to 3 and drops old items, so keep Count = 4 in step
             ' with it.
             .Count = 4
@@ -35,7 +35,7 @@ Module PortProxy_Delete_v6tov6
 
 #Region " Netsh Interface PortProxy Delete v6tov6 Items "
 
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(1).SubListviewItems.Item(3).SubListviewItems
             With .Item(0)
                 .Index = 0
                 .NameText = "ListenPort"
@@ -77,7 +77,7 @@ Module PortProxy_Delete_v6tov6
                 .Switch = "/?"
                 ' Has no InputControlType or value, only the "/?" switch.
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 10
             End With

@@ -40,7 +40,7 @@ Module PortProxy_Dump
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+                .PermanentBgColor = structures.globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 8 '( 0 - 6) command level; (7) Sub-Switch Level
             End With

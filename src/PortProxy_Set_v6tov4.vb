@@ -8,18 +8,18 @@ Module PortProxy_Set_v6tov4
     ''' layout is identical to the other three set variants.
     ''' </summary>
     Function InitializeNetshInterfacePortProxySetv6tov4Data() As Form1.MyListviewItemsStruct
-        Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Count = 6
+        Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Count = 6
         ' ReDim without Preserve discards any entries already here, so it comes before the items
         ' are filled. Upper bound 5 gives six slots for Count = 6.
-        ReDim Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(5)
-        Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.ExtractDataOfSelectedItemOnly = False
-        Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.IsEndOfBranch = True
+        ReDim Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(5)
+        Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.ExtractDataOfSelectedItemOnly = False
+        Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.IsEndOfBranch = True
         ' -1 leaves no entry selected when the list first shows.
-        Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.CurrentlySelectedItem = -1
-        Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.ParentName = "Netsh Interface PortProxy Set v6tov4"
+        Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.CurrentlySelectedItem = -1
+        Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.ParentName = "Netsh Interface PortProxy Set v6tov4"
 
         ' Listenport subswitch
-        With Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(0)
+        With Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(0)
             ' Index repeats the array position. Keep the two equal if entries are inserted or
             ' reordered.
             .Index = 0
@@ -37,7 +37,7 @@ Module PortProxy_Set_v6tov4
         End With
 
         ' Connectaddress
-        With Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(1)
+        With Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(1)
             .Index = 1
             .NameText = "ConnectAddress"
             .Switch = "connectaddress="
@@ -49,7 +49,7 @@ Module PortProxy_Set_v6tov4
         End With
 
         ' Connectport
-        With Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(2)
+        With Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(2)
             .Index = 2
             .NameText = "ConnectPort"
             .Switch = "connectport="
@@ -61,7 +61,7 @@ Module PortProxy_Set_v6tov4
         End With
 
         ' Listenaddress
-        With Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(3)
+        With Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(3)
             .Index = 3
             .NameText = "ListenAddress"
             .Switch = "listenaddress="
@@ -73,7 +73,7 @@ Module PortProxy_Set_v6tov4
         End With
 
         ' Protocol subswitch
-        With Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(4)
+        With Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(4)
             .Index = 4
             .NameText = "Protocol"
             .Switch = "protocol="
@@ -88,14 +88,14 @@ Module PortProxy_Set_v6tov4
         End With
 
         ' The Help Sub Switch
-        With Netcommands_Declaration.NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(5)
+        With Netcommands_Declaration.NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(5).SubListviewItems.Item(4).SubListviewItems.Item(2).SubListviewItems.Item(5)
             ' Help takes no input control or value. It is flagged to execute on double-click and
             ' stays last, at index 5.
             .Index = 5
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            .PermanentBgColor = structures.globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 12 '( 0 - 6) command level; (7) Sub-Switch Level
         End With

@@ -8,19 +8,19 @@ Public Class PreferencesWindow
     ''' </summary>
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OKButton.Click
         If AutoCompleteCheckBox.Checked Then
-            globalEnableAutocompletE_ = True
+            globalEnableAutocomplete_ = True
         Else
-            globalEnableAutocompletE_ = False
+            globalEnableAutocomplete_ = False
         End If
 
         If AutoQuoteCheckBox.Checked Then
-            globalEnableAutoQuotePaddinG_ = True
+            globalEnableAutoQuotePadding_ = True
         Else
-            globalEnableAutoQuotePaddinG_ = False
+            globalEnableAutoQuotePadding_ = False
         End If
 
         ' Set before the call below, which runs with this flag already on.
-        globalBuildCommandStrinG_ = True
+        globalBuildCommandString_ = True
         Form1.ProcessLastCommandsListView(False, False, False, False, False)
 
         Me.Close()
@@ -33,7 +33,7 @@ Public Class PreferencesWindow
     Private Sub ClearAutoCompleteButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearAutoCompleteButton.Click
         ' The store is emptied at once and Cancel does not undo it. The button then stays disabled
         ' for as long as this window is open.
-        Form1.globalAutocompleteStorE_.Clear()
+        Form1.globalAutocompleteStore_.Clear()
         ClearAutoCompleteButton.Enabled = False
     End Sub
 End Class

@@ -6,13 +6,13 @@ Module ProcessAndServices
     ''' Set by the function below. Until that function runs, this field holds only what New gives
     ''' it.
     ''' </summary>
-    Public ProcessAndServicesVirtualListviewTrEE_ As New Form1.MyListviewItemsStruct
+    Public ProcessAndServicesVirtualListviewTree_ As New Form1.MyListviewItemsStruct
 
     ''' <summary>
     ''' Builds the top level of commands. Each root's SubListviewItems is built here, so every
     ''' command's option list is created when this runs, not when a command is opened.
     ''' </summary>
-    Public Function InitializeProcessAndServicesVirtualListviewTrEE_Items() As CommandXpress.Form1.MyListviewItemsStruct
+    Public Function InitializeProcessAndServicesVirtualListviewTree_Items() As CommandXpress.Form1.MyListviewItemsStruct
 
         Dim virtualTree As New Form1.MyListviewItemsStruct
         With virtualTree
@@ -121,9 +121,9 @@ Module ProcessAndServices
         ' returned, so later reads of the field see this same list.
         ReDim Preserve virtualTree.Item(i)
         virtualTree.Count = i + 1
-        ProcessAndServicesVirtualListviewTrEE_ = virtualTree
+        ProcessAndServicesVirtualListviewTree_ = virtualTree
 
-        Return ProcessAndServicesVirtualListviewTrEE_
+        Return ProcessAndServicesVirtualListviewTree_
 
     End Function
 

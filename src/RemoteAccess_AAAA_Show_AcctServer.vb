@@ -41,7 +41,7 @@ Module RemoteAccess_AAAA_Show_AcctServer
 
         .ExecuteOnDBLClick = True
 
-        .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+        .PermanentBgColor = structures.globalHelpItemBackgroundColor_
 
         .IsHelpItem = True
 		.syntaxid = 7

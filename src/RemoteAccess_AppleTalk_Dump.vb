@@ -44,7 +44,7 @@ Module RemoteAccess_AppleTalk_Dump
         .ExecuteOnDBLClick = True
 
 
-        .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+        .PermanentBgColor = structures.globalHelpItemBackgroundColor_
 
         .IsHelpItem = True
 		.syntaxid = 8

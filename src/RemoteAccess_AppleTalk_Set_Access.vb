@@ -54,7 +54,7 @@ Module RemoteAccess_AppleTalk_Set_Access
 
         .ExecuteOnDBLClick = True
 
-        .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+        .PermanentBgColor = structures.globalHelpItemBackgroundColor_
 
         .IsHelpItem = True
 		.syntaxid = 8

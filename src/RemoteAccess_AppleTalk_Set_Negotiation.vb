@@ -55,7 +55,7 @@ Module RemoteAccess_AppleTalk_Set_Negotiation
 
         .ExecuteOnDBLClick = True
 
-        .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+        .PermanentBgColor = structures.globalHelpItemBackgroundColor_
 
         .IsHelpItem = True
 		.syntaxid = 8

@@ -129,7 +129,7 @@ Module RemoteAccess_Diagnostics_Show_Configuration
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .permanentBgColor = globalHelpItemBackgroundColoR_
+            .permanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 12
         End With
@@ -185,7 +185,7 @@ Module RemoteAccess_Diagnostics_Set_CMTracing
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .permanentBgColor = globalHelpItemBackgroundColoR_
+            .permanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 8
         End With
@@ -240,7 +240,7 @@ Module RemoteAccess_Diagnostics_Set_ModemTracing
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .permanentBgColor = globalHelpItemBackgroundColoR_
+            .permanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 8
         End With
@@ -309,7 +309,7 @@ Module RemoteAccess_Diagnostics_Set_RASTracing
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .permanentBgColor = globalHelpItemBackgroundColoR_
+            .permanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 9
         End With
@@ -363,7 +363,7 @@ Module RemoteAccess_Diagnostics_Set_SecurityEventLog
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .permanentBgColor = globalHelpItemBackgroundColoR_
+            .permanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 8
         End With
@@ -427,7 +427,7 @@ Module RemoteAccess_Diagnostics_Set_TraceFacilities
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .permanentBgColor = globalHelpItemBackgroundColoR_
+            .permanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 8
         End With
@@ -612,7 +612,7 @@ Module RemoteAccess_Diagnostics_Show_All
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .permanentBgColor = globalHelpItemBackgroundColoR_
+            .permanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 12
         End With
@@ -731,7 +731,7 @@ Module RemoteAccess_Diagnostics_Show_Installation
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .permanentBgColor = globalHelpItemBackgroundColoR_
+            .permanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 12
         End With
@@ -787,7 +787,7 @@ Module RemoteAccess_Diagnostics_Dump
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .permanentBgColor = globalHelpItemBackgroundColoR_
+            .permanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 8
         End With

@@ -62,7 +62,7 @@ Module RemoteAccess_AAAA_Set_AccoProvider
         .ExecuteOnDBLClick = True
 
 
-        .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+        .PermanentBgColor = structures.globalHelpItemBackgroundColor_
 
         .IsHelpItem = True
 		.syntaxid = 8

@@ -53,7 +53,7 @@ Module RemoteAccess_AAAA_Set_AuthProvider
         .ExecuteOnDBLClick = True
 
 
-        .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+        .PermanentBgColor = structures.globalHelpItemBackgroundColor_
 
         .IsHelpItem = True
 		.syntaxid = 7

@@ -115,7 +115,7 @@ Module RemoteAccess_AAAA_Set_AuthServer
 
         .ExecuteOnDBLClick = True
 
-        .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+        .PermanentBgColor = structures.globalHelpItemBackgroundColor_
 
         .IsHelpItem = True
 		.syntaxid = 12

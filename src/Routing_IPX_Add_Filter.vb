@@ -163,7 +163,7 @@ Module Routing_IPX_Add_Filter
             ' Help uses SyntaxID 18, skipping 17, and runs on double-click.
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = CommandXpress.structures.globalHelpItemBackgroundColoR_
+            .PermanentBgColor = CommandXpress.structures.globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 18
         End With

@@ -87,7 +87,7 @@ Module Routing_IPX_Add_Static_Route
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = CommandXpress.structures.globalHelpItemBackgroundColoR_
+            .PermanentBgColor = CommandXpress.structures.globalHelpItemBackgroundColor_
             .IsHelpItem = True
             ' Help takes the next SyntaxID, 12.
             .SyntaxID = 12

@@ -107,7 +107,7 @@ Module Routing_IPX_Add_Static_Service
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = CommandXpress.structures.globalHelpItemBackgroundColoR_
+            .PermanentBgColor = CommandXpress.structures.globalHelpItemBackgroundColor_
             .IsHelpItem = True
             ' Help takes the next number, 14, not the 18 used in the filter and route lists.
             .SyntaxID = 14

@@ -148,7 +148,7 @@ Module Routing_IPX_Delete_Filter
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = CommandXpress.structures.globalHelpItemBackgroundColoR_
+            .PermanentBgColor = CommandXpress.structures.globalHelpItemBackgroundColor_
             .IsHelpItem = True
             ' Help keeps SyntaxID 18, as in the add filter list, although the last parameter here
             ' uses 15.

@@ -33,7 +33,7 @@ Module Routing_IPX_Delete_Interface
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = CommandXpress.structures.globalHelpItemBackgroundColoR_
+            .PermanentBgColor = CommandXpress.structures.globalHelpItemBackgroundColor_
             .IsHelpItem = True
             ' Help takes the next SyntaxID, 8, not the 18 used in the filter lists.
             .SyntaxID = 8

@@ -45,7 +45,7 @@ Module Routing_IPX_NetBIOS_Show_Interface
         an_item.NameText = "Help"
         an_item.Switch = "/?"
         an_item.ExecuteOnDBLClick = True
-        an_item.PermanentBgColor = globalHelpItemBackgroundColoR_
+        an_item.PermanentBgColor = globalHelpItemBackgroundColor_
         an_item.IsHelpItem = True
         'Sequential Commands will have a SyntaxID of > 6
         an_item.SyntaxID = 9 - 1

@@ -67,7 +67,7 @@ Public Function InitializeNetshRoutingIPXSAPSetFilterData() As Form1.MyListviewI
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 10
         End With

@@ -50,7 +50,7 @@ Public Function InitializeNetshRoutingIPXSAPShowFilterData() As Form1.MyListview
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 9
         End With

@@ -69,7 +69,7 @@ Public Function InitializeNetshRoutingIPXSetFilterData() As Form1.MyListviewItem
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 10
         End With

@@ -42,7 +42,7 @@ Public Function InitializeNetshRoutingIPXSetGlobalData() As Form1.MyListviewItem
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 8
         End With

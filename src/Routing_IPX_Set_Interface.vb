@@ -70,7 +70,7 @@ Public Function InitializeNetshRoutingIPXSetInterfaceData() As Form1.MyListviewI
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 10
         End With

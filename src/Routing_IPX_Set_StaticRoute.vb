@@ -79,7 +79,7 @@ Public Function InitializeNetshRoutingIPXSetStaticRouteData() As Form1.MyListvie
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 12
         End With

@@ -103,7 +103,7 @@ Public Function InitializeNetshRoutingIPXSetStaticServiceData() As Form1.MyListv
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 14
         End With

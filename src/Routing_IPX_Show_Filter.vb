@@ -33,7 +33,7 @@ Public Function InitializeNetshRoutingIPXShowFilterData() As Form1.MyListviewIte
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 8
         End With

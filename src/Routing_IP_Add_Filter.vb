@@ -197,7 +197,7 @@ Module Routing_IP_Add_Filter
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 ' SyntaxID runs from 6 to 16 across the parameters in row order. Help takes
                 ' 17, one past the last.

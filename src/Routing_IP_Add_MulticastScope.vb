@@ -78,7 +78,7 @@ Module Routing_IP_Add_MulticastScope
         item.Switch = "/?"
         item.ExecuteOnDBLClick = True
         item.Index = 3
-        item.PermanentBgColor = globalHelpItemBackgroundColoR_
+        item.PermanentBgColor = globalHelpItemBackgroundColor_
 
         ' Help takes the next SyntaxID after the last field. Its Index 3 is also its array slot.
         item.SyntaxID = 9

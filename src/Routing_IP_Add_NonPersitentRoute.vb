@@ -149,7 +149,7 @@ Module Routing_IP_Add_NonPersitentRoute
         item.Switch = "/?"
         item.ExecuteOnDBLClick = True
         item.Index = 7
-        item.PermanentBgColor = globalHelpItemBackgroundColoR_
+        item.PermanentBgColor = globalHelpItemBackgroundColor_
         ' Help takes the SyntaxID after View, 12 then 13.
         item.SyntaxID = 13
         InitializeNetshRoutingIPAddNonPersitentRouteData.Item(7) = item

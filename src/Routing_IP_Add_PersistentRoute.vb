@@ -177,7 +177,7 @@ Module Routing_IP_Add_PersistentRoute
         item.Switch = "/?"
         item.ExecuteOnDBLClick = True
         item.Index = 8
-        item.PermanentBgColor = globalHelpItemBackgroundColoR_
+        item.PermanentBgColor = globalHelpItemBackgroundColor_
         item.SyntaxID = 14
         InitializeNetshRoutingIPAddPersistentRouteData.Item(8) = item
         item = Nothing

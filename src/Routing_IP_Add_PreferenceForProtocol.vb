@@ -84,7 +84,7 @@ Module Routing_IP_Add_PreferenceForProtocol
         item2.Switch = "/?"
         item2.ExecuteOnDBLClick = True
         item2.Index = 2
-        item2.PermanentBgColor = globalHelpItemBackgroundColoR_
+        item2.PermanentBgColor = globalHelpItemBackgroundColor_
         item2.IsHelpItem = True
         item2.SyntaxID = 8
         InitializeNetshRoutingIPAddPreferenceForProtocolData.Item(2) = item2

@@ -43,7 +43,7 @@ Module Routing_IP_AutoDHCP_Add_Exclusion
         item.Switch = "/?"
         item.ExecuteOnDBLClick = True
         item.Index = 1
-        item.PermanentBgColor = globalHelpItemBackgroundColoR_
+        item.PermanentBgColor = globalHelpItemBackgroundColor_
         ' Help takes the SyntaxID after the address item.
         item.SyntaxID = 8
         InitializeNetshRoutingIPAutoDHCPAddExclusionData.Item(1) = item

@@ -45,7 +45,7 @@ Module Routing_IP_AutoDHCP_Delete_Exclusion
         item.Switch = "/?"
         item.ExecuteOnDBLClick = True
         item.Index = 1
-        item.PermanentBgColor = globalHelpItemBackgroundColoR_
+        item.PermanentBgColor = globalHelpItemBackgroundColor_
         ' SyntaxID continues from the address item, 7 then 8.
         item.SyntaxID = 8
         InitializeNetshRoutingIPAutoDHCPDeleteExclusionData.Item(1) = item

@@ -44,7 +44,7 @@ Module Routing_IP_AutoDHCP_Dump
         item.Switch = "/?"
         item.ExecuteOnDBLClick = True
         item.Index = 1
-        item.PermanentBgColor = globalHelpItemBackgroundColoR_
+        item.PermanentBgColor = globalHelpItemBackgroundColor_
         item.SyntaxID = 8
 
         InitializeNetshRoutingIPAutoDHCPDumpData.Item(1) = item

@@ -46,7 +46,7 @@ Module Routing_IP_DHCPRelay_Add_DHCPServer
             .NameText = "Help"
             .Switch = "/?" 'globalHelpSwitch will be concatenated to it later
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             ' Follows the server field's SyntaxID of 7.
             .SyntaxID = 8

@@ -46,7 +46,7 @@ Module Routing_IP_DHCPRelay_Delete_Interface
             .NameText = "Help"
             .Switch = "/?" 'globalHelpSwitch will be concatenated to it later
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 9
         End With

@@ -45,7 +45,7 @@ Module Routing_IP_DHCPRelay_Dump
             .NameText = "Help"
             .Switch = "/?" 'globalHelpSwitch will be concatenated to it later
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 8
         End With

@@ -59,7 +59,7 @@ Module Routing_IP_DHCPRelay_Set_Global
             .NameText = "Help"
             .Switch = "/?" 'globalHelpSwitch will be concatenated to it later
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 8
         End With

@@ -96,7 +96,7 @@ Module Routing_IP_DHCPRelay_Set_Interface
             .NameText = "Help"
             .Switch = "/?" 'globalHelpSwitch will be concatenated to it later
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             ' SyntaxID steps by one across the five items, from 7 to 11.
             .SyntaxID = 11

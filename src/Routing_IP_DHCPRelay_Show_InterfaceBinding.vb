@@ -53,7 +53,7 @@ Module Routing_IP_DHCPRelay_Show_InterfaceBinding
         lvi.NameText = "Help"
         lvi.Switch = "/?"
         lvi.ExecuteOnDBLClick = True
-        lvi.PermanentBgColor = globalHelpItemBackgroundColoR_
+        lvi.PermanentBgColor = globalHelpItemBackgroundColor_
         lvi.IsHelpItem = True
         lvi.SyntaxID = 9
 

@@ -34,7 +34,7 @@ Module Routing_IP_DNSProxy_Dump
         lvi.NameText = "Help"
         lvi.Switch = "/?"
         lvi.ExecuteOnDBLClick = True
-        lvi.PermanentBgColor = globalHelpItemBackgroundColoR_
+        lvi.PermanentBgColor = globalHelpItemBackgroundColor_
         lvi.IsHelpItem = True
         lvi.SyntaxID = 8
 

@@ -93,7 +93,7 @@ Module Routing_IP_DNSProxy_Set_Global
         lvi.NameText = "Help"
         lvi.Switch = "/?"
         lvi.ExecuteOnDBLClick = True
-        lvi.PermanentBgColor = globalHelpItemBackgroundColoR_
+        lvi.PermanentBgColor = globalHelpItemBackgroundColor_
         lvi.IsHelpItem = True
         lvi.SyntaxID = 11
 

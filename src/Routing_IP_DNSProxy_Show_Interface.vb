@@ -42,7 +42,7 @@ Module Routing_IP_DNSProxy_Show_Interface
         lvi.NameText = "Help"
         lvi.Switch = "/?"
         lvi.ExecuteOnDBLClick = True
-        lvi.PermanentBgColor = globalHelpItemBackgroundColoR_
+        lvi.PermanentBgColor = globalHelpItemBackgroundColor_
         lvi.IsHelpItem = True
         lvi.SyntaxID = 9
 

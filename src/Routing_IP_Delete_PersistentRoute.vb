@@ -98,7 +98,7 @@ Module Routing_IP_Delete_PersistentRoute
             .Switch = "/?" 'globalHelpSwitch will be concatenated to it later
             ' The Help entry runs on double-click instead of being collected as a field value.
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 10
         End With

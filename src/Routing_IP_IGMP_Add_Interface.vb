@@ -198,9 +198,9 @@ Module Routing_IP_IGMP_Add_Interface
         result.Item(10).Switch = "accnonrtralertpkts="
 
         result.Item(10).InputControlType = Form1.InputControlTypeEnum.ComboBox
-        ' The choices come from structures.yesNoCombO_. This is the one option entry with no
+        ' The choices come from structures.yesNoCombo_. This is the one option entry with no
         ' QuoteIfSpace.
-        result.Item(10).ComboBoxItems = structures.yesNoCombO_
+        result.Item(10).ComboBoxItems = structures.yesNoCombo_
         result.Item(10).ConcatenateTextValueToPrevText = True
         result.Item(10).PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
         result.Item(10).SyntaxID = 17
@@ -212,7 +212,7 @@ Module Routing_IP_IGMP_Add_Interface
         result.Item(11).NameText = "Help"
         result.Item(11).Switch = "/?"
         result.Item(11).ExecuteOnDBLClick = True
-        result.Item(11).PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+        result.Item(11).PermanentBgColor = structures.globalHelpItemBackgroundColor_
         result.Item(11).IsHelpItem = True
         ' SyntaxID runs from 7 on the name up by one per entry, so help ends at 18.
         result.Item(11).SyntaxID = 18

@@ -73,7 +73,7 @@ Module Routing_IP_IGMP_Install
         result.Item(1).NameText = "Help"
         result.Item(1).Switch = "/?"
         result.Item(1).ExecuteOnDBLClick = True
-        result.Item(1).PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+        result.Item(1).PermanentBgColor = structures.globalHelpItemBackgroundColor_
         result.Item(1).IsHelpItem = True
         result.Item(1).SyntaxID = 8
 

@@ -198,9 +198,9 @@ Module Routing_IP_IGMP_Set_Interface
         result.Item(10).Switch = "accnonrtralertpkts="
 
         result.Item(10).InputControlType = Form1.InputControlTypeEnum.ComboBox
-        ' The choices come from structures.yesNoCombO_. Unlike the other entries, QuoteIfSpace is
+        ' The choices come from structures.yesNoCombo_. Unlike the other entries, QuoteIfSpace is
         ' not set here.
-        result.Item(10).ComboBoxItems = structures.yesNoCombO_
+        result.Item(10).ComboBoxItems = structures.yesNoCombo_
         result.Item(10).ConcatenateTextValueToPrevText = True
         result.Item(10).PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
         result.Item(10).SyntaxID = 17
@@ -212,7 +212,7 @@ Module Routing_IP_IGMP_Set_Interface
         result.Item(11).NameText = "Help"
         result.Item(11).Switch = "/?"
         result.Item(11).ExecuteOnDBLClick = True
-        result.Item(11).PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+        result.Item(11).PermanentBgColor = structures.globalHelpItemBackgroundColor_
         result.Item(11).IsHelpItem = True
         ' SyntaxID counts up by one per entry from the name's 7, so help lands on 18.
         result.Item(11).SyntaxID = 18

@@ -70,7 +70,7 @@ Module Routing_IP_IGMP_Show_GroupTable
         result.Item(2).NameText = "Help"
         result.Item(2).Switch = "/?"
         result.Item(2).ExecuteOnDBLClick = True
-        result.Item(2).PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+        result.Item(2).PermanentBgColor = structures.globalHelpItemBackgroundColor_
         result.Item(2).IsHelpItem = True
         result.Item(2).SyntaxID = 9
 

@@ -48,7 +48,7 @@ Module Routing_IP_IGMP_Show_Interface
         myHelpItem.NameText = "Help"
         myHelpItem.Switch = "/?"
         myHelpItem.ExecuteOnDBLClick = True
-        myHelpItem.PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+        myHelpItem.PermanentBgColor = structures.globalHelpItemBackgroundColor_
         myHelpItem.IsHelpItem = True
         myHelpItem.SyntaxID = 18     'some switches share sentence structures and syntaxes. 
         '' '' assign the switch item structure to the SWITCH LEVEL ITEMS overall structure

@@ -62,7 +62,7 @@ Module Routing_IP_IGMP_Show_ProxyGroupTable
         myHelpItem.NameText = "Help"
         myHelpItem.Switch = "/?"
         myHelpItem.ExecuteOnDBLClick = True
-        myHelpItem.PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+        myHelpItem.PermanentBgColor = structures.globalHelpItemBackgroundColor_
         myHelpItem.IsHelpItem = True
         myHelpItem.SyntaxID = 9
         '

@@ -85,7 +85,7 @@ Module Routing_IP_NAT_Add_AddressRange
         myHelpItem.NameText = "Help"
         myHelpItem.Switch = "/?"
         myHelpItem.ExecuteOnDBLClick = True
-        myHelpItem.PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+        myHelpItem.PermanentBgColor = structures.globalHelpItemBackgroundColor_
         myHelpItem.IsHelpItem = True
         myHelpItem.SyntaxID = 11
         '---

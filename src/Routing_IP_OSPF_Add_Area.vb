@@ -36,7 +36,7 @@ Module Routing_IP_OSPF_Add_Area
                 .Switch = "/?"
                 ' Help has no input control and runs its /? switch on double-click.
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 9
             End With

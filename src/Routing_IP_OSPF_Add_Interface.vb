@@ -75,7 +75,7 @@ Module Routing_IP_OSPF_Add_Interface
                 .Switch = "/?"
                 ' Help takes no value; its /? switch runs at once on double-click.
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 11
             End With

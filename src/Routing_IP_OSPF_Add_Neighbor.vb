@@ -74,7 +74,7 @@ Module Routing_IP_OSPF_Add_Neighbor
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 ' Help follows the last field with SyntaxID 11 and runs on double-click.
                 .SyntaxID = 11

@@ -58,7 +58,7 @@ Module Routing_IP_OSPF_Add_ProtoFilter
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 ' Help follows the single field's 7 with SyntaxID 8.
                 .SyntaxID = 8

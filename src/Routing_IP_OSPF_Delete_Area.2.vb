@@ -61,7 +61,7 @@ Module Routing_IP_OSPF_Delete_Area
                 .ExecuteOnDBLClick = True
 
                 .PermanentBgColor = _
-                globalHelpItemBackgroundColoR_
+                globalHelpItemBackgroundColor_
 
                 .IsHelpItem = True
 

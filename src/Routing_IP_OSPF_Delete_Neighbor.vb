@@ -117,7 +117,7 @@ Module Routing_IP_OSPF_Delete_Neighbor
                 .ExecuteOnDBLClick = True
 
                 .PermanentBgColor = _
-                globalHelpItemBackgroundColoR_
+                globalHelpItemBackgroundColor_
 
                 .IsHelpItem = True
 

@@ -88,7 +88,7 @@ Module Routing_IP_OSPF_Delete_ProtoFilter
                 .ExecuteOnDBLClick = True
 
                 .PermanentBgColor = _
-                globalHelpItemBackgroundColoR_
+                globalHelpItemBackgroundColor_
 
                 .IsHelpItem = True
 

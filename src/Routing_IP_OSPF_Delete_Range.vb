@@ -108,7 +108,7 @@ Module Routing_IP_OSPF_Delete_Range
                 .ExecuteOnDBLClick = True
 
                 .PermanentBgColor = _
-                globalHelpItemBackgroundColoR_
+                globalHelpItemBackgroundColor_
 
                 .IsHelpItem = True
 

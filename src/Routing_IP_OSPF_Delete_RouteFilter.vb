@@ -80,7 +80,7 @@ Module Routing_IP_OSPF_Delete_RouteFilter
                 .ExecuteOnDBLClick = True
 
                 .PermanentBgColor = _
-                globalHelpItemBackgroundColoR_
+                globalHelpItemBackgroundColor_
 
                 .IsHelpItem = True
 

@@ -84,7 +84,7 @@ Module Routing_IP_OSPF_Delete_VirtInterface
                 .ExecuteOnDBLClick = True
 
                 .PermanentBgColor = _
-                globalHelpItemBackgroundColoR_
+                globalHelpItemBackgroundColor_
 
                 .IsHelpItem = True
 

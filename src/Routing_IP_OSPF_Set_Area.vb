@@ -97,9 +97,9 @@ Module Routing_IP_OSPF_Set_Area
 
                 .QuoteIfSpace = True
 
-                ' The stub area choices come from the shared yesNoCombO_ list rather than a list
+                ' The stub area choices come from the shared yesNoCombo_ list rather than a list
                 ' built here.
-                .ComboBoxItems = yesNoCombO_
+                .ComboBoxItems = yesNoCombo_
 
                 .ConcatenateTextValueToPrevText = True
 
@@ -147,7 +147,7 @@ Module Routing_IP_OSPF_Set_Area
                 .QuoteIfSpace = True
 
                 ' This uses the same shared yes/no list as the stub area entry.
-                .ComboBoxItems = yesNoCombO_
+                .ComboBoxItems = yesNoCombo_
 
                 .ConcatenateTextValueToPrevText = True
 
@@ -170,7 +170,7 @@ Module Routing_IP_OSPF_Set_Area
                 .ExecuteOnDBLClick = True
 
                 .PermanentBgColor = _
-                globalHelpItemBackgroundColoR_
+                globalHelpItemBackgroundColor_
 
                 .IsHelpItem = True
 

@@ -67,8 +67,8 @@ Module Routing_IP_OSPF_Set_Global
 
                 .QuoteIfSpace = True
 
-                ' AS border reuses the shared yesNoCombO_ list.
-                .ComboBoxItems = yesNoCombO_
+                ' AS border reuses the shared yesNoCombo_ list.
+                .ComboBoxItems = yesNoCombo_
 
                 .ConcatenateTextValueToPrevText = True
 
@@ -135,7 +135,7 @@ Module Routing_IP_OSPF_Set_Global
                 .ExecuteOnDBLClick = True
 
                 .PermanentBgColor = _
-                globalHelpItemBackgroundColoR_
+                globalHelpItemBackgroundColor_
 
                 .IsHelpItem = True
 

@@ -56,7 +56,7 @@ Module Routing_IP_OSPF_Show_VirtInterfaceStats
         CurrentItem.NameText = "Help"
         CurrentItem.Switch = "/?"
         CurrentItem.ExecuteOnDBLClick = True
-        CurrentItem.PermanentBgColor = globalHelpItemBackgroundColoR_
+        CurrentItem.PermanentBgColor = globalHelpItemBackgroundColor_
         CurrentItem.IsHelpItem = True
         CurrentItem.SyntaxID = 9
         CurrentListviewItems.Item(CurrentItem.Index) = CurrentItem

@@ -64,7 +64,7 @@ Module Routing_IP_RIP_Add_AcceptFilter
         CurrentItem.NameText = "Help"
         CurrentItem.Switch = "/?"
         CurrentItem.ExecuteOnDBLClick = True
-        CurrentItem.PermanentBgColor = globalHelpItemBackgroundColoR_
+        CurrentItem.PermanentBgColor = globalHelpItemBackgroundColor_
         CurrentItem.IsHelpItem = True
         ' Help uses SyntaxID 9, the next number after the two parameters, and stays in the last
         ' slot.

@@ -65,7 +65,7 @@ Module Routing_IP_RIP_Add_AnnounceFilter
         CurrentItem.NameText = "Help"
         CurrentItem.Switch = "/?"
         CurrentItem.ExecuteOnDBLClick = True
-        CurrentItem.PermanentBgColor = globalHelpItemBackgroundColoR_
+        CurrentItem.PermanentBgColor = globalHelpItemBackgroundColor_
         CurrentItem.IsHelpItem = True
         ' Help keeps the last slot and the last SyntaxID, 9.
         CurrentItem.SyntaxID = 9

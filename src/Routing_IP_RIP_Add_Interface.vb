@@ -355,7 +355,7 @@ Module Routing_IP_RIP_Add_Interface
         CurrentItem.NameText = "Help"
         CurrentItem.Switch = "/?"
         CurrentItem.ExecuteOnDBLClick = True
-        CurrentItem.PermanentBgColor = globalHelpItemBackgroundColoR_
+        CurrentItem.PermanentBgColor = globalHelpItemBackgroundColor_
         CurrentItem.IsHelpItem = True
         CurrentItem.SyntaxID = 21
         CurrentListviewItems.Item(CurrentItem.Index) = CurrentItem

@@ -58,7 +58,7 @@ Module Routing_IP_RIP_Add_Neighbor
         CurrentItem.Switch = "/?"
         ' Help keeps slot 2, the last one, with SyntaxID 9.
         CurrentItem.ExecuteOnDBLClick = True
-        CurrentItem.PermanentBgColor = globalHelpItemBackgroundColoR_
+        CurrentItem.PermanentBgColor = globalHelpItemBackgroundColor_
         CurrentItem.IsHelpItem = True
         CurrentItem.SyntaxID = 9
         CurrentListviewItems.Item(CurrentItem.Index) = CurrentItem

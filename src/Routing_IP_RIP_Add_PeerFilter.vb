@@ -39,7 +39,7 @@ Module Routing_IP_RIP_Add_PeerFilter
         CurrentItem.NameText = "Help"
         CurrentItem.Switch = "/?"
         CurrentItem.ExecuteOnDBLClick = True
-        CurrentItem.PermanentBgColor = globalHelpItemBackgroundColoR_
+        CurrentItem.PermanentBgColor = globalHelpItemBackgroundColor_
         CurrentItem.IsHelpItem = True
         CurrentItem.SyntaxID = 9
         CurrentListviewItems.Item(CurrentItem.Index) = CurrentItem

@@ -56,7 +56,7 @@ Module Routing_IP_RIP_Delete_AcceptFilter
         InitializeNetshRoutingIPRIPDeleteAcceptFilterData.Item(l_index).Switch = "/?"
         ' The help entry has no input control and is started by double-click.
         InitializeNetshRoutingIPRIPDeleteAcceptFilterData.Item(l_index).ExecuteOnDBLClick = True
-        InitializeNetshRoutingIPRIPDeleteAcceptFilterData.Item(l_index).PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+        InitializeNetshRoutingIPRIPDeleteAcceptFilterData.Item(l_index).PermanentBgColor = structures.globalHelpItemBackgroundColor_
         InitializeNetshRoutingIPRIPDeleteAcceptFilterData.Item(l_index).IsHelpItem = True
         InitializeNetshRoutingIPRIPDeleteAcceptFilterData.Item(l_index).SyntaxID = 9
 

@@ -54,7 +54,7 @@ Module Routing_IP_RIP_Delete_AnnounceFilter
         InitializeNetshRoutingIPRIPDeleteAnnounceFilterData.Item(l_index).Switch = "/?"
         ' The help entry takes no input and is started by double-click.
         InitializeNetshRoutingIPRIPDeleteAnnounceFilterData.Item(l_index).ExecuteOnDBLClick = True
-        InitializeNetshRoutingIPRIPDeleteAnnounceFilterData.Item(l_index).PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+        InitializeNetshRoutingIPRIPDeleteAnnounceFilterData.Item(l_index).PermanentBgColor = structures.globalHelpItemBackgroundColor_
         InitializeNetshRoutingIPRIPDeleteAnnounceFilterData.Item(l_index).IsHelpItem = True
         InitializeNetshRoutingIPRIPDeleteAnnounceFilterData.Item(l_index).SyntaxID = 9
 

@@ -41,7 +41,7 @@ Module Routing_IP_RIP_Delete_Interface
         InitializeNetshRoutingIPRIPDeleteInterfaceData.Item(l_index).Switch = "/?"
         ' Help takes no input and is started by double-click.
         InitializeNetshRoutingIPRIPDeleteInterfaceData.Item(l_index).ExecuteOnDBLClick = True
-        InitializeNetshRoutingIPRIPDeleteInterfaceData.Item(l_index).PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+        InitializeNetshRoutingIPRIPDeleteInterfaceData.Item(l_index).PermanentBgColor = structures.globalHelpItemBackgroundColor_
         InitializeNetshRoutingIPRIPDeleteInterfaceData.Item(l_index).IsHelpItem = True
         InitializeNetshRoutingIPRIPDeleteInterfaceData.Item(l_index).SyntaxID = 9
 

@@ -55,7 +55,7 @@ Module Routing_IP_RIP_Delete_Neighbor
         InitializeNetshRoutingIPRIPDeleteNeighborData.Item(l_index).Switch = "/?"
         ' Help takes no input and is started by double-click.
         InitializeNetshRoutingIPRIPDeleteNeighborData.Item(l_index).ExecuteOnDBLClick = True
-        InitializeNetshRoutingIPRIPDeleteNeighborData.Item(l_index).PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+        InitializeNetshRoutingIPRIPDeleteNeighborData.Item(l_index).PermanentBgColor = structures.globalHelpItemBackgroundColor_
         InitializeNetshRoutingIPRIPDeleteNeighborData.Item(l_index).IsHelpItem = True
         InitializeNetshRoutingIPRIPDeleteNeighborData.Item(l_index).SyntaxID = 9
 

@@ -41,7 +41,7 @@ Module Routing_IP_RIP_Delete_PeerFilter
         InitializeNetshRoutingIPRIPDeletePeerFilterData.Item(l_index).Switch = "/?"
         ' Help takes no input and is started by double-click.
         InitializeNetshRoutingIPRIPDeletePeerFilterData.Item(l_index).ExecuteOnDBLClick = True
-        InitializeNetshRoutingIPRIPDeletePeerFilterData.Item(l_index).PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+        InitializeNetshRoutingIPRIPDeletePeerFilterData.Item(l_index).PermanentBgColor = structures.globalHelpItemBackgroundColor_
         InitializeNetshRoutingIPRIPDeletePeerFilterData.Item(l_index).IsHelpItem = True
         InitializeNetshRoutingIPRIPDeletePeerFilterData.Item(l_index).SyntaxID = 9
 

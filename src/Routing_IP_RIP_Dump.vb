@@ -41,7 +41,7 @@ Module Routing_IP_RIP_Dump
         InitializeNetshRoutingIPRIPDumpData.Item(l_index).Switch = "/?"
         ' Help takes no input and is started by double-click.
         InitializeNetshRoutingIPRIPDumpData.Item(l_index).ExecuteOnDBLClick = True
-        InitializeNetshRoutingIPRIPDumpData.Item(l_index).PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+        InitializeNetshRoutingIPRIPDumpData.Item(l_index).PermanentBgColor = structures.globalHelpItemBackgroundColor_
         InitializeNetshRoutingIPRIPDumpData.Item(l_index).IsHelpItem = True
         InitializeNetshRoutingIPRIPDumpData.Item(l_index).SyntaxID = 8
 

@@ -82,7 +82,7 @@ Module Routing_IP_RIP_Set_Flags
         InitializeNetshRoutingIPRIPSetFlagsData.Item(l_index).Switch = "/?"
         ' Help takes no input and is started by double-click.
         InitializeNetshRoutingIPRIPSetFlagsData.Item(l_index).ExecuteOnDBLClick = True
-        InitializeNetshRoutingIPRIPSetFlagsData.Item(l_index).PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+        InitializeNetshRoutingIPRIPSetFlagsData.Item(l_index).PermanentBgColor = structures.globalHelpItemBackgroundColor_
         InitializeNetshRoutingIPRIPSetFlagsData.Item(l_index).IsHelpItem = True
         InitializeNetshRoutingIPRIPSetFlagsData.Item(l_index).SyntaxID = 9
 

@@ -92,7 +92,7 @@ Module Routing_IP_RIP_Set_Global
         InitializeNetshRoutingIPRIPSetGlobalData.Item(l_index).Switch = "/?"
         ' Help takes no input and is started by double-click.
         InitializeNetshRoutingIPRIPSetGlobalData.Item(l_index).ExecuteOnDBLClick = True
-        InitializeNetshRoutingIPRIPSetGlobalData.Item(l_index).PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+        InitializeNetshRoutingIPRIPSetGlobalData.Item(l_index).PermanentBgColor = structures.globalHelpItemBackgroundColor_
         InitializeNetshRoutingIPRIPSetGlobalData.Item(l_index).IsHelpItem = True
         InitializeNetshRoutingIPRIPSetGlobalData.Item(l_index).SyntaxID = 10
 

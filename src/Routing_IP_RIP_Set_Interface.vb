@@ -267,7 +267,7 @@ Module Routing_IP_RIP_Set_Interface
             help.NameText = "Help"
             help.Switch = "/?"
             help.ExecuteOnDBLClick = True
-            help.PermanentBgColor = globalHelpItemBackgroundColoR_
+            help.PermanentBgColor = globalHelpItemBackgroundColor_
             help.IsHelpItem = True
             help.SyntaxID = 21
             .Item(14) = help

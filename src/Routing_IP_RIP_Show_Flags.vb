@@ -35,7 +35,7 @@ Module Routing_IP_RIP_Show_Flags
             help.NameText = "Help"
             help.Switch = "/?"
             help.ExecuteOnDBLClick = True
-            help.PermanentBgColor = globalHelpItemBackgroundColoR_
+            help.PermanentBgColor = globalHelpItemBackgroundColor_
             help.IsHelpItem = True
             ' Help uses SyntaxID 9, the same as in the other Show option lists, although no entry
             ' in this list has 8.

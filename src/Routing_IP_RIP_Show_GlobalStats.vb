@@ -36,7 +36,7 @@ Module Routing_IP_RIP_Show_GlobalStats
             help.NameText = "Help"
             help.Switch = "/?"
             help.ExecuteOnDBLClick = True
-            help.PermanentBgColor = globalHelpItemBackgroundColoR_
+            help.PermanentBgColor = globalHelpItemBackgroundColor_
             help.IsHelpItem = True
             ' SyntaxID 9 matches Help in the other Show lists, and no entry here has 8.
             help.SyntaxID = 9

@@ -48,7 +48,7 @@ Module Routing_IP_RIP_Show_Neighbor
             help.NameText = "Help"
             help.Switch = "/?"
             help.ExecuteOnDBLClick = True
-            help.PermanentBgColor = globalHelpItemBackgroundColoR_
+            help.PermanentBgColor = globalHelpItemBackgroundColor_
             help.IsHelpItem = True
             ' Help takes SyntaxID 9, directly after RefreshRate's 8, and keeps its own colour.
             help.SyntaxID = 9

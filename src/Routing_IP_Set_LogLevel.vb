@@ -49,7 +49,7 @@ Module Routing_IP_Set_LogLevel
         tListviewItem.NameText = "Help"
         tListviewItem.Switch = "/?"
         tListviewItem.ExecuteOnDBLClick = True
-        tListviewItem.PermanentBgColor = globalHelpItemBackgroundColoR_
+        tListviewItem.PermanentBgColor = globalHelpItemBackgroundColor_
         tListviewItem.IsHelpItem = True
         tListviewItem.SyntaxID = 7
         tListviewItems.Item(1) = tListviewItem

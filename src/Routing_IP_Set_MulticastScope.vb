@@ -64,7 +64,7 @@ Module Routing_IP_Set_MulticastScope
         tListviewItem.NameText = "Help"
         tListviewItem.Switch = "/?"
         tListviewItem.ExecuteOnDBLClick = True
-        tListviewItem.PermanentBgColor = globalHelpItemBackgroundColoR_
+        tListviewItem.PermanentBgColor = globalHelpItemBackgroundColor_
         tListviewItem.IsHelpItem = True
         tListviewItem.SyntaxID = 9
         tListviewItems.Item(3) = tListviewItem

@@ -127,7 +127,7 @@ Module Routing_IP_Set_NonPersitentRoute
         tListviewItem.NameText = "Help"
         tListviewItem.Switch = "/?"
         tListviewItem.ExecuteOnDBLClick = True
-        tListviewItem.PermanentBgColor = globalHelpItemBackgroundColoR_
+        tListviewItem.PermanentBgColor = globalHelpItemBackgroundColor_
         tListviewItem.IsHelpItem = True
         tListviewItem.SyntaxID = 13
         tListviewItems.Item(7) = tListviewItem

@@ -148,7 +148,7 @@ Module Routing_IP_Set_PersistentRoute
         tListviewItem.NameText = "Help"
         tListviewItem.Switch = "/?"
         tListviewItem.ExecuteOnDBLClick = True
-        tListviewItem.PermanentBgColor = globalHelpItemBackgroundColoR_
+        tListviewItem.PermanentBgColor = globalHelpItemBackgroundColor_
         tListviewItem.IsHelpItem = True
         tListviewItem.SyntaxID = 14
         tListviewItems.Item(8) = tListviewItem

@@ -68,7 +68,7 @@ Module Routing_IP_Set_PreferenceForProtocol
         tListviewItem.NameText = "Help"
         tListviewItem.Switch = "/?"
         tListviewItem.ExecuteOnDBLClick = True
-        tListviewItem.PermanentBgColor = globalHelpItemBackgroundColoR_
+        tListviewItem.PermanentBgColor = globalHelpItemBackgroundColor_
         tListviewItem.IsHelpItem = True
         tListviewItem.SyntaxID = 8
         tListviewItems.Item(2) = tListviewItem

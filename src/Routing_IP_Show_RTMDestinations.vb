@@ -119,7 +119,7 @@ Module Routing_IP_Show_RTMDestinations
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+                .PermanentBgColor = structures.globalHelpItemBackgroundColor_
                 ' Help is the last slot, with SyntaxID 11, one past Protocol.
                 .IsHelpItem = True
                 .SyntaxID = 11

@@ -115,7 +115,7 @@ Module Routing_IP_Show_RTMRoutes
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+                .PermanentBgColor = structures.globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 ' Help keeps SyntaxID 11, the same as in RTMDestinations.
                 .SyntaxID = 11

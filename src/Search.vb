@@ -183,7 +183,7 @@ Module Search
             .Switch = "/?"
             .ExecuteOnDBLClick = True
 
-            .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            .PermanentBgColor = structures.globalHelpItemBackgroundColor_
             .IsHelpItem = True
 
             ' Help takes the highest SyntaxID, 10, after every other item.

@@ -252,7 +252,7 @@ Module Shutdown
             TempStructForHelp.NameText = "Help"
             TempStructForHelp.Switch = "/?"
             TempStructForHelp.ExecuteOnDBLClick = True
-            TempStructForHelp.PermanentBgColor = globalHelpItemBackgroundColoR_
+            TempStructForHelp.PermanentBgColor = globalHelpItemBackgroundColor_
             TempStructForHelp.IsHelpItem = True
             TempStructForHelp.SyntaxID = 15
             TreeStructure.Item(13) = TempStructForHelp

@@ -29,7 +29,7 @@ Module Static_Dump
             .Item(1).Switch = "/?"
             .Item(1).ExecuteOnDBLClick = True
 
-            .Item(1).PermanentBgColor = globalHelpItemBackgroundColoR_
+            .Item(1).PermanentBgColor = globalHelpItemBackgroundColor_
             .Item(1).IsHelpItem = True
             .Item(1).SyntaxID = 8
         End With

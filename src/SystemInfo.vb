@@ -123,7 +123,7 @@ Module SystemInfo
                     .NameText = "Help"
                     .Switch = "/?"
                     .ExecuteOnDBLClick = True
-                    .PermanentBgColor = globalHelpItemBackgroundColoR_
+                    .PermanentBgColor = globalHelpItemBackgroundColor_
                     .IsHelpItem = True
                     .SyntaxID = 8
                 End With

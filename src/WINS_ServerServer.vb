@@ -30,7 +30,7 @@ Module WINS_ServerServer
         tttmp.NameText = "Help"
         tttmp.Switch = "/?"
         tttmp.ExecuteOnDBLClick = True
-        tttmp.PermanentBgColor = globalHelpItemBackgroundColoR_
+        tttmp.PermanentBgColor = globalHelpItemBackgroundColor_
         tttmp.IsHelpItem = True
         tttmp.SyntaxID = 5
         tmp.Item(1) = tttmp

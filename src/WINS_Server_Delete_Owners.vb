@@ -123,7 +123,7 @@ Module WINS_Server_Delete_Owners
             .Switch = "/?"
 
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
 
             .SyntaxID = 8

@@ -97,7 +97,7 @@ Module WINS_Server_Delete_Partner
             .Switch = "/?"
 
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = globalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 9
 

@@ -89,7 +89,7 @@ Module WINS_Server_Initiate_Pull
                 ' Unlike the parameter items, Help is not joined to the previous text value.
                 .ConcatenateTextValueToPrevText = False
                 .ExecuteOnDBLClick = True : .UseFlags = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 ReDim .ComboBoxItems.Item(-1)
                 .ComboBoxItems.Count = 0

@@ -53,7 +53,7 @@ Module WINS_Server_Initiate_Push
                 .Index = 2
                 .NameText = "Help" : .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 8
             End With

@@ -34,7 +34,7 @@ Module WINS_Server_Initiate_Restore
                 .Index = 1
                 .NameText = "Help" : .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 7
             End With

@@ -78,7 +78,7 @@ Module WINS_Server_Initiate_Search
                 .Index = 4
                 .NameText = "Help" : .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 11
             End With

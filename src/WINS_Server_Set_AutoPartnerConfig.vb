@@ -63,7 +63,7 @@ Module WINS_Server_Set_AutoPartnerConfig
                 .Index = 3
                 .NameText = "Help" : .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 9
             End With

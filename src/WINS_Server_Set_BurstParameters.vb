@@ -51,7 +51,7 @@ Module WINS_Server_Set_BurstParameters
                 .Index = 2
                 .NameText = "Help" : .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 8
             End With

@@ -57,7 +57,7 @@ Module WINS_Server_Set_LogParameters
                 .Index = 2
                 .NameText = "Help" : .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
 
                 .SyntaxID = 8

@@ -45,7 +45,7 @@ Module WINS_Server_Set_PGMode
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            .PermanentBgColor = structures.globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .syntaxID = structures.synTaxIDenum.netsh_WINS_S_S_PGMode_help
         End With

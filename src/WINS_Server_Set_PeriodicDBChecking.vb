@@ -103,7 +103,7 @@ Module WINS_Server_Set_PeriodicDBChecking
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            .PermanentBgColor = structures.globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .syntaxID = structures.synTaxIDenum.netsh_WINS_S_S_PeriodicDBChecking_help
         End With

@@ -102,7 +102,7 @@ Module WINS_Server_Set_PullParameters
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            .PermanentBgColor = structures.globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .syntaxID = structures.synTaxIDenum.netsh_WINS_S_S_PullParameters_help
         End With

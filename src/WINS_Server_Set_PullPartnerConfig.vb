@@ -81,7 +81,7 @@ Module WINS_Server_Set_PullPartnerConfig
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            .PermanentBgColor = structures.globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .syntaxID = structures.synTaxIDenum.netsh_WINS_S_S_PullPartnerConfig_help
         End With

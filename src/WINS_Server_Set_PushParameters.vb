@@ -99,7 +99,7 @@ Module WINS_Server_Set_PushParameters
             .NameText = "Help"
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = structures.globalHelpItemBackgroundColoR_
+            .PermanentBgColor = structures.globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .syntaxID = structures.synTaxIDenum.netsh_WINS_S_S_PushParameters_help
         End With

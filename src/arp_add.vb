@@ -51,7 +51,7 @@ Module ARP_Add
         ' The help entry takes a switch only and sets no InputControlType.
         myLvi_REGISTRY_ADD_helpi.Switch = "-?"
         myLvi_REGISTRY_ADD_helpi.ExecuteOnDBLClick = True
-        myLvi_REGISTRY_ADD_helpi.PermanentBgColor = globalHelpItemBackgroundColoR_
+        myLvi_REGISTRY_ADD_helpi.PermanentBgColor = globalHelpItemBackgroundColor_
         myLvi_REGISTRY_ADD_helpi.IsHelpItem = True
         myLvi_REGISTRY_ADD_helpi.SyntaxID = 6
         InitializeARPAddData.Item(3) = myLvi_REGISTRY_ADD_helpi

@@ -40,7 +40,7 @@ Module ARP_Delete
         myLvi_REGISTRY_ADD_helpi.NameText = "Help"
         myLvi_REGISTRY_ADD_helpi.Switch = "-?"
         myLvi_REGISTRY_ADD_helpi.ExecuteOnDBLClick = True
-        myLvi_REGISTRY_ADD_helpi.PermanentBgColor = globalHelpItemBackgroundColoR_
+        myLvi_REGISTRY_ADD_helpi.PermanentBgColor = globalHelpItemBackgroundColor_
         myLvi_REGISTRY_ADD_helpi.IsHelpItem = True
         myLvi_REGISTRY_ADD_helpi.SyntaxID = 5
         ' With no Return statement, the function yields the value built in its own name.

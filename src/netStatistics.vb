@@ -142,7 +142,7 @@ Module NetStatistics
         tttttttttttmp.NameText = "Help"
         tttttttttttmp.Switch = "/?"
         tttttttttttmp.ExecuteOnDBLClick = True
-        tttttttttttmp.PermanentBgColor = globalHelpItemBackgroundColoR_
+        tttttttttttmp.PermanentBgColor = globalHelpItemBackgroundColor_
         tttttttttttmp.IsHelpItem = True
         tttttttttttmp.SyntaxID = 12
         tmp.Item(10) = tttttttttttmp

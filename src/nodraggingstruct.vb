@@ -4,7 +4,7 @@ Module NETSH_DHCP_Server_Server_Delete_Scope
     ''' slot the delete list labels Scope, so the two must be changed together.
     ''' </summary>
     Public Function InitializeNetshDHCPServerServerDeleteScopeData() As Form1.MyListviewItemsStruct
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(5).SubListviewItems
             .Count = 3
             .ExtractDataOfSelectedItemOnly = False
             .IsEndOfBranch = True
@@ -46,7 +46,7 @@ Module NETSH_DHCP_Server_Server_Delete_Scope
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
                 .IsHelpItem = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .SyntaxID = 8
             End With
         End With
@@ -60,7 +60,7 @@ Module NETSH_DHCP_Server_Server_Delete_Superscope
     ''' delete list.
     ''' </summary>
     Public Function InitializeNetshDHCPServerServerDeleteSuperscopeData() As Form1.MyListviewItemsStruct
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(6).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(6).SubListviewItems
             .Count = 2
             .ExtractDataOfSelectedItemOnly = False
             .IsEndOfBranch = True
@@ -82,7 +82,7 @@ Module NETSH_DHCP_Server_Server_Delete_Superscope
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
                 .IsHelpItem = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .SyntaxID = 7
             End With
         End With
@@ -97,7 +97,7 @@ Module NETSH_DHCP_Server_Server_Delete
     ''' means changing those paths too.
     ''' </summary>
     Public Function InitializeNetshDHCPServerServerDeleteData() As Form1.MyListviewItemsStruct
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(1).SubListviewItems
             ' This ReDim must run before the child calls below. Run afterwards, it would throw
             ' away the sublists they fill. An upper bound of 6 holds the seven entries that Count
             ' declares.
@@ -166,7 +166,7 @@ Module Diagnostics_Connect_IPHost
     ''' list.
     ''' </summary>
     Public Function InitializeNetshDiagnosticsConnectIPHostData() As Form1.MyListviewItemsStruct
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(1).SubListviewItems
             ' Count = 3 matches the upper bound of 2 in the ReDim that follows.
             .Count = 3
             ReDim .Item(2)
@@ -197,7 +197,7 @@ Module Diagnostics_Connect_IPHost
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 7
             End With
@@ -208,7 +208,7 @@ End Module
 
 Module Diagnostics_Connect
     Public Function InitializeNetshDiagnosticsConnectData() As Form1.MyListviewItemsStruct
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(0).SubListviewItems
             ' The ReDim comes before the IPHost call at slot 1. Run afterwards, it would throw
             ' away the sublist that call fills.
             ReDim .Item(3)
@@ -260,7 +260,7 @@ Module Diagnostics_Ping_Adapter
     ''' Fills the parameter list for ping adapter, stored under slot 1 of its parent list.
     ''' </summary>
     Public Function InitializeNetshDiagnosticsPingAdapterData() As Form1.MyListviewItemsStruct
-        With NetCommandsVirtualListviewTrEE_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems.Item(1).SubListviewItems
+        With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems.Item(1).SubListviewItems
             .Count = 2
             ReDim .Item(1)
             .ExtractDataOfSelectedItemOnly = False
@@ -282,7 +282,7 @@ Module Diagnostics_Ping_Adapter
                 .NameText = "Help"
                 .Switch = "/?"
                 .ExecuteOnDBLClick = True
-                .PermanentBgColor = globalHelpItemBackgroundColoR_
+                .PermanentBgColor = globalHelpItemBackgroundColor_
                 .IsHelpItem = True
                 .SyntaxID = 6
             End With

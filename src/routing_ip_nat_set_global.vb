@@ -72,7 +72,7 @@ Module Routing_IP_NAT_Set_Global
             ' /? asks netsh for the help text of this command.
             .Switch = "/?"
             .ExecuteOnDBLClick = True
-            .PermanentBgColor = GlobalHelpItemBackgroundColoR_
+            .PermanentBgColor = globalHelpItemBackgroundColor_
             .IsHelpItem = True
             .SyntaxID = 10
         End With

@@ -60,7 +60,7 @@ Module Program
 
     ' The prompt the main window started.
     Function Prompt(ByVal form_ As Form1) As Process
-        Return CType(GetType(Form1).GetField("procesS_", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(form_), Process)
+        Return CType(GetType(Form1).GetField("process_", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(form_), Process)
     End Function
 
     ' Raises a control's event as the mouse, a key or the window manager does, through its On... method.

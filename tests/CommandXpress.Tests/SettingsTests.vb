@@ -86,13 +86,13 @@ Public Class SettingsTests
         Try
             Click(form_.MenuItem16, Sub() Preferences().AutoQuoteCheckBox.Checked = False, Sub() Preferences().AutoCompleteCheckBox.Checked = False, Sub() Preferences().Button1.PerformClick())
             Assert.Equal("Getmac > ""my file.txt""", form_.CommandBox.Text.Trim())
-            Assert.True(globalEnableAutocompletE_)
+            Assert.True(globalEnableAutocomplete_)
             Click(form_.MenuItem16, Sub() Preferences().AutoQuoteCheckBox.Checked = False, Sub() Preferences().AutoCompleteCheckBox.Checked = False, Sub() Preferences().OKButton.PerformClick())
             Assert.Equal("Getmac > my file.txt", form_.CommandBox.Text.Trim())
-            Assert.False(globalEnableAutocompletE_)
+            Assert.False(globalEnableAutocomplete_)
         Finally
-            globalEnableAutocompletE_ = True
-            globalEnableAutoQuotePaddinG_ = True
+            globalEnableAutocomplete_ = True
+            globalEnableAutoQuotePadding_ = True
         End Try
     End Sub
 
@@ -168,17 +168,17 @@ Public Class SettingsTests
         ' The program saves its settings as it ends; the next run reads them.
         Settings.Default.Save()
         Settings.Default.Reload()
-        globalEnableAutoQuotePaddinG_ = True
+        globalEnableAutoQuotePadding_ = True
         Try
             Start()
             Assert.Equal(520, form_.Height)
             Assert.Equal(executions_, form_.TotalExecutionsStatus.Text)
-            Assert.False(globalEnableAutoQuotePaddinG_)
-            Assert.Contains("admin02", form_.globalAutocompleteStorE_.Cast(Of String)())
+            Assert.False(globalEnableAutoQuotePadding_)
+            Assert.Contains("admin02", form_.globalAutocompleteStore_.Cast(Of String)())
             Assert.Contains("admin02", form_.MultiInputText.AutoCompleteCustomSource.Cast(Of String)())
             Assert.False(Settings.Default.FirstLaunch)
         Finally
-            globalEnableAutoQuotePaddinG_ = True
+            globalEnableAutoQuotePadding_ = True
             Settings.Default.Reset()
         End Try
     End Sub
