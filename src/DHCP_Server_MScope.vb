@@ -37,11 +37,11 @@ Module DHCP_Server_MScope
       Item(6).SubListviewItems.Item(0).Switch = "add"
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
-      Item(6).SubListviewItems.Item(0).SyntaxID = CType(6, Short)
+      Item(6).SubListviewItems.Item(0).SyntaxID = 6
  ' Index repeats the slot number. Keep the two equal when inserting or reordering commands.
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
-      Item(6).SubListviewItems.Item(0).Index = CType(0, Short)
+      Item(6).SubListviewItems.Item(0).Index = 0
 
  ' This writes into Item(0).SubListviewItems, which exists only because the array above was just
  ' created.
@@ -55,10 +55,10 @@ Module DHCP_Server_MScope
       Item(6).SubListviewItems.Item(1).Switch = "delete"
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
-      Item(6).SubListviewItems.Item(1).SyntaxID = CType(6, Short)
+      Item(6).SubListviewItems.Item(1).SyntaxID = 6
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
-      Item(6).SubListviewItems.Item(1).Index = CType(1, Short)
+      Item(6).SubListviewItems.Item(1).Index = 1
 
  Call InitializeNetshDHCPServerMScopedeleteData()
 
@@ -70,10 +70,10 @@ Module DHCP_Server_MScope
       Item(6).SubListviewItems.Item(2).Switch = "dump"
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
-      Item(6).SubListviewItems.Item(2).SyntaxID = CType(7, Short)
+      Item(6).SubListviewItems.Item(2).SyntaxID = 7
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
-      Item(6).SubListviewItems.Item(2).Index = CType(2, Short)
+      Item(6).SubListviewItems.Item(2).Index = 2
  ' Dump is the only command in this list that sets ExecuteOnDBLClick.
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
@@ -89,10 +89,10 @@ Module DHCP_Server_MScope
       Item(6).SubListviewItems.Item(3).Switch = "initiate"
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
-      Item(6).SubListviewItems.Item(3).SyntaxID = CType(6, Short)
+      Item(6).SubListviewItems.Item(3).SyntaxID = 6
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
-      Item(6).SubListviewItems.Item(3).Index = CType(3, Short)
+      Item(6).SubListviewItems.Item(3).Index = 3
   Call InitializeNetshDHCPServerMScopeInitiateData()
 
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
@@ -103,10 +103,10 @@ Module DHCP_Server_MScope
       Item(6).SubListviewItems.Item(4).Switch = "set"
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
-      Item(6).SubListviewItems.Item(4).SyntaxID = CType(6, Short)
+      Item(6).SubListviewItems.Item(4).SyntaxID = 6
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
-      Item(6).SubListviewItems.Item(4).Index = CType(4, Short)
+      Item(6).SubListviewItems.Item(4).Index = 4
 
  Call InitializeNetshDHCPServerMScopeSetData()
 
@@ -118,10 +118,10 @@ Module DHCP_Server_MScope
       Item(6).SubListviewItems.Item(5).Switch = "show"
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
-      Item(6).SubListviewItems.Item(5).SyntaxID = CType(6, Short)
+      Item(6).SubListviewItems.Item(5).SyntaxID = 6
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
-      Item(6).SubListviewItems.Item(5).Index = CType(5, Short)
+      Item(6).SubListviewItems.Item(5).Index = 5
 
  ' Show's nine entries are built in DHCP_Server_MScope_Show.vb. Calling it again replaces them,
  ' including their selection state.

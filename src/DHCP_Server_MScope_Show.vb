@@ -48,12 +48,12 @@ Module DHCP_Server_MScope_Show
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
-          Item(0).SyntaxID = CType(7, Short)
+          Item(0).SyntaxID = 7
  ' Index must equal the slot number, here 0. The same holds for every entry below.
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
-          Item(0).Index = CType(0, Short)
+          Item(0).Index = 0
  ' Item(0) sets ExecuteOnDBLClick before IsLeaf, while the later entries do it the other way
  ' round. These are independent assignments, so the order carries no meaning.
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
@@ -76,11 +76,11 @@ Module DHCP_Server_MScope_Show
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
-          Item(1).SyntaxID = CType(7, Short)
+          Item(1).SyntaxID = 7
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
-          Item(1).Index = CType(1, Short)
+          Item(1).Index = 1
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
@@ -101,11 +101,11 @@ Module DHCP_Server_MScope_Show
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
-          Item(2).SyntaxID = CType(7, Short)
+          Item(2).SyntaxID = 7
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
-          Item(2).Index = CType(2, Short)
+          Item(2).Index = 2
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
@@ -126,11 +126,11 @@ Module DHCP_Server_MScope_Show
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
-          Item(3).SyntaxID = CType(7, Short)
+          Item(3).SyntaxID = 7
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
-          Item(3).Index = CType(3, Short)
+          Item(3).Index = 3
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
@@ -151,11 +151,11 @@ Module DHCP_Server_MScope_Show
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
-          Item(4).SyntaxID = CType(7, Short)
+          Item(4).SyntaxID = 7
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
-          Item(4).Index = CType(4, Short)
+          Item(4).Index = 4
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
@@ -178,11 +178,11 @@ Module DHCP_Server_MScope_Show
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
-          Item(5).SyntaxID = CType(7, Short)
+          Item(5).SyntaxID = 7
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
-          Item(5).Index = CType(5, Short)
+          Item(5).Index = 5
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
@@ -205,11 +205,11 @@ Module DHCP_Server_MScope_Show
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
-          Item(6).SyntaxID = CType(7, Short)
+          Item(6).SyntaxID = 7
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
-          Item(6).Index = CType(6, Short)
+          Item(6).Index = 6
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
@@ -230,11 +230,11 @@ Module DHCP_Server_MScope_Show
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
-          Item(7).SyntaxID = CType(7, Short)
+          Item(7).SyntaxID = 7
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
-          Item(7).Index = CType(7, Short)
+          Item(7).Index = 7
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
@@ -257,11 +257,11 @@ Module DHCP_Server_MScope_Show
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
-          Item(8).SyntaxID = CType(7, Short)
+          Item(8).SyntaxID = 7
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _
-          Item(8).Index = CType(8, Short)
+          Item(8).Index = 8
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(6).SubListviewItems.Item(5).SubListviewItems. _

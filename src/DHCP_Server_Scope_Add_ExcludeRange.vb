@@ -49,7 +49,7 @@ Module DHCP_Server_Scope_Add_ExcludeRange
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(7).SubListviewItems.Item(0). _
-          SubListviewItems.Item(0).SubListviewItems.Item(0).Index = CType(0, Short)
+          SubListviewItems.Item(0).SubListviewItems.Item(0).Index = 0
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(7).SubListviewItems.Item(0). _
@@ -57,7 +57,7 @@ Module DHCP_Server_Scope_Add_ExcludeRange
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(7).SubListviewItems.Item(0). _
-          SubListviewItems.Item(0).SubListviewItems.Item(0).InputControlType = CType(1, Short)
+          SubListviewItems.Item(0).SubListviewItems.Item(0).InputControlType = InputControlTypeEnum.TextBox
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(7).SubListviewItems.Item(0). _
@@ -75,12 +75,12 @@ Module DHCP_Server_Scope_Add_ExcludeRange
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(7).SubListviewItems.Item(0). _
-          SubListviewItems.Item(0).SubListviewItems.Item(0).SyntaxID = CType(8, Short)
+          SubListviewItems.Item(0).SubListviewItems.Item(0).SyntaxID = 8
 
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(7).SubListviewItems.Item(0). _
-          SubListviewItems.Item(0).SubListviewItems.Item(1).Index = CType(1, Short)
+          SubListviewItems.Item(0).SubListviewItems.Item(1).Index = 1
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(7).SubListviewItems.Item(0). _
@@ -88,7 +88,7 @@ Module DHCP_Server_Scope_Add_ExcludeRange
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(7).SubListviewItems.Item(0). _
-          SubListviewItems.Item(0).SubListviewItems.Item(1).InputControlType = CType(1, Short)
+          SubListviewItems.Item(0).SubListviewItems.Item(1).InputControlType = InputControlTypeEnum.TextBox
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(7).SubListviewItems.Item(0). _
@@ -105,12 +105,12 @@ Module DHCP_Server_Scope_Add_ExcludeRange
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(7).SubListviewItems.Item(0). _
-          SubListviewItems.Item(0).SubListviewItems.Item(1).SyntaxID = CType(9, Short)
+          SubListviewItems.Item(0).SubListviewItems.Item(1).SyntaxID = 9
 
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(7).SubListviewItems.Item(0). _
-          SubListviewItems.Item(0).SubListviewItems.Item(2).Index = CType(2, Short)
+          SubListviewItems.Item(0).SubListviewItems.Item(2).Index = 2
  ' Help is the only entry here with a Switch and with ExecuteOnDBLClick. It does not set
  ' IsRequired and uses the help background instead of group 1.
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
@@ -139,7 +139,7 @@ Module DHCP_Server_Scope_Add_ExcludeRange
  NetCommandsVirtualListviewTree_.Item(7).SubListviewItems. _
   Item(1).SubListviewItems.Item(2).SubListviewItems. _
       Item(7).SubListviewItems.Item(0). _
-          SubListviewItems.Item(0).SubListviewItems.Item(2).SyntaxID = CType(10, Short)
+          SubListviewItems.Item(0).SubListviewItems.Item(2).SyntaxID = 10
 End Function
 
 
