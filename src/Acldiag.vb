@@ -217,7 +217,7 @@ Module IIS_WebSite_Create
                 .NameText = "RootDirectory"
                 ' BrowseDialogType 3 also appears on the physical-path entry of the
                 ' virtual-directory create list.
-                .BrowseDialogType = 3
+                .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
                 .InputControlType = 1
                 .QuoteIfSpace = True
                 .IsRequired = True
@@ -610,7 +610,7 @@ Module IIS_VirtualDirectory_Create
                 .Index = 6
                 ' Same browse dialog type as RootDirectory in the web-site create list.
                 .NameText = "VirutualDirPhysicalPath"
-                .BrowseDialogType = 3
+                .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
                 .InputControlType = 1
                 .IsRequired = True
                 .QuoteIfSpace = True

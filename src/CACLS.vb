@@ -30,7 +30,7 @@ Module CACLS
         mItem.NameText = "FileName"
         mItem.InputControlType = 1
         mItem.QuoteIfSpace = True
-        mItem.BrowseDialogType = 1
+        mItem.BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
         mItem.IsRequired = True
         mItem.PermanentBgColor = globalItemGroup_4_BackgroundColoR_
         ' SyntaxID follows the Index + 2 rule of the other lists, ending at 10 for the help item.

@@ -62,7 +62,7 @@ Module CSVDE_Declarations
         ADCommandsVirtualListviewTree_.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(0).QuoteIfSpace = True
         ' The same -f switch gets BrowseDialogType 2 under Export but 1 under Import. LogPath uses
         ' 3 in both branches and sets no file filter.
-        ADCommandsVirtualListviewTree_.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(0).BrowseDialogType = 2
+        ADCommandsVirtualListviewTree_.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(0).BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
         ' The filter follows the Windows Forms FileDialog form: a label, a bar, then the pattern.
         ' More pairs would be appended with further bars, e.g. "...|*.csv|All files(*.*)|*.*".
         ADCommandsVirtualListviewTree_.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(0).FileFilterString = "Comma-separated value files(*.csv)|*.csv"
@@ -103,7 +103,7 @@ Module CSVDE_Declarations
         ADCommandsVirtualListviewTree_.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(4).Index = 4
         ADCommandsVirtualListviewTree_.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(4).InputControlType = 1 '2=Checkbox, 1=Textbox, 4=Combobox
         ADCommandsVirtualListviewTree_.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(4).NameText = "LogPath" 'Name-Text property of listview subitem
-        ADCommandsVirtualListviewTree_.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(4).BrowseDialogType = 3
+        ADCommandsVirtualListviewTree_.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(4).BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
         ADCommandsVirtualListviewTree_.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(4).QuoteIfSpace = True
         ADCommandsVirtualListviewTree_.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(4).Switch = "-j"
         ADCommandsVirtualListviewTree_.Item(2).SubListviewItems.Item(0).SubListviewItems.Item(4).SyntaxID = 7
@@ -259,7 +259,7 @@ Module CSVDE_Declarations
         ADCommandsVirtualListviewTree_.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(0).QuoteIfSpace = True
         ADCommandsVirtualListviewTree_.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(0).Switch = "-f"
         ADCommandsVirtualListviewTree_.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(0).SyntaxID = 3
-        ADCommandsVirtualListviewTree_.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(0).BrowseDialogType = 1
+        ADCommandsVirtualListviewTree_.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(0).BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
         ADCommandsVirtualListviewTree_.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(0).FileFilterString = "Comma-separated value files(*.csv)|*.csv"
         ADCommandsVirtualListviewTree_.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         ADCommandsVirtualListviewTree_.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(0).IsRequired = True
@@ -296,7 +296,7 @@ Module CSVDE_Declarations
         ADCommandsVirtualListviewTree_.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4).Index = 4
         ADCommandsVirtualListviewTree_.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4).InputControlType = 1 '2=Checkbox, 1=Textbox, 4=Combobox
         ADCommandsVirtualListviewTree_.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4).NameText = "LogPath" 'Name-Text property of listview subitem
-        ADCommandsVirtualListviewTree_.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4).BrowseDialogType = 3
+        ADCommandsVirtualListviewTree_.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4).BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
         ADCommandsVirtualListviewTree_.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4).QuoteIfSpace = True
         ADCommandsVirtualListviewTree_.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4).Switch = "-j"
         ADCommandsVirtualListviewTree_.Item(2).SubListviewItems.Item(1).SubListviewItems.Item(4).SyntaxID = 7

@@ -26,7 +26,7 @@ Module ChkNTFS
                 ' ExclusiveList entries are separated by "-". The volume cannot be combined with
                 ' /d or /t.
                 .ExclusiveList = "/d-/t-"
-                .BrowseDialogType = 3  'this brings up the browse volumes dialog
+                .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog  'this brings up the browse volumes dialog
                 .InputControlType = 1  ' this item has a textbox below it.
                 .PermanentBgColor = globalItemGroup_5_BackgroundColoR_
                 .SyntaxID = 6

@@ -24,7 +24,7 @@ Module Convert
                 ' QuoteIfSpace wraps the value in quotes when it contains a space, so a path with
                 ' spaces stays one argument.
                 .QuoteIfSpace = True
-                .BrowseDialogType = 3  'this brings up the browse volumes dialog
+                .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog  'this brings up the browse volumes dialog
                 ' The volume is required for this command.
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

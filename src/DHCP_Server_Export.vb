@@ -27,7 +27,7 @@ Module DHCP_Server_Export
             .IsRequired = True
             .InputControlType = 1
             ' Import's FileName uses BrowseDialogType 1 instead of 2.
-            .BrowseDialogType = 2
+            .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 5
             NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(3).SubListviewItems.Item(0) = FileNameSetting

@@ -25,7 +25,7 @@ Module DHCP_Server_Import
             .IsRequired = True
             .InputControlType = 1
             ' Export's FileName uses 2 here. Keep each command's value where it is.
-            .BrowseDialogType = 1
+            .BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 5
             NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(4).SubListviewItems.Item(0) = FileNameSetting

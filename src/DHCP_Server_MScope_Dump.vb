@@ -41,7 +41,7 @@ Module DHCP_Server_MScope_Dump
         ' file name.
         namevaluepair.Switch = "> "
         namevaluepair.InputControlType = 1
-        namevaluepair.BrowseDialogType = 2
+        namevaluepair.BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
         ' Quoting keeps a file path that contains spaces together as one argument.
         namevaluepair.QuoteIfSpace = True
 

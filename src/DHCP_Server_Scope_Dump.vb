@@ -33,7 +33,7 @@ Module DHCP_Server_Scope_Dump
 			' the chosen path.
 			.Item(1).Switch = "> "
 			.Item(1).InputControlType = 1
-			.Item(1).BrowseDialogType = 2
+			.Item(1).BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
 			.Item(1).QuoteIfSpace = True
 			.Item(1).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 			.Item(1).SyntaxID = 8

@@ -43,7 +43,7 @@ Module DHCP_Server_Server_Dump
             ' dump.
             .Switch = "> "
             .InputControlType = 1
-            .BrowseDialogType = 2
+            .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
             .QuoteIfSpace = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 6

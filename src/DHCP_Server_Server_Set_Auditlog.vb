@@ -26,7 +26,7 @@ Module DHCP_Server_Server_Set_Auditlog
             .IsRequired = True
             .QuoteIfSpace = True
             ' The backup path field uses the same BrowseDialogType, 3.
-            .BrowseDialogType = 3
+            .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 6
             NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(8).SubListviewItems.Item(0).SubListviewItems.Item(0) = NewAuditPathSetting

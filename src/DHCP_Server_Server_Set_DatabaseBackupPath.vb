@@ -25,7 +25,7 @@ Module DHCP_Server_Server_Set_DatabaseBackupPath
             .IsRequired = True
             .QuoteIfSpace = True
             ' Same BrowseDialogType, 3, as NewAuditPath.
-            .BrowseDialogType = 3
+            .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 6
             NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(1).SubListviewItems.Item(2).SubListviewItems.Item(8).SubListviewItems.Item(2).SubListviewItems.Item(0) = NewBkupPathSetting

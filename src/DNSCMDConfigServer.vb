@@ -394,7 +394,7 @@ Module DNSCMDConfigServer
         tempItem.InputControlType = 1
         ' Only this entry sets BrowseDialogType. Every other entry keeps the value it gets from
         ' New.
-        tempItem.BrowseDialogType = 3
+        tempItem.BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
         tempItem.ExclusiveToAll = True
         tempItem.PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
         tempItem.SyntaxID = 24

@@ -320,7 +320,7 @@ Public Function InitializeDSADDUser() As CommandXpress.Form1.MyListviewItemsStru
       .Index = 24
       ' Only the three path options, HomeDirectory, ProfilePath and ScriptPath, set
       ' BrowseDialogType, all to 3. The other items leave it unset.
-      .BrowseDialogType = 3
+      .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
       .InputControlType = 1
       .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
       .QuoteIfSpace = True
@@ -342,7 +342,7 @@ Public Function InitializeDSADDUser() As CommandXpress.Form1.MyListviewItemsStru
            SubListviewItems.Item(5).SubListviewItems.Item(26)
          .NameText = "ProfilePath" 'The meaningful name of the command switch
          .Switch = "-profile"
-         .BrowseDialogType = 3
+         .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
          .Index = 26
          .InputControlType = 1
          .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
@@ -356,7 +356,7 @@ Public Function InitializeDSADDUser() As CommandXpress.Form1.MyListviewItemsStru
          .Switch = "-loscr"
          .Index = 27
          .InputControlType = 1
-         .BrowseDialogType = 3
+         .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
          .PermanentBgColor = globalItemGroup_2_BackgroundColoR_
          .QuoteIfSpace = True
          .SyntaxID = 30

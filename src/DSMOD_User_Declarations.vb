@@ -209,7 +209,7 @@ Module DSMOD_User_Declarations
 			.Item(22).Switch = "-hmdir"
 			.Item(22).Index = 22
 			' BrowseDialogType 3 is set only on HomeDirectory, ProfilePath and ScriptPath.
-			.Item(22).BrowseDialogType = 3
+			.Item(22).BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
 			.Item(22).InputControlType = 1
 			.Item(22).PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 			.Item(22).QuoteIfSpace = True
@@ -226,7 +226,7 @@ Module DSMOD_User_Declarations
 			.Item(24).NameText = "ProfilePath"
 			.Item(24).Switch = "-profile"
 			.Item(24).Index = 24
-			.Item(24).BrowseDialogType = 3
+			.Item(24).BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
 			.Item(24).InputControlType = 1
 			.Item(24).PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 			.Item(24).QuoteIfSpace = True
@@ -236,7 +236,7 @@ Module DSMOD_User_Declarations
 			.Item(25).Switch = "-loscr"
 			.Item(25).Index = 25
 			.Item(25).InputControlType = 1
-			.Item(25).BrowseDialogType = 3
+			.Item(25).BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
 			.Item(25).PermanentBgColor = globalItemGroup_2_BackgroundColoR_
 			.Item(25).QuoteIfSpace = True
 			.Item(25).SyntaxID = 28

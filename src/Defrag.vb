@@ -19,7 +19,7 @@ Module Defrag
             With Volume
                 .Index = 0
                 .NameText = "Volume"
-                .BrowseDialogType = 3  'this brings up the browse volumes dialog
+                .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog  'this brings up the browse volumes dialog
                 .InputControlType = 1  ' this item has a textbox below it.
                 .QuoteIfSpace = True
                 .IsRequired = True

@@ -171,7 +171,7 @@ Module DHCP_Server_Server_Set_DatabasePath
             .InputControlType = 1, _
             .IsRequired = True, _
             .QuoteIfSpace = True, _
-            .BrowseDialogType = 3, _
+            .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog, _
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_, _
             .SyntaxID = 6 _
         }

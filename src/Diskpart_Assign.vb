@@ -41,7 +41,7 @@ Module Diskpart_Assign
                 .ConcatenateTextValueToPrevText = True
                 ' Browse type 3 opens the volume browser, as it does for the volume items
                 ' elsewhere.
-                .BrowseDialogType = 3
+                .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
                 .InputControlType = 1  ' this item has a textbox below it.
                 .QuoteIfSpace = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

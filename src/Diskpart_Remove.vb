@@ -38,7 +38,7 @@ Module Diskpart_Remove
         myTmpListviewItem.Switch = "mount="
         myTmpListviewItem.ExclusiveList = "letter=-all-"
         myTmpListviewItem.ConcatenateTextValueToPrevText = True
-        myTmpListviewItem.BrowseDialogType = 3
+        myTmpListviewItem.BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
         myTmpListviewItem.InputControlType = 1
         myTmpListviewItem.QuoteIfSpace = True
         myTmpListviewItem.PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_

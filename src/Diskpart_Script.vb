@@ -23,7 +23,7 @@ Module Diskpart_Script
         ' The switches here are separate words rather than 'name=' forms, so
         ' ConcatenateTextValueToPrevText stays unset.
         myTmpListviewItem.Switch = "/s"
-        myTmpListviewItem.BrowseDialogType = 1
+        myTmpListviewItem.BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
         myTmpListviewItem.InputControlType = 1
         myTmpListviewItem.QuoteIfSpace = True
         myTmpListviewItem.IsRequired = True
@@ -36,7 +36,7 @@ Module Diskpart_Script
         myTmpListviewItem.NameText = "OutputToFile"
         myTmpListviewItem.Switch = ">"
         myTmpListviewItem.InputControlType = 1
-        myTmpListviewItem.BrowseDialogType = 2
+        myTmpListviewItem.BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
         myTmpListviewItem.QuoteIfSpace = True
         myTmpListviewItem.PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
         myTmpListviewItem.SyntaxID = 5

@@ -22,7 +22,7 @@ Module Dynamic_Dump
                 ' goes after it.
                 .Switch = "> "
                 .InputControlType = 1 ' textbox
-                .BrowseDialogType = 2 ' save
+                .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog ' save
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

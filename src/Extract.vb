@@ -63,7 +63,7 @@ Module FSUtil_File_CreateNew
                 ' This name is for a file to be created. It uses dialog type 2, like NewFileName
                 ' in hardlink create, while the FileName entries of the other file subcommands use
                 ' 1.
-                .BrowseDialogType = 2
+                .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
                 .InputControlType = 1
                 ' Paths may contain spaces, so they are quoted. Plain values such as Length are
                 ' left unquoted.
@@ -137,7 +137,7 @@ Module FSUtil_File_FindBySID
                 .Index = 1
                 .NameText = "Directory"
                 ' Dialog type 3 is the same one the Volume/PathName entries use.
-                .BrowseDialogType = 3
+                .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
 
                 .InputControlType = 1
                 .QuoteIfSpace = True
@@ -209,7 +209,7 @@ Module FSUtil_File_QueryAllocRanges
             With .Item(2)
                 .Index = 2
                 .NameText = "FileName"
-                .BrowseDialogType = 1
+                .BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
 
 
                 .InputControlType = 1
@@ -249,7 +249,7 @@ Module FSUtil_File_SetShortName
             With .Item(0)
                 .Index = 0
                 .NameText = "FileName"
-                .BrowseDialogType = 1
+                .BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
 
                 .InputControlType = 1
                 .QuoteIfSpace = True
@@ -298,7 +298,7 @@ Module FSUtil_File_SetValidData
             With .Item(0)
                 .Index = 0
                 .NameText = "FileName"
-                .BrowseDialogType = 1
+                .BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
 
 
                 .InputControlType = 1
@@ -378,7 +378,7 @@ Module FSUtil_File_SetZeroData
             With .Item(2)
                 .Index = 2
                 .NameText = "FileName"
-                .BrowseDialogType = 1
+                .BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
 
 
                 .InputControlType = 1
@@ -472,7 +472,7 @@ Module FSUtil_FileSystemInfo_DriveType
                 ' The DriveType, NTFSInfo, Statistics and VolumeInfo tables are identical apart
                 ' from their names. A change to one leaves the other three unchanged.
                 .NameText = "Volume/PathName"
-                .BrowseDialogType = 3
+                .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
 
                 .InputControlType = 1
                 .QuoteIfSpace = True
@@ -510,7 +510,7 @@ Module FSUtil_FileSystemInfo_NTFSInfo
             With .Item(0)
                 .Index = 0
                 .NameText = "Volume/PathName"
-                .BrowseDialogType = 3
+                .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
 
                 .InputControlType = 1
                 .QuoteIfSpace = True
@@ -548,7 +548,7 @@ Module FSUtil_FileSystemInfo_Statistics
             With .Item(0)
                 .Index = 0
                 .NameText = "Volume/PathName"
-                .BrowseDialogType = 3
+                .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
 
                 .InputControlType = 1
                 .QuoteIfSpace = True
@@ -586,7 +586,7 @@ Module FSUtil_FileSystemInfo_VolumeInfo
             With .Item(0)
                 .Index = 0
                 .NameText = "Volume/PathName"
-                .BrowseDialogType = 3
+                .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
 
                 .InputControlType = 1
                 .QuoteIfSpace = True
@@ -675,7 +675,7 @@ Module FSUtil_HardLinkCreate
                 .NameText = "NewFileName"
                 ' Dialog type 2 is used for the name to be created, and 1 for the existing file
                 ' below.
-                .BrowseDialogType = 2
+                .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
 
 
                 .InputControlType = 1
@@ -689,7 +689,7 @@ Module FSUtil_HardLinkCreate
             With .Item(1)
                 .Index = 1
                 .NameText = "ExistingFileName"
-                .BrowseDialogType = 1
+                .BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
 
                 .InputControlType = 1
                 .QuoteIfSpace = True
@@ -728,7 +728,7 @@ Module FSUtil_ObjectID_Create
                 .NameText = "FileName"
                 ' ObjectID create has a single required file name followed by Help, so Count is 2
                 ' and Help takes SyntaxID 5.
-                .BrowseDialogType = 1
+                .BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
 
                 .InputControlType = 1
                 .QuoteIfSpace = True

@@ -23,7 +23,7 @@ Module FSUtilSparseSetRange
         ItemFileName.Index = 0
         ItemFileName.NameText = "FileName"
         ' Only the file name gets a browse dialog and quoting. The two numbers are typed in.
-        ItemFileName.BrowseDialogType = 1
+        ItemFileName.BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
         ItemFileName.InputControlType = 1
         ItemFileName.IsRequired = True
         ItemFileName.QuoteIfSpace = True

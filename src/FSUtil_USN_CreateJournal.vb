@@ -46,7 +46,7 @@ Module FSUtil_USN_CreateJournal
         ItemVolume_PathName.Index = 2
         ItemVolume_PathName.NameText = "Volume/PathName"
         ' Browse dialog type 3 is used for every volume or path item. File name items use 1.
-        ItemVolume_PathName.BrowseDialogType = 3
+        ItemVolume_PathName.BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
         ItemVolume_PathName.InputControlType = 1
         ItemVolume_PathName.IsRequired = True
         ' Only the path is quoted when it holds spaces. The sizes stay joined to their switches.

@@ -38,7 +38,7 @@ Module FSUtil_USN_DeleteJournal
         Dim ItemVolume_PathName As New Form1.MyListviewItemStruct
         ItemVolume_PathName.Index = 1
         ItemVolume_PathName.NameText = "Volume/PathName"
-        ItemVolume_PathName.BrowseDialogType = 3
+        ItemVolume_PathName.BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
         ItemVolume_PathName.InputControlType = 1
         ItemVolume_PathName.IsRequired = True
         ItemVolume_PathName.QuoteIfSpace = True

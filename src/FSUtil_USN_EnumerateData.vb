@@ -51,7 +51,7 @@ Module FSUtil_USN_EnumerateData
         Dim ItemVolume_PathName As New Form1.MyListviewItemStruct
         ItemVolume_PathName.Index = 3
         ItemVolume_PathName.NameText = "Volume/PathName"
-        ItemVolume_PathName.BrowseDialogType = 3
+        ItemVolume_PathName.BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
         ItemVolume_PathName.InputControlType = 1
         ItemVolume_PathName.IsRequired = True
         ' Only the path is quoted when it holds spaces.

@@ -19,7 +19,7 @@ Module FSUtil_USN_QueryJournal
         Dim ItemVolume_PathName As New Form1.MyListviewItemStruct
         ItemVolume_PathName.Index = 0
         ItemVolume_PathName.NameText = "Volume/PathName"
-        ItemVolume_PathName.BrowseDialogType = 3
+        ItemVolume_PathName.BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
         ItemVolume_PathName.InputControlType = 1
         ' The path is quoted when it holds spaces.
         ItemVolume_PathName.QuoteIfSpace = True

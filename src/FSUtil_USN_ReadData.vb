@@ -20,7 +20,7 @@ Module FSUtil_USN_ReadData
         ItemFileName.Index = 0
         ItemFileName.NameText = "FileName"
         ' Browse dialog type 1 is used for file name items. Volume or path items use 3.
-        ItemFileName.BrowseDialogType = 1
+        ItemFileName.BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
         ItemFileName.InputControlType = 1
         ItemFileName.QuoteIfSpace = True
         ItemFileName.IsRequired = True

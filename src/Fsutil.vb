@@ -30,7 +30,7 @@ Module FSUtil_ObjectID_Delete
             .NameText = "FileName"
             ' File-name inputs use browse type 1 throughout this file, and volume or path inputs
             ' use 3.
-            .BrowseDialogType = 1
+            .BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
             .InputControlType = 1
             ' QuoteIfSpace is set only on the file and volume path inputs in this file.
             .QuoteIfSpace = True
@@ -76,7 +76,7 @@ Module FSUtil_ObjectID_Query
         With oitems.Item(0)
             .Index = 0
             .NameText = "FileName"
-            .BrowseDialogType = 1
+            .BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
             .InputControlType = 1
             .QuoteIfSpace = True
             .IsRequired = True
@@ -158,7 +158,7 @@ Module FSUtil_ObjectID_Set
         With oitems.Item(4)
             .Index = 4
             .NameText = "FileName"
-            .BrowseDialogType = 1
+            .BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
             .InputControlType = 1
             .IsRequired = True
             .QuoteIfSpace = True
@@ -268,7 +268,7 @@ Module FSUtil_Quota_Disable
         With oitems.Item(0)
             .Index = 0
             .NameText = "Volume/PathName"
-            .BrowseDialogType = 3
+            .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
             .InputControlType = 1
             .QuoteIfSpace = True
             .IsRequired = True
@@ -307,7 +307,7 @@ Module FSUtil_Quota_Enforce
         With oitems.Item(0)
             .Index = 0
             .NameText = "Volume/PathName"
-            .BrowseDialogType = 3
+            .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
             .InputControlType = 1
             .QuoteIfSpace = True
             .IsRequired = True
@@ -350,7 +350,7 @@ Module FSUtil_Quota_Modify
         With oitems.Item(0)
             .Index = 0
             .NameText = "Volume/PathName"
-            .BrowseDialogType = 3
+            .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
             .InputControlType = 1
             .IsRequired = True
             .QuoteIfSpace = True
@@ -417,7 +417,7 @@ Module FSUtil_Quota_Query
         With oitems.Item(0)
             .Index = 0
             .NameText = "Volume/PathName"
-            .BrowseDialogType = 3
+            .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
             .InputControlType = 1
             .QuoteIfSpace = True
             .IsRequired = True
@@ -455,7 +455,7 @@ Module FSUtil_Quota_Track
         With oitems.Item(0)
             .Index = 0
             .NameText = "Volume/PathName"
-            .BrowseDialogType = 3
+            .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
             .InputControlType = 1
             .QuoteIfSpace = True
             .IsRequired = True
@@ -578,7 +578,7 @@ Module FSUtil_ReparsePoint_Delete
         With oitems.Item(0)
             .Index = 0
             .NameText = "FileName"
-            .BrowseDialogType = 1
+            .BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
             .InputControlType = 1
             .QuoteIfSpace = True
             .IsRequired = True
@@ -618,7 +618,7 @@ Module FSUtil_ReparsePoint_Query
         With oitems.Item(0)
             .Index = 0
             .NameText = "FileName"
-            .BrowseDialogType = 1
+            .BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
             .InputControlType = 1
             .QuoteIfSpace = True
             .IsRequired = True
@@ -701,7 +701,7 @@ Module FSUtil_Sparse_QueryFlag
         With oitems.Item(0)
             .Index = 0
             .NameText = "FileName"
-            .BrowseDialogType = 1
+            .BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
             .InputControlType = 1
             .QuoteIfSpace = True
             .IsRequired = True
@@ -740,7 +740,7 @@ Module FSUtil_Sparse_QueryRange
         With oitems.Item(0)
             .Index = 0
             .NameText = "FileName"
-            .BrowseDialogType = 1
+            .BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
             .InputControlType = 1
             .QuoteIfSpace = True
             .IsRequired = True
@@ -778,7 +778,7 @@ Module FSUtil_Sparse_SetFlag
         With oitems.Item(0)
             .Index = 0
             .NameText = "FileName"
-            .BrowseDialogType = 1
+            .BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
             .InputControlType = 1
             .QuoteIfSpace = True
             .IsRequired = True

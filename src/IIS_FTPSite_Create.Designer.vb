@@ -17,7 +17,7 @@ Module IIS_FTPSite_Create
 
         Item.Index = 3
         Item.NameText = "RootDirectory"
-        Item.BrowseDialogType = 3
+        Item.BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
         Item.InputControlType = 1
         Item.QuoteIfSpace = True
         Item.IsRequired = True

@@ -41,7 +41,7 @@ Module IIS_FTPSite_SetADProp
         Item = New Form1.MyListviewItemStruct
         Item.Index = 5
         Item.NameText = "PropertyValue"
-        Item.BrowseDialogType = 3
+        Item.BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
         Item.InputControlType = 1
         Item.QuoteIfSpace = True
         Item.IsRequired = True

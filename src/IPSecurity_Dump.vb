@@ -18,7 +18,7 @@ Module IPSecurity_Dump
                 .NameText = "OutputToFile"
                 .Switch = "> "
                 .InputControlType = 1 ' textbox
-                .BrowseDialogType = 2 ' save
+                .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog ' save
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

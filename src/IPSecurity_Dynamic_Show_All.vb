@@ -33,7 +33,7 @@ Module IPSecurity_Dynamic_Show_All
         ' path with spaces as one token.
         bItem.Switch = "> "
         bItem.InputControlType = 1
-        bItem.BrowseDialogType = 2
+        bItem.BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
         bItem.QuoteIfSpace = True
         bItem.ConcatenateTextValueToPrevText = True
         bItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

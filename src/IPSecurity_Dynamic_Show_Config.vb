@@ -18,7 +18,7 @@ Module IPSecurity_Dynamic_Show_Config
         aItem.NameText = "OutputToFile"
         aItem.Switch = "> "
         aItem.InputControlType = 1
-        aItem.BrowseDialogType = 2
+        aItem.BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
         aItem.QuoteIfSpace = True
         aItem.ConcatenateTextValueToPrevText = True
         aItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

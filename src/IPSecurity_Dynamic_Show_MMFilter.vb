@@ -117,7 +117,7 @@ Module IPSecurity_Dynamic_Show_MMFilter
         ' The space after ">" keeps the redirect apart from the path that follows.
         hItem.Switch = "> "
         hItem.InputControlType = 1
-        hItem.BrowseDialogType = 2
+        hItem.BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
         hItem.QuoteIfSpace = True
         hItem.ConcatenateTextValueToPrevText = True
         hItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

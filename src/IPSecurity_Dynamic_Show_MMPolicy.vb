@@ -37,7 +37,7 @@ Module IPSecurity_Dynamic_Show_MMPolicy
         ' The space after ">" keeps the redirect apart from the file path.
         bItem.Switch = "> "
         bItem.InputControlType = 1
-        bItem.BrowseDialogType = 2
+        bItem.BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
         bItem.QuoteIfSpace = True
         bItem.ConcatenateTextValueToPrevText = True
         bItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

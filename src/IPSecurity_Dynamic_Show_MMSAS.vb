@@ -85,7 +85,7 @@ Module IPSecurity_Dynamic_Show_MMSAS
         ' The space after ">" keeps the redirect apart from the file path.
         fItem.Switch = "> "
         fItem.InputControlType = 1
-        fItem.BrowseDialogType = 2
+        fItem.BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
         fItem.QuoteIfSpace = True
         fItem.ConcatenateTextValueToPrevText = True
         fItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

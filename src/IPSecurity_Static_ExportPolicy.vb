@@ -24,7 +24,7 @@ Module IPSecurity_Static_ExportPolicy
                 .IsRequired = True
                 ' The File item in ImportPolicy is the same except for BrowseDialogType, which is
                 ' 1 there.
-                .BrowseDialogType = 2
+                .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 ' SyntaxID starts at 7 here, as in every child list in these files.

@@ -24,7 +24,7 @@ Module IPSecurity_Static_ImportPolicy
                 .IsRequired = True
                 ' The export File item uses 2 here. Change the two together only if both dialogs
                 ' should change.
-                .BrowseDialogType = 1
+                .BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 7

@@ -63,7 +63,7 @@ Public Function InitializeNetshIPSecurityStaticShowAllData() As Form1.MyListview
     ' the file path, and QuoteIfSpace keeps a path with spaces as one argument.
     tmpListviewItem.Switch = "> "
     tmpListviewItem.InputControlType = 1 'textbox
-    tmpListviewItem.BrowseDialogType = 2
+    tmpListviewItem.BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
     tmpListviewItem.QuoteIfSpace = True
     tmpListviewItem.ConcatenateTextValueToPrevText = True
     tmpListviewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -137,7 +137,7 @@ Public Function InitializeNetshIPSecurityStaticShowFilterActionData() As Form1.M
     ' QuoteIfSpace keeps a path with spaces whole.
     tmpListviewItem.Switch = "> "
     tmpListviewItem.InputControlType = 1 'textbox
-    tmpListviewItem.BrowseDialogType = 2
+    tmpListviewItem.BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
     tmpListviewItem.QuoteIfSpace = True
     tmpListviewItem.ConcatenateTextValueToPrevText = True
     tmpListviewItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -43,7 +43,7 @@ Module IPSecurity_Static_Show_GPOAssignedPolicy
         sc_OutputToFile.NameText = "OutputToFile"
         sc_OutputToFile.Switch = "> "
         sc_OutputToFile.InputControlType = 1 'a textbox
-        sc_OutputToFile.BrowseDialogType = 2
+        sc_OutputToFile.BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
         sc_OutputToFile.QuoteIfSpace = True
         sc_OutputToFile.ConcatenateTextValueToPrevText = True
         sc_OutputToFile.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

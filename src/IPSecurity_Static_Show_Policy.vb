@@ -119,7 +119,7 @@ Module IPSecurity_Static_Show_Policy
         ' The space after ">" keeps the file path apart from the redirection sign.
         sc_OutputToFile.Switch = "> "
         sc_OutputToFile.InputControlType = 1 'a textbox
-        sc_OutputToFile.BrowseDialogType = 2
+        sc_OutputToFile.BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
         sc_OutputToFile.QuoteIfSpace = True
         sc_OutputToFile.ConcatenateTextValueToPrevText = True
         sc_OutputToFile.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

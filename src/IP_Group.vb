@@ -251,7 +251,7 @@ Module RemoteAccess_IP_Dump
             .Switch = "> "
             ' Not marked IsRequired, so dump can be built without a file.
             .InputControlType = Form1.InputControlTypeEnum.TextBox
-            .BrowseDialogType = 2
+            .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_

@@ -25,7 +25,7 @@ Module IPv6_6to4_Dump
             .Switch = "> "
             .InputControlType = 1
             ' Same browse dialog type as the reset file name, used for picking a file path.
-            .BrowseDialogType = 2
+            .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -18,7 +18,7 @@ Module IPv6_IPv6_Dump
                 ' entered is the file the dump goes to.
                 .Switch = "> "
                 .InputControlType = 1
-                .BrowseDialogType = 2
+                .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
                 .QuoteIfSpace = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 ' No IsRequired is set, so the redirection is optional. Help follows with SyntaxID

@@ -28,7 +28,7 @@ Module Interface_IP_Reset
             .ConcatenateTextValueToPrevText = True
             .IsRequired = True
             .QuoteIfSpace = True
-            .BrowseDialogType = 2
+            .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
             .SyntaxID = 6
         End With
 

@@ -170,7 +170,7 @@ Module Net_User
                 lHomeDir.NameText = "HomeDirectory"
                 lHomeDir.Switch = "/homedir:"
                 ' BrowseDialogType is set only here and on ProfilePath, the two path entries.
-                lHomeDir.BrowseDialogType = 3
+                lHomeDir.BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
                 lHomeDir.InputControlType = 1
                 lHomeDir.QuoteIfSpace = True
                 lHomeDir.ConcatenateTextValueToPrevText = True
@@ -209,7 +209,7 @@ Module Net_User
                 ' The switch itself has no colon. TextboxOnlySwitch supplies ":" so that a path
                 ' can follow, e.g. /profilepath:\\server\profiles, or the switch can stand alone.
                 lProfilePath.Switch = "/profilepath"
-                lProfilePath.BrowseDialogType = 3
+                lProfilePath.BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
                 lProfilePath.TextboxOnlySwitch = ":"
                 lProfilePath.InputControlType = 6
                 lProfilePath.QuoteIfSpace = True

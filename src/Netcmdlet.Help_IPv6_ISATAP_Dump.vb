@@ -22,7 +22,7 @@ Module IPv6_ISATAP_Dump
                 ' because the value is concatenated straight onto this switch.
                 .Switch = "> "
                 .InputControlType = 1
-                .BrowseDialogType = 2 ' This item if marked as a file path must have the save file dialog
+                .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog ' This item if marked as a file path must have the save file dialog
                 ' Quotes paths that contain spaces, so the redirect still sees a single file name.
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True

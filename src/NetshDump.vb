@@ -16,7 +16,7 @@ Module NetshDump
 			' either form.
 			.Item(0).Switch = ">"
 			.Item(0).InputControlType = 1
-			.Item(0).BrowseDialogType = 2
+			.Item(0).BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
 			.Item(0).QuoteIfSpace = True
 			.Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 

@@ -20,7 +20,7 @@ Module NetshHelperAdd
                 ' when the path contains a space.
                 .NameText = "DLLFileName"
                 .InputControlType = 1
-                .BrowseDialogType = 1
+                .BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
                 .QuoteIfSpace = True
                 'This field is required so this flag is set to true
                 .IsRequired = True

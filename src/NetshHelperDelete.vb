@@ -20,7 +20,7 @@ Module NetshHelperDelete
                 ' prefix text of its own.
                 .NameText = "DLLFileName"
                 .InputControlType = 1
-                .BrowseDialogType = 1
+                .BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
                 .QuoteIfSpace = True
                 'This field is required so this flag is set to true
                 .IsRequired = True

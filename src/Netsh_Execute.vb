@@ -17,7 +17,7 @@ Module Netsh_Execute
                 ' a save dialog as in the dump lists.
                 .NameText = "ScriptFile"
                 .InputControlType = 1 ' textbox
-                .BrowseDialogType = 1 ' open file
+                .BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog ' open file
                 .QuoteIfSpace = True
                 .IsRequired = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -114,7 +114,7 @@ Module RPC_Dump
             ' it.
             .Item(0).Switch = "> "
             .Item(0).InputControlType = Form1.InputControlTypeEnum.TextBox
-            .Item(0).BrowseDialogType = 2
+            .Item(0).BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
             .Item(0).QuoteIfSpace = True
             .Item(0).ConcatenateTextValueToPrevText = True
             .Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_

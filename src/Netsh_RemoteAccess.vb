@@ -181,7 +181,7 @@ Module RemoteAccess_IPX_Dump
                 ' file path containing a blank would otherwise be split in two.
                 .Switch = "> "
                 .InputControlType = 1
-                .BrowseDialogType = 2
+                .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -537,7 +537,7 @@ Module RemoteAccess_IPX_Show_Config
                 .NameText = "OutputToFile"
                 .Switch = "> "
                 .InputControlType = 1
-                .BrowseDialogType = 2
+                .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -16,7 +16,7 @@ Module Netsh_Set_File
 			' append and close. A fourth exclusive switch would need adding to all three lists.
 			.Item(0).ExclusiveList = "append-close-"
 			.Item(0).InputControlType = 1
-			.Item(0).BrowseDialogType = 1
+			.Item(0).BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
 			.Item(0).QuoteIfSpace = True
 			.Item(0).IsRequired = True
 			.Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_
@@ -29,7 +29,7 @@ Module Netsh_Set_File
 			.Item(1).Switch = "append"
 			.Item(1).ExclusiveList = "open-close-"
 			.Item(1).InputControlType = 1
-			.Item(1).BrowseDialogType = 1
+			.Item(1).BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
 			.Item(1).QuoteIfSpace = True
 			.Item(1).IsRequired = True
 			.Item(1).PermanentBgColor = globalItemGroup_1_BackgroundColoR_

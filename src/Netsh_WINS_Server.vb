@@ -27,7 +27,7 @@ Module WINS_Dump
             ' in this field.
             .Item(0).Switch = "> "
             .Item(0).InputControlType = InputControlTypeEnum.TextBox
-            .Item(0).BrowseDialogType = 2
+            .Item(0).BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
             .Item(0).QuoteIfSpace = True
             .Item(0).ConcatenateTextValueToPrevText = True
             .Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -23,7 +23,7 @@ Module Netsh_interface_ip_Dump
             ' Shell redirection; the trailing space keeps it apart from the file path.
             .Switch = "> "
             .InputControlType = 1 'ENABLED TEXTBOX
-            .BrowseDialogType = 2 'OPEN FILE DIALOG
+            .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog 'OPEN FILE DIALOG
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -16,7 +16,7 @@ Module NetworkBridge_Dump
 			.Item(0).InputControlType = 1
 			' BrowseDialogType 2 is used by every OutputToFile entry. The set file open and append
 			' entries use 1.
-			.Item(0).BrowseDialogType = 2
+			.Item(0).BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
 			.Item(0).QuoteIfSpace = True
 			.Item(0).ConcatenateTextValueToPrevText = True
 			.Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_

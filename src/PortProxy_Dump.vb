@@ -26,7 +26,7 @@ Module PortProxy_Dump
                 .NameText = "OutputToFile"
                 .Switch = "> "
                 .InputControlType = 1
-                .BrowseDialogType = 2
+                .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_

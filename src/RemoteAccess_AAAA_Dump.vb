@@ -24,7 +24,7 @@ Module RemoteAccess_AAAA_Dump
                 .Switch = "> "
                 .InputControlType = 1
                 ' Browse type 2 differs from the type 1 used by the DLL pickers.
-                .BrowseDialogType = 2
+                .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
                 .QuoteIfSpace = True
                 .ConcatenateTextValueToPrevText = True
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -28,7 +28,7 @@ Module RemoteAccess_AppleTalk_Dump
         .Switch = "> "
         .InputControlType = 1
         ' Unlike the other typed options in these lists, this one also sets a browse dialog type.
-        .BrowseDialogType = 2
+        .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
 
         .QuoteIfSpace = True
         .ConcatenateTextValueToPrevText = True

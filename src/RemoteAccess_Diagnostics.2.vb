@@ -52,7 +52,7 @@ Module RemoteAccess_Diagnostics_Show_Logs
             .Switch = "destination="
             .InputControlType = Form1.InputControlTypeEnum.TextBox
             ' Uses the same BrowseDialogType as the output file field of the dump list.
-            .BrowseDialogType = 2
+            .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
             .QuoteIfSpace = True
             .IsRequired = True
             .ConcatenateTextValueToPrevText = True

@@ -485,7 +485,7 @@ Module RepAdmin_Show_Changes_DirectoryPartition
             newListviewItemStruct.QuoteIfSpace = True
             newListviewItemStruct.ConcatenateTextValueToPrevText = True
             newListviewItemStruct.InputControlType = 1
-            newListviewItemStruct.BrowseDialogType = 2
+            newListviewItemStruct.BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
             newListviewItemStruct.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             newListviewItemStruct.SyntaxID = HighestCurrentSyntaxIDUsedIn_MyListviewItemsStruct
             .Item(CurrentlySelectedItem) = newListviewItemStruct
@@ -524,7 +524,7 @@ Module RepAdmin_Show_Changes_DirectoryPartition
             ' option. The file name is appended after it, quoted when it contains a space.
             newListviewItemStruct.Switch = ">"
             newListviewItemStruct.QuoteIfSpace = True
-            newListviewItemStruct.BrowseDialogType = 2
+            newListviewItemStruct.BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
             newListviewItemStruct.InputControlType = 1
             newListviewItemStruct.PermanentBgColor = globalItemGroup_2_BackgroundColoR_
             newListviewItemStruct.SyntaxID = HighestCurrentSyntaxIDUsedIn_MyListviewItemsStruct

@@ -29,7 +29,7 @@ Module Routing_IPX_Dump
         an_item.Switch = "> "
         an_item.InputControlType = InputControlTypeEnum.TEXTBOX
 
-        an_item.BrowseDialogType = 2
+        an_item.BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
         an_item.QuoteIfSpace = True
         an_item.ConcatenateTextValueToPrevText = True
         an_item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_

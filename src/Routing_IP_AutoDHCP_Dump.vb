@@ -30,7 +30,7 @@ Module Routing_IP_AutoDHCP_Dump
         item.Index = 0
         item.SyntaxID = 7
         item.QuoteIfSpace = True
-        item.BrowseDialogType = 2
+        item.BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
         item.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
 
         InitializeNetshRoutingIPAutoDHCPDumpData.Item(0) = item

@@ -28,7 +28,7 @@ Module Routing_IP_DHCPRelay_Dump
             ' ">" sends the dump output to the file named in this field.
             .Switch = ">"
             .InputControlType = 1 'Textbox
-            .BrowseDialogType = 2
+            .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
             ' Marked for quoting so a path with spaces stays one argument.
             .QuoteIfSpace = True
             ' Unlike the other fields, ConcatenateTextValueToPrevText is left at its default here.

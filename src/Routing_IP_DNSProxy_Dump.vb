@@ -23,7 +23,7 @@ Module Routing_IP_DNSProxy_Dump
         ' quoted.
         lvi.Switch = ">"
         lvi.InputControlType = 1
-        lvi.BrowseDialogType = 2
+        lvi.BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
         lvi.QuoteIfSpace = True
         lvi.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
         lvi.SyntaxID = 7

@@ -37,7 +37,7 @@ Module Routing_IP_OSPF_Dump
 
                 .InputControlType = InputControlTypeEnum.TextBox
 
-                .BrowseDialogType = 2
+                .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
 
                 ' No IsRequired is set, so a dump can be composed without an output file.
                 .QuoteIfSpace = True

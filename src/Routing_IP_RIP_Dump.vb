@@ -29,7 +29,7 @@ Module Routing_IP_RIP_Dump
         InitializeNetshRoutingIPRIPDumpData.Item(l_index).Switch = ">"
         InitializeNetshRoutingIPRIPDumpData.Item(l_index).InputControlType = 1
         ' Offers a browse dialog for choosing the file.
-        InitializeNetshRoutingIPRIPDumpData.Item(l_index).BrowseDialogType = 2
+        InitializeNetshRoutingIPRIPDumpData.Item(l_index).BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
         ' Paths with spaces need quoting.
         InitializeNetshRoutingIPRIPDumpData.Item(l_index).QuoteIfSpace = True
         InitializeNetshRoutingIPRIPDumpData.Item(l_index).PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_

@@ -109,7 +109,7 @@ Module Search
             .NameText = "OutputFile"
             .Switch = "/O:"
 
-            .BrowseDialogType = 2 'File Dialog
+            .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog 'File Dialog
 
             .ConcatenateTextValueToPrevText = True
             .InputControlType = 1

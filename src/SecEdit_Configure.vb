@@ -14,7 +14,7 @@ Module SecEdit_Configure
             .Switch = "/db"
             .InputControlType = 1
             .QuoteIfSpace = True
-            .BrowseDialogType = 1
+            .BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
             .IsRequired = True
             ' Fields that are not set keep their structure defaults, so IsRequired is False on
             ' every other entry; only the database file is required here.
@@ -26,7 +26,7 @@ Module SecEdit_Configure
             .Index = 1
             .NameText = "SecurityTemplateFileName"
             .Switch = "/cfg"
-            .BrowseDialogType = 1
+            .BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
             .InputControlType = 1
             .QuoteIfSpace = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
@@ -57,7 +57,7 @@ Module SecEdit_Configure
             .Index = 4
             .NameText = "LogFileName"
             .Switch = "/log"
-            .BrowseDialogType = 2
+            .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
             .InputControlType = 1
             .QuoteIfSpace = True
             .PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_

@@ -16,7 +16,7 @@ Module SecEdit_Export
             .Switch = "/db"
             .InputControlType = 1
             .QuoteIfSpace = True
-            .BrowseDialogType = 1
+            .BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 3
         End With
@@ -35,7 +35,7 @@ Module SecEdit_Export
             .Index = 2
             .NameText = "SecurityTemplateFileName"
             .Switch = "/cfg"
-            .BrowseDialogType = 1
+            .BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
             .InputControlType = 1
             .QuoteIfSpace = True
             ' /cfg is the only required option for export.
@@ -57,7 +57,7 @@ Module SecEdit_Export
             .Index = 4
             .NameText = "LogFileName"
             .Switch = "/log"
-            .BrowseDialogType = 2
+            .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
             .InputControlType = 1
             .QuoteIfSpace = True
             .PermanentBgColor = structures.globalItemGroup_2_BackgroundColoR_

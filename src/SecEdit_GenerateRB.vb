@@ -14,7 +14,7 @@ Module SecEdit_GenerateRB
             .Switch = "/db"
             .InputControlType = 1
             .QuoteIfSpace = True
-            .BrowseDialogType = 1
+            .BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
             .IsRequired = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 3
@@ -25,7 +25,7 @@ Module SecEdit_GenerateRB
             .Index = 1
             .NameText = "SecurityTemplateFileName"
             .Switch = "/cfg"
-            .BrowseDialogType = 1
+            .BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
             .InputControlType = 1
             .QuoteIfSpace = True
             .IsRequired = True
@@ -40,7 +40,7 @@ Module SecEdit_GenerateRB
             .Index = 2
             .NameText = "RollBackFileName"
             .Switch = "/rbk"
-            .BrowseDialogType = 1
+            .BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
             .IsRequired = True
             .InputControlType = 1
             .QuoteIfSpace = True
@@ -53,7 +53,7 @@ Module SecEdit_GenerateRB
             .Index = 3
             .NameText = "LogFileName"
             .Switch = "/log"
-            .BrowseDialogType = 2
+            .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
             .InputControlType = 1
             .QuoteIfSpace = True
             .PermanentBgColor = structures.globalItemGroup_3_BackgroundColoR_

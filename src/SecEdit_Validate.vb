@@ -14,7 +14,7 @@ Module SecEdit_Validate
             .NameText = "SecurityTemplateFileName"
             .InputControlType = 1
             .QuoteIfSpace = True
-            .BrowseDialogType = 1
+            .BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
             .IsRequired = True
             .PermanentBgColor = structures.globalItemGroup_1_BackgroundColoR_
             .SyntaxID = 3

@@ -19,7 +19,7 @@ Module Static_Dump
             ' netsh dump entry uses ">" without it.
             .Item(0).Switch = "> "
             .Item(0).InputControlType = 1
-            .Item(0).BrowseDialogType = 2
+            .Item(0).BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
             .Item(0).QuoteIfSpace = True
             .Item(0).ConcatenateTextValueToPrevText = True
             .Item(0).PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -110,7 +110,7 @@ Module SystemInfo
                     ' file. QuoteIfSpace wraps a path that contains spaces in quotes.
                     .Switch = ">"
                     .InputControlType = 1
-                    .BrowseDialogType = 2
+                    .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
                     .QuoteIfSpace = True
                     .PermanentBgColor = globalItemGroup_3_BackgroundColoR_
                     .SyntaxID = 7

@@ -31,7 +31,7 @@ Module WINS_Server_Dump
             .Switch = "> "
             ' OutputToFile is not marked required, so the command can be built without a file.
             .InputControlType = 1
-            .BrowseDialogType = 2
+            .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
             .QuoteIfSpace = True
             .ConcatenateTextValueToPrevText = True
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_

@@ -24,7 +24,7 @@ Module WINS_Server_Initiate_Backup
             .InputControlType = 1
             ' This directory entry is the only one in this group with BrowseDialogType 3. Export
             ' and Dump use 2, and Import uses 1.
-            .BrowseDialogType = 3
+            .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .ConcatenateTextValueToPrevText = True
             .QuoteIfSpace = True

@@ -31,7 +31,7 @@ Module WINS_Server_Initiate_Export
             .InputControlType = 1
             ' Export uses BrowseDialogType 2, the same value as the Dump output file, while Import
             ' uses 1.
-            .BrowseDialogType = 2
+            .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .ConcatenateTextValueToPrevText = True
             ' The file is required here, unlike the directory in the Backup list.

@@ -29,7 +29,7 @@ Module WINS_Server_Initiate_Import
             .InputControlType = 1
             ' Import uses BrowseDialogType 1 while Export and Dump use 2. Keep each value as it
             ' stands when copying between these lists.
-            .BrowseDialogType = 1
+            .BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
             .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
             .ConcatenateTextValueToPrevText = True
             ' The file is required, and QuoteIfSpace keeps a path with spaces together.

@@ -28,7 +28,7 @@ Module Wscript
                 ' This entry has no switch, so the script path itself is the value. It is the only
                 ' entry marked as required.
                 .NameText = "ScriptName.Extension"
-                .BrowseDialogType = 1
+                .BrowseDialogType = BrowseDialogTypeEnum.OpenFileDialog
                 .InputControlType = 1
                 .QuoteIfSpace = True
                 .IsRequired = True

@@ -163,7 +163,7 @@ Module DNSCMDZoneAdd
                 .InputControlType = 1
                 .QuoteIfSpace = True
                 ' Filename and OutputToFile in ZonePrint both use browse dialog kind 2.
-                .BrowseDialogType = 2
+                .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 13
             End With
@@ -558,7 +558,7 @@ Module DNSCMDZonePrint
                 .Switch = ">"
                 .InputControlType = 1
                 .QuoteIfSpace = True
-                .BrowseDialogType = 2
+                .BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
                 .PermanentBgColor = globalItemGroup_1_BackgroundColoR_
                 .SyntaxID = 7
             End With

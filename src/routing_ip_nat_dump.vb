@@ -21,7 +21,7 @@ Module Routing_IP_NAT_Dump
 			' QuoteIfSpace keeps a path with spaces intact.
 			.Switch = ">"
 			.InputControlType = 1
-			.BrowseDialogType = 2
+			.BrowseDialogType = BrowseDialogTypeEnum.SaveFileDialog
 			.QuoteIfSpace = True
 			.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
             .SyntaxID = 7
