@@ -12,13 +12,13 @@ Module NSLookup_Finger
         tmp.IsEndOfBranch = True
         tmp.CurrentlySelectedItem = -1
 
-        Dim ttmp As Form1.MyListviewItemStruct
-        ttmp.Index = 0
-        ttmp.NameText = "User"
-        ttmp.InputControlType = 1
-        ttmp.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
-        ttmp.SyntaxID = 3
-        tmp.Item(0) = ttmp
+        Dim userItem As Form1.MyListviewItemStruct
+        userItem.Index = 0
+        userItem.NameText = "User"
+        userItem.InputControlType = 1
+        userItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+        userItem.SyntaxID = 3
+        tmp.Item(0) = userItem
         Return tmp
     End Function
 End Module

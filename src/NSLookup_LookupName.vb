@@ -12,23 +12,23 @@ Module NSLookup_LookupName
         tmp.IsEndOfBranch = True
         tmp.CurrentlySelectedItem = -1
 
-        Dim ttmp As Form1.MyListviewItemStruct
-        ttmp.Index = 0
-        ttmp.NameText = "Host/DomainName"
-        ttmp.InputControlType = 1
-        ttmp.IsRequired = True
-        ttmp.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
-        ttmp.SyntaxID = 3
-        tmp.Item(0) = ttmp
+        Dim hostDomainNameItem As Form1.MyListviewItemStruct
+        hostDomainNameItem.Index = 0
+        hostDomainNameItem.NameText = "Host/DomainName"
+        hostDomainNameItem.InputControlType = 1
+        hostDomainNameItem.IsRequired = True
+        hostDomainNameItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+        hostDomainNameItem.SyntaxID = 3
+        tmp.Item(0) = hostDomainNameItem
 
         ' Server is optional here; IsRequired is left False.
-        Dim tttmp As Form1.MyListviewItemStruct
-        tttmp.Index = 1
-        tttmp.NameText = "Server"
-        tttmp.InputControlType = 1
-        tttmp.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
-        tttmp.SyntaxID = 4
-        tmp.Item(1) = tttmp
+        Dim serverItem As Form1.MyListviewItemStruct
+        serverItem.Index = 1
+        serverItem.NameText = "Server"
+        serverItem.InputControlType = 1
+        serverItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+        serverItem.SyntaxID = 4
+        tmp.Item(1) = serverItem
         Return tmp
     End Function
 End Module

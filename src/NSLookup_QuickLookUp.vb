@@ -10,24 +10,24 @@ Module NSLookup_QuickLookUp
         tmp.IsEndOfBranch = True
         tmp.CurrentlySelectedItem = -1
 
-        Dim ttmp As Form1.MyListviewItemStruct
-        ttmp.Index = 0
-        ttmp.NameText = "Host/DomainName"
-        ttmp.InputControlType = 1
-        ttmp.IsRequired = True
-        ttmp.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
-        ttmp.SyntaxID = 2
-        tmp.Item(0) = ttmp
+        Dim hostDomainNameItem As Form1.MyListviewItemStruct
+        hostDomainNameItem.Index = 0
+        hostDomainNameItem.NameText = "Host/DomainName"
+        hostDomainNameItem.InputControlType = 1
+        hostDomainNameItem.IsRequired = True
+        hostDomainNameItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+        hostDomainNameItem.SyntaxID = 2
+        tmp.Item(0) = hostDomainNameItem
 
         ' Server is optional because IsRequired stays False. Its SyntaxID 3 is one after the
         ' host's 2.
-        Dim tttmp As Form1.MyListviewItemStruct
-        tttmp.Index = 1
-        tttmp.NameText = "Server"
-        tttmp.InputControlType = 1
-        tttmp.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
-        tttmp.SyntaxID = 3
-        tmp.Item(1) = tttmp
+        Dim serverItem As Form1.MyListviewItemStruct
+        serverItem.Index = 1
+        serverItem.NameText = "Server"
+        serverItem.InputControlType = 1
+        serverItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+        serverItem.SyntaxID = 3
+        tmp.Item(1) = serverItem
 
         Return tmp
     End Function

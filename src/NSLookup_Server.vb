@@ -15,14 +15,14 @@ Module NSLookup_Server
         ' -1 lies outside the 0-based item range, so no entry starts selected.
         tmp.CurrentlySelectedItem = -1
 
-        Dim ttmp As Form1.MyListviewItemStruct
-        ttmp.Index = 0
-        ttmp.NameText = "Name"
-        ttmp.InputControlType = 1
-        ttmp.IsRequired = True
-        ttmp.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
-        ttmp.SyntaxID = 3
-        tmp.Item(0) = ttmp
+        Dim nameItem As Form1.MyListviewItemStruct
+        nameItem.Index = 0
+        nameItem.NameText = "Name"
+        nameItem.InputControlType = 1
+        nameItem.IsRequired = True
+        nameItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+        nameItem.SyntaxID = 3
+        tmp.Item(0) = nameItem
 
 
         Return tmp

@@ -12,17 +12,17 @@ Module NSLookup_Set_Class
         tmp.IsEndOfBranch = True
         tmp.CurrentlySelectedItem = -1
 
-        Dim ttmp As Form1.MyListviewItemStruct
-        ttmp.Index = 0
-        ttmp.NameText = "Setting"
-        ttmp.InputControlType = 1
-        ttmp.IsRequired = True
+        Dim settingItem As Form1.MyListviewItemStruct
+        settingItem.Index = 0
+        settingItem.NameText = "Setting"
+        settingItem.InputControlType = 1
+        settingItem.IsRequired = True
         ' Only this nslookup table sets ConcatenateTextValueToPrevText. The other entries here
         ' match the plain one-entry tables.
-        ttmp.ConcatenateTextValueToPrevText = True
-        ttmp.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
-        ttmp.SyntaxID = 4
-        tmp.Item(0) = ttmp
+        settingItem.ConcatenateTextValueToPrevText = True
+        settingItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+        settingItem.SyntaxID = 4
+        tmp.Item(0) = settingItem
         Return tmp
     End Function
 End Module

@@ -16,22 +16,22 @@ Module WINS
         tmp.ExtractDataOfSelectedItemOnly = True
         tmp.CurrentlySelectedItem = -1
         tmp.ParentName = "Netsh WINS"
-        Dim ttmp, tttmp As Form1.MyListviewItemStruct
+        Dim dumpItem, serverItem As Form1.MyListviewItemStruct
 
-        ttmp.NameText = "Dump"
-        ttmp.Switch = "dump"
-        ttmp.SyntaxID = 3
-        ttmp.Index = 0
-        ttmp.ExecuteOnDBLClick = True
-        ttmp.SubListviewItems = InitializeNetshWINSDumpData()
-        tmp.Item(0) = ttmp
+        dumpItem.NameText = "Dump"
+        dumpItem.Switch = "dump"
+        dumpItem.SyntaxID = 3
+        dumpItem.Index = 0
+        dumpItem.ExecuteOnDBLClick = True
+        dumpItem.SubListviewItems = InitializeNetshWINSDumpData()
+        tmp.Item(0) = dumpItem
 
-        tttmp.NameText = "Server"
-        tttmp.Switch = "server"
-        tttmp.SyntaxID = 3
-        tttmp.Index = 1
-        tttmp.SubListviewItems = InitializeNetshWINSServerData()
-        tmp.Item(1) = tttmp
+        serverItem.NameText = "Server"
+        serverItem.Switch = "server"
+        serverItem.SyntaxID = 3
+        serverItem.Index = 1
+        serverItem.SubListviewItems = InitializeNetshWINSServerData()
+        tmp.Item(1) = serverItem
 
         Return tmp
     End Function

@@ -16,67 +16,67 @@ Module WINS_Server
         tmp.CurrentlySelectedItem = -1
         tmp.ParentName = "Netsh WINS Server"
 
-        Dim ttmp, tttmp, ttttmp, tttttmp, ttttttmp, tttttttmp, ttttttttmp, tttttttttmp As Form1.MyListviewItemStruct
+        Dim addItem, checkItem, deleteItem, dumpItem, initiateItem, resetStatisticsItem, setItem, showItem As Form1.MyListviewItemStruct
 
-        ttmp.NameText = "Add"
-        ttmp.Switch = "add"
-        ttmp.SyntaxID = 4
-        ttmp.Index = 0
-        ttmp.SubListviewItems = InitializeNetshWINSServerAddData()
-        tmp.Item(0) = ttmp
+        addItem.NameText = "Add"
+        addItem.Switch = "add"
+        addItem.SyntaxID = 4
+        addItem.Index = 0
+        addItem.SubListviewItems = InitializeNetshWINSServerAddData()
+        tmp.Item(0) = addItem
 
-        tttmp.NameText = "Check"
-        tttmp.Switch = "check"
-        tttmp.SyntaxID = 4
-        tttmp.Index = 1
-        tttmp.SubListviewItems = InitializeNetshWINSServerCheckData()
-        tmp.Item(1) = tttmp
+        checkItem.NameText = "Check"
+        checkItem.Switch = "check"
+        checkItem.SyntaxID = 4
+        checkItem.Index = 1
+        checkItem.SubListviewItems = InitializeNetshWINSServerCheckData()
+        tmp.Item(1) = checkItem
 
-        ttttmp.NameText = "Delete"
-        ttttmp.Switch = "delete"
-        ttttmp.SyntaxID = 4
-        ttttmp.Index = 2
-        ttttmp.SubListviewItems = InitializeNetshWINSServerDeleteData()
-        tmp.Item(2) = ttttmp
+        deleteItem.NameText = "Delete"
+        deleteItem.Switch = "delete"
+        deleteItem.SyntaxID = 4
+        deleteItem.Index = 2
+        deleteItem.SubListviewItems = InitializeNetshWINSServerDeleteData()
+        tmp.Item(2) = deleteItem
 
-        tttttmp.NameText = "Dump"
-        tttttmp.Switch = "dump"
-        tttttmp.SyntaxID = 4
-        tttttmp.Index = 3
-        tttttmp.ExecuteOnDBLClick = True
-        tttttmp.IsLeaf = True
-        tttttmp.SubListviewItems = InitializeNetshWINSServerDumpData()
-        tmp.Item(3) = tttttmp
+        dumpItem.NameText = "Dump"
+        dumpItem.Switch = "dump"
+        dumpItem.SyntaxID = 4
+        dumpItem.Index = 3
+        dumpItem.ExecuteOnDBLClick = True
+        dumpItem.IsLeaf = True
+        dumpItem.SubListviewItems = InitializeNetshWINSServerDumpData()
+        tmp.Item(3) = dumpItem
 
-        ttttttmp.NameText = "Initiate"
-        ttttttmp.Switch = "init"
-        ttttttmp.SyntaxID = 4
-        ttttttmp.Index = 4
-        ttttttmp.SubListviewItems = InitializeNetshWINSServerInitiateData()
-        tmp.Item(4) = ttttttmp
+        initiateItem.NameText = "Initiate"
+        initiateItem.Switch = "init"
+        initiateItem.SyntaxID = 4
+        initiateItem.Index = 4
+        initiateItem.SubListviewItems = InitializeNetshWINSServerInitiateData()
+        tmp.Item(4) = initiateItem
 
-        tttttttmp.NameText = "ResetStatistics"
+        resetStatisticsItem.NameText = "ResetStatistics"
         ' The Switch "reset statistics" is two words; the space is part of the keyword text.
-        tttttttmp.Switch = "reset statistics"
-        tttttttmp.SyntaxID = 4
-        tttttttmp.Index = 5
-        tttttttmp.ExecuteOnDBLClick = True
-        tttttttmp.IsLeaf = True
-        tmp.Item(5) = tttttttmp
+        resetStatisticsItem.Switch = "reset statistics"
+        resetStatisticsItem.SyntaxID = 4
+        resetStatisticsItem.Index = 5
+        resetStatisticsItem.ExecuteOnDBLClick = True
+        resetStatisticsItem.IsLeaf = True
+        tmp.Item(5) = resetStatisticsItem
 
-        ttttttttmp.NameText = "Set"
-        ttttttttmp.Switch = "set"
-        ttttttttmp.SyntaxID = 4
-        ttttttttmp.Index = 6
-        ttttttttmp.SubListviewItems = InitializeNetshWINSServerSetData()
-        tmp.Item(6) = ttttttttmp
+        setItem.NameText = "Set"
+        setItem.Switch = "set"
+        setItem.SyntaxID = 4
+        setItem.Index = 6
+        setItem.SubListviewItems = InitializeNetshWINSServerSetData()
+        tmp.Item(6) = setItem
 
-        tttttttttmp.NameText = "Show"
-        tttttttttmp.Switch = "show"
-        tttttttttmp.SyntaxID = 4
-        tttttttttmp.Index = 7
-        tttttttttmp.SubListviewItems = InitializeNetshWINSServerShowData()
-        tmp.Item(7) = tttttttttmp
+        showItem.NameText = "Show"
+        showItem.Switch = "show"
+        showItem.SyntaxID = 4
+        showItem.Index = 7
+        showItem.SubListviewItems = InitializeNetshWINSServerShowData()
+        tmp.Item(7) = showItem
 
         Return tmp
     End Function

@@ -18,22 +18,22 @@ Module WINS_ServerServer
         tmp.CurrentlySelectedItem = -1
         tmp.ParentName = "Netsh WINS Server"
 
-        Dim ttmp, tttmp As Form1.MyListviewItemStruct
-        ttmp.Index = 0
-        ttmp.NameText = "ServerName/IPAddr"
-        ttmp.InputControlType = 1
-        ttmp.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
-        ttmp.SyntaxID = 4
-        tmp.Item(0) = ttmp
+        Dim serverNameIPAddrItem, helpItem As Form1.MyListviewItemStruct
+        serverNameIPAddrItem.Index = 0
+        serverNameIPAddrItem.NameText = "ServerName/IPAddr"
+        serverNameIPAddrItem.InputControlType = 1
+        serverNameIPAddrItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+        serverNameIPAddrItem.SyntaxID = 4
+        tmp.Item(0) = serverNameIPAddrItem
 
-        tttmp.Index = 1
-        tttmp.NameText = "Help"
-        tttmp.Switch = "/?"
-        tttmp.ExecuteOnDBLClick = True
-        tttmp.PermanentBgColor = globalHelpItemBackgroundColor_
-        tttmp.IsHelpItem = True
-        tttmp.SyntaxID = 5
-        tmp.Item(1) = tttmp
+        helpItem.Index = 1
+        helpItem.NameText = "Help"
+        helpItem.Switch = "/?"
+        helpItem.ExecuteOnDBLClick = True
+        helpItem.PermanentBgColor = globalHelpItemBackgroundColor_
+        helpItem.IsHelpItem = True
+        helpItem.SyntaxID = 5
+        tmp.Item(1) = helpItem
 
         Return tmp
     End Function

@@ -15,121 +15,121 @@ Module WINS_Server_Show
         tmp.ExtractDataOfSelectedItemOnly = True
         tmp.CurrentlySelectedItem = -1
         tmp.ParentName = "Netsh WINS Server Show"
-        Dim ttmp, tttmp, ttttmp, tttttmp, ttttttmp, tttttttmp, ttttttttmp, tttttttttmp, ttttttttttmp As Form1.MyListviewItemStruct
-        Dim tttttttttttmp, ttttttttttttmp, tttttttttttttmp, ttttttttttttttmp, tttttttttttttttmp As Form1.MyListviewItemStruct
+        Dim browserItem, databaseItem, informationItem, nameItem, partnerItem, partnerPropsItem, pullPartnerCfgItem, pushPartnerCfgItem, recByVersionItem As Form1.MyListviewItemStruct
+        Dim recordCountItem, serverItem, serverStatsItem, versionItem, versionMapItem As Form1.MyListviewItemStruct
 
         ' Every entry shares SyntaxID 5, one above the 4 of the server menu and the 3 of the WINS
         ' menu. Index must equal the slot.
-        ttmp.NameText = "Browser"
-        ttmp.Switch = "browser"
-        ttmp.SyntaxID = 5
-        ttmp.Index = 0
-        ttmp.ExecuteOnDBLClick = True
-        ttmp.IsLeaf = True
-        tmp.Item(0) = ttmp
+        browserItem.NameText = "Browser"
+        browserItem.Switch = "browser"
+        browserItem.SyntaxID = 5
+        browserItem.Index = 0
+        browserItem.ExecuteOnDBLClick = True
+        browserItem.IsLeaf = True
+        tmp.Item(0) = browserItem
 
         ' Sub-lists are built eagerly: each initializer runs when this table is built, not when
         ' the entry is opened.
-        tttmp.NameText = "Database"
-        tttmp.Switch = "database"
-        tttmp.SyntaxID = 5
-        tttmp.Index = 1
-        tttmp.SubListviewItems = InitializeNetshWINSServerShowDatabaseData()
-        tmp.Item(1) = tttmp
+        databaseItem.NameText = "Database"
+        databaseItem.Switch = "database"
+        databaseItem.SyntaxID = 5
+        databaseItem.Index = 1
+        databaseItem.SubListviewItems = InitializeNetshWINSServerShowDatabaseData()
+        tmp.Item(1) = databaseItem
 
-        ttttmp.NameText = "Information"
-        ttttmp.Switch = "info"
-        ttttmp.SyntaxID = 5
-        ttttmp.Index = 2
-        ttttmp.ExecuteOnDBLClick = True
-        ttttmp.IsLeaf = True
-        tmp.Item(2) = ttttmp
+        informationItem.NameText = "Information"
+        informationItem.Switch = "info"
+        informationItem.SyntaxID = 5
+        informationItem.Index = 2
+        informationItem.ExecuteOnDBLClick = True
+        informationItem.IsLeaf = True
+        tmp.Item(2) = informationItem
 
-        tttttmp.NameText = "Name"
-        tttttmp.Switch = "name"
-        tttttmp.SyntaxID = 5
-        tttttmp.Index = 3
-        tttttmp.SubListviewItems = InitializeNetshWINSServerShowNameData()
-        tmp.Item(3) = tttttmp
+        nameItem.NameText = "Name"
+        nameItem.Switch = "name"
+        nameItem.SyntaxID = 5
+        nameItem.Index = 3
+        nameItem.SubListviewItems = InitializeNetshWINSServerShowNameData()
+        tmp.Item(3) = nameItem
 
-        ttttttmp.NameText = "Partner"
-        ttttttmp.Switch = "partner"
-        ttttttmp.SyntaxID = 5
-        ttttttmp.Index = 4
-        ttttttmp.ExecuteOnDBLClick = True
-        ttttttmp.IsLeaf = True
-        ttttttmp.SubListviewItems = InitializeNetshWINSServerShowPartnerData()
-        tmp.Item(4) = ttttttmp
+        partnerItem.NameText = "Partner"
+        partnerItem.Switch = "partner"
+        partnerItem.SyntaxID = 5
+        partnerItem.Index = 4
+        partnerItem.ExecuteOnDBLClick = True
+        partnerItem.IsLeaf = True
+        partnerItem.SubListviewItems = InitializeNetshWINSServerShowPartnerData()
+        tmp.Item(4) = partnerItem
 
         ' The Switch holds the netsh keyword and can differ from the label, for example
         ' PartnerProps gives partnerproperties.
-        tttttttmp.NameText = "PartnerProps"
-        tttttttmp.Switch = "partnerproperties"
-        tttttttmp.SyntaxID = 5
-        tttttttmp.Index = 5
-        tttttttmp.ExecuteOnDBLClick = True
-        tttttttmp.IsLeaf = True
-        tmp.Item(5) = tttttttmp
+        partnerPropsItem.NameText = "PartnerProps"
+        partnerPropsItem.Switch = "partnerproperties"
+        partnerPropsItem.SyntaxID = 5
+        partnerPropsItem.Index = 5
+        partnerPropsItem.ExecuteOnDBLClick = True
+        partnerPropsItem.IsLeaf = True
+        tmp.Item(5) = partnerPropsItem
 
-        ttttttttmp.NameText = "PullPartnerCfg"
-        ttttttttmp.Switch = "pullpartnerconfig"
-        ttttttttmp.SyntaxID = 5
-        ttttttttmp.Index = 6
-        ttttttttmp.SubListviewItems = InitializeNetshWINSServerShowPullPartnerConfigData()
-        tmp.Item(6) = ttttttttmp
+        pullPartnerCfgItem.NameText = "PullPartnerCfg"
+        pullPartnerCfgItem.Switch = "pullpartnerconfig"
+        pullPartnerCfgItem.SyntaxID = 5
+        pullPartnerCfgItem.Index = 6
+        pullPartnerCfgItem.SubListviewItems = InitializeNetshWINSServerShowPullPartnerConfigData()
+        tmp.Item(6) = pullPartnerCfgItem
 
-        tttttttttmp.NameText = "PushPartnerCfg"
-        tttttttttmp.Switch = "pushpartnerconfig"
-        tttttttttmp.SyntaxID = 5
-        tttttttttmp.Index = 7
-        tttttttttmp.SubListviewItems = InitializeNetshWINSServerShowPushPartnerConfigData()
-        tmp.Item(7) = tttttttttmp
+        pushPartnerCfgItem.NameText = "PushPartnerCfg"
+        pushPartnerCfgItem.Switch = "pushpartnerconfig"
+        pushPartnerCfgItem.SyntaxID = 5
+        pushPartnerCfgItem.Index = 7
+        pushPartnerCfgItem.SubListviewItems = InitializeNetshWINSServerShowPushPartnerConfigData()
+        tmp.Item(7) = pushPartnerCfgItem
 
-        ttttttttttmp.NameText = "RecByVersion"
-        ttttttttttmp.Switch = "recbyversion"
-        ttttttttttmp.SyntaxID = 5
-        ttttttttttmp.Index = 8
-        ttttttttttmp.SubListviewItems = InitializeNetshWINSServerShowRecByVersionData()
-        tmp.Item(8) = ttttttttttmp
+        recByVersionItem.NameText = "RecByVersion"
+        recByVersionItem.Switch = "recbyversion"
+        recByVersionItem.SyntaxID = 5
+        recByVersionItem.Index = 8
+        recByVersionItem.SubListviewItems = InitializeNetshWINSServerShowRecByVersionData()
+        tmp.Item(8) = recByVersionItem
 
-        tttttttttttmp.NameText = "RecordCount"
-        tttttttttttmp.Switch = "reccount"
-        tttttttttttmp.SyntaxID = 5
-        tttttttttttmp.Index = 9
-        tttttttttttmp.SubListviewItems = InitializeNetshWINSServerShowRecordCountData()
-        tmp.Item(9) = tttttttttttmp
+        recordCountItem.NameText = "RecordCount"
+        recordCountItem.Switch = "reccount"
+        recordCountItem.SyntaxID = 5
+        recordCountItem.Index = 9
+        recordCountItem.SubListviewItems = InitializeNetshWINSServerShowRecordCountData()
+        tmp.Item(9) = recordCountItem
 
-        ttttttttttttmp.NameText = "Server"
-        ttttttttttttmp.Switch = "server"
-        ttttttttttttmp.SyntaxID = 5
-        ttttttttttttmp.Index = 10
-        ttttttttttttmp.ExecuteOnDBLClick = True
-        ttttttttttttmp.IsLeaf = True
-        tmp.Item(10) = ttttttttttttmp
+        serverItem.NameText = "Server"
+        serverItem.Switch = "server"
+        serverItem.SyntaxID = 5
+        serverItem.Index = 10
+        serverItem.ExecuteOnDBLClick = True
+        serverItem.IsLeaf = True
+        tmp.Item(10) = serverItem
 
-        tttttttttttttmp.NameText = "ServerStats"
-        tttttttttttttmp.Switch = "statistics"
-        tttttttttttttmp.SyntaxID = 5
-        tttttttttttttmp.Index = 11
-        tttttttttttttmp.ExecuteOnDBLClick = True
-        tttttttttttttmp.IsLeaf = True
-        tmp.Item(11) = tttttttttttttmp
+        serverStatsItem.NameText = "ServerStats"
+        serverStatsItem.Switch = "statistics"
+        serverStatsItem.SyntaxID = 5
+        serverStatsItem.Index = 11
+        serverStatsItem.ExecuteOnDBLClick = True
+        serverStatsItem.IsLeaf = True
+        tmp.Item(11) = serverStatsItem
 
-        ttttttttttttttmp.NameText = "Version"
-        ttttttttttttttmp.Switch = "version"
-        ttttttttttttttmp.SyntaxID = 5
-        ttttttttttttttmp.Index = 12
-        ttttttttttttttmp.ExecuteOnDBLClick = True
-        ttttttttttttttmp.IsLeaf = True
-        tmp.Item(12) = ttttttttttttttmp
+        versionItem.NameText = "Version"
+        versionItem.Switch = "version"
+        versionItem.SyntaxID = 5
+        versionItem.Index = 12
+        versionItem.ExecuteOnDBLClick = True
+        versionItem.IsLeaf = True
+        tmp.Item(12) = versionItem
 
-        tttttttttttttttmp.NameText = "VersionMap"
-        tttttttttttttttmp.Switch = "versionmap"
-        tttttttttttttttmp.SyntaxID = 5
-        tttttttttttttttmp.Index = 13
-        tttttttttttttttmp.ExecuteOnDBLClick = True
-        tttttttttttttttmp.IsLeaf = True
-        tmp.Item(13) = tttttttttttttttmp
+        versionMapItem.NameText = "VersionMap"
+        versionMapItem.Switch = "versionmap"
+        versionMapItem.SyntaxID = 5
+        versionMapItem.Index = 13
+        versionMapItem.ExecuteOnDBLClick = True
+        versionMapItem.IsLeaf = True
+        tmp.Item(13) = versionMapItem
 
         Return tmp
     End Function

@@ -18,134 +18,134 @@ Module NetStatistics
 
 
         ' InputControlType 2 entries carry only a fixed Switch and no combo values.
-        Dim ttmp As Form1.MyListviewItemStruct
-        ttmp.Index = 0
-        ttmp.NameText = "ShowAll"
-        ttmp.Switch = "-a"
-        ttmp.InputControlType = 2
-        ttmp.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
-        ttmp.SyntaxID = 2
-        tmp.Item(0) = ttmp
+        Dim showAllItem As Form1.MyListviewItemStruct
+        showAllItem.Index = 0
+        showAllItem.NameText = "ShowAll"
+        showAllItem.Switch = "-a"
+        showAllItem.InputControlType = 2
+        showAllItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+        showAllItem.SyntaxID = 2
+        tmp.Item(0) = showAllItem
 
-        Dim tttmp As Form1.MyListviewItemStruct
-        tttmp.Index = 1
-        tttmp.NameText = "ShowExecutables"
-        tttmp.Switch = "-b"
-        tttmp.InputControlType = 2
-        tttmp.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
-        tttmp.SyntaxID = 3
-        tmp.Item(1) = tttmp
+        Dim showExecutablesItem As Form1.MyListviewItemStruct
+        showExecutablesItem.Index = 1
+        showExecutablesItem.NameText = "ShowExecutables"
+        showExecutablesItem.Switch = "-b"
+        showExecutablesItem.InputControlType = 2
+        showExecutablesItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+        showExecutablesItem.SyntaxID = 3
+        tmp.Item(1) = showExecutablesItem
 
-        Dim ttttmp As Form1.MyListviewItemStruct
-        ttttmp.Index = 2
-        ttttmp.NameText = "ShowEthernetStats"
-        ttttmp.Switch = "-e"
-        ttttmp.InputControlType = 2
-        ttttmp.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
-        ttttmp.SyntaxID = 4
-        tmp.Item(2) = ttttmp
+        Dim showEthernetStatsItem As Form1.MyListviewItemStruct
+        showEthernetStatsItem.Index = 2
+        showEthernetStatsItem.NameText = "ShowEthernetStats"
+        showEthernetStatsItem.Switch = "-e"
+        showEthernetStatsItem.InputControlType = 2
+        showEthernetStatsItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+        showEthernetStatsItem.SyntaxID = 4
+        tmp.Item(2) = showEthernetStatsItem
 
-        Dim tttttmp As Form1.MyListviewItemStruct
-        tttttmp.Index = 3
-        tttttmp.NameText = "ShowAddresses&Ports"
-        tttttmp.Switch = "-n"
-        tttttmp.InputControlType = 2
-        tttttmp.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
-        tttttmp.SyntaxID = 5
-        tmp.Item(3) = tttttmp
+        Dim showAddressesItem As Form1.MyListviewItemStruct
+        showAddressesItem.Index = 3
+        showAddressesItem.NameText = "ShowAddresses&Ports"
+        showAddressesItem.Switch = "-n"
+        showAddressesItem.InputControlType = 2
+        showAddressesItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+        showAddressesItem.SyntaxID = 5
+        tmp.Item(3) = showAddressesItem
 
-        ' Reuses tttttmp from the -n entry. Every field set there is set again here; a field added
-        ' to one but not the other would carry over.
-        tttttmp.Index = 4
-        tttttmp.NameText = "ShowOwningProcessID"
-        tttttmp.Switch = "-o"
-        tttttmp.InputControlType = 2
-        tttttmp.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
-        tttttmp.SyntaxID = 6
-        tmp.Item(4) = tttttmp
+        ' Reuses showAddressesItem from the -n entry. Every field set there is set again here; a
+        ' field added to one but not the other would carry over.
+        showAddressesItem.Index = 4
+        showAddressesItem.NameText = "ShowOwningProcessID"
+        showAddressesItem.Switch = "-o"
+        showAddressesItem.InputControlType = 2
+        showAddressesItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+        showAddressesItem.SyntaxID = 6
+        tmp.Item(4) = showAddressesItem
 
-        Dim ttttttmp As Form1.MyListviewItemStruct
-        ttttttmp.Index = 5
-        ttttttmp.NameText = "ShowProtocolConnections"
-        ttttttmp.Switch = "-p"
-        ttttttmp.InputControlType = 5
+        Dim showProtocolConnectionsItem As Form1.MyListviewItemStruct
+        showProtocolConnectionsItem.Index = 5
+        showProtocolConnectionsItem.NameText = "ShowProtocolConnections"
+        showProtocolConnectionsItem.Switch = "-p"
+        showProtocolConnectionsItem.InputControlType = 5
         ' ReDim comes before Count here. The order does not matter, but Count 8 must match Item(0
         ' To 7).
-        ReDim ttttttmp.ComboBoxItems.Item(0 To 7)
-        ttttttmp.ComboBoxItems.Count = 8
+        ReDim showProtocolConnectionsItem.ComboBoxItems.Item(0 To 7)
+        showProtocolConnectionsItem.ComboBoxItems.Count = 8
         ' NameText is the display label, and Switch holds the lowercase protocol name given after
         ' -p.
-        ttttttmp.ComboBoxItems.Item(0).NameText = "ICMP"
-        ttttttmp.ComboBoxItems.Item(0).Switch = "icmp"
-        ttttttmp.ComboBoxItems.Item(1).NameText = "ICMPv6"
-        ttttttmp.ComboBoxItems.Item(1).Switch = "icmpv6"
-        ttttttmp.ComboBoxItems.Item(2).NameText = "IP"
-        ttttttmp.ComboBoxItems.Item(2).Switch = "ip"
-        ttttttmp.ComboBoxItems.Item(3).NameText = "IPv6"
-        ttttttmp.ComboBoxItems.Item(3).Switch = "ipv6"
-        ttttttmp.ComboBoxItems.Item(4).NameText = "TCP"
-        ttttttmp.ComboBoxItems.Item(4).Switch = "tcp"
-        ttttttmp.ComboBoxItems.Item(5).NameText = "TCPv6"
-        ttttttmp.ComboBoxItems.Item(5).Switch = "tcpv6"
-        ttttttmp.ComboBoxItems.Item(6).NameText = "UDP"
-        ttttttmp.ComboBoxItems.Item(6).Switch = "udp"
-        ttttttmp.ComboBoxItems.Item(7).NameText = "UDPv6"
-        ttttttmp.ComboBoxItems.Item(7).Switch = "udpv6"
-        ttttttmp.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
-        ttttttmp.SyntaxID = 7
-        tmp.Item(5) = ttttttmp
+        showProtocolConnectionsItem.ComboBoxItems.Item(0).NameText = "ICMP"
+        showProtocolConnectionsItem.ComboBoxItems.Item(0).Switch = "icmp"
+        showProtocolConnectionsItem.ComboBoxItems.Item(1).NameText = "ICMPv6"
+        showProtocolConnectionsItem.ComboBoxItems.Item(1).Switch = "icmpv6"
+        showProtocolConnectionsItem.ComboBoxItems.Item(2).NameText = "IP"
+        showProtocolConnectionsItem.ComboBoxItems.Item(2).Switch = "ip"
+        showProtocolConnectionsItem.ComboBoxItems.Item(3).NameText = "IPv6"
+        showProtocolConnectionsItem.ComboBoxItems.Item(3).Switch = "ipv6"
+        showProtocolConnectionsItem.ComboBoxItems.Item(4).NameText = "TCP"
+        showProtocolConnectionsItem.ComboBoxItems.Item(4).Switch = "tcp"
+        showProtocolConnectionsItem.ComboBoxItems.Item(5).NameText = "TCPv6"
+        showProtocolConnectionsItem.ComboBoxItems.Item(5).Switch = "tcpv6"
+        showProtocolConnectionsItem.ComboBoxItems.Item(6).NameText = "UDP"
+        showProtocolConnectionsItem.ComboBoxItems.Item(6).Switch = "udp"
+        showProtocolConnectionsItem.ComboBoxItems.Item(7).NameText = "UDPv6"
+        showProtocolConnectionsItem.ComboBoxItems.Item(7).Switch = "udpv6"
+        showProtocolConnectionsItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+        showProtocolConnectionsItem.SyntaxID = 7
+        tmp.Item(5) = showProtocolConnectionsItem
 
-        Dim tttttttmp As Form1.MyListviewItemStruct
-        tttttttmp.Index = 6
-        tttttttmp.NameText = "ShowRoutingTable"
-        tttttttmp.Switch = "-r"
-        tttttttmp.InputControlType = 2
-        tttttttmp.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
-        tttttttmp.SyntaxID = 8
-        tmp.Item(6) = tttttttmp
+        Dim showRoutingTableItem As Form1.MyListviewItemStruct
+        showRoutingTableItem.Index = 6
+        showRoutingTableItem.NameText = "ShowRoutingTable"
+        showRoutingTableItem.Switch = "-r"
+        showRoutingTableItem.InputControlType = 2
+        showRoutingTableItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+        showRoutingTableItem.SyntaxID = 8
+        tmp.Item(6) = showRoutingTableItem
 
-        Dim ttttttttmp As Form1.MyListviewItemStruct
-        ttttttttmp.Index = 7
-        ttttttttmp.NameText = "ShowPerProtocolStats"
-        ttttttttmp.Switch = "-s"
-        ttttttttmp.InputControlType = 2
-        ttttttttmp.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
-        ttttttttmp.SyntaxID = 9
-        tmp.Item(7) = ttttttttmp
+        Dim showPerProtocolStatsItem As Form1.MyListviewItemStruct
+        showPerProtocolStatsItem.Index = 7
+        showPerProtocolStatsItem.NameText = "ShowPerProtocolStats"
+        showPerProtocolStatsItem.Switch = "-s"
+        showPerProtocolStatsItem.InputControlType = 2
+        showPerProtocolStatsItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+        showPerProtocolStatsItem.SyntaxID = 9
+        tmp.Item(7) = showPerProtocolStatsItem
 
 
-        Dim tttttttttmp As Form1.MyListviewItemStruct
-        tttttttttmp.Index = 8
-        tttttttttmp.NameText = "ShowComponents"
-        tttttttttmp.Switch = "-v"
-        tttttttttmp.InputControlType = 2
-        tttttttttmp.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
-        tttttttttmp.SyntaxID = 10
-        tmp.Item(8) = tttttttttmp
+        Dim showComponentsItem As Form1.MyListviewItemStruct
+        showComponentsItem.Index = 8
+        showComponentsItem.NameText = "ShowComponents"
+        showComponentsItem.Switch = "-v"
+        showComponentsItem.InputControlType = 2
+        showComponentsItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+        showComponentsItem.SyntaxID = 10
+        tmp.Item(8) = showComponentsItem
 
 
         ' No Switch is set, since netstat reads the refresh interval as a bare number after the
         ' options.
-        Dim ttttttttttmp As Form1.MyListviewItemStruct
-        ttttttttttmp.Index = 9
-        ttttttttttmp.NameText = "RefreshInterval"
-        ttttttttttmp.InputControlType = 1
-        ttttttttttmp.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
-        ttttttttttmp.SyntaxID = 11
-        tmp.Item(9) = ttttttttttmp
+        Dim refreshIntervalItem As Form1.MyListviewItemStruct
+        refreshIntervalItem.Index = 9
+        refreshIntervalItem.NameText = "RefreshInterval"
+        refreshIntervalItem.InputControlType = 1
+        refreshIntervalItem.PermanentBgColor = globalItemGroup_1_BackgroundColoR_
+        refreshIntervalItem.SyntaxID = 11
+        tmp.Item(9) = refreshIntervalItem
 
 
         ' Help entry: no InputControlType, the help background colour, IsHelpItem set, and
         ' ExecuteOnDBLClick for /?.
-        Dim tttttttttttmp As Form1.MyListviewItemStruct
-        tttttttttttmp.Index = 10
-        tttttttttttmp.NameText = "Help"
-        tttttttttttmp.Switch = "/?"
-        tttttttttttmp.ExecuteOnDBLClick = True
-        tttttttttttmp.PermanentBgColor = globalHelpItemBackgroundColor_
-        tttttttttttmp.IsHelpItem = True
-        tttttttttttmp.SyntaxID = 12
-        tmp.Item(10) = tttttttttttmp
+        Dim helpItem As Form1.MyListviewItemStruct
+        helpItem.Index = 10
+        helpItem.NameText = "Help"
+        helpItem.Switch = "/?"
+        helpItem.ExecuteOnDBLClick = True
+        helpItem.PermanentBgColor = globalHelpItemBackgroundColor_
+        helpItem.IsHelpItem = True
+        helpItem.SyntaxID = 12
+        tmp.Item(10) = helpItem
 
         Return tmp
     End Function
