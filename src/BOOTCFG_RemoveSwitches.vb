@@ -33,7 +33,7 @@ Module BOOTCFG_RemoveSwitches
         Item.Index = iItem
         Item.NameText = "MaximumRAM"
         Item.Switch = "/MM"
-        Item.InputControlType = InputControlTypeEnum.TextBox
+        Item.InputControlType = InputControlTypeEnum.CheckBox
         Item.PermanentBgColor = GlobalItemGroup_1_BackgroundColoR_
         Item.SyntaxID = iSyntaxID
         ListviewItems.Item(iItem) = Item
