@@ -19,13 +19,13 @@ Module Routing_IP_DHCPRelay_Show
         lvItems.ExtractDataOfSelectedItemOnly = True
         lvItems.CurrentlySelectedItem = -1
         lvItems.ParentName = "Netsh Routing IP Relay Show"
-        ' Global has no sub-list here, so a double-click runs it as is.
         lvItems.Item(0).NameText = "Global"
         lvItems.Item(0).Switch = "global"
         lvItems.Item(0).SyntaxID = 6
         lvItems.Item(0).Index = 0
         lvItems.Item(0).ExecuteOnDBLClick = True
         lvItems.Item(0).IsLeaf = True
+        lvItems.Item(0).SubListviewItems = Routing_IP_DHCPRelay_Show_Global.InitializeNetshRoutingIPDHCPRelayShowGlobalData()
 
         lvItems.Item(1).NameText = "Interface"
         lvItems.Item(1).Switch = "interface"
