@@ -4,7 +4,8 @@ Module IPv6_IPv6
     Function InitializeNetshInterfaceIPv6IPv6Data() As Form1.MyListviewItemsStruct
 
         ' Array slot and Index differ here. Index runs 0 to 8 in menu order, while the filled
-        ' slots are 0, 1 and 4 to 10, so Add is slot 1 but listed first.
+        ' slots are 1 to 4 and 6 to 10, the slots the child initializers fill, so Add is slot 1
+        ' but listed first.
         With NetCommandsVirtualListviewTree_.Item(7).SubListviewItems.Item(3).SubListviewItems.Item(4).SubListviewItems
             ' Eleven slots are allocated but nine are filled, which matches Count. Anything
             ' reading by Count must not assume slots 0 to 8 are the filled ones.
@@ -23,20 +24,20 @@ Module IPv6_IPv6
 
             Call IPv6_IPv6_Add.InitializeNetshInterfaceIPv6IPv6AddData()
 
-            .Item(0).NameText = "Delete"
-            .Item(0).Switch = "delete"
-            .Item(0).SyntaxID = 5
-            .Item(0).Index = 1
+            .Item(2).NameText = "Delete"
+            .Item(2).Switch = "delete"
+            .Item(2).SyntaxID = 5
+            .Item(2).Index = 1
 
             Call IPv6_IPv6_Delete.InitializeNetshInterfaceIPv6IPv6DeleteData()
 
-            .Item(5).NameText = "Dump"
-            .Item(5).Switch = "dump"
-            .Item(5).SyntaxID = 5
-            .Item(5).Index = 2
+            .Item(3).NameText = "Dump"
+            .Item(3).Switch = "dump"
+            .Item(3).SyntaxID = 5
+            .Item(3).Index = 2
             ' Dump and Renew run on double-click but still load a sub-list, so neither is marked
             ' as a leaf.
-            .Item(5).ExecuteOnDBLClick = True
+            .Item(3).ExecuteOnDBLClick = True
 
             Call IPv6_IPv6_Dump.InitializeNetshInterfaceIPv6IPv6DumpData()
 
