@@ -39,8 +39,7 @@ Module Diskpart_Assign
                 .Switch = "mount="
                 .ExclusiveList = "letter=-" 'Allow only one of these 2 commands, not both.
                 .ConcatenateTextValueToPrevText = True
-                ' Browse type 3 opens the volume browser, as it does for the volume items
-                ' elsewhere.
+                ' The folder browser picks the mount point folder.
                 .BrowseDialogType = BrowseDialogTypeEnum.FolderBrowserDialog
                 .InputControlType = 1  ' this item has a textbox below it.
                 .QuoteIfSpace = True
