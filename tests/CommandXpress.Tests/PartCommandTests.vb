@@ -12,6 +12,9 @@ Public Class PartCommandTests
         Choose(form_, "Type", "Active")
         Tick(form_, "ShowAllStatistics")
         Assert.Equal("Netsh routing ip show mfestats grpaddr=224.0.1.1 type=active stats=all", form_.CommandBox.Text.Trim())
+        OpenCommand(form_, "Network", "Netsh", "Routing", "IP", "DHCPRelay", "Show", "Global")
+        SetText(form_, "RefreshRate", "5")
+        Assert.Equal("Netsh routing ip relay show global rr=5", form_.CommandBox.Text.Trim())
     End Sub
 
     ' Part DHCP and WINS.
@@ -68,6 +71,10 @@ Public Class PartCommandTests
         OpenCommand(form_, "Network", "DNSCommand", "Config", "Server")
         Choose(form_, "LogLevel", "0x1-Log queries.")
         Assert.Equal("Dnscmd /config /loglevel 0x1", form_.CommandBox.Text.Trim())
+        OpenCommand(form_, "System", "BootConfig", "RemSwitches")
+        Tick(form_, "MaximumRAM")
+        SetText(form_, "BootID", "1")
+        Assert.Equal("BootCfg /rmsw /MM /ID 1", form_.CommandBox.Text.Trim())
     End Sub
 
 End Class
